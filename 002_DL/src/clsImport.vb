@@ -1,0 +1,30 @@
+Imports Modal
+Imports System.Data.OleDb
+
+Public Class clsImport
+    Private MyConnection As OleDbConnection
+    Private dt As New DataTable
+    Private MyCommand As OleDbDataAdapter
+
+    Function LoadImportFile(ByVal obj As Modal.clsImport) As DataTable
+        Try
+            ' Clears rows only; columns from an earlier import remain, and every call returns this
+            ' same table.
+            dt.Clear()
+            MyConnection = New OleDbConnection("provider=Microsoft.Jet.OLEDB.4.0;Data Source='" & obj.filename & "';Extended Properties=Excel 8.0;")
+            MyCommand = New OleDbDataAdapter("select * from [Sheet1$]", MyConnection)
+            MyCommand.Fill(dt)
+
+            Return dt
+        Catch ex As Exception
+
+        End Try
+        ' Reached only when reading failed; Fill closes the connection itself on success.
+        If MyConnection IsNot Nothing Then
+            MyConnection.Close()
+        End If
+        Return Nothing
+    End Function
+
+
+End Class

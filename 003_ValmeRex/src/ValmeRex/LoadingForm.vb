@@ -1,0 +1,8 @@
+Namespace ValmeRex
+''' <summary>
+''' Layout and disposal come from the designer partial of this class.
+''' </summary>
+Public Class LoadingForm
+
+End Class
+End Namespace

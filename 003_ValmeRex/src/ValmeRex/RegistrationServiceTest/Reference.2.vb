@@ -1,0 +1,22 @@
+Option Strict On
+Option Explicit On
+
+Imports System
+Imports System.Web.Services
+Imports System.Web.Services.Protocols
+Imports System.Xml.Serialization
+
+Namespace ValmeRex.RegistrationServiceTest
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub ActivationProcessCompletedEventHandler(ByVal sender As Object, ByVal e As ActivationProcessCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub ActivationProcessforOEMCompletedEventHandler(ByVal sender As Object, ByVal e As ActivationProcessforOEMCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub uninstallAndRegisterCompletedEventHandler(ByVal sender As Object, ByVal e As uninstallAndRegisterCompletedEventArgs)
+End Namespace

@@ -1,0 +1,18 @@
+Namespace ValmeRex
+Public Class clsMemoryManagement
+    Private Declare Function SetProcessWorkingSetSize Lib "kernel32.dll" _
+        (ByVal process As IntPtr, _
+        ByVal minimumWorkingSetSize As Integer, _
+        ByVal maximumWorkingSetSize As Integer) As Integer
+
+    Public Overloads Shared Sub FlushMemory()
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
+        If Environment.OSVersion.Platform = PlatformID.Win32NT Then
+            ' Passing -1 for both sizes asks Windows to trim the process working set as far as it
+            ' can.
+            SetProcessWorkingSetSize(System.Diagnostics.Process.GetCurrentProcess().Handle, -1, -1)
+        End If
+    End Sub
+End Class
+End Namespace

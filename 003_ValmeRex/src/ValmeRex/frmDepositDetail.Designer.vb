@@ -1,0 +1,210 @@
+Namespace ValmeRex
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmDepositDetail
+    Inherits System.Windows.Forms.UserControl
+
+    'UserControl overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmDepositDetail))
+        Me.gvDeposit = New Telerik.WinControls.UI.RadGridView()
+        Me.pnlButtons = New System.Windows.Forms.Panel()
+        Me.btnSave = New Telerik.WinControls.UI.RadButton()
+        Me.btnSaveLayout = New Telerik.WinControls.UI.RadButton()
+        Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog()
+        Me.lblHearder2 = New Telerik.WinControls.UI.RadLabel()
+        Me.lblHeader1 = New System.Windows.Forms.Label()
+        Me.PictureBox1 = New System.Windows.Forms.PictureBox()
+        Me.RadThemeManager1 = New Telerik.WinControls.RadThemeManager()
+        CType(Me.gvDeposit, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.gvDeposit.MasterTemplate, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.pnlButtons.SuspendLayout()
+        CType(Me.btnSave, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.btnSaveLayout, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblHearder2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'gvDeposit
+        '
+        Me.gvDeposit.BackColor = System.Drawing.SystemColors.Control
+        Me.gvDeposit.Cursor = System.Windows.Forms.Cursors.Default
+        resources.ApplyResources(Me.gvDeposit, "gvDeposit")
+        Me.gvDeposit.ForeColor = System.Drawing.SystemColors.ControlText
+        '
+        '
+        '
+        Me.gvDeposit.MasterTemplate.AllowCellContextMenu = False
+        Me.gvDeposit.MasterTemplate.AllowColumnChooser = False
+        Me.gvDeposit.MasterTemplate.AllowColumnReorder = False
+        Me.gvDeposit.MasterTemplate.AutoSizeColumnsMode = Telerik.WinControls.UI.GridViewAutoSizeColumnsMode.Fill
+        Me.gvDeposit.MasterTemplate.EnableGrouping = False
+        Me.gvDeposit.Name = "gvDeposit"
+        '
+        '
+        '
+        Me.gvDeposit.RootElement.AccessibleDescription = resources.GetString("gvDeposit.RootElement.AccessibleDescription")
+        Me.gvDeposit.RootElement.AccessibleName = resources.GetString("gvDeposit.RootElement.AccessibleName")
+        Me.gvDeposit.RootElement.Alignment = CType(resources.GetObject("gvDeposit.RootElement.Alignment"), System.Drawing.ContentAlignment)
+        Me.gvDeposit.RootElement.AngleTransform = CType(resources.GetObject("gvDeposit.RootElement.AngleTransform"), Single)
+        Me.gvDeposit.RootElement.FlipText = CType(resources.GetObject("gvDeposit.RootElement.FlipText"), Boolean)
+        Me.gvDeposit.RootElement.Margin = CType(resources.GetObject("gvDeposit.RootElement.Margin"), System.Windows.Forms.Padding)
+        Me.gvDeposit.RootElement.Padding = CType(resources.GetObject("gvDeposit.RootElement.Padding"), System.Windows.Forms.Padding)
+        Me.gvDeposit.RootElement.Text = resources.GetString("gvDeposit.RootElement.Text")
+        Me.gvDeposit.RootElement.TextOrientation = CType(resources.GetObject("gvDeposit.RootElement.TextOrientation"), System.Windows.Forms.Orientation)
+        Me.gvDeposit.ShowGroupPanel = False
+        Me.gvDeposit.ThemeName = "ControlDefault"
+        '
+        'pnlButtons
+        '
+        Me.pnlButtons.BackColor = System.Drawing.Color.Transparent
+        Me.pnlButtons.BackgroundImage = My.Resources.Resources.btnBackground
+        resources.ApplyResources(Me.pnlButtons, "pnlButtons")
+        Me.pnlButtons.Controls.Add(Me.btnSave)
+        Me.pnlButtons.Controls.Add(Me.btnSaveLayout)
+        Me.pnlButtons.Name = "pnlButtons"
+        '
+        'btnSave
+        '
+        resources.ApplyResources(Me.btnSave, "btnSave")
+        Me.btnSave.Name = "btnSave"
+        '
+        '
+        '
+        Me.btnSave.RootElement.AccessibleDescription = resources.GetString("btnSave.RootElement.AccessibleDescription")
+        Me.btnSave.RootElement.AccessibleName = resources.GetString("btnSave.RootElement.AccessibleName")
+        Me.btnSave.RootElement.Alignment = CType(resources.GetObject("btnSave.RootElement.Alignment"), System.Drawing.ContentAlignment)
+        Me.btnSave.RootElement.AngleTransform = CType(resources.GetObject("btnSave.RootElement.AngleTransform"), Single)
+        Me.btnSave.RootElement.FlipText = CType(resources.GetObject("btnSave.RootElement.FlipText"), Boolean)
+        Me.btnSave.RootElement.Margin = CType(resources.GetObject("btnSave.RootElement.Margin"), System.Windows.Forms.Padding)
+        Me.btnSave.RootElement.Padding = CType(resources.GetObject("btnSave.RootElement.Padding"), System.Windows.Forms.Padding)
+        Me.btnSave.RootElement.Text = resources.GetString("btnSave.RootElement.Text")
+        Me.btnSave.RootElement.TextOrientation = CType(resources.GetObject("btnSave.RootElement.TextOrientation"), System.Windows.Forms.Orientation)
+        Me.btnSave.TextWrap = True
+        CType(Me.btnSave.GetChildAt(0), Telerik.WinControls.UI.RadButtonElement).Image = CType(resources.GetObject("resource.Image"), System.Drawing.Image)
+        CType(Me.btnSave.GetChildAt(0), Telerik.WinControls.UI.RadButtonElement).TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        CType(Me.btnSave.GetChildAt(0), Telerik.WinControls.UI.RadButtonElement).ImageAlignment = System.Drawing.ContentAlignment.BottomLeft
+        CType(Me.btnSave.GetChildAt(0), Telerik.WinControls.UI.RadButtonElement).TextAlignment = CType(resources.GetObject("resource.TextAlignment"), System.Drawing.ContentAlignment)
+        CType(Me.btnSave.GetChildAt(0), Telerik.WinControls.UI.RadButtonElement).Text = resources.GetString("resource.Text")
+        CType(Me.btnSave.GetChildAt(0), Telerik.WinControls.UI.RadButtonElement).Padding = CType(resources.GetObject("resource.Padding"), System.Windows.Forms.Padding)
+        CType(Me.btnSave.GetChildAt(0), Telerik.WinControls.UI.RadButtonElement).Shape = Nothing
+        CType(Me.btnSave.ButtonElement.Children(2), Telerik.WinControls.Primitives.BorderPrimitive).Width = 0.0!
+        CType(Me.btnSave.ButtonElement.Children(2), Telerik.WinControls.Primitives.BorderPrimitive).LeftWidth = 0.0!
+        CType(Me.btnSave.ButtonElement.Children(2), Telerik.WinControls.Primitives.BorderPrimitive).TopWidth = 1.0!
+        CType(Me.btnSave.ButtonElement.Children(2), Telerik.WinControls.Primitives.BorderPrimitive).RightWidth = 1.0!
+        CType(Me.btnSave.ButtonElement.Children(2), Telerik.WinControls.Primitives.BorderPrimitive).BottomWidth = 1.0!
+        CType(Me.btnSave.ButtonElement.Children(2), Telerik.WinControls.Primitives.BorderPrimitive).LeftColor = System.Drawing.Color.FromArgb(CType(CType(209, Byte), Integer), CType(CType(227, Byte), Integer), CType(CType(250, Byte), Integer))
+        CType(Me.btnSave.ButtonElement.Children(2), Telerik.WinControls.Primitives.BorderPrimitive).TopColor = System.Drawing.Color.FromArgb(CType(CType(52, Byte), Integer), CType(CType(119, Byte), Integer), CType(CType(205, Byte), Integer))
+        CType(Me.btnSave.ButtonElement.Children(2), Telerik.WinControls.Primitives.BorderPrimitive).RightColor = System.Drawing.Color.FromArgb(CType(CType(209, Byte), Integer), CType(CType(227, Byte), Integer), CType(CType(250, Byte), Integer))
+        CType(Me.btnSave.ButtonElement.Children(2), Telerik.WinControls.Primitives.BorderPrimitive).BottomColor = System.Drawing.Color.FromArgb(CType(CType(52, Byte), Integer), CType(CType(119, Byte), Integer), CType(CType(205, Byte), Integer))
+        CType(Me.btnSave.ButtonElement.Children(2), Telerik.WinControls.Primitives.BorderPrimitive).ForeColor = System.Drawing.Color.FromArgb(CType(CType(17, Byte), Integer), CType(CType(113, Byte), Integer), CType(CType(246, Byte), Integer))
+        '
+        'btnSaveLayout
+        '
+        resources.ApplyResources(Me.btnSaveLayout, "btnSaveLayout")
+        Me.btnSaveLayout.Name = "btnSaveLayout"
+        '
+        '
+        '
+        Me.btnSaveLayout.RootElement.Padding = CType(resources.GetObject("btnSaveLayout.RootElement.Padding"), System.Windows.Forms.Padding)
+        Me.btnSaveLayout.TextWrap = True
+        CType(Me.btnSaveLayout.GetChildAt(0), Telerik.WinControls.UI.RadButtonElement).Image = CType(resources.GetObject("resource.Image1"), System.Drawing.Image)
+        CType(Me.btnSaveLayout.GetChildAt(0), Telerik.WinControls.UI.RadButtonElement).TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        CType(Me.btnSaveLayout.GetChildAt(0), Telerik.WinControls.UI.RadButtonElement).ImageAlignment = System.Drawing.ContentAlignment.BottomLeft
+        CType(Me.btnSaveLayout.GetChildAt(0), Telerik.WinControls.UI.RadButtonElement).TextAlignment = CType(resources.GetObject("resource.TextAlignment1"), System.Drawing.ContentAlignment)
+        CType(Me.btnSaveLayout.GetChildAt(0), Telerik.WinControls.UI.RadButtonElement).Text = resources.GetString("resource.Text1")
+        CType(Me.btnSaveLayout.GetChildAt(0), Telerik.WinControls.UI.RadButtonElement).Padding = CType(resources.GetObject("resource.Padding1"), System.Windows.Forms.Padding)
+        CType(Me.btnSaveLayout.GetChildAt(0), Telerik.WinControls.UI.RadButtonElement).Shape = Nothing
+        CType(Me.btnSaveLayout.ButtonElement.Children(2), Telerik.WinControls.Primitives.BorderPrimitive).Width = 0.0!
+        CType(Me.btnSaveLayout.ButtonElement.Children(2), Telerik.WinControls.Primitives.BorderPrimitive).LeftWidth = 0.0!
+        CType(Me.btnSaveLayout.ButtonElement.Children(2), Telerik.WinControls.Primitives.BorderPrimitive).TopWidth = 1.0!
+        CType(Me.btnSaveLayout.ButtonElement.Children(2), Telerik.WinControls.Primitives.BorderPrimitive).RightWidth = 1.0!
+        CType(Me.btnSaveLayout.ButtonElement.Children(2), Telerik.WinControls.Primitives.BorderPrimitive).BottomWidth = 1.0!
+        CType(Me.btnSaveLayout.ButtonElement.Children(2), Telerik.WinControls.Primitives.BorderPrimitive).LeftColor = System.Drawing.Color.FromArgb(CType(CType(209, Byte), Integer), CType(CType(227, Byte), Integer), CType(CType(250, Byte), Integer))
+        CType(Me.btnSaveLayout.ButtonElement.Children(2), Telerik.WinControls.Primitives.BorderPrimitive).TopColor = System.Drawing.Color.FromArgb(CType(CType(52, Byte), Integer), CType(CType(119, Byte), Integer), CType(CType(205, Byte), Integer))
+        CType(Me.btnSaveLayout.ButtonElement.Children(2), Telerik.WinControls.Primitives.BorderPrimitive).RightColor = System.Drawing.Color.FromArgb(CType(CType(209, Byte), Integer), CType(CType(227, Byte), Integer), CType(CType(250, Byte), Integer))
+        CType(Me.btnSaveLayout.ButtonElement.Children(2), Telerik.WinControls.Primitives.BorderPrimitive).BottomColor = System.Drawing.Color.FromArgb(CType(CType(52, Byte), Integer), CType(CType(119, Byte), Integer), CType(CType(205, Byte), Integer))
+        CType(Me.btnSaveLayout.ButtonElement.Children(2), Telerik.WinControls.Primitives.BorderPrimitive).ForeColor = System.Drawing.Color.FromArgb(CType(CType(17, Byte), Integer), CType(CType(113, Byte), Integer), CType(CType(246, Byte), Integer))
+        '
+        'lblHearder2
+        '
+        resources.ApplyResources(Me.lblHearder2, "lblHearder2")
+        Me.lblHearder2.BackColor = System.Drawing.Color.Transparent
+        Me.lblHearder2.ForeColor = System.Drawing.Color.Black
+        Me.lblHearder2.Name = "lblHearder2"
+        '
+        '
+        '
+        Me.lblHearder2.RootElement.AccessibleDescription = resources.GetString("lblHearder2.RootElement.AccessibleDescription")
+        Me.lblHearder2.RootElement.AccessibleName = resources.GetString("lblHearder2.RootElement.AccessibleName")
+        Me.lblHearder2.RootElement.Alignment = CType(resources.GetObject("lblHearder2.RootElement.Alignment"), System.Drawing.ContentAlignment)
+        Me.lblHearder2.RootElement.AngleTransform = CType(resources.GetObject("lblHearder2.RootElement.AngleTransform"), Single)
+        Me.lblHearder2.RootElement.FlipText = CType(resources.GetObject("lblHearder2.RootElement.FlipText"), Boolean)
+        Me.lblHearder2.RootElement.Margin = CType(resources.GetObject("lblHearder2.RootElement.Margin"), System.Windows.Forms.Padding)
+        Me.lblHearder2.RootElement.Padding = CType(resources.GetObject("lblHearder2.RootElement.Padding"), System.Windows.Forms.Padding)
+        Me.lblHearder2.RootElement.Text = resources.GetString("lblHearder2.RootElement.Text")
+        Me.lblHearder2.RootElement.TextOrientation = CType(resources.GetObject("lblHearder2.RootElement.TextOrientation"), System.Windows.Forms.Orientation)
+        '
+        'lblHeader1
+        '
+        resources.ApplyResources(Me.lblHeader1, "lblHeader1")
+        Me.lblHeader1.BackColor = System.Drawing.Color.Transparent
+        Me.lblHeader1.ForeColor = System.Drawing.Color.Black
+        Me.lblHeader1.Name = "lblHeader1"
+        '
+        'PictureBox1
+        '
+        resources.ApplyResources(Me.PictureBox1, "PictureBox1")
+        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBox1.TabStop = False
+        '
+        'frmDepositDetail
+        '
+        resources.ApplyResources(Me, "$this")
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.Controls.Add(Me.PictureBox1)
+        Me.Controls.Add(Me.lblHearder2)
+        Me.Controls.Add(Me.lblHeader1)
+        Me.Controls.Add(Me.gvDeposit)
+        Me.Controls.Add(Me.pnlButtons)
+        Me.Name = "frmDepositDetail"
+        CType(Me.gvDeposit.MasterTemplate, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.gvDeposit, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.pnlButtons.ResumeLayout(False)
+        CType(Me.btnSave, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.btnSaveLayout, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblHearder2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents pnlButtons As System.Windows.Forms.Panel
+    Friend WithEvents gvDeposit As Telerik.WinControls.UI.RadGridView
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents lblHearder2 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents lblHeader1 As System.Windows.Forms.Label
+    Friend WithEvents btnSaveLayout As Telerik.WinControls.UI.RadButton
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents btnSave As Telerik.WinControls.UI.RadButton
+    Friend WithEvents RadThemeManager1 As Telerik.WinControls.RadThemeManager
+
+End Class
+End Namespace
