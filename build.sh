@@ -1,0 +1,16 @@
+#!/usr/bin/env bash
+# Builds every project of the solution and runs the tests under Mono (and Xvfb, for the forms).
+set -euo pipefail
+cd "$(dirname "$0")"
+dotnet build ValmeRex.sln -nologo -clp:ErrorsOnly
+export MONO_IOMAP=all
+runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
+rm -f tests/results.xml
+status=0
+xvfb-run -a mono "$runner" tests/bin/Debug/net48/Tests.dll -noshadow -xml tests/results.xml || status=$?
+python3 - <<'PY'
+import xml.etree.ElementTree as ET
+a = ET.parse("tests/results.xml").getroot().find("assembly")
+print(f"{a.get('passed')} passed, {a.get('failed')} failed, {a.get('skipped')} skipped")
+PY
+exit $status
