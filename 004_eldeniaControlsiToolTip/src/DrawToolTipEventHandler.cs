@@ -1,0 +1,4 @@
+namespace eldenia.Controls.iToolTip
+{
+    public delegate void DrawToolTipEventHandler(object sender, DrawToolTipEventArgs e);
+}
