@@ -1,0 +1,21 @@
+''' <summary>
+''' Data access for Customer_Payee rows: customers and payees share the table, told apart by Type.
+''' </summary>
+Public Class clsCustomer_Payee
+    Public Function SelectByType(ByVal Type As String) As DataTable
+        Return clsCommand.GetTable("Select * from Customer_Payee where Type=?", Type)
+    End Function
+
+    Public Function SelectByTypeComp(ByVal Type As String, ByVal CompID As Integer) As DataTable
+        Return clsCommand.GetTable("Select * from Customer_Payee where Type=? and CompID=?", Type, CompID)
+    End Function
+
+    Public Function SelectByNameComp(ByVal Type As String, ByVal Name As String, ByVal CompID As Integer) As DataTable
+        Return clsCommand.GetTable("Select * from Customer_Payee where Type=? and Name=? and CompID=?", Type, Name, CompID)
+    End Function
+
+    Public Sub DBInsert(ByVal obj As Modal.clsCustomer_Payee)
+        clsCommand.Execute("Insert into Customer_Payee(Name, Type, CompID, Address1, Address2, PhoneNumber, FaxNumber, Email, Country, PostalCode) Values(?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", _
+            obj.Name, obj.Type, obj.CompID, obj.Address1, obj.Address2, obj.PhoneNumber, obj.FaxNumber, obj.Email, obj.Country, obj.PostalCode)
+    End Sub
+End Class
