@@ -1,4 +1,5 @@
 Namespace ValmeRex
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ChequeForm
     Inherits Telerik.WinControls.UI.RadForm
 

@@ -10,10 +10,6 @@ Namespace ValmeRex
 Partial Public Class ChequePrinting
     Inherits System.Windows.Forms.UserControl
 
-    <DllImport("gdi32.dll")> _
-        Public Shared Function BitBlt(ByVal hdcDest As IntPtr, ByVal nXDest As Integer, ByVal nYDest As Integer, ByVal nWidth As Integer, ByVal nHeight As Integer, ByVal hdcSrc As IntPtr, ByVal nXSrc As Integer, ByVal nYSrc As Integer, ByVal dwRop As Integer) As Long
-    End Function
-
     Private Sub UCAmount_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles UCAmount.KeyUp
         Dim dblValue As Double
         Try

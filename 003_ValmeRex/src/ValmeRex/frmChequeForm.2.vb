@@ -12,18 +12,6 @@ Namespace ValmeRex
 Partial Public Class frmChequeForm
     Inherits System.Windows.Forms.UserControl
 
-    ''' <summary>
-    ''' Each field has its own four handles, which createBlock places as 1 top-left, 2 top-right, 3
-    ''' bottom-left and 4 bottom-right. A field therefore never shows more than one set; redrawing
-    ''' only moves the same four. bpLayout1 to bpLayout4 belong to the template and live on pGrid.
-    ''' </summary>
-    Private brec1, brec2, brec3, brec4, bamt1, bamt2, bamt3, bamt4, bword11, bword12, bword13, bword14, bword21, bword22,
-        bword23, bword24, bD11, bD12, bD13, bD14, fm11, fm12, fm13, fm14, cs11, cs12, cs13, cs14, bD21, bD22, bD23, bD24,
-        bM11, bM12, bM13, bM14, bM21, bM22, bM23, bM24, bY11, bY12, bY13, bY14, bY21, bY22, bY23,
-        bY24, bACPay1, bACPay2, bACPay3, bACPay4, bCompany1, bCompany2, bCompany3, bCompany4, bAuthorized1,
-        bAuthorized2, bAuthorized3, bAuthorized4, bpLayout1, bpLayout2, bpLayout3, bpLayout4, bLine1, bLine2,
-        bLine3, bLine4, bSepara11, bSepara12, bSepara13, bSepara14, bSepara21, bSepara22, bSepara23, bSepara24,
-        bM3_1, bM3_2, bM3_3, bM3_4, bY3_1, bY3_2, bY3_3, bY3_4, bY4_1, bY4_2, bY4_3, bY4_4, bSign_1, bSign_2, bSign_3, bSign_4 As CreateBlocks
 
     Public Sub Remove_PLayout_Blocks()
         pLayout.Controls.Remove(brec1)
