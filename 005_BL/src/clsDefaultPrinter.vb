@@ -1,0 +1,10 @@
+''' <summary>
+''' The cheque and voucher printers.
+''' </summary>
+Public Class clsDefaultPrinter
+    Dim objDL As New DL.clsDefaultPrinter
+
+    Public Function SelectAll() As DataTable
+        Return objDL.SelectAll()
+    End Function
+End Class

@@ -1,0 +1,10 @@
+''' <summary>
+''' A company's voucher and tax setup.
+''' </summary>
+Public Class clsVoucherSetup
+    Dim objDL As New DL.clsVoucherSetup
+
+    Public Function SelectAll(ByVal CompID As Integer) As DataTable
+        Return objDL.SelectAll(CompID)
+    End Function
+End Class
