@@ -27,8 +27,8 @@ Partial Public Class FrmMainForm
     Public language As String
 
 #Region "Declaration"
-    Dim oBLCompany As clsCompany
-    Dim oBLAccount As clsAccount
+    Dim oBLCompany As BL.clsCompany
+    Dim oBLAccount As BL.clsAccount
     Dim dtAccount, dttempAccount As DataTable
     Dim dr As DataRow
 #End Region

@@ -20,7 +20,7 @@ Partial Public Class FrmMainForm
     Friend WithEvents SplitPanel1 As Telerik.WinControls.UI.SplitPanel
     Friend WithEvents tvBankAccount As Telerik.WinControls.UI.RadTreeView
 
-    Dim oBLUserRight As clsUserRights
+    Dim oBLUserRight As BL.clsUserRights
     Dim oBLUser As clsUser
     Public language As String
     ''' <summary>

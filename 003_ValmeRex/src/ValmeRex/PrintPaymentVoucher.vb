@@ -10,9 +10,9 @@ Namespace ValmeRex
 ''' Renders the voucher to one EMF stream per page and prints it from Load, then closes itself.
 ''' </summary>
 Public Class PrintPaymentVoucher
-    Dim oBLIssuedChq_Vou As New clsIssuedChq_Voucher
-    Dim oBLPrinter As New clsDefaultPrinter
-    Dim oBLCompany As New clsCompany
+    Dim oBLIssuedChq_Vou As New BL.clsIssuedChq_Voucher
+    Dim oBLPrinter As New BL.clsDefaultPrinter
+    Dim oBLCompany As New BL.clsCompany
     Dim dtPrinter As New DataTable
     Dim dtReport As New DataTable
     Dim dtCompany As New DataTable

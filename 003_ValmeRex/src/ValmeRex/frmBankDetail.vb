@@ -11,10 +11,10 @@ Namespace ValmeRex
 ''' </summary>
 Public Class frmBankDetail
 
-    Dim oBLCountry As New clsCountry
-    Dim oBLBank As New clsBank
-    Dim oBLAccount As New clsAccount
-    Dim oBLCompany As New clsCompany
+    Dim oBLCountry As New BL.clsCountry
+    Dim oBLBank As New BL.clsBank
+    Dim oBLAccount As New BL.clsAccount
+    Dim oBLCompany As New BL.clsCompany
     Dim dtCountry As New DataTable
     Dim dtBank As New DataTable
     Dim dtAccount As New DataTable

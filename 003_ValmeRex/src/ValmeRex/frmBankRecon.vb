@@ -11,7 +11,7 @@ Public Class frmBankRecon
 
     Dim oBLWithdrawal As New clsIssuedChq_Voucher
     Dim oBLDeposit As New BL.clsDepositDetail
-    Dim oBLAccount As New clsAccount
+    Dim oBLAccount As New BL.clsAccount
 
     Dim oWithdrawal As New clsIssuedChq_Vou
     Dim oDeposit As New Modal.clsDepositDetail

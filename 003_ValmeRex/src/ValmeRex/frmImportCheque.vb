@@ -9,7 +9,7 @@ Imports System.Xml
 Namespace ValmeRex
 Public Class frmImportCheque
     Dim objChq As New ChequeForm
-    Dim oBLPrinter As New clsDefaultPrinter
+    Dim oBLPrinter As New BL.clsDefaultPrinter
     Dim dtPrinter As New DataTable
     Dim PrinterName As String
     Public _dateformat As String
@@ -19,7 +19,7 @@ Public Class frmImportCheque
     Private pheight As Integer
     Dim g As Graphics = Me.CreateGraphics
     Dim dtChqAdjust As New DataTable
-    Dim oBLChq_LRTB As New clsChq_LRTB
+    Dim oBLChq_LRTB As New BL.clsChq_LRTB
     ''' <summary>
     ''' The path ends in a backslash because template file names are appended directly.
     ''' </summary>

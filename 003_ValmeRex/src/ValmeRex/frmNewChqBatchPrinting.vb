@@ -34,11 +34,11 @@ Public Class frmNewChqBatchPrinting
 #Region "Global Declaration"
     Private oBLPrinter As New clsDefaultPrinter
     Private oBLChqAlign As New clsAlignmentDetail
-    Private oBLAccount As New clsAccount
+    Private oBLAccount As New BL.clsAccount
     Private oBLIssuedCheque As New clsIssuedChq_Voucher
-    Private oBLCompany As New clsCompany
+    Private oBLCompany As New BL.clsCompany
     Private oBLPayee As New BL.clsCustomer_Payee
-    Private oBLChqBook As New clsChequeBook
+    Private oBLChqBook As New BL.clsChequeBook
 
 
     Private dtPrinter As New DataTable
@@ -115,7 +115,7 @@ Public Class frmNewChqBatchPrinting
     Private objnewAmount As New clsAmountInWords
 
     Private dtAmountFormat As New DataTable
-    Private oBLAmountFormat As New clsAmountFormat
+    Private oBLAmountFormat As New BL.clsAmountFormat
     Private NumberFormat As Integer
 
     'IF NUMBER FORMAT IS DEFINED AS ALWAYS SHOW CENT AT END OF AMT ETC...
