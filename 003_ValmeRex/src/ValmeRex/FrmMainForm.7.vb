@@ -269,7 +269,7 @@ Partial Public Class FrmMainForm
                                         boolPostDatedChequeReport, boolPayeeWiseReport, boolBankWiseReport, _
                                         boolAccountReport, boolChequeBookReport, boolVoucherSetup, _
                                         boolBankReconciliation, boolAddWithdrawalDetails, boolBatchPrinting, _
-                                        boolEditCompany, boolEditDeposit, boolChequeAlignment, _
+                                        boolEditVoucher, boolEditDeposit, boolChequeAlignment, _
                                         boolAddUser, boolEditUser, boolBank, boolEditCompany, _
                                         boolDBBackup, boolNewCompanyWizard, boolAddWithdrawalType, boolDepositReceiptNumber, _
                                         boolAmountFormat, boolChangeDBConnection, boolItemList, boolResetDatabase, _
@@ -282,7 +282,7 @@ Partial Public Class FrmMainForm
                                         boolPostDatedChequeReport, boolPayeeWiseReport, boolBankWiseReport, _
                                         boolAccountReport, boolChequeBookReport, boolVoucherSetup, _
                                         boolBankReconciliation, boolAddWithdrawalDetails, boolBatchPrinting, _
-                                        boolEditCompany, boolEditDeposit, boolChequeAlignment, _
+                                        boolEditVoucher, boolEditDeposit, boolChequeAlignment, _
                                         boolAddUser, boolEditUser, boolBank, boolEditCompany, _
                                         boolDBBackup, boolNewCompanyWizard, boolAddWithdrawalType, boolDepositReceiptNumber, _
                                         boolAmountFormat, boolChangeDBConnection, boolItemList, boolResetDatabase, _
