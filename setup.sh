@@ -3,7 +3,7 @@
 # Mono, Xvfb, CUPS with a PDF printer (the printer stand-in) and SQLite (the database stand-in).
 set -euo pipefail
 need=""
-for p in mono-complete xvfb xauth cups printer-driver-cups-pdf libsqlite3-0; do
+for p in mono-complete xvfb xauth cups printer-driver-cups-pdf libsqlite3-0 sqlite3; do
   dpkg -s "$p" >/dev/null 2>&1 || need="$need $p"
 done
 if [ -n "$need" ]; then
