@@ -6,7 +6,7 @@ Imports System.IO
 Namespace GUI
 Module SubMain
     Public App_Language As String
-    Public SoftwareType As String
+    Public SoftwareType As String = "Trial"
     Public AddUser As Boolean
     Public CompID As Integer
     Public LoginName As String
@@ -18,11 +18,19 @@ Module SubMain
     Dim obj As New clsRetrieveComputerParts
     Dim FILE_NAME As String = Application.StartupPath & "\License.txt"
     Public isRegistered As Boolean = False
-    Public producttype, customername As String
+    Public producttype As String = "Trial", customername As String
     Dim HardDiskID As String
     Public ChequeWidth As Integer
     Dim tempFile() As String
     Dim input As String
+
+    ' Set by SplashScreen2 from the settings and the licence check; the defaults keep Trial.
+    Public appName, iconPath, conn_String, showMenu, softwareversion As String
+    Public TrialEnd As String = "00"
+    Public trailexpiredate, tempOutput, output As String
+    Public show_Instruction As Boolean
+    ' Set by FrmLogin from the user's row: UserType ("Maker"/"Checker") and AllowSignature ("TRUE").
+    Public user_type, original_user_type, allowSignature As String
 
     Private appPro() As Process
     Private strModName As String
@@ -67,6 +75,7 @@ Module SubMain
                     End If
                 End If
             End If
+            SplashScreen2.ShowDialog()
             Dim isAuthenticated As Boolean
             Using objLogin As New FrmLogin
                 objLogin.ShowDialog()

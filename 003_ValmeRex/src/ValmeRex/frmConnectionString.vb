@@ -22,7 +22,7 @@ Public Class frmConnectionString
         Try
             If FormName = "Login" Then
                 FrmLogin.Close()
-                SplashScreen1.Close()
+                SplashScreen2.Close()
             End If
         Catch ex As Exception
 

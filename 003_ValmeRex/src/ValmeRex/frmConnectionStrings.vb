@@ -79,7 +79,7 @@ Public Class frmConnectionStrings
             ' value "Login" closes the login and splash windows.
             If FormName = "Login" Then
                 FrmLogin.Close()
-                SplashScreen1.Close()
+                SplashScreen2.Close()
             End If
         Catch ex As Exception
         End Try
