@@ -40,6 +40,7 @@ Public Class LicenceTests
         Assert.Equal(machineId.Substring(0, 8).ToUpper(), CallFriend(parts, "GetVolumeSerial", "C"))
 
         Dim firstMac As String = IO.Directory.GetDirectories("/sys/class/net").OrderBy(Function(d) d, StringComparer.Ordinal) _
+            .Where(Function(d) IO.File.Exists(IO.Path.Combine(d, "address"))) _
             .Select(Function(d) IO.File.ReadAllText(IO.Path.Combine(d, "address")).Trim()) _
             .First(Function(a) a.Length = 17 AndAlso a <> "00:00:00:00:00:00")
         Assert.Equal(firstMac.Replace(":", "").ToUpper(), CallFriend(parts, "GetMACAddress"))
