@@ -1,0 +1,444 @@
+' Stands in for Telerik UI for WinForms: the page view (over TabControl), the split panels and the tree
+' view (over TreeView, with per-node check boxes shown through the tree's check boxes).
+Imports System.ComponentModel
+Imports Telerik.WinControls.Enumerations
+
+Namespace Telerik.WinControls.UI
+
+    Public Class RadPageViewPage
+        Inherits TabPage
+    End Class
+
+    ''' <summary>The pages of a RadPageView, in tab order.</summary>
+    Public Class RadPageViewPageCollection
+        Implements IEnumerable(Of RadPageViewPage)
+        Private ReadOnly _owner As RadPageView
+        Friend Sub New(owner As RadPageView)
+            _owner = owner
+        End Sub
+        Public Sub Add(page As RadPageViewPage)
+            _owner.TabPages.Add(page)
+        End Sub
+        Public Sub Remove(page As RadPageViewPage)
+            _owner.TabPages.Remove(page)
+        End Sub
+        Public ReadOnly Property Count As Integer
+            Get
+                Return _owner.TabPages.Count
+            End Get
+        End Property
+        Public Function GetEnumerator() As IEnumerator(Of RadPageViewPage) Implements IEnumerable(Of RadPageViewPage).GetEnumerator
+            Return _owner.TabPages.OfType(Of RadPageViewPage)().ToList().GetEnumerator()
+        End Function
+        Private Function GetEnumerator1() As IEnumerator Implements IEnumerable.GetEnumerator
+            Return GetEnumerator()
+        End Function
+    End Class
+
+    Public Class RadPageViewCancelEventArgs
+        Inherits CancelEventArgs
+        Public Sub New(page As RadPageViewPage)
+            Me.Page = page
+        End Sub
+        Public ReadOnly Property Page As RadPageViewPage
+    End Class
+
+    Public Class RadPageView
+        Inherits TabControl
+        Implements ISupportInitialize
+        Public ReadOnly Property Pages As RadPageViewPageCollection
+        Public Sub New()
+            Pages = New RadPageViewPageCollection(Me)
+        End Sub
+
+        Public Event SelectedPageChanged As EventHandler
+        ''' <summary>Declared for the program's handler; tabs cannot be collapsed, so it is never raised.</summary>
+        Public Event PageCollapsing(sender As Object, e As RadPageViewCancelEventArgs)
+
+        Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
+            MyBase.OnSelectedIndexChanged(e)
+            RaiseEvent SelectedPageChanged(Me, e)
+        End Sub
+        Public Property SelectedPage As RadPageViewPage
+            Get
+                Return TryCast(SelectedTab, RadPageViewPage)
+            End Get
+            Set(value As RadPageViewPage)
+                SelectedTab = value
+            End Set
+        End Property
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    Public Class SplitPanelSizeInfo
+        Private ReadOnly _panel As SplitPanel
+        Friend Sub New(panel As SplitPanel)
+            _panel = panel
+        End Sub
+        ''' <summary>The panel's size in pixels.</summary>
+        Public Property AbsoluteSize As Size
+            Get
+                Return _panel.Size
+            End Get
+            Set(value As Size)
+                _panel.Size = value
+            End Set
+        End Property
+    End Class
+
+    Public Class SplitPanel
+        Inherits Panel
+        Implements ISupportInitialize
+        Public ReadOnly Property SizeInfo As SplitPanelSizeInfo
+        Public Sub New()
+            SizeInfo = New SplitPanelSizeInfo(Me)
+        End Sub
+        ''' <summary>A collapsed panel is hidden.</summary>
+        Public Property Collapsed As Boolean
+            Get
+                Return Not Visible
+            End Get
+            Set(value As Boolean)
+                Visible = Not value
+            End Set
+        End Property
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    Public Class RadSplitContainer
+        Inherits Panel
+        Implements ISupportInitialize
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    Public Enum CheckType
+        None = 0
+        CheckBox = 1
+        RadioButton = 2
+    End Enum
+
+    Public Enum DropPosition
+        None = 0
+        BeforeNode = 1
+        AfterNode = 2
+        AsChildNode = 3
+    End Enum
+
+    ''' <summary>The child nodes of a tree or of a node.</summary>
+    Public Class RadTreeNodeCollection
+        Implements IEnumerable(Of RadTreeNode)
+        Private ReadOnly _nodes As TreeNodeCollection
+        Friend Sub New(nodes As TreeNodeCollection)
+            _nodes = nodes
+        End Sub
+        Public Sub Add(node As RadTreeNode)
+            _nodes.Add(node)
+            node.Attached()
+        End Sub
+        Public Sub Insert(index As Integer, node As RadTreeNode)
+            _nodes.Insert(index, node)
+            node.Attached()
+        End Sub
+        Public Sub Clear()
+            _nodes.Clear()
+        End Sub
+        Public ReadOnly Property Count As Integer
+            Get
+                Return _nodes.Count
+            End Get
+        End Property
+        Default Public ReadOnly Property Item(index As Integer) As RadTreeNode
+            Get
+                Return CType(_nodes(index), RadTreeNode)
+            End Get
+        End Property
+        Public Function GetEnumerator() As IEnumerator(Of RadTreeNode) Implements IEnumerable(Of RadTreeNode).GetEnumerator
+            Return _nodes.OfType(Of RadTreeNode)().ToList().GetEnumerator()
+        End Function
+        Private Function GetEnumerator1() As IEnumerator Implements IEnumerable.GetEnumerator
+            Return GetEnumerator()
+        End Function
+    End Class
+
+    Public Class RadTreeNode
+        Inherits TreeNode
+        Private _checkType As CheckType
+
+        Public Sub New()
+        End Sub
+        Public Sub New(text As String)
+            MyBase.New(text)
+        End Sub
+
+        Public Property Value As Object
+        Public Property BackColor2 As Color
+        Public Property BackColor3 As Color
+        Public Property BackColor4 As Color
+        Public Property BorderColor As Color
+        Public Property Image As Image
+
+        Public Shadows ReadOnly Property Nodes As RadTreeNodeCollection
+            Get
+                Return New RadTreeNodeCollection(MyBase.Nodes)
+            End Get
+        End Property
+
+        Public Shadows ReadOnly Property Parent As RadTreeNode
+            Get
+                Return TryCast(MyBase.Parent, RadTreeNode)
+            End Get
+        End Property
+
+        ''' <summary>The check box state: Off = 0, On = 1.</summary>
+        Public Property CheckState As ToggleState
+            Get
+                Return If(Checked, ToggleState.On, ToggleState.Off)
+            End Get
+            Set(value As ToggleState)
+                Checked = (value = ToggleState.On)
+            End Set
+        End Property
+
+        ''' <summary>A node with a check box or radio button turns on the tree's check boxes.</summary>
+        Public Property CheckType As CheckType
+            Get
+                Return _checkType
+            End Get
+            Set(value As CheckType)
+                _checkType = value
+                Attached()
+            End Set
+        End Property
+
+        Public Property Selected As Boolean
+            Get
+                Return TreeView IsNot Nothing AndAlso TreeView.SelectedNode Is Me
+            End Get
+            Set(value As Boolean)
+                If TreeView Is Nothing Then Return
+                If value Then
+                    TreeView.SelectedNode = Me
+                ElseIf TreeView.SelectedNode Is Me Then
+                    TreeView.SelectedNode = Nothing
+                End If
+            End Set
+        End Property
+
+        Friend Sub Attached()
+            If TreeView IsNot Nothing AndAlso _checkType <> CheckType.None Then TreeView.CheckBoxes = True
+            Dim tree = TryCast(TreeView, RadTreeView)
+            If tree IsNot Nothing Then tree.FormatNode(Me)
+        End Sub
+    End Class
+
+    Public Class RadTreeViewEventArgs
+        Inherits EventArgs
+        Public Sub New(node As RadTreeNode)
+            Me.Node = node
+        End Sub
+        Public ReadOnly Property Node As RadTreeNode
+    End Class
+
+    Public Class RadTreeViewMouseEventArgs
+        Inherits RadTreeViewEventArgs
+        Public Sub New(node As RadTreeNode, e As MouseEventArgs)
+            MyBase.New(node)
+            OriginalEventArgs = e
+        End Sub
+        Public ReadOnly Property OriginalEventArgs As MouseEventArgs
+    End Class
+
+    Public Class RadTreeViewDragCancelEventArgs
+        Inherits CancelEventArgs
+        Public Sub New(node As RadTreeNode, target As RadTreeNode, position As DropPosition)
+            Me.Node = node
+            TargetNode = target
+            DropPosition = position
+        End Sub
+        Public ReadOnly Property Node As RadTreeNode
+        Public ReadOnly Property TargetNode As RadTreeNode
+        Public Property DropPosition As DropPosition
+    End Class
+
+    ''' <summary>The look of one node (its font) and of the tree (its row height).</summary>
+    Public Class TreeNodeElement
+        Private ReadOnly _node As RadTreeNode
+        Friend Sub New(node As RadTreeNode)
+            _node = node
+        End Sub
+        Public Property Font As Font
+            Get
+                Return _node.NodeFont
+            End Get
+            Set(value As Font)
+                _node.NodeFont = value
+            End Set
+        End Property
+    End Class
+
+    Public Class RadTreeViewElement
+        Private ReadOnly _tree As TreeView
+        Friend Sub New(tree As TreeView)
+            _tree = tree
+        End Sub
+        Public Property ItemHeight As Integer
+            Get
+                Return _tree.ItemHeight
+            End Get
+            Set(value As Integer)
+                _tree.ItemHeight = value
+            End Set
+        End Property
+    End Class
+
+    Public Class TreeNodeFormattingEventArgs
+        Inherits EventArgs
+        Public Sub New(node As RadTreeNode, tree As TreeView)
+            NodeElement = New TreeNodeElement(node)
+            TreeElement = New RadTreeViewElement(tree)
+        End Sub
+        Public ReadOnly Property NodeElement As TreeNodeElement
+        Public ReadOnly Property TreeElement As RadTreeViewElement
+    End Class
+
+    Public Class RadTreeView
+        Inherits TreeView
+        Implements ISupportInitialize
+        Private _dataSource As Object
+        Private _displayMember As String
+        Private _hover As RadTreeNode
+
+        Public ReadOnly Property RootElement As New RootRadElement()
+        Public Property ThemeName As String
+        Public Property AutoScroll As Boolean
+        Public Property MultiSelect As Boolean
+        Public Property SpacingBetweenNodes As Integer
+
+        Public Shadows Event NodeMouseClick(sender As Object, e As RadTreeViewEventArgs)
+        Public Shadows Event NodeMouseDoubleClick(sender As Object, e As RadTreeViewEventArgs)
+        Public Event NodeMouseMove(sender As Object, e As RadTreeViewMouseEventArgs)
+        Public Event NodeMouseLeave(sender As Object, e As RadTreeViewEventArgs)
+        Public Event SelectedNodeChanged(sender As Object, e As RadTreeViewEventArgs)
+        Public Event NodeCheckedChanged(sender As Object, e As RadTreeViewEventArgs)
+        Public Event NodeFormatting(sender As Object, e As TreeNodeFormattingEventArgs)
+        Public Event DragEnding(sender As Object, e As RadTreeViewDragCancelEventArgs)
+
+        Public Shadows ReadOnly Property Nodes As RadTreeNodeCollection
+            Get
+                Return New RadTreeNodeCollection(MyBase.Nodes)
+            End Get
+        End Property
+
+        Public Shadows Property SelectedNode As RadTreeNode
+            Get
+                Return TryCast(MyBase.SelectedNode, RadTreeNode)
+            End Get
+            Set(value As RadTreeNode)
+                MyBase.SelectedNode = value
+            End Set
+        End Property
+
+        ''' <summary>Ascending sorts the nodes by text.</summary>
+        Public Property SortOrder As SortOrder
+            Get
+                Return If(Sorted, SortOrder.Ascending, SortOrder.None)
+            End Get
+            Set(value As SortOrder)
+                Sorted = (value <> SortOrder.None)
+            End Set
+        End Property
+
+        ''' <summary>A DataTable or DataView: one node a row, its text from DisplayMember.</summary>
+        Public Property DataSource As Object
+            Get
+                Return _dataSource
+            End Get
+            Set(value As Object)
+                _dataSource = value
+                Bind()
+            End Set
+        End Property
+
+        Public Property DisplayMember As String
+            Get
+                Return _displayMember
+            End Get
+            Set(value As String)
+                _displayMember = value
+                Bind()
+            End Set
+        End Property
+
+        Private Sub Bind()
+            Dim view As DataView = If(TypeOf _dataSource Is DataTable, CType(_dataSource, DataTable).DefaultView, TryCast(_dataSource, DataView))
+            If view Is Nothing Then Return
+            MyBase.Nodes.Clear()
+            For Each row As DataRowView In view
+                Dim text = If(String.IsNullOrEmpty(_displayMember), row(0), row(_displayMember)).ToString()
+                Nodes.Add(New RadTreeNode(text) With {.Value = row.Row})
+            Next
+        End Sub
+
+        Friend Sub FormatNode(node As RadTreeNode)
+            RaiseEvent NodeFormatting(Me, New TreeNodeFormattingEventArgs(node, Me))
+        End Sub
+
+        Protected Overrides Sub OnNodeMouseClick(e As TreeNodeMouseClickEventArgs)
+            MyBase.OnNodeMouseClick(e)
+            MyBase.SelectedNode = e.Node
+            RaiseEvent NodeMouseClick(Me, New RadTreeViewEventArgs(TryCast(e.Node, RadTreeNode)))
+        End Sub
+
+        Protected Overrides Sub OnNodeMouseDoubleClick(e As TreeNodeMouseClickEventArgs)
+            MyBase.OnNodeMouseDoubleClick(e)
+            RaiseEvent NodeMouseDoubleClick(Me, New RadTreeViewEventArgs(TryCast(e.Node, RadTreeNode)))
+        End Sub
+
+        Protected Overrides Sub OnAfterSelect(e As TreeViewEventArgs)
+            MyBase.OnAfterSelect(e)
+            RaiseEvent SelectedNodeChanged(Me, New RadTreeViewEventArgs(TryCast(e.Node, RadTreeNode)))
+        End Sub
+
+        Protected Overrides Sub OnAfterCheck(e As TreeViewEventArgs)
+            MyBase.OnAfterCheck(e)
+            Dim node = TryCast(e.Node, RadTreeNode)
+            ' A checked radio-button node unchecks its radio-button siblings.
+            If node IsNot Nothing AndAlso node.Checked AndAlso node.CheckType = CheckType.RadioButton Then
+                Dim siblings = If(node.Parent Is Nothing, Nodes, node.Parent.Nodes)
+                For Each other In siblings
+                    If other IsNot node AndAlso other.CheckType = CheckType.RadioButton Then other.Checked = False
+                Next
+            End If
+            RaiseEvent NodeCheckedChanged(Me, New RadTreeViewEventArgs(node))
+        End Sub
+
+        Protected Overrides Sub OnMouseMove(e As MouseEventArgs)
+            MyBase.OnMouseMove(e)
+            Dim node = TryCast(GetNodeAt(e.Location), RadTreeNode)
+            If node IsNot _hover AndAlso _hover IsNot Nothing Then RaiseEvent NodeMouseLeave(Me, New RadTreeViewEventArgs(_hover))
+            _hover = node
+            If node IsNot Nothing Then RaiseEvent NodeMouseMove(Me, New RadTreeViewMouseEventArgs(node, e))
+        End Sub
+
+        Protected Overrides Sub OnMouseLeave(e As EventArgs)
+            MyBase.OnMouseLeave(e)
+            If _hover IsNot Nothing Then RaiseEvent NodeMouseLeave(Me, New RadTreeViewEventArgs(_hover))
+            _hover = Nothing
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+End Namespace

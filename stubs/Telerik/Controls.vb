@@ -1,0 +1,423 @@
+' Stands in for Telerik UI for WinForms: the simple Rad controls, each over the nearest WinForms control,
+' with the element tree root, ISupportInitialize and the few members the program sets beyond WinForms.
+Imports System.ComponentModel
+Imports Telerik.WinControls.Enumerations
+
+Namespace Telerik.WinControls.UI
+
+    Public Class RadForm
+        Inherits Form
+        Implements ISupportInitialize
+        Public ReadOnly Property RootElement As New RootRadElement()
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    Public Class RadLabel
+        Inherits Label
+        Implements ISupportInitialize
+        Public Sub New()
+            AutoSize = True
+        End Sub
+        Public ReadOnly Property RootElement As New RootRadElement()
+        Public Property TextAlignment As ContentAlignment
+            Get
+                Return TextAlign
+            End Get
+            Set(value As ContentAlignment)
+                TextAlign = value
+            End Set
+        End Property
+        Public Property TextWrap As Boolean = True
+        Public Property BorderVisible As Boolean
+            Get
+                Return BorderStyle <> BorderStyle.None
+            End Get
+            Set(value As Boolean)
+                BorderStyle = If(value, BorderStyle.FixedSingle, BorderStyle.None)
+            End Set
+        End Property
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    Public Class RadButton
+        Inherits Button
+        Implements ISupportInitialize
+        Public ReadOnly Property RootElement As New RootRadElement()
+        Public ReadOnly Property ButtonElement As RadButtonElement
+        Public Sub New()
+            ButtonElement = New RadButtonElement(Me)
+            RootElement.Children.Add(ButtonElement)
+        End Sub
+        Public Function GetChildAt(index As Integer) As RadElement
+            Return RootElement.GetChildAt(index)
+        End Function
+        Public Property TextAlignment As ContentAlignment
+            Get
+                Return TextAlign
+            End Get
+            Set(value As ContentAlignment)
+                TextAlign = value
+            End Set
+        End Property
+        Public Property ImageAlignment As ContentAlignment
+            Get
+                Return ImageAlign
+            End Get
+            Set(value As ContentAlignment)
+                ImageAlign = value
+            End Set
+        End Property
+        Public Property TextWrap As Boolean
+        Public Property AllowShowFocusCues As Boolean
+        Public Property ThemeName As String
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    Public Class RadTextBox
+        Inherits TextBox
+        Implements ISupportInitialize
+        Public ReadOnly Property RootElement As New RootRadElement()
+        Public Sub New()
+            RootElement.Children.Add(New RadTextBoxElement(Me))
+        End Sub
+        Public Function GetChildAt(index As Integer) As RadElement
+            Return RootElement.GetChildAt(index)
+        End Function
+        Public Property Focusable As Boolean = True
+
+        ''' <summary>Raised before the text changes (typing or code), with the old text still in place.</summary>
+        Public Event TextChanging(sender As Object, e As TextChangingEventArgs)
+
+        Public Overrides Property Text As String
+            Get
+                Return MyBase.Text
+            End Get
+            Set(value As String)
+                If value <> MyBase.Text Then
+                    Dim e As New TextChangingEventArgs(MyBase.Text, value)
+                    RaiseEvent TextChanging(Me, e)
+                    If e.Cancel Then Return
+                End If
+                MyBase.Text = value
+            End Set
+        End Property
+
+        Protected Overrides Sub OnKeyPress(e As KeyPressEventArgs)
+            MyBase.OnKeyPress(e)
+            If e.Handled OrElse [ReadOnly] Then Return
+            Dim args As New TextChangingEventArgs(MyBase.Text, MyBase.Text & e.KeyChar)
+            RaiseEvent TextChanging(Me, args)
+            If args.Cancel Then e.Handled = True
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    ''' <summary>What RadCheckBox and RadRadioButton share: the toggle state (Off = 0, On = 1).</summary>
+    Public Interface RadToggleButton
+        Property ToggleState As ToggleState
+    End Interface
+
+    Public Class StateChangedEventArgs
+        Inherits EventArgs
+        Public Sub New(state As ToggleState)
+            ToggleState = state
+        End Sub
+        Public ReadOnly Property ToggleState As ToggleState
+    End Class
+
+    Public Class RadCheckBox
+        Inherits CheckBox
+        Implements ISupportInitialize, RadToggleButton
+        Public ReadOnly Property RootElement As New RootRadElement()
+        Public Sub New()
+            RootElement.Children.Add(New RadCheckBoxElement(Me))
+        End Sub
+        Public Function GetChildAt(index As Integer) As RadElement
+            Return RootElement.GetChildAt(index)
+        End Function
+        Public Property TextWrap As Boolean
+
+        Public Event ToggleStateChanged(sender As Object, args As StateChangedEventArgs)
+
+        Public Property ToggleState As ToggleState Implements RadToggleButton.ToggleState
+            Get
+                Return CType(CheckState, ToggleState)
+            End Get
+            Set(value As ToggleState)
+                CheckState = CType(value, CheckState)
+            End Set
+        End Property
+
+        Protected Overrides Sub OnCheckStateChanged(e As EventArgs)
+            MyBase.OnCheckStateChanged(e)
+            RaiseEvent ToggleStateChanged(Me, New StateChangedEventArgs(ToggleState))
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    Public Class RadRadioButton
+        Inherits RadioButton
+        Implements ISupportInitialize, RadToggleButton
+        Public ReadOnly Property RootElement As New RootRadElement()
+
+        Public Event ToggleStateChanged(sender As Object, args As StateChangedEventArgs)
+
+        Public Property IsChecked As Boolean
+            Get
+                Return Checked
+            End Get
+            Set(value As Boolean)
+                Checked = value
+            End Set
+        End Property
+
+        Public Property ToggleState As ToggleState Implements RadToggleButton.ToggleState
+            Get
+                Return If(Checked, ToggleState.On, ToggleState.Off)
+            End Get
+            Set(value As ToggleState)
+                Checked = (value = ToggleState.On)
+            End Set
+        End Property
+
+        Protected Overrides Sub OnCheckedChanged(e As EventArgs)
+            MyBase.OnCheckedChanged(e)
+            RaiseEvent ToggleStateChanged(Me, New StateChangedEventArgs(ToggleState))
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    Public Class RadGroupBox
+        Inherits GroupBox
+        Implements ISupportInitialize
+        Public ReadOnly Property RootElement As New RootRadElement()
+        Public Property HeaderText As String
+            Get
+                Return Text
+            End Get
+            Set(value As String)
+                Text = value
+            End Set
+        End Property
+        Public Property HeaderMargin As Padding
+        Public Property HeaderImageIndex As Integer = -1
+        Public Property HeaderImageKey As String
+        Public Property FooterImageIndex As Integer = -1
+        Public Property FooterImageKey As String
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    Public Class RadPanel
+        Inherits Panel
+        Implements ISupportInitialize
+        Public ReadOnly Property RootElement As New RootRadElement()
+        Public Property AutoScrollToCurrentControl As Boolean = True
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    ''' <summary>A panel whose content sits in an inner scrolling panel.</summary>
+    Public Class RadScrollablePanel
+        Inherits Panel
+        Implements ISupportInitialize
+        Public ReadOnly Property PanelContainer As New Panel() With {.Dock = DockStyle.Fill, .AutoScroll = True}
+        Public Sub New()
+            Controls.Add(PanelContainer)
+        End Sub
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    ''' <summary>A line across the middle of the control.</summary>
+    Public Class RadSeparator
+        Inherits Control
+        Implements ISupportInitialize
+        Public ReadOnly Property RootElement As New RootRadElement()
+        Public Sub New()
+            RootElement.Children.Add(New SeparatorElement())
+        End Sub
+        Public Function GetChildAt(index As Integer) As RadElement
+            Return RootElement.GetChildAt(index)
+        End Function
+        Public Property ShadowOffset As Point
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            Dim line = CType(GetChildAt(0).GetChildAt(0), Primitives.LinePrimitive)
+            If line.SeparatorOrientation = SepOrientation.Vertical Then
+                e.Graphics.DrawLine(SystemPens.ControlDark, Width \ 2, 0, Width \ 2, Height)
+            Else
+                e.Graphics.DrawLine(SystemPens.ControlDark, 0, Height \ 2, Width, Height \ 2)
+            End If
+        End Sub
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    Public Class RadDateTimePicker
+        Inherits DateTimePicker
+        Implements ISupportInitialize
+        Public ReadOnly Property RootElement As New RootRadElement()
+        Public Property NullDate As Date
+
+        ''' <summary>The value; Nothing leaves the shown date as it is.</summary>
+        Public Property NullableValue As Date?
+            Get
+                Return Value
+            End Get
+            Set(value As Date?)
+                If value.HasValue Then Me.Value = value.Value
+            End Set
+        End Property
+
+        ''' <summary>Clamped to the range WinForms can show.</summary>
+        Public Shadows Property MinDate As Date
+            Get
+                Return MyBase.MinDate
+            End Get
+            Set(value As Date)
+                If value < MinimumDateTime Then value = MinimumDateTime
+                MyBase.MinDate = value
+            End Set
+        End Property
+
+        Public Shadows Property MaxDate As Date
+            Get
+                Return MyBase.MaxDate
+            End Get
+            Set(value As Date)
+                If value > MaximumDateTime Then value = MaximumDateTime
+                MyBase.MaxDate = value
+            End Set
+        End Property
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    ''' <summary>An item of a drop-down list: its shown text and its value.</summary>
+    Public Class RadListDataItem
+        Public Sub New(text As String, value As Object)
+            Me.Text = text
+            Me.Value = value
+        End Sub
+        Public ReadOnly Property Text As String
+        Public ReadOnly Property Value As Object
+    End Class
+
+    Public Class RadDropDownList
+        Inherits ComboBox
+        Implements ISupportInitialize
+        Public ReadOnly Property RootElement As New RootRadElement()
+        Public Property DropDownAnimationEnabled As Boolean
+        Public Property ShowImageInEditorArea As Boolean
+
+        Public Shadows Event SelectedIndexChanged(sender As Object, e As Data.PositionChangedEventArgs)
+
+        Public Shadows Property DropDownStyle As RadDropDownStyle
+            Get
+                Return If(MyBase.DropDownStyle = ComboBoxStyle.DropDownList, RadDropDownStyle.DropDownList, RadDropDownStyle.DropDown)
+            End Get
+            Set(value As RadDropDownStyle)
+                MyBase.DropDownStyle = If(value = RadDropDownStyle.DropDownList, ComboBoxStyle.DropDownList, ComboBoxStyle.DropDown)
+            End Set
+        End Property
+
+        ''' <summary>The selected item as text and value, or Nothing when none is selected.</summary>
+        Public Shadows ReadOnly Property SelectedItem As RadListDataItem
+            Get
+                If SelectedIndex < 0 Then Return Nothing
+                Return New RadListDataItem(GetItemText(MyBase.SelectedItem), If(String.IsNullOrEmpty(ValueMember), MyBase.SelectedItem, SelectedValue))
+            End Get
+        End Property
+
+        Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
+            MyBase.OnSelectedIndexChanged(e)
+            RaiseEvent SelectedIndexChanged(Me, New Data.PositionChangedEventArgs(SelectedIndex))
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    ''' <summary>A menu entry of a RadDropDownButton.</summary>
+    Public Class RadMenuItem
+        Inherits RadButtonItem
+        Public Property ImageIndex As Integer = -1
+        Public Property [Class] As String
+        Public Property RightToLeft As Boolean
+        Public Event Click As EventHandler
+        Friend Sub PerformClick()
+            RaiseEvent Click(Me, EventArgs.Empty)
+        End Sub
+    End Class
+
+    ''' <summary>A button that opens a menu of its items.</summary>
+    Public Class RadDropDownButton
+        Inherits Button
+        Implements ISupportInitialize
+        Public ReadOnly Property RootElement As New RootRadElement()
+        Public ReadOnly Property Items As New List(Of RadItem)
+
+        Protected Overrides Sub OnClick(e As EventArgs)
+            MyBase.OnClick(e)
+            Dim menu As New ContextMenuStrip()
+            For Each item In Items.OfType(Of RadMenuItem)()
+                Dim entry = item
+                If entry.Visibility = ElementVisibility.Visible Then
+                    menu.Items.Add(entry.Text, entry.Image, Sub() entry.PerformClick())
+                End If
+            Next
+            menu.Show(Me, New Point(0, Height))
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+End Namespace
+
+Namespace Telerik.WinControls.UI.Data
+    Public Class PositionChangedEventArgs
+        Inherits EventArgs
+        Public Sub New(position As Integer)
+            Me.Position = position
+        End Sub
+        Public ReadOnly Property Position As Integer
+    End Class
+End Namespace
