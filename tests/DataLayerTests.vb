@@ -90,8 +90,9 @@ Public Class CompanyAccountTests
         Assert.Equal("ID", dt.Columns(0).ColumnName)
         Assert.Equal("CountryName", dt.Columns(2).ColumnName)
         Dim CompID As Integer = NewCompany("Acme")
-        Assert.NotNull(New BL.clsVoucherSetup().SelectAll(CompID))
-        Assert.NotNull(New BL.clsDefaultPrinter().SelectAll)
+        Assert.False(CBool(New BL.clsVoucherSetup().SelectAll(CompID).Rows.Cast(Of DataRow).Single()(1)))
+        Assert.Equal(1, CInt(New BL.clsCompany().SelectByID(CompID).Rows(0)("StartVoucherNo")))
+        Assert.Equal("PDF", New BL.clsDefaultPrinter().SelectAll.Rows(0)("ChqPrinter"))
         Dim oBLLogin As New BL.clsLoginConfig
         oBLLogin.DBUpdate(New Modal.clsLoginConfig With {.Remember = True, .UserName = "ann", .Password = "pw", .CompanyName = "Acme"})
         oBLLogin.DBUpdate(New Modal.clsLoginConfig With {.Remember = True, .UserName = "bob", .Password = "pw", .CompanyName = "Acme"})

@@ -13,9 +13,23 @@ Public Class clsCompany
         Return clsCommand.GetTable("Select " & strColumns & " from Company where CompID=?", CompID)
     End Function
 
+    ''' <summary>
+    ''' Adds the company, numbering its vouchers from 1, with its (inactive) voucher setup row, in one
+    ''' transaction.
+    ''' </summary>
     Public Sub DBInsert(ByVal obj As Modal.clsCompany)
-        clsCommand.Execute("Insert into Company(CompanyName, AmountFormatID, Address1, Address2, Phone, Fax, PostalCode, Email, TaxReference1, TaxReference2, TaxReference3, Country) Values(?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", _
-            obj.CompanyName, obj.AmountFormatID, obj.Address1, obj.Address2, obj.Phone, obj.Fax, obj.PostalCode, obj.Email, obj.TaxReference1, obj.TaxReference2, obj.TaxReference3, obj.Country)
+        Dim Cmd As New clsCommand
+        Try
+            Cmd.Run("Insert into Company(CompanyName, AmountFormatID, Address1, Address2, Phone, Fax, PostalCode, Email, TaxReference1, TaxReference2, TaxReference3, Country, StartVoucherNo) Values(?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", _
+                obj.CompanyName, obj.AmountFormatID, obj.Address1, obj.Address2, obj.Phone, obj.Fax, obj.PostalCode, obj.Email, obj.TaxReference1, obj.TaxReference2, obj.TaxReference3, obj.Country, 1)
+            Dim CompID As Integer = Cmd.Scalar("Select Max(CompID) from Company")
+            Cmd.Run("Insert into Voucher_Setup(VoucherActive, SaleText1, Rate1, Active1, SaleText2, Rate2, Active2, SaleText3, Rate3, Active3, CompID) Values(?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", _
+                False, "", 0, False, "", 0, False, "", 0, False, CompID)
+            Cmd.Commit()
+        Catch ex As Exception
+            Cmd.Rollback()
+            Throw
+        End Try
     End Sub
 
     Public Sub UpdateAmountFormat(ByVal obj As Modal.clsCompany)
