@@ -282,7 +282,7 @@ Public Class DepositTests
         For Each d In {New With {.Acct = a1, .Day = New Date(2024, 5, 1)}, New With {.Acct = a1, .Day = New Date(2024, 5, 2)}, New With {.Acct = a2, .Day = New Date(2024, 5, 3)}, New With {.Acct = a1, .Day = New Date(2025, 1, 1)}}
             Dim CompID As Integer = If(d.Acct = a1, c1, c2)
             Dim no As Integer = oBLDeposit.GetReceiptNoByCompYear(d.Day.Year, CompID) + 1
-            oBLDeposit.DBInsert(New Modal.clsDepositDetail With {.DepositDate = d.Day, .DepositTypeID = TypeID, .AccountID = d.Acct, .PayeeID = Bob, .Description = "d",
+            oBLDeposit.DBInsert(New Modal.clsDepositDetail With {.DepositDate = d.Day, .DepositTypeID = TypeID, .AccountID = d.Acct, .PayeeID = Bob, .Description = "Mary's",
                 .Amount = 12.5D, .ReconStatus = "NOT CLEAR", .ReceiptNo = no, .ReceiptYear = d.Day.Year})
         Next
         Assert.Equal(2, oBLDeposit.GetReceiptNoByCompYear(2024, c1))
@@ -294,6 +294,7 @@ Public Class DepositTests
         Assert.Equal("Cash", receipts.Rows(0)("DepositFor"))
         Assert.Equal("Bob", receipts.Rows(0)("Customer"))
         Assert.Equal("One", receipts.Rows(0)("CompanyName"))
+        Assert.Equal("Mary's", receipts.Rows(0)("Description"))
         Assert.Equal(12.5D, CDec(oBLDeposit.SelectDepositReceipt(CInt(receipts.Rows(0)(0))).Rows(0)("Amount")))
 
         Dim recon As DataTable = oBLDeposit.SelectForRecon(New Date(2024, 1, 1), New Date(2024, 12, 31), a1, " ORDER BY Deposit.DepositDate DESC")

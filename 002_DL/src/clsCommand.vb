@@ -50,6 +50,15 @@ Friend Class clsCommand
     End Sub
 
     ''' <summary>
+    ''' The Modal classes of the first version hand out text with each ' doubled, for SQL built by
+    ''' concatenation; a ? parameter takes text as it is, so the doubling is undone.
+    ''' </summary>
+    Public Shared Function Plain(ByVal s As String) As String
+        If s Is Nothing Then Return s
+        Return s.Replace("''", "'")
+    End Function
+
+    ''' <summary>
     ''' Runs one statement in its own transaction.
     ''' </summary>
     Public Shared Sub Execute(ByVal strSQL As String, ByVal ParamArray values() As Object)

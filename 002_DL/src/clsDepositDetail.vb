@@ -11,11 +11,11 @@ Public Class clsDepositDetail
 
     Public Sub DBInsert(ByVal obj As Modal.clsDepositDetail)
         clsCommand.Execute("Insert into Deposit(DepositDate, DepositTypeID, AccountID, PayeeID, Description, Amount, ReconStatus, ReconDate, ReceiptNo, ReceiptYear) Values(?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", _
-            obj.DepositDate, obj.DepositTypeID, obj.AccountID, obj.PayeeID, obj.Description, obj.Amount, obj.ReconStatus, obj.ReconDate, obj.ReceiptNo, obj.ReceiptYear)
+            obj.DepositDate, obj.DepositTypeID, obj.AccountID, obj.PayeeID, clsCommand.Plain(obj.Description), obj.Amount, clsCommand.Plain(obj.ReconStatus), obj.ReconDate, obj.ReceiptNo, obj.ReceiptYear)
     End Sub
 
     Public Sub DepositRecon(ByVal obj As Modal.clsDepositDetail)
-        clsCommand.Execute("Update Deposit set ReconDate=?, ReconStatus=? where DepositID=?", obj.ReconDate, obj.ReconStatus, obj.DepositID)
+        clsCommand.Execute("Update Deposit set ReconDate=?, ReconStatus=? where DepositID=?", obj.ReconDate, clsCommand.Plain(obj.ReconStatus), obj.DepositID)
     End Sub
 
     ''' <summary>

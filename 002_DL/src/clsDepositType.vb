@@ -7,10 +7,10 @@ Public Class clsDepositType
     End Function
 
     Public Sub DBInsert(ByVal obj As Modal.clsDepositType)
-        clsCommand.Execute("Insert into DepositType(DepositName, Description) Values(?, ?)", obj.DepositTypeName, obj.Description)
+        clsCommand.Execute("Insert into DepositType(DepositName, Description) Values(?, ?)", clsCommand.Plain(obj.DepositTypeName), clsCommand.Plain(obj.Description))
     End Sub
 
     Public Sub DBUpdate(ByVal obj As Modal.clsDepositType)
-        clsCommand.Execute("Update DepositType set DepositName=?, Description=? where DepositTypeID=?", obj.DepositTypeName, obj.Description, obj.DepositTypeID)
+        clsCommand.Execute("Update DepositType set DepositName=?, Description=? where DepositTypeID=?", clsCommand.Plain(obj.DepositTypeName), clsCommand.Plain(obj.Description), obj.DepositTypeID)
     End Sub
 End Class

@@ -16,8 +16,8 @@ Public Class clsIssuedChq_Voucher
     End Function
 
     Private Sub Insert(ByVal Cmd As clsCommand, ByVal obj As Modal.clsIssuedChq_Vou)
-        Cmd.Run(strInsert, obj.AccountID, obj.PayeeID, obj.ChequeNumber, obj.IssuedDate, obj.ChequeDate, obj.Amount, obj.Description, obj.IssuedBy, obj.CrossStatus, obj.ChequeStatus, _
-            obj.VoucherNo, obj.WithdrawalTypeID, obj.ReconDate, obj.ReconStatus, obj.TotalTax, obj.Status, obj.UpdatedBy, obj.CompID, obj.ReceiptNo, obj.ReceiptYear, obj.ChequeBookID)
+        Cmd.Run(strInsert, obj.AccountID, obj.PayeeID, obj.ChequeNumber, obj.IssuedDate, obj.ChequeDate, obj.Amount, clsCommand.Plain(obj.Description), clsCommand.Plain(obj.IssuedBy), obj.CrossStatus, clsCommand.Plain(obj.ChequeStatus), _
+            obj.VoucherNo, obj.WithdrawalTypeID, obj.ReconDate, clsCommand.Plain(obj.ReconStatus), obj.TotalTax, clsCommand.Plain(obj.Status), clsCommand.Plain(obj.UpdatedBy), obj.CompID, obj.ReceiptNo, obj.ReceiptYear, obj.ChequeBookID)
     End Sub
 
     Private Sub InsertDetail(ByVal Cmd As clsCommand, ByVal IssuedID As Integer, ByVal detail As Modal.clsVoucherDetial)
@@ -70,7 +70,7 @@ Public Class clsIssuedChq_Voucher
         Dim Cmd As New clsCommand
         Try
             Cmd.Run("Update IssuedChq_Voucher set AccountID=?, Amount=?, IssuedBy=?, PayeeID=?, IssuedDate=?, ChequeDate=?, WithdrawalTypeID=?, TotalTax=?, UpdatedBy=?, ChequeNumber=? where IssuedID=?", _
-                obj.AccountID, obj.Amount, obj.IssuedBy, obj.PayeeID, obj.IssuedDate, obj.ChequeDate, obj.WithdrawalTypeID, obj.TotalTax, obj.UpdatedBy, obj.ChequeNumber, obj.IssuedID)
+                obj.AccountID, obj.Amount, clsCommand.Plain(obj.IssuedBy), obj.PayeeID, obj.IssuedDate, obj.ChequeDate, obj.WithdrawalTypeID, obj.TotalTax, clsCommand.Plain(obj.UpdatedBy), obj.ChequeNumber, obj.IssuedID)
             Cmd.Run("Delete from VoucherDetail where IssuedID=?", obj.IssuedID)
             InsertDetail(Cmd, obj.IssuedID, detail)
             Cmd.Commit()
@@ -105,7 +105,7 @@ Public Class clsIssuedChq_Voucher
     End Sub
 
     Public Sub WithdrawalReconStatus(ByVal obj As Modal.clsIssuedChq_Vou)
-        clsCommand.Execute("Update IssuedChq_Voucher set ReconDate=?, ReconStatus=? where IssuedID=?", obj.ReconDate, obj.ReconStatus, obj.IssuedID)
+        clsCommand.Execute("Update IssuedChq_Voucher set ReconDate=?, ReconStatus=? where IssuedID=?", obj.ReconDate, clsCommand.Plain(obj.ReconStatus), obj.IssuedID)
     End Sub
 
     Public Function SelectAll() As DataTable

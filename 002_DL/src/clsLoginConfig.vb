@@ -15,7 +15,7 @@ Public Class clsLoginConfig
         Try
             Cmd.Run("Delete from LoginConfig")
             Cmd.Run("Insert into LoginConfig(LoginDefault, Remember, UserName, [Password], CompanyName) Values(?, ?, ?, ?, ?)", _
-                obj.LoginDefault, obj.Remember, obj.UserName, obj.Password, obj.CompanyName)
+                obj.LoginDefault, obj.Remember, clsCommand.Plain(obj.UserName), clsCommand.Plain(obj.Password), clsCommand.Plain(obj.CompanyName))
             Cmd.Commit()
         Catch ex As Exception
             Cmd.Rollback()

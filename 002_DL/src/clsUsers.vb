@@ -21,19 +21,19 @@ Public Class clsUsers
 
     Public Sub DBInsert(ByVal obj As Modal.clsUser)
         clsCommand.Execute("Insert into Users(UserName, [Password], CompID, UserType, Active, AllowSignature) Values(?, ?, ?, ?, ?, ?)", _
-            obj.UserName, obj.Password, obj.CompID, obj.UserType, obj.Active, obj.AllowSignature)
+            clsCommand.Plain(obj.UserName), clsCommand.Plain(obj.Password), obj.CompID, clsCommand.Plain(obj.UserType), obj.Active, clsCommand.Plain(obj.AllowSignature))
     End Sub
 
     Public Sub DBUpdate(ByVal obj As Modal.clsUser)
         clsCommand.Execute("Update Users set [Password]=?, UserType=?, Active=?, AllowSignature=? where UserName=? and CompID=?", _
-            obj.Password, obj.UserType, obj.Active, obj.AllowSignature, obj.UserName, obj.CompID)
+            clsCommand.Plain(obj.Password), clsCommand.Plain(obj.UserType), obj.Active, clsCommand.Plain(obj.AllowSignature), clsCommand.Plain(obj.UserName), obj.CompID)
     End Sub
 
     ''' <summary>
     ''' Deletes the user's rows of every company.
     ''' </summary>
     Public Sub DBDelete(ByVal obj As Modal.clsUser)
-        clsCommand.Execute("Delete from Users where UserName=?", obj.UserName)
+        clsCommand.Execute("Delete from Users where UserName=?", clsCommand.Plain(obj.UserName))
     End Sub
 
     ''' <summary>

@@ -8,10 +8,10 @@ Public Class clsWithdrawalType
     End Function
 
     Public Sub DBInsert(ByVal obj As Modal.clsWithdrawalType)
-        clsCommand.Execute("Insert into WithdrawalType(WithdrawalName, Description) Values(?, ?)", obj.WithdrawTypeName, obj.Description)
+        clsCommand.Execute("Insert into WithdrawalType(WithdrawalName, Description) Values(?, ?)", clsCommand.Plain(obj.WithdrawTypeName), clsCommand.Plain(obj.Description))
     End Sub
 
     Public Sub DBUpdate(ByVal obj As Modal.clsWithdrawalType)
-        clsCommand.Execute("Update WithdrawalType set WithdrawalName=?, Description=? where WithdrawalTypeID=?", obj.WithdrawTypeName, obj.Description, obj.WithdrawalTypeID)
+        clsCommand.Execute("Update WithdrawalType set WithdrawalName=?, Description=? where WithdrawalTypeID=?", clsCommand.Plain(obj.WithdrawTypeName), clsCommand.Plain(obj.Description), obj.WithdrawalTypeID)
     End Sub
 End Class
