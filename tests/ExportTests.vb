@@ -1,4 +1,3 @@
-Imports NPOI.HSSF.UserModel
 Imports Xunit
 
 Public Class ExportTests
@@ -14,10 +13,9 @@ Public Class ExportTests
         Return dt
     End Function
 
-    Private Shared Function ReadSheet(path As String) As NPOI.SS.UserModel.ISheet
-        Using fs As New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read)
-            Return New HSSFWorkbook(fs).GetSheetAt(0)
-        End Using
+    ''' <summary>Reads the file back as the program imports a workbook: select * from [Sheet1$].</summary>
+    Private Shared Function ReadBack(path As String) As DataTable
+        Return New DL.clsImport().LoadImportFile(New Modal.clsImport With {.filename = path})
     End Function
 
     <Fact>
@@ -25,17 +23,14 @@ Public Class ExportTests
         Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), "export_" & Guid.NewGuid().ToString("N") & ".xls")
         Try
             Call New ValmeRex.Export().ExportToExcel(Table(), path)
-            Dim sheet = ReadSheet(path)
-            Assert.Equal("Sheet1", sheet.SheetName)
-            Assert.Equal("PayeeName", sheet.GetRow(0).GetCell(0).StringCellValue)
-            Assert.Equal("ChequeDate", sheet.GetRow(0).GetCell(2).StringCellValue)
-            Assert.Equal("Alpha Ltd", sheet.GetRow(1).GetCell(0).StringCellValue)
-            Assert.Equal(1250.5, sheet.GetRow(1).GetCell(1).NumericCellValue)
-            Assert.Equal(#3/14/2024#, sheet.GetRow(1).GetCell(2).DateCellValue.Value)
-            Assert.True(sheet.GetRow(1).GetCell(3) Is Nothing OrElse sheet.GetRow(1).GetCell(3).StringCellValue = "")
-            ' The third data row lands on sheet row 4.
-            Assert.Equal("Gamma", sheet.GetRow(3).GetCell(0).StringCellValue)
-            Assert.Equal(3, sheet.LastRowNum)
+            Dim back As DataTable = ReadBack(path)
+            Assert.Equal({"PayeeName", "Amount", "ChequeDate", "Memo"}, back.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName).ToArray())
+            Assert.Equal(3, back.Rows.Count)
+            Assert.Equal("Alpha Ltd", back.Rows(0)("PayeeName").ToString())
+            Assert.Equal(1250.5, CDbl(back.Rows(0)("Amount")))
+            Assert.Equal(#3/14/2024#, CDate(back.Rows(0)("ChequeDate")))
+            Assert.Equal("", back.Rows(0)("Memo").ToString())
+            Assert.Equal("Gamma", back.Rows(2)("PayeeName").ToString())
         Finally
             IO.File.Delete(path)
         End Try
@@ -49,9 +44,9 @@ Public Class ExportTests
             Dim dt = Table()
             dt.Rows.RemoveAt(2)
             Call New ValmeRex.Export().ExportToExcel(dt, path)
-            Dim sheet = ReadSheet(path)
-            Assert.Equal(2, sheet.LastRowNum)
-            Assert.Equal("rent", sheet.GetRow(2).GetCell(3).StringCellValue)
+            Dim back As DataTable = ReadBack(path)
+            Assert.Equal(2, back.Rows.Count)
+            Assert.Equal("rent", back.Rows(1)("Memo").ToString())
         Finally
             IO.File.Delete(path)
         End Try
