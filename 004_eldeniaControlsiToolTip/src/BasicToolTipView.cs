@@ -126,10 +126,19 @@ namespace eldenia.Controls.iToolTip
             // position the tooltip
             Location = new Point(p.X + sz.Width / 2 - Width / 2, p.Y - Height);
 
-            // overlap the tooltip to a control without setting it to foreground.
-            ShowWindow((IntPtr)Handle, SW_SHOWNOACTIVATE);
-            // Topmost without activation keeps keyboard focus in the owning form.
-            SetWindowPos(Handle.ToInt32(), HWND_TOPMOST, Left, Top, Width, Height, SWP_NOACTIVATE);
+            if (Environment.OSVersion.Platform != PlatformID.Win32NT)
+            {
+                // Mono has no user32: ShowWithoutActivation keeps the focus, BringToFront raises it.
+                Show();
+                BringToFront();
+            }
+            else
+            {
+                // overlap the tooltip to a control without setting it to foreground.
+                ShowWindow((IntPtr)Handle, SW_SHOWNOACTIVATE);
+                // Topmost without activation keeps keyboard focus in the owning form.
+                SetWindowPos(Handle.ToInt32(), HWND_TOPMOST, Left, Top, Width, Height, SWP_NOACTIVATE);
+            }
 
             if(showEffect != Effect.Appear)
             {
@@ -156,6 +165,11 @@ namespace eldenia.Controls.iToolTip
                 }
                 effectTimer.Start();
             }
+        }
+
+        protected override bool ShowWithoutActivation
+        {
+            get { return true; }
         }
 
         public void HideToolTip()
@@ -220,10 +234,10 @@ namespace eldenia.Controls.iToolTip
 
             if (!(sz.Width == 0 && sz.Height == 0))
             {
-                Size += sz;
                 // Grows half to each side and upward, so the pointer stays centred above the
-                // control.
-                Location = new Point(Left - sz.Width / 2, Top - sz.Height);
+                // control. Size and place change in one step: growing first would cover the
+                // pointer for a moment, and Mono then raises MouseLeave.
+                Bounds = new Rectangle(Left - sz.Width / 2, Top - sz.Height, Width + sz.Width, Height + sz.Height);
             }
 
             loadimg.Visible = visible;
