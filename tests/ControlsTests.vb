@@ -34,3 +34,45 @@ Public Class ControlsTests
         Assert.Equal("+65 (1) 2-3", TypeKeys(New ValmeRex.PhoneFaxControl(), "+65 (1) 2-3x"))
     End Sub
 End Class
+
+<Collection("Database")>
+Public Class BIChequeTests
+    Inherits DatabaseTest
+
+    Private Shared Function Cheque(ByVal CompID As Integer, ByVal AccountID As Integer, ByVal BookID As Integer, ByVal No As Integer, ByVal Amount As Double, ByVal Status As String) As Modal.clsIssuedChq_Vou
+        Return New Modal.clsIssuedChq_Vou With {.CompID = CompID, .AccountID = AccountID, .ChequeBookID = BookID, .PayeeID = 1, .ChequeNumber = No,
+            .ChequeDate = Today, .IssuedDate = Today, .Amount = Amount, .ChequeStatus = Status, .Status = "Normal", .ReconStatus = "NOT CLEAR"}
+    End Function
+
+    <Fact>
+    Public Sub BIChequeShowsTheAccountsIssuedTotal()
+        Dim CompID As Integer = NewCompany("Acme"), AccountID As Integer = NewAccount(CompID, "111"), other As Integer = NewAccount(CompID, "222")
+        Dim oBLBook As New BL.clsChequeBook
+        oBLBook.DBInsert(New Modal.clsChequeBook With {.AccountID = AccountID, .BookName = "Default Book", .StartNo = 100, .EndNo = 109, .NoofCheque = 10})
+        Dim BookID As Integer = oBLBook.SelectMaxChqBookNumber(AccountID)
+        Dim oBLIssued As New BL.clsIssuedChq_Voucher
+        oBLIssued.DBInsertCheque(Cheque(CompID, AccountID, BookID, 100, 250.5, "PRINTED"))
+        oBLIssued.DBInsertCheque(Cheque(CompID, AccountID, BookID, 101, 100, "SAVE"))
+        oBLIssued.DBInsertCheque(Cheque(CompID, AccountID, BookID, 102, 999, "CANCEL"))
+        oBLIssued.DBInsertCheque(Cheque(CompID, other, BookID, 103, 5000, "PRINTED"))
+
+        Dim bi As New ValmeRex.BICheque()
+        bi.get_accountinfo(AccountID, BookID.ToString)
+        Assert.Equal("111 (B1)", bi.Controls("lblAccount").Text)
+        Assert.Equal("2", bi.Controls("lblIssued").Text)
+        Assert.Equal("CAD 350.50", bi.Controls("lblTotal").Text)
+        Assert.Equal("1", bi.Controls("lblCancelled").Text)
+        Assert.Equal("7", bi.Controls("lblLeft").Text)
+    End Sub
+
+    <Fact>
+    Public Sub BIChequeOfAnAccountWithoutABookLeavesTheBookLinesEmpty()
+        Dim CompID As Integer = NewCompany("Acme"), AccountID As Integer = NewAccount(CompID, "111")
+        Dim bi As New ValmeRex.BICheque()
+        bi.get_accountinfo(AccountID, 0)
+        Assert.Equal("111 (B1)", bi.Controls("lblAccount").Text)
+        Assert.Equal("", bi.Controls("lblChequeBook").Text)
+        Assert.Equal("", bi.Controls("lblLeft").Text)
+        Assert.Equal("CAD 0.00", bi.Controls("lblTotal").Text)
+    End Sub
+End Class
