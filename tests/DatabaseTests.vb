@@ -64,6 +64,36 @@ Public Class DatabaseTests
         Assert.Equal(5, New DL.clsAmountFormat().SelectFormatDetail(1).Rows.Count)
     End Sub
 
+    <Fact>
+    Public Sub BankInsertAndRenameCarriesTheNewCodeToAccountsAndAlignment()
+        Dim oDL As New DL.clsBank
+        oDL.DBInsert(New Modal.clsBank With {.BankCode = "OCBC", .Description = "OCBC Bank", .CountryCode = 702, .Active = True, .AmountFormat = 1})
+        Assert.Equal(2, oDL.SelectbyCountryCode(702).Rows.Count)
+        Sql("insert into AlignmentDetail(BankCode, ControlName) values('DBS(Demo)', 'lblAmount')")
+
+        oDL.DBUpdate(New Modal.clsBank With {.OldBankCode = "DBS(Demo)", .BankCode = "DBS", .Description = "DBS Bank", .CountryCode = 702, .Active = False, .AmountFormat = 1})
+        Dim row As DataRow = oDL.SelectAll().Select("BankCode='DBS'")(0)
+        Assert.Equal("DBS Bank", row("Description"))
+        Assert.Equal(False, row("Active"))
+        Assert.Equal(0, oDL.SelectAll().Select("BankCode='DBS(Demo)'").Length)
+        Assert.Equal("DBS", New DL.clsAccount().SelectAllAcct().Rows(0)("BankCode"))
+        Assert.Equal(1, New DL.clsAlignmentDetail().SelectByBankCode("DBS").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub AmountFormatUpdateRebuildsTheNameAndReplacesTheParts()
+        Dim detail As New Modal.AmountFormatDetail
+        detail.FormatDetail()
+        detail.AmountDetail.Rows.Add(Nothing, "Thousand", "3", "2")
+        detail.AmountDetail.Rows.Add(Nothing, "Million", "3", "1")
+        Dim oDL As New DL.clsAmountFormat
+        oDL.DBAmountFormatUpdate(New Modal.clsAmountFormat With {.FormatID = 1, .FormatName = "Default(999,999,999,999,999.00)", .NumberFormat = 0, .NoofDigit = 3}, detail)
+        Dim row As DataRow = oDL.SelectAllFormat().Rows(0)
+        Assert.Equal("Default(999,999.000)", row("FormatName"))
+        Assert.Equal(3, row("NoOfDigit"))
+        Assert.Equal({"Thousand", "Million"}, oDL.SelectFormatDetail(1).Rows.Cast(Of DataRow).Select(Function(r) r("AmountName").ToString()).ToArray())
+    End Sub
+
     ' Jet compares text without case: SQLite's TEXT COLLATE NOCASE columns do the same.
     <Fact>
     Public Sub TextCompareIgnoresCase()
