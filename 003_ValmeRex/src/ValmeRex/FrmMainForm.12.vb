@@ -218,7 +218,6 @@ Partial Public Class FrmMainForm
             ' The memory timer flushes the working set once a second.
             Timer1.Enabled = True
 
-            ddlViewMode.SelectedIndex = 0
             Try
                 readMainLayout()
             Catch ex As Exception

@@ -27,13 +27,17 @@ Partial Class FrmMainForm
         Me.EditCompanyToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuCompany = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
+        Me.AddUserToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.EditUserToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ChangePasswordToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator11 = New System.Windows.Forms.ToolStripSeparator()
         Me.mnuExit = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuPayee = New System.Windows.Forms.ToolStripMenuItem()
         Me.AddPayeeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.EditPayeeToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
         Me.ImportPayeeToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.mnuCustomer = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator12 = New System.Windows.Forms.ToolStripSeparator()
         Me.AddCustomerToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.EditCustomerToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
@@ -46,11 +50,11 @@ Partial Class FrmMainForm
         Me.DepositWithReceiptToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator5 = New System.Windows.Forms.ToolStripSeparator()
         Me.ImportDepositDetailToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.mnuWithdrawal = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuVoucher = New System.Windows.Forms.ToolStripMenuItem()
         Me.AddWithdrawalTypeToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator6 = New System.Windows.Forms.ToolStripSeparator()
         Me.AddWithdwlDetailToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.mnuVoucher = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator13 = New System.Windows.Forms.ToolStripSeparator()
         Me.VoucherSetupToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.EditVoucherToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ItemListToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
@@ -59,7 +63,7 @@ Partial Class FrmMainForm
         Me.PrintLastChequeToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
         Me.BatchPrintingToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
         Me.ChequeTemplateToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.mnuBankRecon = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator14 = New System.Windows.Forms.ToolStripSeparator()
         Me.BankReconciliationToolStripMenuItem3 = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuReport = New System.Windows.Forms.ToolStripMenuItem()
         Me.BankReconciliationToolStripMenuItem4 = New System.Windows.Forms.ToolStripMenuItem()
@@ -84,10 +88,6 @@ Partial Class FrmMainForm
         Me.DBBackupToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ResetDatabaseToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.ChangeDBConnectionToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.UserToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.AddUserToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.EditUserToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ChangePasswordToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ConfigurationToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.DepositReceiptToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.VoucherReceiptToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -102,16 +102,16 @@ Partial Class FrmMainForm
         Me.EnglishToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.FrenchToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.ChineseSimplifiedToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.TourToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ChequePrintingToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.TourBatchPrintingToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ChequeVoucherPrintingToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.HelpToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.AboutValmeRexToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.TechnicalQuestionToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.OnlineFeedbackToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ErrorReportToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.LikeInFBToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator15 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ChequePrintingToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TourBatchPrintingToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ChequeVoucherPrintingToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.StatusStrip1 = New System.Windows.Forms.StatusStrip()
         Me.tslblCompany = New System.Windows.Forms.ToolStripStatusLabel()
@@ -177,15 +177,16 @@ Partial Class FrmMainForm
         '
         'mnuMain
         '
-        Me.mnuMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFile, Me.mnuPayee, Me.mnuCustomer, Me.mnuDeposit, Me.mnuWithdrawal, Me.mnuVoucher, Me.mnuCheque, Me.mnuBankRecon, Me.mnuReport, Me.mnuMaintenance, Me.UserToolStripMenuItem, Me.ConfigurationToolStripMenuItem, Me.mnuLanguage, Me.TourToolStripMenuItem, Me.HelpToolStripMenuItem1, Me.ExitToolStripMenuItem})
+        Me.mnuMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFile, Me.mnuPayee, Me.mnuDeposit, Me.mnuVoucher, Me.mnuCheque, Me.mnuReport, Me.mnuMaintenance, Me.ConfigurationToolStripMenuItem, Me.mnuLanguage, Me.HelpToolStripMenuItem1, Me.ExitToolStripMenuItem})
         Me.mnuMain.Location = New System.Drawing.Point(0, 0)
         Me.mnuMain.Name = "mnuMain"
+        Me.mnuMain.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.mnuMain.Size = New System.Drawing.Size(1200, 30)
         Me.mnuMain.TabIndex = 0
         '
         'mnuFile
         '
-        Me.mnuFile.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewCompanyWizardToolStripMenuItem, Me.EditCompanyToolStripMenuItem, Me.mnuCompany, Me.ToolStripSeparator1, Me.mnuExit})
+        Me.mnuFile.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewCompanyWizardToolStripMenuItem, Me.EditCompanyToolStripMenuItem, Me.mnuCompany, Me.ToolStripSeparator1, Me.AddUserToolStripMenuItem, Me.EditUserToolStripMenuItem, Me.ChangePasswordToolStripMenuItem, Me.ToolStripSeparator11, Me.mnuExit})
         Me.mnuFile.Name = "mnuFile"
         Me.mnuFile.Text = "Company"
         '
@@ -208,6 +209,25 @@ Partial Class FrmMainForm
         '
         Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
         '
+        'AddUserToolStripMenuItem
+        '
+        Me.AddUserToolStripMenuItem.Name = "AddUserToolStripMenuItem"
+        Me.AddUserToolStripMenuItem.Text = "Add User"
+        '
+        'EditUserToolStripMenuItem
+        '
+        Me.EditUserToolStripMenuItem.Name = "EditUserToolStripMenuItem"
+        Me.EditUserToolStripMenuItem.Text = "Edit User"
+        '
+        'ChangePasswordToolStripMenuItem
+        '
+        Me.ChangePasswordToolStripMenuItem.Name = "ChangePasswordToolStripMenuItem"
+        Me.ChangePasswordToolStripMenuItem.Text = "Change Password"
+        '
+        'ToolStripSeparator11
+        '
+        Me.ToolStripSeparator11.Name = "ToolStripSeparator11"
+        '
         'mnuExit
         '
         Me.mnuExit.Name = "mnuExit"
@@ -215,9 +235,9 @@ Partial Class FrmMainForm
         '
         'mnuPayee
         '
-        Me.mnuPayee.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddPayeeToolStripMenuItem, Me.EditPayeeToolStripMenuItem1, Me.ToolStripSeparator2, Me.ImportPayeeToolStripMenuItem1})
+        Me.mnuPayee.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddPayeeToolStripMenuItem, Me.EditPayeeToolStripMenuItem1, Me.ToolStripSeparator2, Me.ImportPayeeToolStripMenuItem1, Me.ToolStripSeparator12, Me.AddCustomerToolStripMenuItem1, Me.EditCustomerToolStripMenuItem1, Me.ToolStripSeparator3, Me.ImportCustomerToolStripMenuItem1})
         Me.mnuPayee.Name = "mnuPayee"
-        Me.mnuPayee.Text = "Payee"
+        Me.mnuPayee.Text = "Payee / Customer"
         '
         'AddPayeeToolStripMenuItem
         '
@@ -238,11 +258,9 @@ Partial Class FrmMainForm
         Me.ImportPayeeToolStripMenuItem1.Name = "ImportPayeeToolStripMenuItem1"
         Me.ImportPayeeToolStripMenuItem1.Text = "Import Payee"
         '
-        'mnuCustomer
+        'ToolStripSeparator12
         '
-        Me.mnuCustomer.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddCustomerToolStripMenuItem1, Me.EditCustomerToolStripMenuItem1, Me.ToolStripSeparator3, Me.ImportCustomerToolStripMenuItem1})
-        Me.mnuCustomer.Name = "mnuCustomer"
-        Me.mnuCustomer.Text = "Customer"
+        Me.ToolStripSeparator12.Name = "ToolStripSeparator12"
         '
         'AddCustomerToolStripMenuItem1
         '
@@ -302,11 +320,11 @@ Partial Class FrmMainForm
         Me.ImportDepositDetailToolStripMenuItem.Name = "ImportDepositDetailToolStripMenuItem"
         Me.ImportDepositDetailToolStripMenuItem.Text = "Import Deposit Detail"
         '
-        'mnuWithdrawal
+        'mnuVoucher
         '
-        Me.mnuWithdrawal.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddWithdrawalTypeToolStripMenuItem1, Me.ToolStripSeparator6, Me.AddWithdwlDetailToolStripMenuItem})
-        Me.mnuWithdrawal.Name = "mnuWithdrawal"
-        Me.mnuWithdrawal.Text = "Withdrawal"
+        Me.mnuVoucher.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddWithdrawalTypeToolStripMenuItem1, Me.ToolStripSeparator6, Me.AddWithdwlDetailToolStripMenuItem, Me.ToolStripSeparator13, Me.VoucherSetupToolStripMenuItem, Me.EditVoucherToolStripMenuItem, Me.ItemListToolStripMenuItem1})
+        Me.mnuVoucher.Name = "mnuVoucher"
+        Me.mnuVoucher.Text = "Voucher / Withdrawal"
         '
         'AddWithdrawalTypeToolStripMenuItem1
         '
@@ -322,11 +340,9 @@ Partial Class FrmMainForm
         Me.AddWithdwlDetailToolStripMenuItem.Name = "AddWithdwlDetailToolStripMenuItem"
         Me.AddWithdwlDetailToolStripMenuItem.Text = "Add Withdrawal Detail"
         '
-        'mnuVoucher
+        'ToolStripSeparator13
         '
-        Me.mnuVoucher.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.VoucherSetupToolStripMenuItem, Me.EditVoucherToolStripMenuItem, Me.ItemListToolStripMenuItem1})
-        Me.mnuVoucher.Name = "mnuVoucher"
-        Me.mnuVoucher.Text = "Voucher"
+        Me.ToolStripSeparator13.Name = "ToolStripSeparator13"
         '
         'VoucherSetupToolStripMenuItem
         '
@@ -345,7 +361,7 @@ Partial Class FrmMainForm
         '
         'mnuCheque
         '
-        Me.mnuCheque.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.EditChequeToolStripMenuItem1, Me.PrintLastChequeToolStripMenuItem2, Me.BatchPrintingToolStripMenuItem2, Me.ChequeTemplateToolStripMenuItem1})
+        Me.mnuCheque.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.EditChequeToolStripMenuItem1, Me.PrintLastChequeToolStripMenuItem2, Me.BatchPrintingToolStripMenuItem2, Me.ChequeTemplateToolStripMenuItem1, Me.ToolStripSeparator14, Me.BankReconciliationToolStripMenuItem3})
         Me.mnuCheque.Name = "mnuCheque"
         Me.mnuCheque.Text = "Cheque"
         '
@@ -369,11 +385,9 @@ Partial Class FrmMainForm
         Me.ChequeTemplateToolStripMenuItem1.Name = "ChequeTemplateToolStripMenuItem1"
         Me.ChequeTemplateToolStripMenuItem1.Text = "Cheque Template"
         '
-        'mnuBankRecon
+        'ToolStripSeparator14
         '
-        Me.mnuBankRecon.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BankReconciliationToolStripMenuItem3})
-        Me.mnuBankRecon.Name = "mnuBankRecon"
-        Me.mnuBankRecon.Text = "Bank Reconciliation"
+        Me.ToolStripSeparator14.Name = "ToolStripSeparator14"
         '
         'BankReconciliationToolStripMenuItem3
         '
@@ -494,27 +508,6 @@ Partial Class FrmMainForm
         Me.ChangeDBConnectionToolStripMenuItem.Name = "ChangeDBConnectionToolStripMenuItem"
         Me.ChangeDBConnectionToolStripMenuItem.Text = "Change DB Connection"
         '
-        'UserToolStripMenuItem
-        '
-        Me.UserToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddUserToolStripMenuItem, Me.EditUserToolStripMenuItem, Me.ChangePasswordToolStripMenuItem})
-        Me.UserToolStripMenuItem.Name = "UserToolStripMenuItem"
-        Me.UserToolStripMenuItem.Text = "User"
-        '
-        'AddUserToolStripMenuItem
-        '
-        Me.AddUserToolStripMenuItem.Name = "AddUserToolStripMenuItem"
-        Me.AddUserToolStripMenuItem.Text = "Add User"
-        '
-        'EditUserToolStripMenuItem
-        '
-        Me.EditUserToolStripMenuItem.Name = "EditUserToolStripMenuItem"
-        Me.EditUserToolStripMenuItem.Text = "Edit User"
-        '
-        'ChangePasswordToolStripMenuItem
-        '
-        Me.ChangePasswordToolStripMenuItem.Name = "ChangePasswordToolStripMenuItem"
-        Me.ChangePasswordToolStripMenuItem.Text = "Change Password"
-        '
         'ConfigurationToolStripMenuItem
         '
         Me.ConfigurationToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.DepositReceiptToolStripMenuItem, Me.VoucherReceiptToolStripMenuItem, Me.prepayment_menuitem, Me.OtherSettingToolStripMenuItem, Me.ToolStripSeparator10, Me.ShowTooltipsToolStripMenuItem, Me.ShowTutorialLinkToolStripMenuItem, Me.TestFontToolStripMenuItem, Me.TestAmountWordsToolStripMenuItem})
@@ -587,30 +580,9 @@ Partial Class FrmMainForm
         Me.ChineseSimplifiedToolStripMenuItem.Name = "ChineseSimplifiedToolStripMenuItem"
         Me.ChineseSimplifiedToolStripMenuItem.Text = "Chinese (Simplified)"
         '
-        'TourToolStripMenuItem
-        '
-        Me.TourToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ChequePrintingToolStripMenuItem, Me.TourBatchPrintingToolStripMenuItem, Me.ChequeVoucherPrintingToolStripMenuItem})
-        Me.TourToolStripMenuItem.Name = "TourToolStripMenuItem"
-        Me.TourToolStripMenuItem.Text = "Tour"
-        '
-        'ChequePrintingToolStripMenuItem
-        '
-        Me.ChequePrintingToolStripMenuItem.Name = "ChequePrintingToolStripMenuItem"
-        Me.ChequePrintingToolStripMenuItem.Text = "Cheque Printing"
-        '
-        'TourBatchPrintingToolStripMenuItem
-        '
-        Me.TourBatchPrintingToolStripMenuItem.Name = "TourBatchPrintingToolStripMenuItem"
-        Me.TourBatchPrintingToolStripMenuItem.Text = "Batch Printing"
-        '
-        'ChequeVoucherPrintingToolStripMenuItem
-        '
-        Me.ChequeVoucherPrintingToolStripMenuItem.Name = "ChequeVoucherPrintingToolStripMenuItem"
-        Me.ChequeVoucherPrintingToolStripMenuItem.Text = "Cheque and Voucher Printing"
-        '
         'HelpToolStripMenuItem1
         '
-        Me.HelpToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AboutValmeRexToolStripMenuItem, Me.TechnicalQuestionToolStripMenuItem, Me.OnlineFeedbackToolStripMenuItem, Me.ErrorReportToolStripMenuItem, Me.LikeInFBToolStripMenuItem})
+        Me.HelpToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AboutValmeRexToolStripMenuItem, Me.TechnicalQuestionToolStripMenuItem, Me.OnlineFeedbackToolStripMenuItem, Me.ErrorReportToolStripMenuItem, Me.LikeInFBToolStripMenuItem, Me.ToolStripSeparator15, Me.ChequePrintingToolStripMenuItem, Me.TourBatchPrintingToolStripMenuItem, Me.ChequeVoucherPrintingToolStripMenuItem})
         Me.HelpToolStripMenuItem1.Name = "HelpToolStripMenuItem1"
         Me.HelpToolStripMenuItem1.Text = "Help"
         '
@@ -639,6 +611,25 @@ Partial Class FrmMainForm
         Me.LikeInFBToolStripMenuItem.Name = "LikeInFBToolStripMenuItem"
         Me.LikeInFBToolStripMenuItem.Text = "Like us on Facebook"
         '
+        'ToolStripSeparator15
+        '
+        Me.ToolStripSeparator15.Name = "ToolStripSeparator15"
+        '
+        'ChequePrintingToolStripMenuItem
+        '
+        Me.ChequePrintingToolStripMenuItem.Name = "ChequePrintingToolStripMenuItem"
+        Me.ChequePrintingToolStripMenuItem.Text = "Cheque Printing"
+        '
+        'TourBatchPrintingToolStripMenuItem
+        '
+        Me.TourBatchPrintingToolStripMenuItem.Name = "TourBatchPrintingToolStripMenuItem"
+        Me.TourBatchPrintingToolStripMenuItem.Text = "Batch Printing"
+        '
+        'ChequeVoucherPrintingToolStripMenuItem
+        '
+        Me.ChequeVoucherPrintingToolStripMenuItem.Name = "ChequeVoucherPrintingToolStripMenuItem"
+        Me.ChequeVoucherPrintingToolStripMenuItem.Text = "Cheque and Voucher Printing"
+        '
         'ExitToolStripMenuItem
         '
         Me.ExitToolStripMenuItem.Name = "ExitToolStripMenuItem"
@@ -647,6 +638,7 @@ Partial Class FrmMainForm
         'StatusStrip1
         '
         Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tslblCompany, Me.tslblUser, Me.tslblLanguage, Me.lblEdition})
+        Me.StatusStrip1.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.StatusStrip1.Name = "StatusStrip1"
         Me.StatusStrip1.TabIndex = 5
         '
@@ -684,11 +676,11 @@ Partial Class FrmMainForm
         '
         'LabelEdition
         '
+        Me.LabelEdition.AutoSize = False
         Me.LabelEdition.Location = New System.Drawing.Point(3, 5)
         Me.LabelEdition.Name = "LabelEdition"
         Me.LabelEdition.Size = New System.Drawing.Size(50, 18)
         Me.LabelEdition.Text = "Edition"
-        Me.LabelEdition.AutoSize = False
         '
         'ddlEdition
         '
@@ -709,11 +701,11 @@ Partial Class FrmMainForm
         '
         'lblSwitchMode
         '
+        Me.lblSwitchMode.AutoSize = False
         Me.lblSwitchMode.Location = New System.Drawing.Point(3, 5)
         Me.lblSwitchMode.Name = "lblSwitchMode"
         Me.lblSwitchMode.Size = New System.Drawing.Size(80, 18)
         Me.lblSwitchMode.Text = "Switch Mode"
-        Me.lblSwitchMode.AutoSize = False
         '
         'ddlViewMode
         '
@@ -723,6 +715,7 @@ Partial Class FrmMainForm
         Me.ddlViewMode.Text = ""
         Me.ddlViewMode.DropDownStyle = Telerik.WinControls.RadDropDownStyle.DropDownList
         Me.ddlViewMode.Items.AddRange(New Object() {"Full Mode", "Simple Mode"})
+        Me.ddlViewMode.SelectedIndex = 0
         '
         'RadScrollablePanel1
         '
@@ -752,16 +745,16 @@ Partial Class FrmMainForm
         Me.RadScrollablePanel1.PanelContainer.Controls.Add(Me.RadLabel7)
         Me.RadScrollablePanel1.Dock = System.Windows.Forms.DockStyle.Top
         Me.RadScrollablePanel1.Name = "RadScrollablePanel1"
-        Me.RadScrollablePanel1.Size = New System.Drawing.Size(1200, 78)
+        Me.RadScrollablePanel1.Size = New System.Drawing.Size(1200, 92)
         Me.RadScrollablePanel1.BackgroundImage = Global.My.Resources.Resources.qsfModuleTop2
         '
         'lblPayee
         '
+        Me.lblPayee.AutoSize = False
         Me.lblPayee.Location = New System.Drawing.Point(4, 4)
         Me.lblPayee.Name = "lblPayee"
         Me.lblPayee.Size = New System.Drawing.Size(62, 66)
         Me.lblPayee.Text = "Payee"
-        Me.lblPayee.AutoSize = False
         Me.lblPayee.ImageAlign = System.Drawing.ContentAlignment.TopCenter
         Me.lblPayee.TextAlignment = System.Drawing.ContentAlignment.BottomCenter
         Me.lblPayee.BackColor = System.Drawing.Color.Transparent
@@ -769,11 +762,11 @@ Partial Class FrmMainForm
         '
         'lblCust
         '
+        Me.lblCust.AutoSize = False
         Me.lblCust.Location = New System.Drawing.Point(68, 4)
         Me.lblCust.Name = "lblCust"
         Me.lblCust.Size = New System.Drawing.Size(62, 66)
         Me.lblCust.Text = "Customer"
-        Me.lblCust.AutoSize = False
         Me.lblCust.ImageAlign = System.Drawing.ContentAlignment.TopCenter
         Me.lblCust.TextAlignment = System.Drawing.ContentAlignment.BottomCenter
         Me.lblCust.BackColor = System.Drawing.Color.Transparent
@@ -781,11 +774,11 @@ Partial Class FrmMainForm
         '
         'lblDeposit
         '
+        Me.lblDeposit.AutoSize = False
         Me.lblDeposit.Location = New System.Drawing.Point(132, 4)
         Me.lblDeposit.Name = "lblDeposit"
         Me.lblDeposit.Size = New System.Drawing.Size(62, 66)
         Me.lblDeposit.Text = "Deposit"
-        Me.lblDeposit.AutoSize = False
         Me.lblDeposit.ImageAlign = System.Drawing.ContentAlignment.TopCenter
         Me.lblDeposit.TextAlignment = System.Drawing.ContentAlignment.BottomCenter
         Me.lblDeposit.BackColor = System.Drawing.Color.Transparent
@@ -793,11 +786,11 @@ Partial Class FrmMainForm
         '
         'lblWithdrawal
         '
+        Me.lblWithdrawal.AutoSize = False
         Me.lblWithdrawal.Location = New System.Drawing.Point(196, 4)
         Me.lblWithdrawal.Name = "lblWithdrawal"
         Me.lblWithdrawal.Size = New System.Drawing.Size(62, 66)
         Me.lblWithdrawal.Text = "Withdrawal"
-        Me.lblWithdrawal.AutoSize = False
         Me.lblWithdrawal.ImageAlign = System.Drawing.ContentAlignment.TopCenter
         Me.lblWithdrawal.TextAlignment = System.Drawing.ContentAlignment.BottomCenter
         Me.lblWithdrawal.BackColor = System.Drawing.Color.Transparent
@@ -805,11 +798,11 @@ Partial Class FrmMainForm
         '
         'lblRecon
         '
+        Me.lblRecon.AutoSize = False
         Me.lblRecon.Location = New System.Drawing.Point(260, 4)
         Me.lblRecon.Name = "lblRecon"
         Me.lblRecon.Size = New System.Drawing.Size(62, 66)
         Me.lblRecon.Text = "Reconcile"
-        Me.lblRecon.AutoSize = False
         Me.lblRecon.ImageAlign = System.Drawing.ContentAlignment.TopCenter
         Me.lblRecon.TextAlignment = System.Drawing.ContentAlignment.BottomCenter
         Me.lblRecon.BackColor = System.Drawing.Color.Transparent
@@ -817,11 +810,11 @@ Partial Class FrmMainForm
         '
         'lblBatch
         '
+        Me.lblBatch.AutoSize = False
         Me.lblBatch.Location = New System.Drawing.Point(324, 4)
         Me.lblBatch.Name = "lblBatch"
         Me.lblBatch.Size = New System.Drawing.Size(62, 66)
         Me.lblBatch.Text = "Batch"
-        Me.lblBatch.AutoSize = False
         Me.lblBatch.ImageAlign = System.Drawing.ContentAlignment.TopCenter
         Me.lblBatch.TextAlignment = System.Drawing.ContentAlignment.BottomCenter
         Me.lblBatch.BackColor = System.Drawing.Color.Transparent
@@ -829,11 +822,11 @@ Partial Class FrmMainForm
         '
         'lblAlign
         '
+        Me.lblAlign.AutoSize = False
         Me.lblAlign.Location = New System.Drawing.Point(388, 4)
         Me.lblAlign.Name = "lblAlign"
         Me.lblAlign.Size = New System.Drawing.Size(62, 66)
         Me.lblAlign.Text = "Alignment"
-        Me.lblAlign.AutoSize = False
         Me.lblAlign.ImageAlign = System.Drawing.ContentAlignment.TopCenter
         Me.lblAlign.TextAlignment = System.Drawing.ContentAlignment.BottomCenter
         Me.lblAlign.BackColor = System.Drawing.Color.Transparent
@@ -841,11 +834,11 @@ Partial Class FrmMainForm
         '
         'lblVoucher
         '
+        Me.lblVoucher.AutoSize = False
         Me.lblVoucher.Location = New System.Drawing.Point(452, 4)
         Me.lblVoucher.Name = "lblVoucher"
         Me.lblVoucher.Size = New System.Drawing.Size(62, 66)
         Me.lblVoucher.Text = "Voucher"
-        Me.lblVoucher.AutoSize = False
         Me.lblVoucher.ImageAlign = System.Drawing.ContentAlignment.TopCenter
         Me.lblVoucher.TextAlignment = System.Drawing.ContentAlignment.BottomCenter
         Me.lblVoucher.BackColor = System.Drawing.Color.Transparent
@@ -853,11 +846,11 @@ Partial Class FrmMainForm
         '
         'lblCancelCheque
         '
+        Me.lblCancelCheque.AutoSize = False
         Me.lblCancelCheque.Location = New System.Drawing.Point(516, 4)
         Me.lblCancelCheque.Name = "lblCancelCheque"
         Me.lblCancelCheque.Size = New System.Drawing.Size(62, 66)
         Me.lblCancelCheque.Text = "Cheques"
-        Me.lblCancelCheque.AutoSize = False
         Me.lblCancelCheque.ImageAlign = System.Drawing.ContentAlignment.TopCenter
         Me.lblCancelCheque.TextAlignment = System.Drawing.ContentAlignment.BottomCenter
         Me.lblCancelCheque.BackColor = System.Drawing.Color.Transparent
@@ -865,11 +858,11 @@ Partial Class FrmMainForm
         '
         'lblCancelVoucher
         '
+        Me.lblCancelVoucher.AutoSize = False
         Me.lblCancelVoucher.Location = New System.Drawing.Point(580, 4)
         Me.lblCancelVoucher.Name = "lblCancelVoucher"
         Me.lblCancelVoucher.Size = New System.Drawing.Size(62, 66)
         Me.lblCancelVoucher.Text = "Vouchers"
-        Me.lblCancelVoucher.AutoSize = False
         Me.lblCancelVoucher.ImageAlign = System.Drawing.ContentAlignment.TopCenter
         Me.lblCancelVoucher.TextAlignment = System.Drawing.ContentAlignment.BottomCenter
         Me.lblCancelVoucher.BackColor = System.Drawing.Color.Transparent
@@ -877,11 +870,11 @@ Partial Class FrmMainForm
         '
         'lblEditDeposit
         '
+        Me.lblEditDeposit.AutoSize = False
         Me.lblEditDeposit.Location = New System.Drawing.Point(644, 4)
         Me.lblEditDeposit.Name = "lblEditDeposit"
         Me.lblEditDeposit.Size = New System.Drawing.Size(62, 66)
         Me.lblEditDeposit.Text = "Deposits"
-        Me.lblEditDeposit.AutoSize = False
         Me.lblEditDeposit.ImageAlign = System.Drawing.ContentAlignment.TopCenter
         Me.lblEditDeposit.TextAlignment = System.Drawing.ContentAlignment.BottomCenter
         Me.lblEditDeposit.BackColor = System.Drawing.Color.Transparent
@@ -889,11 +882,11 @@ Partial Class FrmMainForm
         '
         'lblCompany
         '
+        Me.lblCompany.AutoSize = False
         Me.lblCompany.Location = New System.Drawing.Point(708, 4)
         Me.lblCompany.Name = "lblCompany"
         Me.lblCompany.Size = New System.Drawing.Size(62, 66)
         Me.lblCompany.Text = "Company"
-        Me.lblCompany.AutoSize = False
         Me.lblCompany.ImageAlign = System.Drawing.ContentAlignment.TopCenter
         Me.lblCompany.TextAlignment = System.Drawing.ContentAlignment.BottomCenter
         Me.lblCompany.BackColor = System.Drawing.Color.Transparent
@@ -901,11 +894,11 @@ Partial Class FrmMainForm
         '
         'lblEditUser
         '
+        Me.lblEditUser.AutoSize = False
         Me.lblEditUser.Location = New System.Drawing.Point(772, 4)
         Me.lblEditUser.Name = "lblEditUser"
         Me.lblEditUser.Size = New System.Drawing.Size(62, 66)
         Me.lblEditUser.Text = "User"
-        Me.lblEditUser.AutoSize = False
         Me.lblEditUser.ImageAlign = System.Drawing.ContentAlignment.TopCenter
         Me.lblEditUser.TextAlignment = System.Drawing.ContentAlignment.BottomCenter
         Me.lblEditUser.BackColor = System.Drawing.Color.Transparent
@@ -913,11 +906,11 @@ Partial Class FrmMainForm
         '
         'lblBank
         '
+        Me.lblBank.AutoSize = False
         Me.lblBank.Location = New System.Drawing.Point(836, 4)
         Me.lblBank.Name = "lblBank"
         Me.lblBank.Size = New System.Drawing.Size(62, 66)
         Me.lblBank.Text = "Bank"
-        Me.lblBank.AutoSize = False
         Me.lblBank.ImageAlign = System.Drawing.ContentAlignment.TopCenter
         Me.lblBank.TextAlignment = System.Drawing.ContentAlignment.BottomCenter
         Me.lblBank.BackColor = System.Drawing.Color.Transparent
@@ -925,11 +918,11 @@ Partial Class FrmMainForm
         '
         'lblDefaultPrinter
         '
+        Me.lblDefaultPrinter.AutoSize = False
         Me.lblDefaultPrinter.Location = New System.Drawing.Point(900, 4)
         Me.lblDefaultPrinter.Name = "lblDefaultPrinter"
         Me.lblDefaultPrinter.Size = New System.Drawing.Size(62, 66)
         Me.lblDefaultPrinter.Text = "Printer"
-        Me.lblDefaultPrinter.AutoSize = False
         Me.lblDefaultPrinter.ImageAlign = System.Drawing.ContentAlignment.TopCenter
         Me.lblDefaultPrinter.TextAlignment = System.Drawing.ContentAlignment.BottomCenter
         Me.lblDefaultPrinter.BackColor = System.Drawing.Color.Transparent
@@ -937,11 +930,11 @@ Partial Class FrmMainForm
         '
         'lblBackupDB
         '
+        Me.lblBackupDB.AutoSize = False
         Me.lblBackupDB.Location = New System.Drawing.Point(964, 4)
         Me.lblBackupDB.Name = "lblBackupDB"
         Me.lblBackupDB.Size = New System.Drawing.Size(62, 66)
         Me.lblBackupDB.Text = "Backup"
-        Me.lblBackupDB.AutoSize = False
         Me.lblBackupDB.ImageAlign = System.Drawing.ContentAlignment.TopCenter
         Me.lblBackupDB.TextAlignment = System.Drawing.ContentAlignment.BottomCenter
         Me.lblBackupDB.BackColor = System.Drawing.Color.Transparent
@@ -949,11 +942,11 @@ Partial Class FrmMainForm
         '
         'lblAdvSearch
         '
+        Me.lblAdvSearch.AutoSize = False
         Me.lblAdvSearch.Location = New System.Drawing.Point(1028, 4)
         Me.lblAdvSearch.Name = "lblAdvSearch"
         Me.lblAdvSearch.Size = New System.Drawing.Size(62, 66)
         Me.lblAdvSearch.Text = "Search"
-        Me.lblAdvSearch.AutoSize = False
         Me.lblAdvSearch.ImageAlign = System.Drawing.ContentAlignment.TopCenter
         Me.lblAdvSearch.TextAlignment = System.Drawing.ContentAlignment.BottomCenter
         Me.lblAdvSearch.BackColor = System.Drawing.Color.Transparent
@@ -961,11 +954,11 @@ Partial Class FrmMainForm
         '
         'lblSupport
         '
+        Me.lblSupport.AutoSize = False
         Me.lblSupport.Location = New System.Drawing.Point(1092, 4)
         Me.lblSupport.Name = "lblSupport"
         Me.lblSupport.Size = New System.Drawing.Size(62, 66)
         Me.lblSupport.Text = "Support"
-        Me.lblSupport.AutoSize = False
         Me.lblSupport.ImageAlign = System.Drawing.ContentAlignment.TopCenter
         Me.lblSupport.TextAlignment = System.Drawing.ContentAlignment.BottomCenter
         Me.lblSupport.BackColor = System.Drawing.Color.Transparent
@@ -973,11 +966,11 @@ Partial Class FrmMainForm
         '
         'lblErpt
         '
+        Me.lblErpt.AutoSize = False
         Me.lblErpt.Location = New System.Drawing.Point(1156, 4)
         Me.lblErpt.Name = "lblErpt"
         Me.lblErpt.Size = New System.Drawing.Size(62, 66)
         Me.lblErpt.Text = "Ticket"
-        Me.lblErpt.AutoSize = False
         Me.lblErpt.ImageAlign = System.Drawing.ContentAlignment.TopCenter
         Me.lblErpt.TextAlignment = System.Drawing.ContentAlignment.BottomCenter
         Me.lblErpt.BackColor = System.Drawing.Color.Transparent
@@ -985,11 +978,11 @@ Partial Class FrmMainForm
         '
         'lblBuyNow
         '
+        Me.lblBuyNow.AutoSize = False
         Me.lblBuyNow.Location = New System.Drawing.Point(1220, 4)
         Me.lblBuyNow.Name = "lblBuyNow"
         Me.lblBuyNow.Size = New System.Drawing.Size(62, 66)
         Me.lblBuyNow.Text = "Buy Now"
-        Me.lblBuyNow.AutoSize = False
         Me.lblBuyNow.ImageAlign = System.Drawing.ContentAlignment.TopCenter
         Me.lblBuyNow.TextAlignment = System.Drawing.ContentAlignment.BottomCenter
         Me.lblBuyNow.BackColor = System.Drawing.Color.Transparent
@@ -997,11 +990,11 @@ Partial Class FrmMainForm
         '
         'lblRegKey
         '
+        Me.lblRegKey.AutoSize = False
         Me.lblRegKey.Location = New System.Drawing.Point(1284, 4)
         Me.lblRegKey.Name = "lblRegKey"
         Me.lblRegKey.Size = New System.Drawing.Size(62, 66)
         Me.lblRegKey.Text = "Register"
-        Me.lblRegKey.AutoSize = False
         Me.lblRegKey.ImageAlign = System.Drawing.ContentAlignment.TopCenter
         Me.lblRegKey.TextAlignment = System.Drawing.ContentAlignment.BottomCenter
         Me.lblRegKey.BackColor = System.Drawing.Color.Transparent
@@ -1009,11 +1002,11 @@ Partial Class FrmMainForm
         '
         'lblDemo
         '
+        Me.lblDemo.AutoSize = False
         Me.lblDemo.Location = New System.Drawing.Point(1348, 4)
         Me.lblDemo.Name = "lblDemo"
         Me.lblDemo.Size = New System.Drawing.Size(62, 66)
         Me.lblDemo.Text = "Demo"
-        Me.lblDemo.AutoSize = False
         Me.lblDemo.ImageAlign = System.Drawing.ContentAlignment.TopCenter
         Me.lblDemo.TextAlignment = System.Drawing.ContentAlignment.BottomCenter
         Me.lblDemo.BackColor = System.Drawing.Color.Transparent
@@ -1021,11 +1014,11 @@ Partial Class FrmMainForm
         '
         'lblExit
         '
+        Me.lblExit.AutoSize = False
         Me.lblExit.Location = New System.Drawing.Point(1412, 4)
         Me.lblExit.Name = "lblExit"
         Me.lblExit.Size = New System.Drawing.Size(62, 66)
         Me.lblExit.Text = "Exit"
-        Me.lblExit.AutoSize = False
         Me.lblExit.ImageAlign = System.Drawing.ContentAlignment.TopCenter
         Me.lblExit.TextAlignment = System.Drawing.ContentAlignment.BottomCenter
         Me.lblExit.BackColor = System.Drawing.Color.Transparent
@@ -1033,11 +1026,11 @@ Partial Class FrmMainForm
         '
         'RadLabel7
         '
+        Me.RadLabel7.AutoSize = False
         Me.RadLabel7.Location = New System.Drawing.Point(1476, 50)
         Me.RadLabel7.Name = "RadLabel7"
         Me.RadLabel7.Size = New System.Drawing.Size(40, 18)
         Me.RadLabel7.Text = "Exit"
-        Me.RadLabel7.AutoSize = False
         Me.RadLabel7.BackColor = System.Drawing.Color.Transparent
         '
         'lblToolTipText
@@ -1053,11 +1046,11 @@ Partial Class FrmMainForm
         '
         'lbltooltipclose
         '
+        Me.lbltooltipclose.AutoSize = False
         Me.lbltooltipclose.Location = New System.Drawing.Point(0, 0)
         Me.lbltooltipclose.Name = "lbltooltipclose"
         Me.lbltooltipclose.Size = New System.Drawing.Size(20, 24)
         Me.lbltooltipclose.Text = "x"
-        Me.lbltooltipclose.AutoSize = False
         Me.lbltooltipclose.Dock = System.Windows.Forms.DockStyle.Right
         Me.lbltooltipclose.TextAlignment = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -1102,22 +1095,22 @@ Partial Class FrmMainForm
         '
         'lblCollaspeBank
         '
+        Me.lblCollaspeBank.AutoSize = False
         Me.lblCollaspeBank.Location = New System.Drawing.Point(0, 0)
         Me.lblCollaspeBank.Name = "lblCollaspeBank"
         Me.lblCollaspeBank.Size = New System.Drawing.Size(56, 26)
         Me.lblCollaspeBank.Text = "Collapse"
-        Me.lblCollaspeBank.AutoSize = False
         Me.lblCollaspeBank.Dock = System.Windows.Forms.DockStyle.Right
         Me.lblCollaspeBank.ForeColor = System.Drawing.Color.Blue
         Me.lblCollaspeBank.TextAlignment = System.Drawing.ContentAlignment.MiddleCenter
         '
         'lblExpandBank
         '
+        Me.lblExpandBank.AutoSize = False
         Me.lblExpandBank.Location = New System.Drawing.Point(0, 0)
         Me.lblExpandBank.Name = "lblExpandBank"
         Me.lblExpandBank.Size = New System.Drawing.Size(50, 26)
         Me.lblExpandBank.Text = "Expand"
-        Me.lblExpandBank.AutoSize = False
         Me.lblExpandBank.Dock = System.Windows.Forms.DockStyle.Right
         Me.lblExpandBank.Visible = False
         '
@@ -1146,11 +1139,11 @@ Partial Class FrmMainForm
         '
         'lblsp1
         '
+        Me.lblsp1.AutoSize = False
         Me.lblsp1.Location = New System.Drawing.Point(0, 0)
         Me.lblsp1.Name = "lblsp1"
         Me.lblsp1.Size = New System.Drawing.Size(25, 560)
         Me.lblsp1.Text = ""
-        Me.lblsp1.AutoSize = False
         Me.lblsp1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.lblsp1.Visible = False
         '
@@ -1163,11 +1156,11 @@ Partial Class FrmMainForm
         '
         'lnklblVideo
         '
+        Me.lnklblVideo.AutoSize = True
         Me.lnklblVideo.Location = New System.Drawing.Point(20, 20)
         Me.lnklblVideo.Name = "lnklblVideo"
         Me.lnklblVideo.Size = New System.Drawing.Size(300, 18)
         Me.lnklblVideo.Text = "Preview the cheque printing video"
-        Me.lnklblVideo.AutoSize = True
         '
         'SplitPanel3
         '
@@ -1188,31 +1181,31 @@ Partial Class FrmMainForm
         '
         'lblCollepseStatistic
         '
+        Me.lblCollepseStatistic.AutoSize = False
         Me.lblCollepseStatistic.Location = New System.Drawing.Point(0, 0)
         Me.lblCollepseStatistic.Name = "lblCollepseStatistic"
         Me.lblCollepseStatistic.Size = New System.Drawing.Size(180, 18)
         Me.lblCollepseStatistic.Text = "Collapse"
-        Me.lblCollepseStatistic.AutoSize = False
         Me.lblCollepseStatistic.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.lblCollepseStatistic.ForeColor = System.Drawing.Color.Blue
         '
         'lblExpandStatistic
         '
+        Me.lblExpandStatistic.AutoSize = False
         Me.lblExpandStatistic.Location = New System.Drawing.Point(0, 0)
         Me.lblExpandStatistic.Name = "lblExpandStatistic"
         Me.lblExpandStatistic.Size = New System.Drawing.Size(180, 18)
         Me.lblExpandStatistic.Text = "Expand"
-        Me.lblExpandStatistic.AutoSize = False
         Me.lblExpandStatistic.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.lblExpandStatistic.Visible = False
         '
         'lblsp3
         '
+        Me.lblsp3.AutoSize = False
         Me.lblsp3.Location = New System.Drawing.Point(0, 0)
         Me.lblsp3.Name = "lblsp3"
         Me.lblsp3.Size = New System.Drawing.Size(25, 560)
         Me.lblsp3.Text = ""
-        Me.lblsp3.AutoSize = False
         Me.lblsp3.Dock = System.Windows.Forms.DockStyle.Fill
         Me.lblsp3.Visible = False
         '
@@ -1256,13 +1249,17 @@ Partial Class FrmMainForm
     Friend WithEvents EditCompanyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuCompany As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AddUserToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditUserToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ChangePasswordToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuPayee As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AddPayeeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents EditPayeeToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ImportPayeeToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuCustomer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents AddCustomerToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents EditCustomerToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
@@ -1275,11 +1272,11 @@ Partial Class FrmMainForm
     Friend WithEvents DepositWithReceiptToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ImportDepositDetailToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuWithdrawal As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuVoucher As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AddWithdrawalTypeToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents AddWithdwlDetailToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuVoucher As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents VoucherSetupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents EditVoucherToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ItemListToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
@@ -1288,7 +1285,7 @@ Partial Class FrmMainForm
     Friend WithEvents PrintLastChequeToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BatchPrintingToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ChequeTemplateToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuBankRecon As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents BankReconciliationToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuReport As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BankReconciliationToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
@@ -1313,10 +1310,6 @@ Partial Class FrmMainForm
     Friend WithEvents DBBackupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ResetDatabaseToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ChangeDBConnectionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents UserToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents AddUserToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents EditUserToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ChangePasswordToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ConfigurationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DepositReceiptToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents VoucherReceiptToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -1331,16 +1324,16 @@ Partial Class FrmMainForm
     Friend WithEvents EnglishToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FrenchToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ChineseSimplifiedToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents TourToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ChequePrintingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents TourBatchPrintingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ChequeVoucherPrintingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HelpToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AboutValmeRexToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TechnicalQuestionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OnlineFeedbackToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ErrorReportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents LikeInFBToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ChequePrintingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TourBatchPrintingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ChequeVoucherPrintingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
     Friend WithEvents tslblCompany As System.Windows.Forms.ToolStripStatusLabel
