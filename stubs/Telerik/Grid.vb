@@ -496,7 +496,8 @@ Namespace Telerik.WinControls.UI
         ''' <summary>The current data row; AddNew sets it at once, the user's moves follow.</summary>
         Public Shadows Property CurrentRow As GridViewRowInfo
             Get
-                If _current Is Nothing OrElse _current.DataGridView IsNot Me OrElse _current.IsNewRow Then Return Nothing
+                If _current IsNot Nothing AndAlso _current.DataGridView IsNot Me Then _current = MyBase.CurrentRow
+                If _current Is Nothing OrElse _current.IsNewRow Then Return Nothing
                 Return GridViewRowInfo.[For](_current)
             End Get
             Set(value As GridViewRowInfo)
@@ -605,6 +606,7 @@ Namespace Telerik.WinControls.UI
             RaiseEvent CellBeginEdit(Me, args)
             e.Cancel = e.Cancel OrElse args.Cancel
             _userEdit = Not e.Cancel
+            If _userEdit AndAlso MyBase.Rows(e.RowIndex).IsNewRow Then _userRow = MyBase.Rows(e.RowIndex)
         End Sub
 
         Protected Overrides Sub OnEditingControlShowing(e As DataGridViewEditingControlShowingEventArgs)
@@ -638,6 +640,7 @@ Namespace Telerik.WinControls.UI
             Dim added = _userRow
             _userRow = Nothing
             If added Is Nothing OrElse added.DataGridView IsNot Me OrElse added.IsNewRow Then Return
+            _current = added
             Dim info = GridViewRowInfo.[For](added)
             Dim args As New GridViewRowCancelEventArgs(info)
             RaiseEvent UserAddingRow(Me, args)
@@ -655,18 +658,19 @@ Namespace Telerik.WinControls.UI
             If IsHandleCreated Then BeginInvoke(remove) Else remove()
         End Sub
 
-        Protected Overrides Sub OnUserAddedRow(e As DataGridViewRowEventArgs)
-            MyBase.OnUserAddedRow(e)
-            If e.Row.Index > 0 Then _userRow = MyBase.Rows(e.Row.Index - 1)
-        End Sub
-
-        Protected Overrides Sub OnUserDeletingRow(e As DataGridViewRowCancelEventArgs)
-            MyBase.OnUserDeletingRow(e)
-            _current = e.Row
-            Dim args As New GridViewRowCancelEventArgs(GridViewRowInfo.[For](e.Row))
-            RaiseEvent UserDeletingRow(Me, args)
-            e.Cancel = e.Cancel OrElse args.Cancel
-        End Sub
+        ''' <summary>The Delete key removes the selected rows the program's UserDeletingRow lets go.</summary>
+        Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
+            If e.KeyCode <> Keys.Delete OrElse Not AllowUserToDeleteRows OrElse [ReadOnly] OrElse IsCurrentCellInEditMode Then Return MyBase.ProcessDataGridViewKey(e)
+            Dim selected = SelectedRows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).ToList()
+            If selected.Count = 0 AndAlso MyBase.CurrentRow IsNot Nothing AndAlso Not MyBase.CurrentRow.IsNewRow Then selected.Add(MyBase.CurrentRow)
+            For Each row In selected
+                _current = row
+                Dim args As New GridViewRowCancelEventArgs(GridViewRowInfo.[For](row))
+                RaiseEvent UserDeletingRow(Me, args)
+                If Not args.Cancel AndAlso row.DataGridView Is Me Then MyBase.Rows.Remove(row)
+            Next
+            Return True
+        End Function
 
         Protected Overrides Sub OnRowsRemoved(e As DataGridViewRowsRemovedEventArgs)
             MyBase.OnRowsRemoved(e)
