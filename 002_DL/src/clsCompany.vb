@@ -32,6 +32,14 @@ Public Class clsCompany
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The details the Edit Company screen shows.
+    ''' </summary>
+    Public Sub DBUpdate(ByVal obj As Modal.clsCompany)
+        clsCommand.Execute("Update Company set CompanyName=?, AmountFormatID=?, Address1=?, Address2=?, Phone=?, Fax=?, PostalCode=?, Email=?, TaxReference1=?, TaxReference2=?, TaxReference3=?, Country=? where CompID=?", _
+            obj.CompanyName, obj.AmountFormatID, obj.Address1, obj.Address2, obj.Phone, obj.Fax, obj.PostalCode, obj.Email, obj.TaxReference1, obj.TaxReference2, obj.TaxReference3, obj.Country, obj.CompID)
+    End Sub
+
     Public Sub UpdateAmountFormat(ByVal obj As Modal.clsCompany)
         clsCommand.Execute("Update Company set AmountFormatID=? where CompID=?", obj.AmountFormatID, obj.CompID)
     End Sub

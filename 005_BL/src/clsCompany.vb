@@ -16,6 +16,10 @@ Public Class clsCompany
         objDL.DBInsert(obj)
     End Sub
 
+    Public Sub DBUpdate(ByVal obj As Modal.clsCompany)
+        objDL.DBUpdate(obj)
+    End Sub
+
     Public Sub UpdateAmountFormat(ByVal obj As Modal.clsCompany)
         objDL.UpdateAmountFormat(obj)
     End Sub

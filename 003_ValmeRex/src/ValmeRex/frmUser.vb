@@ -94,7 +94,7 @@ Public Class frmUser
     Private Sub ChangeLanguage(ByVal lang As String)
         SubMain.Language = lang
         Dim CurrentCulture As New System.Globalization.CultureInfo(lang)
-        Dim r As New ComponentModel.ComponentResourceManager(Me.GetType)
+        Dim r As New System.ComponentModel.ComponentResourceManager(Me.GetType)
 
         'Set Controls Languages
         r.ApplyResources(Me, "$this", CurrentCulture)
@@ -598,15 +598,11 @@ Public Class frmUser
     Private Sub btnAddUser_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddUser.Click
         Try
             Dim dtu As New DataTable
-            Dim obj As New FrmAddUsers
             dtu = dtUser
 
-            If obj.ShowDialog = DialogResult.OK Then
-                add_user()
-                dtUser = oBLUser.SelectAll
-                ddlUser.Text = CStr(dtUser.Rows(dtUser.Rows.Count - 1)(1))
-                select_user()
-            End If
+            ' The Add User screen is frmAddUser, a tab of the main window; this tab reloads its
+            ' users when it is entered again (frmUser_Enter).
+            FrmMainForm.AddUserToolStripMenuItem.PerformClick()
         Catch ex As Exception
         End Try
     End Sub
