@@ -22,11 +22,6 @@ Namespace Telerik.WinControls.UI
         Public Sub Remove(page As RadPageViewPage)
             _owner.TabPages.Remove(page)
         End Sub
-        Public ReadOnly Property Count As Integer
-            Get
-                Return _owner.TabPages.Count
-            End Get
-        End Property
         Public Function GetEnumerator() As IEnumerator(Of RadPageViewPage) Implements IEnumerable(Of RadPageViewPage).GetEnumerator
             Return _owner.TabPages.OfType(Of RadPageViewPage)().ToList().GetEnumerator()
         End Function
@@ -37,10 +32,6 @@ Namespace Telerik.WinControls.UI
 
     Public Class RadPageViewCancelEventArgs
         Inherits CancelEventArgs
-        Public Sub New(page As RadPageViewPage)
-            Me.Page = page
-        End Sub
-        Public ReadOnly Property Page As RadPageViewPage
     End Class
 
     Public Class RadPageView
@@ -250,22 +241,13 @@ Namespace Telerik.WinControls.UI
 
     Public Class RadTreeViewMouseEventArgs
         Inherits RadTreeViewEventArgs
-        Public Sub New(node As RadTreeNode, e As MouseEventArgs)
+        Public Sub New(node As RadTreeNode)
             MyBase.New(node)
-            OriginalEventArgs = e
         End Sub
-        Public ReadOnly Property OriginalEventArgs As MouseEventArgs
     End Class
 
     Public Class RadTreeViewDragCancelEventArgs
         Inherits CancelEventArgs
-        Public Sub New(node As RadTreeNode, target As RadTreeNode, position As DropPosition)
-            Me.Node = node
-            TargetNode = target
-            DropPosition = position
-        End Sub
-        Public ReadOnly Property Node As RadTreeNode
-        Public ReadOnly Property TargetNode As RadTreeNode
         Public Property DropPosition As DropPosition
     End Class
 
@@ -384,7 +366,7 @@ Namespace Telerik.WinControls.UI
             MyBase.Nodes.Clear()
             For Each row As DataRowView In view
                 Dim text = If(String.IsNullOrEmpty(_displayMember), row(0), row(_displayMember)).ToString()
-                Nodes.Add(New RadTreeNode(text) With {.Value = row.Row})
+                Nodes.Add(New RadTreeNode(text))
             Next
         End Sub
 
@@ -426,7 +408,7 @@ Namespace Telerik.WinControls.UI
             Dim node = TryCast(GetNodeAt(e.Location), RadTreeNode)
             If node IsNot _hover AndAlso _hover IsNot Nothing Then RaiseEvent NodeMouseLeave(Me, New RadTreeViewEventArgs(_hover))
             _hover = node
-            If node IsNot Nothing Then RaiseEvent NodeMouseMove(Me, New RadTreeViewMouseEventArgs(node, e))
+            If node IsNot Nothing Then RaiseEvent NodeMouseMove(Me, New RadTreeViewMouseEventArgs(node))
         End Sub
 
         Protected Overrides Sub OnMouseLeave(e As EventArgs)

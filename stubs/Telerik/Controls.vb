@@ -103,7 +103,7 @@ Namespace Telerik.WinControls.UI
             End Get
             Set(value As String)
                 If value <> MyBase.Text Then
-                    Dim e As New TextChangingEventArgs(MyBase.Text, value)
+                    Dim e As New TextChangingEventArgs()
                     RaiseEvent TextChanging(Me, e)
                     If e.Cancel Then Return
                 End If
@@ -114,7 +114,7 @@ Namespace Telerik.WinControls.UI
         Protected Overrides Sub OnKeyPress(e As KeyPressEventArgs)
             MyBase.OnKeyPress(e)
             If e.Handled OrElse [ReadOnly] Then Return
-            Dim args As New TextChangingEventArgs(MyBase.Text, MyBase.Text & e.KeyChar)
+            Dim args As New TextChangingEventArgs()
             RaiseEvent TextChanging(Me, args)
             If args.Cancel Then e.Handled = True
         End Sub
@@ -132,10 +132,6 @@ Namespace Telerik.WinControls.UI
 
     Public Class StateChangedEventArgs
         Inherits EventArgs
-        Public Sub New(state As ToggleState)
-            ToggleState = state
-        End Sub
-        Public ReadOnly Property ToggleState As ToggleState
     End Class
 
     Public Class RadCheckBox
@@ -163,7 +159,7 @@ Namespace Telerik.WinControls.UI
 
         Protected Overrides Sub OnCheckStateChanged(e As EventArgs)
             MyBase.OnCheckStateChanged(e)
-            RaiseEvent ToggleStateChanged(Me, New StateChangedEventArgs(ToggleState))
+            RaiseEvent ToggleStateChanged(Me, New StateChangedEventArgs())
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
@@ -199,7 +195,7 @@ Namespace Telerik.WinControls.UI
 
         Protected Overrides Sub OnCheckedChanged(e As EventArgs)
             MyBase.OnCheckedChanged(e)
-            RaiseEvent ToggleStateChanged(Me, New StateChangedEventArgs(ToggleState))
+            RaiseEvent ToggleStateChanged(Me, New StateChangedEventArgs())
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
@@ -326,14 +322,12 @@ Namespace Telerik.WinControls.UI
         End Sub
     End Class
 
-    ''' <summary>An item of a drop-down list: its shown text and its value.</summary>
+    ''' <summary>An item of a drop-down list: its shown text.</summary>
     Public Class RadListDataItem
-        Public Sub New(text As String, value As Object)
+        Public Sub New(text As String)
             Me.Text = text
-            Me.Value = value
         End Sub
         Public ReadOnly Property Text As String
-        Public ReadOnly Property Value As Object
     End Class
 
     Public Class RadDropDownList
@@ -354,17 +348,17 @@ Namespace Telerik.WinControls.UI
             End Set
         End Property
 
-        ''' <summary>The selected item as text and value, or Nothing when none is selected.</summary>
+        ''' <summary>The selected item, or Nothing when none is selected.</summary>
         Public Shadows ReadOnly Property SelectedItem As RadListDataItem
             Get
                 If SelectedIndex < 0 Then Return Nothing
-                Return New RadListDataItem(GetItemText(MyBase.SelectedItem), If(String.IsNullOrEmpty(ValueMember), MyBase.SelectedItem, SelectedValue))
+                Return New RadListDataItem(GetItemText(MyBase.SelectedItem))
             End Get
         End Property
 
         Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
             MyBase.OnSelectedIndexChanged(e)
-            RaiseEvent SelectedIndexChanged(Me, New Data.PositionChangedEventArgs(SelectedIndex))
+            RaiseEvent SelectedIndexChanged(Me, New Data.PositionChangedEventArgs())
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
@@ -415,9 +409,5 @@ End Namespace
 Namespace Telerik.WinControls.UI.Data
     Public Class PositionChangedEventArgs
         Inherits EventArgs
-        Public Sub New(position As Integer)
-            Me.Position = position
-        End Sub
-        Public ReadOnly Property Position As Integer
     End Class
 End Namespace

@@ -137,12 +137,6 @@ Namespace Telerik.WinControls
     ''' <summary>Arguments of RadTextBox.TextChanging, raised before the text changes.</summary>
     Public Class TextChangingEventArgs
         Inherits CancelEventArgs
-        Public Sub New(oldValue As String, newValue As String)
-            Me.OldValue = oldValue
-            Me.NewValue = newValue
-        End Sub
-        Public ReadOnly Property OldValue As String
-        Public ReadOnly Property NewValue As String
     End Class
 
 End Namespace

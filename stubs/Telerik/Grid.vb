@@ -61,11 +61,6 @@ Namespace Telerik.WinControls.UI
                 Return New GridViewCellInfo(_row.Cells(name))
             End Get
         End Property
-        Public ReadOnly Property Count As Integer
-            Get
-                Return _row.Cells.Count
-            End Get
-        End Property
     End Class
 
     ''' <summary>A cell's look, kept on the DataGridView cell's own style.</summary>
@@ -169,13 +164,11 @@ Namespace Telerik.WinControls.UI
             If columnIndex >= 0 AndAlso columnIndex < baseGrid.Columns.Count Then Column = TryCast(baseGrid.Columns(columnIndex), GridViewDataColumn)
             If Row IsNot Nothing AndAlso Column IsNot Nothing Then Value = baseGrid.Rows(rowIndex).Cells(columnIndex).Value
             Me.ColumnIndex = columnIndex
-            Me.RowIndex = rowIndex
         End Sub
         Public ReadOnly Property Row As GridViewRowInfo
         Public ReadOnly Property Column As GridViewDataColumn
         Public ReadOnly Property Value As Object
         Public ReadOnly Property ColumnIndex As Integer
-        Public ReadOnly Property RowIndex As Integer
     End Class
 
     Public Class GridViewCellCancelEventArgs
@@ -188,28 +181,14 @@ Namespace Telerik.WinControls.UI
 
     Public Class GridViewRowEventArgs
         Inherits EventArgs
-        Public Sub New(row As GridViewRowInfo)
-            Me.Row = row
-        End Sub
-        Public ReadOnly Property Row As GridViewRowInfo
     End Class
 
     Public Class GridViewRowCancelEventArgs
         Inherits CancelEventArgs
-        Public Sub New(row As GridViewRowInfo)
-            Me.Row = row
-        End Sub
-        Public ReadOnly Property Row As GridViewRowInfo
     End Class
 
     Public Class CurrentRowChangedEventArgs
         Inherits EventArgs
-        Public Sub New(oldRow As GridViewRowInfo, currentRow As GridViewRowInfo)
-            Me.OldRow = oldRow
-            Me.CurrentRow = currentRow
-        End Sub
-        Public ReadOnly Property OldRow As GridViewRowInfo
-        Public ReadOnly Property CurrentRow As GridViewRowInfo
     End Class
 
     Public Class CellFormattingEventArgs
@@ -595,9 +574,8 @@ Namespace Telerik.WinControls.UI
             MyBase.OnCurrentCellChanged(e)
             Dim row = MyBase.CurrentRow
             If row Is _current Then Return
-            Dim old = CurrentRow
             _current = row
-            RaiseEvent CurrentRowChanged(Me, New CurrentRowChangedEventArgs(old, CurrentRow))
+            RaiseEvent CurrentRowChanged(Me, New CurrentRowChangedEventArgs())
         End Sub
 
         Protected Overrides Sub OnCellBeginEdit(e As DataGridViewCellCancelEventArgs)
@@ -638,16 +616,16 @@ Namespace Telerik.WinControls.UI
             _editor = Nothing
             RaiseEvent CellEndEdit(Me, New GridViewCellEventArgs(Me, e.RowIndex, e.ColumnIndex))
             Dim added = _userRow
+            If added Is Nothing OrElse added.IsNewRow Then Return
             _userRow = Nothing
-            If added Is Nothing OrElse added.DataGridView IsNot Me OrElse added.IsNewRow Then Return
+            If added.DataGridView IsNot Me Then Return
             _current = added
-            Dim info = GridViewRowInfo.[For](added)
-            Dim args As New GridViewRowCancelEventArgs(info)
+            Dim args As New GridViewRowCancelEventArgs()
             RaiseEvent UserAddingRow(Me, args)
             If args.Cancel Then
                 BeginInvokeRemove(added)
             Else
-                RaiseEvent UserAddedRow(Me, New GridViewRowEventArgs(info))
+                RaiseEvent UserAddedRow(Me, New GridViewRowEventArgs())
             End If
         End Sub
 
@@ -665,7 +643,7 @@ Namespace Telerik.WinControls.UI
             If selected.Count = 0 AndAlso MyBase.CurrentRow IsNot Nothing AndAlso Not MyBase.CurrentRow.IsNewRow Then selected.Add(MyBase.CurrentRow)
             For Each row In selected
                 _current = row
-                Dim args As New GridViewRowCancelEventArgs(GridViewRowInfo.[For](row))
+                Dim args As New GridViewRowCancelEventArgs()
                 RaiseEvent UserDeletingRow(Me, args)
                 If Not args.Cancel AndAlso row.DataGridView Is Me Then MyBase.Rows.Remove(row)
             Next
