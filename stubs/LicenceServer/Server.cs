@@ -23,9 +23,6 @@ namespace LicenceServer
             "<diffgr:diffgram xmlns:msdata=\"urn:schemas-microsoft-com:xml-msdata\" xmlns:diffgr=\"urn:schemas-microsoft-com:xml-diffgram-v1\">" +
             "<NewDataSet xmlns=\"\"><Table diffgr:id=\"Table1\" msdata:rowOrder=\"0\"><Status>0</Status></Table></NewDataSet></diffgr:diffgram>";
 
-        // The names of the SOAP operations answered so far, in order (for the tests).
-        public static readonly System.Collections.Generic.List<string> Calls = new System.Collections.Generic.List<string>();
-
         public static void Main(string[] args)
         {
             int port = Start(args.Length > 0 ? int.Parse(args[0]) : 0);
@@ -85,7 +82,6 @@ namespace LicenceServer
                     if (requestLine.StartsWith("POST", StringComparison.Ordinal))
                     {
                         string op = action.Substring(action.LastIndexOf('/') + 1);
-                        lock (Calls) Calls.Add(op);
                         Console.WriteLine("refused " + op);
                         string result = op == "Trailchecker" ? "101" : op == "uninstallAndRegister" ? "false" : RefusedTable;
                         reply = "<?xml version=\"1.0\" encoding=\"utf-8\"?><soap:Envelope xmlns:soap=\"http://schemas.xmlsoap.org/soap/envelope/\" " +
