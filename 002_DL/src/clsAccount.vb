@@ -10,6 +10,11 @@ Public Class clsAccount
             obj.AccountNumber, obj.AuthorizedPerson, obj.BankCode, obj.CompID, obj.CurrencyCode, obj.OpeningBalance, obj.MainUnit, obj.FractionUnit, obj.Active, obj.NumberofCheque, obj.StartChequeNo, obj.EndChequeNo)
     End Sub
 
+    Public Sub DBUpdate(ByVal AccountID As Integer, ByVal obj As Modal.clsAccount)
+        clsCommand.Execute("Update Account set AccountNumber=?, AuthorizedPerson=?, BankCode=?, CurrencyCode=?, OpeningBalance=?, MainUnit=?, FractionUnit=?, Active=?, NumberofCheque=?, StartChequeNo=?, EndChequeNo=? where AccountID=?", _
+            obj.AccountNumber, obj.AuthorizedPerson, obj.BankCode, obj.CurrencyCode, obj.OpeningBalance, obj.MainUnit, obj.FractionUnit, obj.Active, obj.NumberofCheque, obj.StartChequeNo, obj.EndChequeNo, AccountID)
+    End Sub
+
     Public Function SelectActive() As DataTable
         Return clsCommand.GetTable("Select " & strColumns & " from Account where Active=True")
     End Function

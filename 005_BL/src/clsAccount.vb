@@ -8,6 +8,10 @@ Public Class clsAccount
         objDL.DBInsert(obj)
     End Sub
 
+    Public Sub DBUpdate(ByVal AccountID As Integer, ByVal obj As Modal.clsAccount)
+        objDL.DBUpdate(AccountID, obj)
+    End Sub
+
     Public Function SelectActive() As DataTable
         Return objDL.SelectActive()
     End Function

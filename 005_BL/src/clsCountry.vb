@@ -7,4 +7,12 @@ Public Class clsCountry
     Public Function SelectAll() As DataTable
         Return objDL.SelectAll()
     End Function
+
+    Public Sub DBInsert(ByVal obj As Modal.clsCountry)
+        objDL.DBInsert(obj)
+    End Sub
+
+    Public Sub DBUpdate(ByVal obj As Modal.clsCountry)
+        objDL.DBUpdate(obj)
+    End Sub
 End Class

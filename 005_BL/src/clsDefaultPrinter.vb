@@ -7,4 +7,8 @@ Public Class clsDefaultPrinter
     Public Function SelectAll() As DataTable
         Return objDL.SelectAll()
     End Function
+
+    Public Sub DBUpdate(ByVal ChqPrinter As String, ByVal VouPrinter As String)
+        objDL.DBUpdate(ChqPrinter, VouPrinter)
+    End Sub
 End Class
