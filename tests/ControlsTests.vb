@@ -33,6 +33,22 @@ Public Class ControlsTests
     Public Sub PhoneFaxControlKeepsPhoneSignsAndRefusesLetters()
         Assert.Equal("+65 (1) 2-3", TypeKeys(New ValmeRex.PhoneFaxControl(), "+65 (1) 2-3x"))
     End Sub
+
+    <Fact>
+    Public Sub CheckBoxHeaderCellTicksEveryRowThenClearsThem()
+        Dim grid As New DataGridView()
+        Dim col As New DataGridViewCheckBoxColumn() With {.HeaderCell = New ValmeRex.CheckBoxHeaderCell()}
+        grid.Columns.Add(col)
+        grid.Columns.Add("Name", "Name")
+        grid.Rows.Add(False, "a")
+        grid.Rows.Add(True, "b")
+        Dim click As MethodInfo = GetType(DataGridView).GetMethod("OnColumnHeaderMouseClick", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Dim e As New DataGridViewCellMouseEventArgs(0, -1, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        click.Invoke(grid, New Object() {e})
+        Assert.True(CBool(grid.Rows(0).Cells(0).Value) And CBool(grid.Rows(1).Cells(0).Value))
+        click.Invoke(grid, New Object() {e})
+        Assert.False(CBool(grid.Rows(0).Cells(0).Value) Or CBool(grid.Rows(1).Cells(0).Value))
+    End Sub
 End Class
 
 <Collection("Database")>
