@@ -14,6 +14,14 @@ Public Class clsDepositDetail
             obj.DepositDate, obj.DepositTypeID, obj.AccountID, obj.PayeeID, clsCommand.Plain(obj.Description), obj.Amount, clsCommand.Plain(obj.ReconStatus), obj.ReconDate, obj.ReceiptNo, obj.ReceiptYear)
     End Sub
 
+    ''' <summary>
+    ''' The Edit Deposit screen's save: the receipt number, year and reconciliation stay as they are.
+    ''' </summary>
+    Public Sub DBUpdate(ByVal obj As Modal.clsDepositDetail)
+        clsCommand.Execute("Update Deposit set DepositDate=?, DepositTypeID=?, AccountID=?, PayeeID=?, Description=?, Amount=? where DepositID=?", _
+            obj.DepositDate, obj.DepositTypeID, obj.AccountID, obj.PayeeID, clsCommand.Plain(obj.Description), obj.Amount, obj.DepositID)
+    End Sub
+
     Public Sub DepositRecon(ByVal obj As Modal.clsDepositDetail)
         clsCommand.Execute("Update Deposit set ReconDate=?, ReconStatus=? where DepositID=?", obj.ReconDate, clsCommand.Plain(obj.ReconStatus), obj.DepositID)
     End Sub
@@ -35,6 +43,13 @@ Public Class clsDepositDetail
 
     Public Function SelectDepositReceiptByDate(ByVal FromDate As Date, ByVal ToDate As Date, ByVal CompID As Integer) As DataTable
         Return clsCommand.GetTable(strReceipt & "where Deposit.DepositDate between ? and ? and Account.CompID=? order by Deposit.DepositDate", FromDate, ToDate, CompID)
+    End Function
+
+    ''' <summary>
+    ''' The deposits of a company's accounts in a date range, as stored, for the Edit Deposit screen.
+    ''' </summary>
+    Public Function SelectByCompDate(ByVal FromDate As Date, ByVal ToDate As Date, ByVal CompID As Integer) As DataTable
+        Return clsCommand.GetTable("Select Deposit.* from Deposit inner join Account on Deposit.AccountID=Account.AccountID where Deposit.DepositDate between ? and ? and Account.CompID=? order by Deposit.DepositDate, Deposit.DepositID", FromDate, ToDate, CompID)
     End Function
 
     ''' <summary>

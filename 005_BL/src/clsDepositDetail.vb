@@ -8,6 +8,10 @@ Public Class clsDepositDetail
         objDL.DBInsert(obj)
     End Sub
 
+    Public Sub DBUpdate(ByVal obj As Modal.clsDepositDetail)
+        objDL.DBUpdate(obj)
+    End Sub
+
     Public Sub DepositRecon(ByVal obj As Modal.clsDepositDetail)
         objDL.DepositRecon(obj)
     End Sub
@@ -26,6 +30,10 @@ Public Class clsDepositDetail
 
     Public Function SelectDepositReceiptByDate(ByVal FromDate As Date, ByVal ToDate As Date, ByVal CompID As Integer) As DataTable
         Return objDL.SelectDepositReceiptByDate(FromDate, ToDate, CompID)
+    End Function
+
+    Public Function SelectByCompDate(ByVal FromDate As Date, ByVal ToDate As Date, ByVal CompID As Integer) As DataTable
+        Return objDL.SelectByCompDate(FromDate, ToDate, CompID)
     End Function
 
     Public Function SelectDepositbyCondition(ByVal Condition As String) As DataTable

@@ -154,9 +154,9 @@ Public Class PrintDeposit
 
     Private Sub PrintPage(ByVal sender As Object, ByVal ev As PrintPageEventArgs)
 
-        ' Each PrintPage call draws one rendered EMF page. The index must be 0 before Print
-        ' starts, or pages are skipped or the index runs past the list.
-        Dim pageImage As New Metafile(m_streams(m_currentPageIndex))
+        ' Each PrintPage call draws one rendered page (PNG: Mono cannot play EMF back). The index
+        ' must be 0 before Print starts, or pages are skipped or the index runs past the list.
+        Dim pageImage As Image = Image.FromStream(m_streams(m_currentPageIndex))
         ev.Graphics.DrawImage(pageImage, ev.PageBounds)
         m_currentPageIndex += 1
         ev.HasMorePages = (m_currentPageIndex < m_streams.Count)

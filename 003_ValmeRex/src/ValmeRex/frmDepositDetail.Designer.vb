@@ -28,6 +28,8 @@ Partial Class frmDepositDetail
         Me.pnlButtons = New System.Windows.Forms.Panel()
         Me.btnSave = New Telerik.WinControls.UI.RadButton()
         Me.btnSaveLayout = New Telerik.WinControls.UI.RadButton()
+        Me.btnExport = New Telerik.WinControls.UI.RadButton()
+        Me.btnClose = New Telerik.WinControls.UI.RadButton()
         Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog()
         Me.lblHearder2 = New Telerik.WinControls.UI.RadLabel()
         Me.lblHeader1 = New System.Windows.Forms.Label()
@@ -79,6 +81,8 @@ Partial Class frmDepositDetail
         resources.ApplyResources(Me.pnlButtons, "pnlButtons")
         Me.pnlButtons.Controls.Add(Me.btnSave)
         Me.pnlButtons.Controls.Add(Me.btnSaveLayout)
+        Me.pnlButtons.Controls.Add(Me.btnExport)
+        Me.pnlButtons.Controls.Add(Me.btnClose)
         Me.pnlButtons.Name = "pnlButtons"
         '
         'btnSave
@@ -115,6 +119,18 @@ Partial Class frmDepositDetail
         CType(Me.btnSave.ButtonElement.Children(2), Telerik.WinControls.Primitives.BorderPrimitive).RightColor = System.Drawing.Color.FromArgb(CType(CType(209, Byte), Integer), CType(CType(227, Byte), Integer), CType(CType(250, Byte), Integer))
         CType(Me.btnSave.ButtonElement.Children(2), Telerik.WinControls.Primitives.BorderPrimitive).BottomColor = System.Drawing.Color.FromArgb(CType(CType(52, Byte), Integer), CType(CType(119, Byte), Integer), CType(CType(205, Byte), Integer))
         CType(Me.btnSave.ButtonElement.Children(2), Telerik.WinControls.Primitives.BorderPrimitive).ForeColor = System.Drawing.Color.FromArgb(CType(CType(17, Byte), Integer), CType(CType(113, Byte), Integer), CType(CType(246, Byte), Integer))
+        '
+        'btnExport
+        '
+        resources.ApplyResources(Me.btnExport, "btnExport")
+        Me.btnExport.Name = "btnExport"
+        CType(Me.btnExport.GetChildAt(0), Telerik.WinControls.UI.RadButtonElement).Text = resources.GetString("resource.Text2")
+        '
+        'btnClose
+        '
+        resources.ApplyResources(Me.btnClose, "btnClose")
+        Me.btnClose.Name = "btnClose"
+        CType(Me.btnClose.GetChildAt(0), Telerik.WinControls.UI.RadButtonElement).Text = resources.GetString("resource.Text3")
         '
         'btnSaveLayout
         '
@@ -204,6 +220,8 @@ Partial Class frmDepositDetail
     Friend WithEvents btnSaveLayout As Telerik.WinControls.UI.RadButton
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents btnSave As Telerik.WinControls.UI.RadButton
+    Friend WithEvents btnExport As Telerik.WinControls.UI.RadButton
+    Friend WithEvents btnClose As Telerik.WinControls.UI.RadButton
     Friend WithEvents RadThemeManager1 As Telerik.WinControls.RadThemeManager
 
 End Class

@@ -284,7 +284,7 @@ Public Class frmDepositDetail
     Dim dr As DataRow
     Dim filename As String
     Dim objExport As New Export
-    Private Sub btnExport_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnExport_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnExport.Click
         Try
             dtExport.Rows.Clear()
             dtExport.Columns.Clear()
@@ -356,7 +356,7 @@ Public Class frmDepositDetail
 
         End Try
     End Sub
-    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         FrmMainForm.SplitPanel2.Controls.Remove(Me)
     End Sub
 
