@@ -171,6 +171,15 @@ Namespace Telerik.WinControls.UI
         End Sub
 
         Public Property Value As Object
+        ''' <summary>The node's name; its text while none is set.</summary>
+        Public Shadows Property Name As String
+            Get
+                Return If(String.IsNullOrEmpty(MyBase.Name), Text, MyBase.Name)
+            End Get
+            Set(value As String)
+                MyBase.Name = value
+            End Set
+        End Property
         Public Property BackColor2 As Color
         Public Property BackColor3 As Color
         Public Property BackColor4 As Color

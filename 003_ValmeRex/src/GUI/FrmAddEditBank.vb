@@ -8,6 +8,11 @@ Public Class FrmAddEditBank
     Public CountryCode As Integer
     Public Status As String
     Public oldBankCode As String
+    ''' <summary>
+    ''' The bank's amount format (Bank.AmountFormat), kept as the caller hands it in; a new bank
+    ''' gets 1.
+    ''' </summary>
+    Public selectNuformat As Integer = 1
     Private dtBank As New DataTable
     Dim BankCode As String
     Dim dr As DataRow
@@ -44,6 +49,7 @@ Public Class FrmAddEditBank
                 ' the old code and the possibly edited new one.
                 oBank.OldBankCode = oldBankCode
                 oBank.Active = True
+                oBank.AmountFormat = selectNuformat
                 
                 ' Quotes are doubled for the DataTable filter syntax, so O'Hara becomes 'O''Hara'.
                 ' The check uses the code after any "(Demo)" suffix.
@@ -65,7 +71,7 @@ Public Class FrmAddEditBank
                 End If
                 MessageBox.Show("Bank information has been saved successfully.", "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ' The main tree is refreshed before closing so that it reflects the saved bank.
-                add_nodes()
+                FrmMainForm.add_nodes()
                 Me.Close()
             End If
         Catch ex As Exception
@@ -410,6 +416,7 @@ Public Class FrmAddEditBank
             If Status = "Save" Then
                 txtBankCode.Text = ""
                 txtBankName.Text = ""
+                selectNuformat = 1
             Else
                 ' In edit mode the caller must fill txtBankCode before the form loads, because
                 ' that value is captured here as oldBankCode.

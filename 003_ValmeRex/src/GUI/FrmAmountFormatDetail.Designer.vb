@@ -32,6 +32,10 @@ Partial Class FrmAmountFormatDetail
         Me.pAmtFormat = New Telerik.WinControls.UI.RadPanel
         Me.txtAmtFormatName = New Telerik.WinControls.UI.RadTextBox
         Me.RadLabel1 = New Telerik.WinControls.UI.RadLabel
+        Me.RadLabel2 = New Telerik.WinControls.UI.RadLabel
+        Me.ddlNumberFormat = New Telerik.WinControls.UI.RadDropDownList
+        Me.RadLabel3 = New Telerik.WinControls.UI.RadLabel
+        Me.txtNoofDigit = New Telerik.WinControls.UI.RadTextBox
         Me.pButton = New System.Windows.Forms.Panel
         Me.btnClose = New Telerik.WinControls.UI.RadButton
         Me.btnAdd = New Telerik.WinControls.UI.RadButton
@@ -88,6 +92,10 @@ Partial Class FrmAmountFormatDetail
         '
         Me.pAmtFormat.Controls.Add(Me.txtAmtFormatName)
         Me.pAmtFormat.Controls.Add(Me.RadLabel1)
+        Me.pAmtFormat.Controls.Add(Me.RadLabel2)
+        Me.pAmtFormat.Controls.Add(Me.ddlNumberFormat)
+        Me.pAmtFormat.Controls.Add(Me.RadLabel3)
+        Me.pAmtFormat.Controls.Add(Me.txtNoofDigit)
         resources.ApplyResources(Me.pAmtFormat, "pAmtFormat")
         Me.pAmtFormat.Name = "pAmtFormat"
         Me.pAmtFormat.RootElement.AccessibleDescription = resources.GetString("pAmtFormat.RootElement.AccessibleDescription")
@@ -120,6 +128,30 @@ Partial Class FrmAmountFormatDetail
         Me.RadLabel1.ForeColor = System.Drawing.Color.DimGray
         resources.ApplyResources(Me.RadLabel1, "RadLabel1")
         Me.RadLabel1.Name = "RadLabel1"
+        '
+        'RadLabel2
+        '
+        Me.RadLabel2.ForeColor = System.Drawing.Color.DimGray
+        resources.ApplyResources(Me.RadLabel2, "RadLabel2")
+        Me.RadLabel2.Name = "RadLabel2"
+        '
+        'ddlNumberFormat (the index is the NumberFormat the amount figures are grouped by)
+        '
+        Me.ddlNumberFormat.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ddlNumberFormat.Items.AddRange(New Object() {"999,999,999.99", "99,99,99,999.99", "9999,999.99", "9999999.99"})
+        resources.ApplyResources(Me.ddlNumberFormat, "ddlNumberFormat")
+        Me.ddlNumberFormat.Name = "ddlNumberFormat"
+        '
+        'RadLabel3
+        '
+        Me.RadLabel3.ForeColor = System.Drawing.Color.DimGray
+        resources.ApplyResources(Me.RadLabel3, "RadLabel3")
+        Me.RadLabel3.Name = "RadLabel3"
+        '
+        'txtNoofDigit
+        '
+        resources.ApplyResources(Me.txtNoofDigit, "txtNoofDigit")
+        Me.txtNoofDigit.Name = "txtNoofDigit"
         Me.RadLabel1.RootElement.AccessibleDescription = resources.GetString("RadLabel1.RootElement.AccessibleDescription")
         Me.RadLabel1.RootElement.AccessibleName = resources.GetString("RadLabel1.RootElement.AccessibleName")
         Me.RadLabel1.RootElement.Alignment = CType(resources.GetObject("RadLabel1.RootElement.Alignment"), System.Drawing.ContentAlignment)
@@ -209,6 +241,10 @@ Partial Class FrmAmountFormatDetail
     Friend WithEvents pAmtFormat As Telerik.WinControls.UI.RadPanel
     Friend WithEvents txtAmtFormatName As Telerik.WinControls.UI.RadTextBox
     Friend WithEvents RadLabel1 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel2 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents ddlNumberFormat As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents RadLabel3 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents txtNoofDigit As Telerik.WinControls.UI.RadTextBox
     Friend WithEvents gvAmountFormat As Telerik.WinControls.UI.RadGridView
     Friend WithEvents pButton As System.Windows.Forms.Panel
     Friend WithEvents btnClose As Telerik.WinControls.UI.RadButton

@@ -92,12 +92,31 @@ Public Class FrmAmountFormatDetail
 
     ''' <summary>
     ''' Must be called before the form is shown, because Load reads FormatID to decide between
-    ''' editing (greater than zero) and a new format (zero).
+    ''' editing (greater than zero) and a new format (zero). The number format (0 to 3) and the
+    ''' number of decimal digits are those stored with the format.
     ''' </summary>
-    Sub get_formatid(ByVal pFormatID As Integer, ByVal formatname As String)
+    Sub get_formatid(ByVal pFormatID As Integer, ByVal formatname As String, ByVal pNumberFormat As Integer, ByVal pNoofDigit As Integer)
         FormatID = (pFormatID)
         txtAmtFormatName.Text = formatname
+        ddlNumberFormat.SelectedIndex = pNumberFormat
+        txtNoofDigit.Text = pNoofDigit.ToString
     End Sub
+
+    ''' <summary>
+    ''' Copies the number format and the digit count onto the header; False (after a message) when
+    ''' the digit count is not a number from 0 to 4.
+    ''' </summary>
+    Private Function set_NumberFormat() As Boolean
+        Dim digits As Integer
+        If Not Integer.TryParse(txtNoofDigit.Text, digits) OrElse digits < 0 OrElse digits > 4 Then
+            MessageBox.Show("Please enter No. of Digits from 0 to 4.", "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            txtNoofDigit.Focus()
+            Return False
+        End If
+        oAmountFormat.NumberFormat = Math.Max(ddlNumberFormat.SelectedIndex, 0)
+        oAmountFormat.NoofDigit = digits
+        Return True
+    End Function
 
 #Region "Button Function"
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
@@ -134,6 +153,8 @@ Public Class FrmAmountFormatDetail
                 Else
                     MessageBox.Show("There is no row to update for Amount Format Detail.", "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
+                Exit Sub
+            ElseIf Not set_NumberFormat() Then
                 Exit Sub
             ElseIf FormatID > 0 Then
                 dt.Clear()

@@ -65,7 +65,7 @@ Partial Class frmAmountFormat
         GridViewTextBoxColumn1.Name = "column3"
         GridViewTextBoxColumn1.Width = 20
         GridViewCheckBoxColumn1.EnableExpressionEditor = False
-        GridViewCheckBoxColumn1.IsVisible = False
+        GridViewCheckBoxColumn1.IsVisible = True
         GridViewCheckBoxColumn1.MinWidth = 20
         GridViewCheckBoxColumn1.Name = "column4"
         GridViewCheckBoxColumn1.Width = 20

@@ -176,6 +176,8 @@ Public Class frmAmountFormat
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
         Try
+            ' A new format: ID 0, grouped in threes with two digits, whatever was edited last.
+            FrmAmountFormatDetail.get_formatid(0, "", 0, 2)
             FrmAmountFormatDetail.ShowDialog()
             load_data()
         Catch ex As Exception
