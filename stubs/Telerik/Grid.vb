@@ -424,6 +424,7 @@ Namespace Telerik.WinControls.UI
         Private _current As DataGridViewRow
         Private _userEdit As Boolean
         Private _userRow As DataGridViewRow
+        Private _endingEdit As Boolean
         Private _evaluating As Boolean
         Private _editor As RadDropDownListEditor
 
@@ -482,7 +483,10 @@ Namespace Telerik.WinControls.UI
             Set(value As GridViewRowInfo)
                 _current = value?.Row
                 Try
-                    If _current Is Nothing Then
+                    If _current Is Nothing AndAlso _endingEdit Then
+                        ' Mono's EndEdit still reads its current cell after CellEndEdit: it is cleared afterwards.
+                        If IsHandleCreated Then BeginInvoke(Sub() MyBase.CurrentCell = Nothing)
+                    ElseIf _current Is Nothing Then
                         MyBase.CurrentCell = Nothing
                     Else
                         Dim cell = _current.Cells.Cast(Of DataGridViewCell)().FirstOrDefault(Function(c) c.Visible)
@@ -614,7 +618,12 @@ Namespace Telerik.WinControls.UI
             MyBase.OnCellEndEdit(e)
             _userEdit = False
             _editor = Nothing
-            RaiseEvent CellEndEdit(Me, New GridViewCellEventArgs(Me, e.RowIndex, e.ColumnIndex))
+            _endingEdit = True
+            Try
+                RaiseEvent CellEndEdit(Me, New GridViewCellEventArgs(Me, e.RowIndex, e.ColumnIndex))
+            Finally
+                _endingEdit = False
+            End Try
             Dim added = _userRow
             If added Is Nothing OrElse added.IsNewRow Then Return
             _userRow = Nothing
