@@ -15,4 +15,12 @@ Public Class clsUserRights
     Public Sub DBDelete(ByVal UserName As String)
         objDL.DBDelete(UserName)
     End Sub
+
+    Public Sub DBUpdateBackupPrompt(ByVal prompt As Boolean, ByVal uname As String)
+        objDL.DBUpdateBackupPrompt(prompt, uname)
+    End Sub
+
+    Public Sub DBUpdateSave_User_Form(ByVal prompt As Boolean, ByVal uname As String)
+        objDL.DBUpdateSave_User_Form(prompt, uname)
+    End Sub
 End Class

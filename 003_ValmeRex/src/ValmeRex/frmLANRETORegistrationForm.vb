@@ -57,7 +57,7 @@ Public Class frmLANRETORegistrationForm
                     custname = custname.Insert(idx, "&")
                 End If
                 lblSupportExpireDate.Text = tempFile(2).ToString
-                supportexpDate = Convert.ToDateTime(tempFile(2).ToString)
+                supportexpDate = System.Convert.ToDateTime(tempFile(2).ToString)
                 If supportexpDate < Today Then
                     btnRenew.Enabled = True
 

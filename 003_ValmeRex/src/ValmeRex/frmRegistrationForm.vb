@@ -84,7 +84,7 @@ Public Class frmRegistrationForm
 
                 MachineName = Environment.MachineName
                 HardDiskID = obj.GetVolumeSerial("C")
-                dsRegistration = Activation.ActivationProcess(txtRegCode.Text, HardDiskID, MachineName, Now.Date)
+                dsRegistration = Activation.ActivationProcess(txtRegCode.Text, HardDiskID, obj.GetMACAddress(), obj.GetProcessorID(), MachineName, "", Now.Date)
 
                 'call from service to activate the registration code
                 RegResponse = CInt(dsRegistration.Tables(0).Rows(0)("Status").ToString)
