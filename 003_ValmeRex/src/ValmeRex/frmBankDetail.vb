@@ -109,9 +109,9 @@ Public Class frmBankDetail
                 ' partway.
                 If System.IO.File.Exists(Application.StartupPath + "\Image\flags disbaled\" + dtCountry.Rows(i)(2).ToString + ".png") Then
 
-                    RadNode.Image = Image.FromFile(Application.StartupPath + "\Image\flags disbaled\" + dtCountry.Rows(i)(2).ToString + ".png")
+                    RadNode.Image = FlagImage(Application.StartupPath + "\Image\flags disbaled\" + dtCountry.Rows(i)(2).ToString + ".png")
                 Else
-                    RadNode.Image = Image.FromFile(Application.StartupPath + "\Image\flags disbaled\Checkered.png")
+                    RadNode.Image = FlagImage(Application.StartupPath + "\Image\flags disbaled\Checkered.png")
                 End If
                 RadNode.Value = dtCountry.Rows(i)("CountryCode").ToString()
 
@@ -121,9 +121,9 @@ Public Class frmBankDetail
                 If dr.Length > 0 Then
 
                     If System.IO.File.Exists(Application.StartupPath + "\Image\flags\" + dtCountry.Rows(i)(2).ToString + ".png") Then
-                        RadNode.Image = Image.FromFile(Application.StartupPath + "\Image\flags\" + dtCountry.Rows(i)(2).ToString + ".png")
+                        RadNode.Image = FlagImage(Application.StartupPath + "\Image\flags\" + dtCountry.Rows(i)(2).ToString + ".png")
                     Else
-                        RadNode.Image = Image.FromFile(Application.StartupPath + "\Image\flags\Checkered.png")
+                        RadNode.Image = FlagImage(Application.StartupPath + "\Image\flags\Checkered.png")
                     End If
                     RadNode.ForeColor = Color.Blue
 
@@ -166,6 +166,14 @@ Public Class frmBankDetail
         Catch ex As Exception
         End Try
     End Sub
+
+    ''' <summary>
+    ''' A flag image, read through the file system (whose paths MONO_IOMAP maps) rather than by
+    ''' Image.FromFile, which hands the backslash path to the native decoder as it is.
+    ''' </summary>
+    Private Function FlagImage(ByVal strPath As String) As Image
+        Return Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(strPath)))
+    End Function
 
     Private Sub ShowCountry(ByVal ID As Integer)
 
