@@ -74,7 +74,6 @@ Partial Class frmLANRETORegistrationForm
         'pAfter
         '
         Me.pAfter.BackColor = System.Drawing.Color.Transparent
-        Me.pAfter.Controls.Add(Me.gReg)
         Me.pAfter.Controls.Add(Me.btnRenew)
         Me.pAfter.Controls.Add(Me.btnUpgrade)
         Me.pAfter.Controls.Add(Me.lblSupportExpireDate)
@@ -212,7 +211,7 @@ Partial Class frmLANRETORegistrationForm
         Me.gReg.Controls.Add(Me.btnRegister)
         Me.gReg.Controls.Add(Me.txtRegCode)
         Me.gReg.Controls.Add(Me.RadLabel1)
-        Me.gReg.Location = New System.Drawing.Point(0, 0)
+        Me.gReg.Location = New System.Drawing.Point(23, 79)
         Me.gReg.Name = "gReg"
         Me.gReg.Size = New System.Drawing.Size(415, 199)
         Me.gReg.TabIndex = 4
@@ -301,6 +300,7 @@ Partial Class frmLANRETORegistrationForm
         Me.ClientSize = New System.Drawing.Size(450, 399)
         Me.Controls.Add(Me.lblHearder2)
         Me.Controls.Add(Me.lblHeader1)
+        Me.Controls.Add(Me.gReg)
         Me.Controls.Add(Me.pAfter)
         Me.Controls.Add(Me.pInfo)
         Me.Controls.Add(Me.PictureBox1)
