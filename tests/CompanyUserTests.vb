@@ -138,6 +138,7 @@ Public Class CompanyUserTests
         Dim frm = Shown(Of ValmeRex.frmCompany)()
         Assert.Equal("Demo Company", frm.txtCompanyName.Text)
         Assert.Equal("Singapore", frm.ddlCountry.Text)
+        Assert.Equal("Default(999,999,999,999,999.00)", frm.ddlAmountFormat.Text)
         frm.txtCompanyName.Text = "Demo Pte"
         frm.txtAddress2.Text = "Level 2"
         frm.txtTaxRef1.Text = "GST-9"

@@ -16,7 +16,8 @@ Public Class frmCompany
             ddlCountry.DataSource = oBLCountry.SelectAll
             ddlCountry.DisplayMember = "CountryName"
             ddlCountry.ValueMember = "CountryName"
-            ddlAmountFormat.DataSource = oBLAmountFormat.SelectAllFormat
+            Dim dtFormat As DataTable = oBLAmountFormat.SelectAllFormat
+            ddlAmountFormat.DataSource = dtFormat
             ddlAmountFormat.DisplayMember = "FormatName"
             ddlAmountFormat.ValueMember = "FormatID"
 
@@ -33,7 +34,8 @@ Public Class frmCompany
                 txtTaxRef2.Text = dt.Rows(0)("TaxReference2").ToString
                 txtTaxRef3.Text = dt.Rows(0)("TaxReference3").ToString
                 ddlCountry.Text = dt.Rows(0)("Country").ToString
-                If Not IsDBNull(dt.Rows(0)("AmountFormatID")) Then ddlAmountFormat.SelectedValue = CInt(dt.Rows(0)("AmountFormatID"))
+                Dim rowFormat() As DataRow = dtFormat.Select("FormatID=" & Val(dt.Rows(0)("AmountFormatID").ToString))
+                If rowFormat.Length > 0 Then ddlAmountFormat.SelectedValue = rowFormat(0)("FormatID")
             End If
         Catch ex As Exception
         End Try
