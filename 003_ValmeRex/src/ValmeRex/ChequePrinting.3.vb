@@ -395,7 +395,7 @@ Partial Public Class ChequePrinting
         End Try
 
     End Function
-    Private Sub ddlPayee_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub ddlPayee_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ddlPayee.KeyPress
         Try
             If e.KeyChar = Chr(13) Then
                 btn_Enable()
@@ -425,7 +425,7 @@ Partial Public Class ChequePrinting
     End Sub
 
     Private Sub ddlPayee_SelectedIndexChanged(ByVal sender As System.Object, _
-    ByVal e As Telerik.WinControls.UI.Data.PositionChangedEventArgs)
+    ByVal e As Telerik.WinControls.UI.Data.PositionChangedEventArgs) Handles ddlPayee.SelectedIndexChanged
         Try
             If rdoDatabase.IsChecked = True Then
                 ' The first SelectedIndexChanged is skipped because count is set to 1 only after

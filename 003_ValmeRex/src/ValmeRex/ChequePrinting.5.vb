@@ -13,7 +13,7 @@ Partial Public Class ChequePrinting
 #End Region
 
 #Region "Events"
-    Private Sub ddlPayee_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ddlPayee_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ddlPayee.Leave
         Try
             btn_Enable()
             ' The tutorial guide runs only when CompID is 1, instructions are turned on and the
