@@ -421,6 +421,25 @@ INSERT INTO Voucher_Setup (VoucherActive, SaleText1, Rate1, Active1, SaleText2, 
 
 -- Print to this machine's PDF printer (setup.sh makes the queue "PDF").
 INSERT INTO DefaultPrinter (ChqPrinter, VouPrinter) VALUES ('PDF', 'PDF');
+-- The default cheque layout (BankCode 'Default'), which a bank's alignment is reset to.
+INSERT INTO AlignmentDetail (BankCode, ControlName, [Left], [Top], Width, Height, FontName, FontSize, Bold, Star, AllCap, ShowGrid, Orientation, DateUpdated, QuickAlign, BgImage) VALUES
+('Default', 'lblACPay', 20, 15, 160, 34, 'Arial', 10, 0, 0, 0, 0, 'P', '2011-01-01 00:00:00', 'Manual', ''),
+('Default', 'lblRecipient', 60, 80, 480, 22, 'Arial', 10, 0, 0, 0, 0, 'P', '2011-01-01 00:00:00', 'Manual', ''),
+('Default', 'lblAmountWord1', 90, 120, 400, 22, 'Arial', 10, 0, 0, 0, 0, 'P', '2011-01-01 00:00:00', 'Manual', ''),
+('Default', 'lblAmountWord2', 40, 150, 440, 22, 'Arial', 10, 0, 0, 0, 0, 'P', '2011-01-01 00:00:00', 'Manual', ''),
+('Default', 'lblLine', 20, 60, 660, 2, 'Arial', 10, 0, 0, 0, 0, 'P', '2011-01-01 00:00:00', 'Manual', ''),
+('Default', 'lblAmount', 500, 125, 180, 26, 'Arial', 10, 0, 0, 0, 0, 'P', '2011-01-01 00:00:00', 'Manual', ''),
+('Default', 'lblCompany', 460, 190, 220, 20, 'Arial', 10, 0, 0, 0, 0, 'P', '2011-01-01 00:00:00', 'Manual', ''),
+('Default', 'lblAuthorizedPerson', 460, 265, 200, 20, 'Arial', 10, 0, 0, 0, 0, 'P', '2011-01-01 00:00:00', 'Manual', ''),
+('Default', 'lblD1', 470, 20, 20, 22, 'Arial', 10, 0, 0, 0, 0, 'P', '2011-01-01 00:00:00', 'Manual', ''),
+('Default', 'lblD2', 490, 20, 20, 22, 'Arial', 10, 0, 0, 0, 0, 'P', '2011-01-01 00:00:00', 'Manual', ''),
+('Default', 'lblM1', 520, 20, 20, 22, 'Arial', 10, 0, 0, 0, 0, 'P', '2011-01-01 00:00:00', 'Manual', ''),
+('Default', 'lblM2', 540, 20, 20, 22, 'Arial', 10, 0, 0, 0, 0, 'P', '2011-01-01 00:00:00', 'Manual', ''),
+('Default', 'lblY1', 570, 20, 20, 22, 'Arial', 10, 0, 0, 0, 0, 'P', '2011-01-01 00:00:00', 'Manual', ''),
+('Default', 'lblY2', 590, 20, 20, 22, 'Arial', 10, 0, 0, 0, 0, 'P', '2011-01-01 00:00:00', 'Manual', ''),
+('Default', 'pLayout', 20, 25, 700, 310, 'Arial', 10, 0, 0, 0, 0, 'P', '2011-01-01 00:00:00', 'Manual', ''),
+('Default', 'pGrid', 0, 0, 764, 340, 'Arial', 10, 0, 0, 0, 0, 'P', '2011-01-01 00:00:00', 'Manual', '');
+INSERT INTO Chq_LRTB (BankCode, Chq_Left, Chq_Top, Chq_Right, Chq_Bottom) VALUES ('Default', 0, 0, 0, 0);
 INSERT INTO LoginConfig (LoginDefault, Remember, UserName, Password, CompanyName) VALUES (0, 0, '', '', '');
 
 -- The first login: user admin, password admin, in company 1, with every right.
