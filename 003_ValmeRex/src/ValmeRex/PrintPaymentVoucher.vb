@@ -129,15 +129,15 @@ Public Class PrintPaymentVoucher
         For i As Integer = m_streams.Count - 1 To 0 Step -1
             If m_streams(i).Length = 0 Then m_streams.RemoveAt(i)
         Next
-        ' Rewinds each stream so the Metafile reads the page from its start.
+        ' Rewinds each stream so Image.FromStream reads the page from its start.
         For Each stream As IO.Stream In m_streams
             stream.Position = 0
         Next
     End Sub
 
     Private Sub PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs)
-        Dim pageImage As New Metafile(m_streams(m_currentPageIndex))
-        ' Draws over the whole PageBounds; the margins are already part of the EMF page.
+        Dim pageImage As Image = Image.FromStream(m_streams(m_currentPageIndex))
+        ' Draws over the whole PageBounds; the margins are already part of the rendered page.
         e.Graphics.DrawImage(pageImage, e.PageBounds)
         m_currentPageIndex += 1
         ' PrintPage keeps being raised until every stream has been drawn.
