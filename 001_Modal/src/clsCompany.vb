@@ -16,6 +16,8 @@ Public Class clsCompany
 	Private mTaxReference3 As String
 	Private mCountry As String
 	Private mRenewDepositRpt As Boolean
+	Private mRenewVoucherRpt As Boolean
+	Private mStartVoucherNo As Integer
 
 	Public Property CompID() As Integer
 		Get
@@ -140,6 +142,23 @@ Public Class clsCompany
 		End Get
 		Set(ByVal Value As Boolean)
 			mRenewDepositRpt = Value
+		End Set
+	End Property
+	Public Property RenewVoucherRpt() As Boolean
+		Get
+			Return mRenewVoucherRpt
+		End Get
+		Set(ByVal Value As Boolean)
+			mRenewVoucherRpt = Value
+		End Set
+	End Property
+
+	Public Property StartVoucherNo() As Integer
+		Get
+			Return mStartVoucherNo
+		End Get
+		Set(ByVal Value As Integer)
+			mStartVoucherNo = Value
 		End Set
 	End Property
 End Class

@@ -63,11 +63,11 @@ Public Class clsVoucher_Item
 		End Set
 	End Property
 
-	Public Property Amount() As Integer
+	Public Property Amount() As Double
 		Get
 			Return m_Amount
 		End Get
-		Set(ByVal Value As Integer)
+		Set(ByVal Value As Double)
 			m_Amount = Value
 		End Set
 	End Property

@@ -47,4 +47,10 @@ Public Class clsCompany
     Public Sub UpdateDepositReceipt(ByVal obj As Modal.clsCompany)
         clsCommand.Execute("Update Company set RenewDepositRpt=? where CompID=?", obj.RenewDepositRpt, obj.CompID)
     End Sub
+    ''' <summary>
+    ''' The voucher receipt settings: renew the numbers each year, and the number vouchers start at.
+    ''' </summary>
+    Public Sub UpdateVoucherReceipt(ByVal obj As Modal.clsCompany)
+        clsCommand.Execute("Update Company set RenewVoucherRpt=?, StartVoucherNo=? where CompID=?", obj.RenewVoucherRpt, obj.StartVoucherNo, obj.CompID)
+    End Sub
 End Class

@@ -27,4 +27,7 @@ Public Class clsCompany
     Public Sub UpdateDepositReceipt(ByVal obj As Modal.clsCompany)
         objDL.UpdateDepositReceipt(obj)
     End Sub
+    Public Sub UpdateVoucherReceipt(ByVal obj As Modal.clsCompany)
+        objDL.UpdateVoucherReceipt(obj)
+    End Sub
 End Class

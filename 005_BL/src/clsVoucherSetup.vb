@@ -7,4 +7,7 @@ Public Class clsVoucherSetup
     Public Function SelectAll(ByVal CompID As Integer) As DataTable
         Return objDL.SelectAll(CompID)
     End Function
+    Public Sub DBUpdate(ByVal obj As Modal.clsVocherSetup)
+        objDL.DBUpdate(obj)
+    End Sub
 End Class

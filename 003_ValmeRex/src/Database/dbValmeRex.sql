@@ -217,6 +217,16 @@ CREATE TABLE Voucher_Setup (
     CompID        INT
 );
 
+-- The voucher item list (predefined voucher lines) of a company.
+CREATE TABLE Voucher_Items (
+    ItemID     INTEGER PRIMARY KEY AUTOINCREMENT,
+    ItemCompID INT,
+    Item       TEXT COLLATE NOCASE,
+    ACCat      INT,
+    ACCode     INT,
+    Amount     DOUBLE
+);
+
 CREATE TABLE DefaultPrinter (
     ChqPrinter TEXT COLLATE NOCASE,
     VouPrinter TEXT COLLATE NOCASE

@@ -136,7 +136,7 @@ Partial Public Class FrmMainForm
 #End Region
 
 
-    Dim hidepanels As Boolean
+    Friend hidepanels As Boolean
 
     Private Sub ddlViewMode_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As Telerik.WinControls.UI.Data.PositionChangedEventArgs)
 
