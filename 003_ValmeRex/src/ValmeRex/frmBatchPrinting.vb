@@ -724,10 +724,12 @@ Public Class frmBatchPrinting
                         End If
 
                         If objPrintOption.PrintOpiton = "cheque" Then
-                            ' This uses the VB default form instance rather than a new one.
-                            frmChequeBatchPrinting.get_chqinfo(Me.AccountID, Me.ddlChequeBook.SelectedValue, Me.strBank, Me.dtChqPrinting)
-                            frmChequeBatchPrinting.ShowDialog()
-                            dt1 = frmChequeBatchPrinting.dtCheque
+                            ' One by one: the batch print form is shown, and the user prints, skips or
+                            ' skips all from there. Start number 0 lets it take the book's next number.
+                            Dim frmOne As New frmNewChqBatchPrinting
+                            frmOne.get_chqinfo(Me.AccountID, Me.ddlChequeBook.SelectedValue, Me.strBank, Me.dtChqPrinting, 0)
+                            frmOne.ShowDialog()
+                            dt1 = frmOne.dtCheque
                         End If
 
                         If objPrintOption.PrintOpiton = "sequence" Then
