@@ -2,6 +2,7 @@
 ''' A customer or payee (Customer_Payee row); Type is "Customer" or "Payee".
 ''' </summary>
 Public Class clsCustomer_Payee
+	Private mID As Integer
 	Private mName As String
 	Private mType As String
 	Private mCompID As Integer
@@ -12,6 +13,15 @@ Public Class clsCustomer_Payee
 	Private mEmail As String
 	Private mCountry As String
 	Private mPostalCode As String
+
+	Public Property ID() As Integer
+		Get
+			Return mID
+		End Get
+		Set(ByVal Value As Integer)
+			mID = Value
+		End Set
+	End Property
 
 	Public Property Name() As String
 		Get

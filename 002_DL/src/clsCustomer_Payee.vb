@@ -18,4 +18,13 @@ Public Class clsCustomer_Payee
         clsCommand.Execute("Insert into Customer_Payee(Name, Type, CompID, Address1, Address2, PhoneNumber, FaxNumber, Email, Country, PostalCode) Values(?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", _
             obj.Name, obj.Type, obj.CompID, obj.Address1, obj.Address2, obj.PhoneNumber, obj.FaxNumber, obj.Email, obj.Country, obj.PostalCode)
     End Sub
+
+    Public Sub DBUpdate(ByVal obj As Modal.clsCustomer_Payee)
+        clsCommand.Execute("Update Customer_Payee set Name=?, CompID=?, Address1=?, Address2=?, PhoneNumber=?, FaxNumber=?, Email=?, Country=?, PostalCode=? where ID=?", _
+            obj.Name, obj.CompID, obj.Address1, obj.Address2, obj.PhoneNumber, obj.FaxNumber, obj.Email, obj.Country, obj.PostalCode, obj.ID)
+    End Sub
+
+    Public Sub DBDelete(ByVal ID As Integer)
+        clsCommand.Execute("Delete from Customer_Payee where ID=?", ID)
+    End Sub
 End Class

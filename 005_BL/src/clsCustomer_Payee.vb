@@ -31,4 +31,12 @@ Public Class clsCustomer_Payee
     Public Sub DBInsert(ByVal obj As Modal.clsCustomer_Payee)
         objDL.DBInsert(obj)
     End Sub
+
+    Public Sub DBUpdate(ByVal obj As Modal.clsCustomer_Payee)
+        objDL.DBUpdate(obj)
+    End Sub
+
+    Public Sub DBDelete(ByVal ID As Integer)
+        objDL.DBDelete(ID)
+    End Sub
 End Class

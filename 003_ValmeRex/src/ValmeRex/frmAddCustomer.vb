@@ -10,7 +10,7 @@ Namespace ValmeRex
 ''' </summary>
 Public Class frmAddCustomer
     Dim oCust_Payee As New Modal.clsCustomer_Payee
-    Dim oBLCountry As New clsCountry
+    Dim oBLCountry As New BL.clsCountry
     Dim oBL As New BL.clsCustomer_Payee
     Dim dt As New DataTable
     Dim dtCountry As New DataTable
