@@ -26,6 +26,7 @@ Partial Class frmBatchPrinting
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmBatchPrinting))
         Me.Panel2 = New System.Windows.Forms.Panel()
         Me.btnExport = New Telerik.WinControls.UI.RadButton()
+        Me.btnSaveLayout = New Telerik.WinControls.UI.RadButton()
         Me.btnPrint = New Telerik.WinControls.UI.RadButton()
         Me.lblSeparator = New Telerik.WinControls.UI.RadLabel()
         Me.btnImport = New Telerik.WinControls.UI.RadButton()
@@ -42,6 +43,7 @@ Partial Class frmBatchPrinting
         Me.gvBatchChq = New Telerik.WinControls.UI.RadGridView()
         Me.Panel2.SuspendLayout()
         CType(Me.btnExport, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.btnSaveLayout, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.btnPrint, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.lblSeparator, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.btnImport, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -60,6 +62,7 @@ Partial Class frmBatchPrinting
         Me.Panel2.BackColor = System.Drawing.Color.Transparent
         Me.Panel2.BackgroundImage = My.Resources.Resources.btnBackground
         resources.ApplyResources(Me.Panel2, "Panel2")
+        Me.Panel2.Controls.Add(Me.btnSaveLayout)
         Me.Panel2.Controls.Add(Me.btnExport)
         Me.Panel2.Controls.Add(Me.btnPrint)
         Me.Panel2.Controls.Add(Me.lblSeparator)
@@ -97,6 +100,11 @@ Partial Class frmBatchPrinting
         CType(Me.btnExport.GetChildAt(0).GetChildAt(2), Telerik.WinControls.Primitives.BorderPrimitive).RightColor = System.Drawing.Color.FromArgb(CType(CType(209, Byte), Integer), CType(CType(227, Byte), Integer), CType(CType(250, Byte), Integer))
         CType(Me.btnExport.GetChildAt(0).GetChildAt(2), Telerik.WinControls.Primitives.BorderPrimitive).BottomColor = System.Drawing.Color.FromArgb(CType(CType(52, Byte), Integer), CType(CType(119, Byte), Integer), CType(CType(205, Byte), Integer))
         CType(Me.btnExport.GetChildAt(0).GetChildAt(2), Telerik.WinControls.Primitives.BorderPrimitive).ForeColor = System.Drawing.Color.FromArgb(CType(CType(17, Byte), Integer), CType(CType(113, Byte), Integer), CType(CType(246, Byte), Integer))
+        '
+        'btnSaveLayout
+        '
+        resources.ApplyResources(Me.btnSaveLayout, "btnSaveLayout")
+        Me.btnSaveLayout.Name = "btnSaveLayout"
         '
         'btnPrint
         '
@@ -318,6 +326,7 @@ Partial Class frmBatchPrinting
         Me.Name = "frmBatchPrinting"
         Me.Panel2.ResumeLayout(False)
         CType(Me.btnExport, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.btnSaveLayout, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.btnPrint, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.lblSeparator, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.btnImport, System.ComponentModel.ISupportInitialize).EndInit()
@@ -349,6 +358,7 @@ Partial Class frmBatchPrinting
     Friend WithEvents lblSeparator As Telerik.WinControls.UI.RadLabel
     Friend WithEvents btnPrint As Telerik.WinControls.UI.RadButton
     Friend WithEvents btnExport As Telerik.WinControls.UI.RadButton
+    Friend WithEvents btnSaveLayout As Telerik.WinControls.UI.RadButton
     Friend WithEvents gvBatchChq As Telerik.WinControls.UI.RadGridView
 End Class
 End Namespace

@@ -249,7 +249,7 @@ Public Class frmBatchPrinting
         Me.ddlAccount.ValueMember = "AccountID"
     End Sub
 
-    Private Sub btnSaveLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSaveLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveLayout.Click
         Try
             Me.gvBatchChq.SaveLayout(s)
             MessageBox.Show("Grid Layout has been saved successfully.", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Information)
