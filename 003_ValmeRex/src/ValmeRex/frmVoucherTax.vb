@@ -1,0 +1,55 @@
+Imports Microsoft.Reporting.WinForms
+Namespace ValmeRex
+''' <summary>
+''' The Withdrawal (Voucher) Report tab: a date range, Generate shows Reports\Report_VoucherTax.rdlc.
+''' </summary>
+Public Class frmVoucherTax
+
+#Region "Data Members"
+    Dim oBLIssuedChq As New BL.clsIssuedChq_Voucher
+
+    Dim dtReport As New DataTable
+#End Region
+
+    Private Sub frmVoucherTax_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Try
+            dtFromDate.Value = Today.Date
+            dtToDate.Value = Today.Date
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    Private Sub btnGenerate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGenerate.Click
+        Try
+            If dtFromDate.Value.Date > dtToDate.Value.Date Then
+                MessageBox.Show("please select FROM DATE is less than or equalto TO DATE..")
+                dtFromDate.Focus()
+                Exit Sub
+            End If
+
+            ' The company's vouchers (withdrawals with a voucher number) issued in the range.
+            dtReport = oBLIssuedChq.SelectbyCompID(CompID)
+            For Each r As DataRow In dtReport.Select()
+                If IsDBNull(r("IssuedDate")) OrElse CDate(r("IssuedDate")).Date < dtFromDate.Value.Date OrElse CDate(r("IssuedDate")).Date > dtToDate.Value.Date _
+                   OrElse IsDBNull(r("VoucherNo")) OrElse CInt(r("VoucherNo")) = 0 Then r.Delete()
+            Next
+            dtReport.AcceptChanges()
+
+            rdlcViewer.ProcessingMode = ProcessingMode.Local
+            rdlcViewer.LocalReport.ReportPath = Application.StartupPath & "\Reports\Report_VoucherTax.rdlc"
+            Dim rptDataSource As New ReportDataSource
+            ' This name has to match the dataset name in Report_VoucherTax.rdlc.
+            rptDataSource.Name = "ValmeRex"
+            rptDataSource.Value = dtReport
+            rdlcViewer.LocalReport.DataSources.Add(rptDataSource)
+            Dim R1 As New ReportParameter("FromDate", dtFromDate.Value.Date.ToString("dd-MMM-yyyy"))
+            Dim R2 As New ReportParameter("ToDate", dtToDate.Value.Date.ToString("dd-MMM-yyyy"))
+            rdlcViewer.LocalReport.SetParameters(New ReportParameter() {R1, R2})
+            rdlcViewer.RefreshReport()
+        Catch ex As Exception
+
+        End Try
+    End Sub
+End Class
+End Namespace
