@@ -1,0 +1,200 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Xunit
+Imports GUI
+Imports ValmeRex
+
+' Reconciliation, report and search jobs: each screen shown in a window as the main window's tab
+' shows it, filled and pressed, then its report (the viewer's grid) or the database read back.
+<Collection("Database")>
+Public Class ReportJobTests
+    Inherits DatabaseTest
+    Implements IDisposable
+
+    Private ReadOnly host As New Form
+    Private ReadOnly comp As Integer
+    Private ReadOnly acct As Integer
+    Private ReadOnly payee As Integer
+    Private ReadOnly day As Date = New Date(2024, 3, 10)
+
+    Public Sub New()
+        comp = NewCompany("Acme")
+        CompID = comp : appName = "ValmeRex 8.0" : App_Language = "en-US"
+        acct = NewAccount(comp, "100-1")
+        payee = NewPayee(comp, "Mary Major", "Payee")
+    End Sub
+
+    Public Shadows Sub Dispose() Implements IDisposable.Dispose
+        host.Dispose()
+        MyBase.Dispose()
+    End Sub
+
+    ''' <summary>Runs action, closing each message box it shows; returns their texts.</summary>
+    Private Shared Function MessagesOf(action As Action) As List(Of String)
+        Dim texts As New List(Of String)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                   If f.GetType().Name = "MessageBoxForm" Then
+                                       texts.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
+                                       f.Close()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Dispose()
+        End Try
+        Return texts
+    End Function
+
+    Private Function Shown(Of T As {Control, New})() As T
+        Dim ctl As New T With {.Dock = DockStyle.Fill}
+        host.Size = New Drawing.Size(1000, 700)
+        host.Controls.Add(ctl)
+        host.Show()
+        Application.DoEvents()
+        Return ctl
+    End Function
+
+    Private Sub Cheque(number As Integer, issued As Date, dated As Date, amount As Double, Optional recon As String = "", Optional voucher As Integer = 0, Optional tax As Double = 0, Optional book As Integer = 0)
+        Dim oBL As New BL.clsIssuedChq_Voucher
+        oBL.DBInsertCheque(New Modal.clsIssuedChq_Vou With {.AccountID = acct, .PayeeID = payee, .ChequeNumber = number, .IssuedDate = issued, .ChequeDate = dated, .Amount = amount,
+                           .ReconStatus = recon, .VoucherNo = voucher, .TotalTax = tax, .Status = "Printed", .CompID = comp, .ChequeBookID = book})
+    End Sub
+
+    ''' <summary>The report column's texts as the viewer stand-in shows them.</summary>
+    Private Shared Function Column(viewer As Microsoft.Reporting.WinForms.ReportViewer, name As String) As List(Of String)
+        Dim grid As DataGridView = viewer.Controls.OfType(Of DataGridView)().First()
+        Return grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(name).Value)).ToList()
+    End Function
+
+    Private Sub Range(from As DateTimePicker, [to] As DateTimePicker, a As Date, b As Date)
+        from.Value = a : [to].Value = b
+    End Sub
+
+    <Fact>
+    Public Sub BankWiseReportListsTheAccountsChequesOfTheRange()
+        Cheque(11, day, day, 50) : Cheque(12, day, day.AddDays(30), 70)
+        Dim f = Shown(Of frmBankWise)()
+        Range(f.dtFromDate, f.dtToDate, day, day.AddDays(1))
+        f.btnGenerate.PerformClick()
+        Assert.Equal({"11"}, Column(f.rdlcViewer, "ChequeNumber"))
+        Assert.Equal(day.Date & "*" & day.AddDays(1).Date, My.Settings.Rpt_BWise)
+    End Sub
+
+    <Fact>
+    Public Sub AReportRefusesAFromDateAfterTheToDate()
+        Dim f = Shown(Of frmDepositReport)()
+        Range(f.dtFromDate, f.dtToDate, day.AddDays(1), day)
+        Dim texts = MessagesOf(Sub() f.btnGenerate.PerformClick())
+        Assert.Equal({"please select FROM DATE is less than or equalto TO DATE.."}, texts)
+        Assert.Empty(f.rdlcViewer.Controls.OfType(Of DataGridView)().First().Columns)
+    End Sub
+
+    <Fact>
+    Public Sub ReconciledReportKeepsOnlyClearedCheques()
+        Cheque(21, day, day, 10, "CLEAR") : Cheque(22, day, day, 20, "NOT CLEAR") : Cheque(23, day, day, 30)
+        Dim f = Shown(Of frmBankRecon_Rpt)()
+        Range(f.dtFromDate, f.dtToDate, day, day)
+        f.btnGenerate.PerformClick()
+        Assert.Equal({"21"}, Column(f.rdlcViewer, "ChequeNumber"))
+    End Sub
+
+    <Fact>
+    Public Sub PostDatedReportKeepsChequesDatedAfterTheirIssue()
+        Cheque(31, day.AddDays(-5), day, 10) : Cheque(32, day, day, 20)
+        Dim f = Shown(Of frmPostDateChq)()
+        Range(f.dtFromDate, f.dtToDate, day, day)
+        f.btnGenerate.PerformClick()
+        Assert.Equal({"31"}, Column(f.rdlcViewer, "ChequeNumber"))
+    End Sub
+
+    <Fact>
+    Public Sub DepositReportListsTheCompanysDepositsOfTheRange()
+        Dim oBL As New BL.clsDepositDetail
+        oBL.DBInsert(New Modal.clsDepositDetail With {.AccountID = acct, .DepositTypeID = 1, .PayeeID = payee, .DepositDate = day, .Amount = 125, .Description = "rent"})
+        oBL.DBInsert(New Modal.clsDepositDetail With {.AccountID = acct, .DepositTypeID = 1, .PayeeID = payee, .DepositDate = day.AddDays(9), .Amount = 5, .Description = "late"})
+        Dim f = Shown(Of frmDepositReport)()
+        Range(f.dtFromDate, f.dtToDate, day, day)
+        f.btnGenerate.PerformClick()
+        Assert.Equal({"rent"}, Column(f.rdlcViewer, "Description"))
+    End Sub
+
+    <Fact>
+    Public Sub SalesTaxReportKeepsTaxedVouchersAndVoucherReportKeepsVouchers()
+        Cheque(41, day, day, 100, voucher:=1, tax:=13) : Cheque(42, day, day, 100, voucher:=2) : Cheque(43, day, day, 100)
+        Dim s = Shown(Of frmSalesTaxReport)()
+        Range(s.dtFromDate, s.dtToDate, day, day)
+        s.btnGenerate.PerformClick()
+        Assert.Equal({"41"}, Column(s.rdlcViewer, "ChequeNumber"))
+        Dim v = Shown(Of frmVoucherTax)()
+        Range(v.dtFromDate, v.dtToDate, day, day)
+        v.btnGenerate.PerformClick()
+        Assert.Equal({"41", "42"}, Column(v.rdlcViewer, "ChequeNumber"))
+    End Sub
+
+    <Fact>
+    Public Sub ChequeBookReportListsTheChosenBooksCheques()
+        Dim oBLBook As New BL.clsChequeBook
+        oBLBook.DBInsert(New Modal.clsChequeBook With {.AccountID = acct, .BookName = "Book A", .NoofCheque = 50, .StartNo = 1, .EndNo = 50})
+        Dim book As Integer = oBLBook.SelectMaxChqBookNumber(acct)
+        Cheque(1, day, day, 10, book:=book) : Cheque(2, day, day, 10)
+        Dim f = Shown(Of frmChequeBook_Rpt)()
+        Assert.Equal("Book A", f.ddlChequeBook.Text)
+        Range(f.dtFromDate, f.dtToDate, day, day)
+        f.btnGenerate.PerformClick()
+        Assert.Equal({"1"}, Column(f.rdlcViewer, "ChequeNumber"))
+    End Sub
+
+    <Fact>
+    Public Sub PayeeWiseAndAccountReportsShowTheirRows()
+        Cheque(51, day, day, 10)
+        Dim f = Shown(Of frmPayee_Wise)()
+        f.ddlPayee.Text = "Mary Major"
+        Range(f.dtFromDate, f.dtToDate, day, day)
+        f.btnGenerate.PerformClick()
+        Assert.Equal({"51"}, Column(f.rdlcViewer, "ChequeNumber"))
+    End Sub
+
+    <Fact>
+    Public Sub AdvancedSearchFindsChequesOrDepositsByPartOfTheName()
+        Cheque(61, day, day, 10)
+        Dim f = Shown(Of AdvancedSearch)()
+        Range(f.dtFromDate, f.dtToDate, day, day)
+        f.txtName.Text = "major"
+        f.btnSearch.PerformClick()
+        Assert.Equal(1, f.gvSearch.Rows.Count)
+        f.txtName.Text = "nobody"
+        f.btnSearch.PerformClick()
+        Assert.Equal(0, f.gvSearch.Rows.Count)
+        f.rdoDeposit.IsChecked = True : f.txtName.Text = ""
+        f.btnSearch.PerformClick()
+        Assert.Equal(0, f.gvSearch.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub ReconciliationMarksATickedChequeClear()
+        Cheque(71, day, day, 10)
+        Dim f = Shown(Of frmBankRecon)()
+        f.dtpFrom.Value = day : f.dtpTo.Value = day
+        f.btnGenerate.PerformClick()
+        Assert.Equal(1, f.gvWithdrawal.Rows.Count)
+        f.gvWithdrawal.Rows(0).Cells(6).Value = True
+        Dim texts = MessagesOf(Sub() f.btnUpdate.PerformClick())
+        Assert.Equal({"Reconciliation Update successfully."}, texts)
+        Assert.Equal("CLEAR", CStr(New BL.clsIssuedChq_Voucher().SelectForRecon(day, day, acct).Rows(0)("ReconStatus")))
+    End Sub
+
+    <Fact>
+    Public Sub CategoryAndCodeScreensListTheCategories()
+        Dim oBL As New BL.clsACCategory
+        oBL.DBInsert(New Modal.clsAcct_Category With {.CatName = "Office", .Description = ""})
+        Dim f = Shown(Of frmACCategory)()
+        Assert.Contains("Office", f.gvACCategory.Rows.Cast(Of Telerik.WinControls.UI.GridViewRowInfo)().Select(Function(r) CStr(r.Cells(0).Value)))
+        Dim c = Shown(Of frmACCode)()
+        Assert.Contains("Office", c.ddlACCat.Items.Cast(Of Object)().Select(Function(i) c.ddlACCat.GetItemText(i)))
+    End Sub
+End Class
