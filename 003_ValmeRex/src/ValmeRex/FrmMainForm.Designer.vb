@@ -1098,7 +1098,7 @@ Partial Class FrmMainForm
         Me.lblCollaspeBank.AutoSize = False
         Me.lblCollaspeBank.Location = New System.Drawing.Point(0, 0)
         Me.lblCollaspeBank.Name = "lblCollaspeBank"
-        Me.lblCollaspeBank.Size = New System.Drawing.Size(56, 26)
+        Me.lblCollaspeBank.Size = New System.Drawing.Size(64, 26)
         Me.lblCollaspeBank.Text = "Collapse"
         Me.lblCollaspeBank.Dock = System.Windows.Forms.DockStyle.Right
         Me.lblCollaspeBank.ForeColor = System.Drawing.Color.Blue

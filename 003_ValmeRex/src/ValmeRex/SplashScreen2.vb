@@ -489,7 +489,9 @@ Public NotInheritable Class SplashScreen2
         If timercount = 2 Then
             lblLoadText.Text = "Opening " & SubMain.appName & "  ...."
         End If
-        If timercount <= 0 Then
+        ' The splash closes only once the licence check has finished: under Mono a dialog does not
+        ' close while the check's message box is open, and the login needs the connection string.
+        If timercount <= 0 And Not BackgroundWorker1.IsBusy Then
             Timer1.Enabled = False
             Me.Close()
         End If
