@@ -5,9 +5,14 @@ Imports Xunit
 Public Class PayeeTests
     Inherits DatabaseTest
 
+    Private ReadOnly oBL As New BL.clsCustomer_Payee
+
+    Private Function Rows(strType As String) As DataRow()
+        Return If(strType = "Customer", oBL.Cust_SelectAll, oBL.Payee_SelectAll).Rows.Cast(Of DataRow).ToArray()
+    End Function
+
     <Fact>
     Public Sub UpdateAndDeleteTouchOnlyTheirOwnRow()
-        Dim oBL As New BL.clsCustomer_Payee
         Dim intAlpha As Integer = NewPayee(1, "Alpha", "Payee")
         NewPayee(1, "Beta", "Payee")
         NewPayee(1, "Alpha", "Customer")
@@ -20,7 +25,7 @@ Public Class PayeeTests
         Assert.Equal("Alpha", oBL.Cust_SelectByCompID(1).Rows(0)("Name"))
 
         oBL.DBDelete(intAlpha)
-        Assert.Equal({"Beta"}, oBL.Payee_SelectAll.Rows.Cast(Of DataRow).Select(Function(r) r("Name").ToString).ToArray())
-        Assert.Equal("Alpha", oBL.Cust_SelectAll.Rows(0)("Name"))
+        Assert.Equal({"Beta"}, Rows("Payee").Select(Function(r) r("Name").ToString).ToArray())
+        Assert.Equal("Alpha", Rows("Customer").Single()("Name"))
     End Sub
 End Class
