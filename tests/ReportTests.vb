@@ -1,3 +1,4 @@
+Imports System.IO
 Imports System.Reflection
 Imports System.Windows.Forms
 Imports Xunit
@@ -16,16 +17,27 @@ Public Class ReportJobTests
     Private ReadOnly acct As Integer
     Private ReadOnly payee As Integer
     Private ReadOnly day As Date = New Date(2024, 3, 10)
+    Private ReadOnly copied As New List(Of String)
 
     Public Sub New()
         comp = NewCompany("Acme")
         CompID = comp : appName = "ValmeRex 8.0" : App_Language = "en-US"
         acct = NewAccount(comp, "100-1")
         payee = NewPayee(comp, "Mary Major", "Payee")
+        ' The screens read their reports and grid layouts from the program folder, which under the
+        ' test runner is the runner's folder.
+        For Each dir As String In {"Reports", "GridLayout"}
+            Directory.CreateDirectory(Path.Combine(Application.StartupPath, dir))
+            For Each src As String In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, dir))
+                Dim dest As String = Path.Combine(Application.StartupPath, dir, Path.GetFileName(src))
+                If Not File.Exists(dest) Then File.Copy(src, dest) : copied.Add(dest)
+            Next
+        Next
     End Sub
 
     Public Shadows Sub Dispose() Implements IDisposable.Dispose
         host.Dispose()
+        copied.ForEach(Sub(f) File.Delete(f))
         MyBase.Dispose()
     End Sub
 
@@ -82,7 +94,7 @@ Public Class ReportJobTests
         Range(f.dtFromDate, f.dtToDate, day, day.AddDays(1))
         f.btnGenerate.PerformClick()
         Assert.Equal({"11"}, Column(f.rdlcViewer, "ChequeNumber"))
-        Assert.Equal(day.Date & "*" & day.AddDays(1).Date, My.Settings.Rpt_BWise)
+        Assert.Equal(day.Date & "*" & day.AddDays(1).Date, Global.My.MySettings.Default.Rpt_BWise)
     End Sub
 
     <Fact>
