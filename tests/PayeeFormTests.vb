@@ -7,6 +7,7 @@ Imports Xunit
 <Collection("Database")>
 Public Class PayeeFormTests
     Inherits DatabaseTest
+    Implements IDisposable
 
     Private ReadOnly oBL As New BL.clsCustomer_Payee
     Private ReadOnly frmHost As New Form
@@ -52,8 +53,9 @@ Public Class PayeeFormTests
         Return If(strType = "Customer", oBL.Cust_SelectAll, oBL.Payee_SelectAll).Rows.Cast(Of DataRow).ToArray()
     End Function
 
-    Public Overloads Sub Dispose()
+    Private Sub DisposeScreens() Implements IDisposable.Dispose
         frmHost.Dispose()
+        MyBase.Dispose()
     End Sub
 
     <Fact>
