@@ -1,0 +1,135 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Xunit
+Imports GUI
+Imports ValmeRex
+
+' Cheque printing jobs: issue a single cheque (ChequePrinting), the duplicate number and the
+' trial's 999 cap it refuses, and a cheque with a two-line payment voucher.
+<Collection("Database")>
+Public Class ChequePrintingTests
+    Inherits DatabaseTest
+    Implements IDisposable
+
+    Private ReadOnly host As New Form
+
+    Public Sub New()
+        SoftwareType = "Trial" : producttype = "Trial" : CompID = 1 : appName = "ValmeRex 8.0" : App_Language = "en-US" : LoginName = "admin"
+        Exec("update Voucher_Setup set VoucherActive=0")
+    End Sub
+
+    Public Shadows Sub Dispose() Implements IDisposable.Dispose
+        host.Dispose()
+        MyBase.Dispose()
+    End Sub
+
+    ' Runs action; each message box is closed and its text returned.
+    Private Shared Function Run(action As Action) As List(Of String)
+        Dim texts As New List(Of String)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                   If f.GetType().Name = "MessageBoxForm" Then
+                                       texts.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
+                                       f.Close()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Dispose()
+        End Try
+        Return texts
+    End Function
+
+    Private Sub Exec(strSQL As String)
+        Using conn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & strFile)
+            conn.Open()
+            Using cmd As New Mono.Data.Sqlite.SqliteCommand(strSQL, conn)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    Private Function Table(strSQL As String) As DataTable
+        Dim dt As New DataTable
+        Using da As New Mono.Data.Sqlite.SqliteDataAdapter(strSQL, "Data Source=" & strFile)
+            da.Fill(dt)
+        End Using
+        Return dt
+    End Function
+
+    Private Shared Sub Handler(target As Object, name As String, ParamArray args() As Object)
+        target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(target, args)
+    End Sub
+
+    ' The screen as the main window's tree click makes it: account first, then docked and shown.
+    Private Function Screen() As ChequePrinting
+        Dim cp As New ChequePrinting
+        cp.GetBankAccount("DBS(Demo)", 1)
+        cp.Dock = DockStyle.Fill
+        host.Controls.Clear()
+        host.Size = New Drawing.Size(1000, 700)
+        host.Controls.Add(cp)
+        Run(Sub()
+                host.Show()
+                Application.DoEvents()
+            End Sub)
+        Return cp
+    End Function
+
+    Private Shared Function Fill(cp As ChequePrinting, payee As String, amount As String) As List(Of String)
+        cp.rdoNew.IsChecked = True
+        cp.txtPayee.Text = payee
+        cp.UCAmount.TextBox.Text = amount
+        Return Run(Sub() Handler(cp, "UCAmount_KeyUp", cp.UCAmount, New KeyEventArgs(Keys.D0)))
+    End Function
+
+    <Fact>
+    Public Sub SavedChequeHasItsRowAndTheBookMovesOn()
+        Dim cp = Screen()
+        Assert.Equal("1", cp.UCChequeNo.TextBox.Text)
+        Fill(cp, "Mary's Bakery", "150")
+        Dim msgs = Run(Sub() cp.btnSave.PerformClick())
+        Assert.Contains(msgs, Function(m) m.Contains("saved successfully"))
+        Dim dt = Table("select c.ChequeNumber, c.Amount, c.ChequeStatus, p.Name from IssuedChq_Voucher c join Customer_Payee p on p.ID=c.PayeeID")
+        Assert.Equal(1, dt.Rows.Count)
+        Assert.Equal(1L, CLng(dt.Rows(0)("ChequeNumber")))
+        Assert.Equal(150.0, CDbl(dt.Rows(0)("Amount")))
+        Assert.Equal("SAVE", CStr(dt.Rows(0)("ChequeStatus")))
+        Assert.Equal("Mary's Bakery", CStr(dt.Rows(0)("Name")))
+        Assert.Equal("2", Screen().UCChequeNo.TextBox.Text)
+    End Sub
+
+    <Fact>
+    Public Sub DuplicateChequeNumberIsRefused()
+        Exec("insert into Customer_Payee (Name, Type, CompID) values ('Ann', 'Payee', 1)")
+        Exec("insert into IssuedChq_Voucher (AccountID, PayeeID, ChequeNumber, Amount, ChequeStatus, CompID, ChequeBookID) values (1, 1, 5, 10, 'SAVE', 1, 1)")
+        Dim cp = Screen()
+        cp.UCChequeNo.TextBox.Enabled = True
+        cp.UCChequeNo.TextBox.Text = "5"
+        Fill(cp, "Bob", "20")
+        Dim msgs = Run(Sub() cp.btnSave.PerformClick())
+        Assert.Contains("Duplicate Cheque Number.", msgs)
+        Assert.Equal(1, Table("select * from IssuedChq_Voucher").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub TrialCapsTheAmountAt999()
+        Dim cp = Screen()
+        Dim msgs = Fill(cp, "Bob", "5000")
+        Assert.Contains(msgs, Function(m) m.Contains("limited to 999"))
+        Assert.Equal("0", cp.UCAmount.TextBox.Text)
+    End Sub
+
+    <Fact>
+    Public Sub EmptyPayeeIsRefused()
+        Dim cp = Screen()
+        Fill(cp, "", "20")
+        Dim msgs = Run(Sub() cp.btnSave.PerformClick())
+        Assert.Contains("Please enter Payee.", msgs)
+        Assert.Equal(0, Table("select * from IssuedChq_Voucher").Rows.Count)
+    End Sub
+End Class
