@@ -64,5 +64,9 @@ Partial Public Class CustomRuler
             ver += 10
         End While
     End Sub
+
+    Private Sub RulerLineControl_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs)
+        mouseCurrentPoisiton = e.Location
+    End Sub
 End Class
 End Namespace

@@ -671,7 +671,7 @@ Public Class frmEditCheque
             If gvChq.Rows(i).Cells(0).Value = True Then
                 ' Only cheques with no CLEAR reconciliation record go on to deletion. The voucher
                 ' detail is passed to DBChequeDelete together with the cheque.
-                Dim dt As Data.DataTable = oBLIssuedCheque.GetReconDetail(Convert.ToInt32(gvChq.Rows(i).Cells("Cheque Number").Value.ToString), "CLEAR", SubMain.CompID)
+                Dim dt As System.Data.DataTable = oBLIssuedCheque.GetReconDetail(Convert.ToInt32(gvChq.Rows(i).Cells("Cheque Number").Value.ToString), "CLEAR", SubMain.CompID)
                 If dt.Rows.Count = 0 Then
 
                     Dim objvoucher As Modal.clsVoucherDetial

@@ -1,0 +1,108 @@
+Imports System.Drawing.Printing
+Imports System.Xml
+Namespace ValmeRex
+''' <summary>
+''' Reprints an issued cheque from Manage Cheque: the bank's layout (Tpl_&lt;bank&gt;.xml) filled
+''' with the cheque's payee, amount, amount in words and date, printed at the template's place on
+''' the cheque printer; the cheque is then marked PRINTED.
+''' </summary>
+Public Class frmEditChequePrinting
+    Dim AccountID, IssuedID, ChequeNumber As Integer
+    Dim Bank, Payee, Chq_Type, QuickAlign As String
+    Dim Chq_Date As Date
+    Dim Amount As Double
+    Dim Chq_Left, Chq_Top As Integer
+    Dim oBLIssuedCheque As New BL.clsIssuedChq_Voucher
+
+    Public Sub get_chqinfo(ByVal AcctID As Integer, ByVal BankCode As String, ByVal ChqDate As Date, ByVal PayeeName As String, ByVal ChqType As String, ByVal ChqAmount As Double, ByVal ID As Integer, ByVal ChqNo As Integer)
+        AccountID = AcctID : Bank = BankCode : Chq_Date = ChqDate : Payee = PayeeName
+        Chq_Type = ChqType : Amount = ChqAmount : IssuedID = ID : ChequeNumber = ChqNo
+    End Sub
+
+    ''' <summary>
+    ''' Puts one label per field of the template on the panel, with the cheque's values.
+    ''' </summary>
+    Public Sub formLoad()
+        Try
+            Me.Text = "Print Cheque - " & ChequeNumber
+            Dim dtAccount As DataTable = New BL.clsAccount().SelectByAcctID(AccountID)
+            Dim words As String = New clsAmountInWords().Get_Amount(Amount.ToString("0.00"), dtAccount.Rows(0)("MainUnit").ToString, dtAccount.Rows(0)("FractionUnit").ToString, CBool(dtAccount.Rows(0)("ShowBefore")))
+            Dim d As String = Chq_Date.ToString("ddMMyyyy")
+            Dim values As New Dictionary(Of String, String) From {{"lblRecipient", Payee}, {"lblAmount", "**" & Amount.ToString("#,##0.00")},
+                {"lblAmountWord1", words}, {"lblAmountWord2", ""}, {"lblACPay", "NOT NEGOTIABLE" & vbNewLine & "A/C PAYEE ONLY"},
+                {"lblD1", d.Substring(0, 1)}, {"lblD2", d.Substring(1, 1)}, {"lblM1", d.Substring(2, 1)}, {"lblM2", d.Substring(3, 1)},
+                {"lblY1", d.Substring(4, 1)}, {"lblY2", d.Substring(5, 1)}, {"lblY3", d.Substring(6, 1)}, {"lblY4", d.Substring(7, 1)}}
+            pLayout.Controls.Clear()
+            Dim doc As New XmlDocument
+            doc.XmlResolver = Nothing
+            doc.Load(Application.StartupPath & "\Cheque\ChqTemplate\Tpl_" & Bank & ".xml")
+            For Each node As XmlNode In doc.GetElementsByTagName("Control")
+                Dim name As String = node.ChildNodes.Item(0).InnerText
+                If name = "pLayout" Then
+                    pLayout.Size = New Size(CInt(node.ChildNodes.Item(3).InnerText), CInt(node.ChildNodes.Item(4).InnerText))
+                    QuickAlign = node.ChildNodes.Item(13).InnerText
+                    Chq_Left = CInt(node.ChildNodes.Item(15).InnerText)
+                    Chq_Top = CInt(node.ChildNodes.Item(16).InnerText)
+                ElseIf values.ContainsKey(name) AndAlso Not (name = "lblACPay" And (Chq_Type <> "CROSS" Or node.ChildNodes.Item(14).InnerText = "NotShow")) Then
+                    Dim lbl As New Label
+                    lbl.Name = name
+                    lbl.Text = values(name)
+                    lbl.Bounds = New Rectangle(CInt(node.ChildNodes.Item(1).InnerText), CInt(node.ChildNodes.Item(2).InnerText), CInt(node.ChildNodes.Item(3).InnerText), CInt(node.ChildNodes.Item(4).InnerText))
+                    If name <> "lblACPay" Then lbl.Font = New Font(node.ChildNodes.Item(5).InnerText, CSng(Val(node.ChildNodes.Item(6).InnerText)), If(CBool(node.ChildNodes.Item(7).InnerText), FontStyle.Bold, FontStyle.Regular))
+                    pLayout.Controls.Add(lbl)
+                End If
+            Next
+            btnPrint.Enabled = True
+        Catch ex As Exception
+            btnPrint.Enabled = False
+            MessageBox.Show("Cheque Alignment of " & Bank & " is not found. Please align the cheque first.", appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
+
+    Public Sub CallPrint()
+        Try
+            If Not btnPrint.Enabled Then Exit Sub
+            ' The Trial edition refuses amounts above 999, as every cheque print does.
+            If producttype = "Trial" And Amount > 999 Then
+                MessageBox.Show("Trial Version can print upto 999.", appName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Exit Sub
+            End If
+            Dim PrinterName As String = New BL.clsDefaultPrinter().SelectAll.Rows(0).Item("ChqPrinter").ToString
+            If PrinterName = "Prompt for Printer" Then
+                If PrintDialog1.ShowDialog <> Windows.Forms.DialogResult.OK Then Exit Sub
+                PrinterName = PrintDialog1.PrinterSettings.PrinterName
+            End If
+            PrintDocument1.PrinterSettings.PrinterName = PrinterName
+            PrintDocument1.DefaultPageSettings.Margins = New Margins(0, 0, 0, 0)
+            PrintDocument1.Print()
+            oBLIssuedCheque.UpdateChqStatus(IssuedID, "PRINTED")
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
+
+    Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        ' Quick-align places the cheque against the page's sides; "Manual" (or none) at the panel's place.
+        Dim x As Integer = 0, y As Integer = 0
+        Dim w As Integer = e.PageBounds.Width - pLayout.Width, h As Integer = e.PageBounds.Height - pLayout.Height
+        If QuickAlign <> "" AndAlso QuickAlign <> "Manual" Then
+            If QuickAlign.EndsWith("C") Then x = w \ 2
+            If QuickAlign.EndsWith("R") Then x = w
+            If QuickAlign.StartsWith("C") Then y = h \ 2
+            If QuickAlign.StartsWith("B") Then y = h
+        End If
+        For Each lbl As Control In pLayout.Controls
+            e.Graphics.DrawString(lbl.Text, lbl.Font, Brushes.Black, x + Chq_Left + lbl.Left, y + Chq_Top + lbl.Top)
+        Next
+    End Sub
+
+    Private Sub btnPrint_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnPrint.Click
+        CallPrint()
+        Me.Close()
+    End Sub
+
+    Private Sub btnClose_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnClose.Click
+        Me.Close()
+    End Sub
+End Class
+End Namespace
