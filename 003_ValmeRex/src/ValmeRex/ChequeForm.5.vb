@@ -226,6 +226,11 @@ Partial Public Class ChequeForm
             ' The preview copies position, text and font from each label here to the matching
             ' control on frmImportCheque. What it shows therefore reflects the unsaved layout.
             Dim f As New frmImportCheque
+            f.BankCode = ddlBank.Text
+            f.QuickAlign = QuickAlign
+            f.Landscape = rdoLandscape.IsChecked
+            f.ShowCompany = chkCompany.Checked
+            f.ShowAuthSignatory = chkAuthSignatory.Checked
 
             f.pLayout.Left = pLayout.Left
             f.pLayout.Top = pLayout.Top

@@ -16,6 +16,11 @@ Partial Public Class frmChequeForm
     Private Sub btnPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPreview.Click
         Try
             Dim frmPreview As New frmImportCheque
+            frmPreview.BankCode = ddlBank.Text
+            frmPreview.QuickAlign = QuickAlign
+            frmPreview.Landscape = rdoLandscape.IsChecked
+            frmPreview.ShowCompany = chkCompany.Checked
+            frmPreview.ShowAuthSignatory = chkAuthSignatory.Checked
             frmPreview.pLayout.Left = pLayout.Left
             frmPreview.pLayout.Top = pLayout.Top
             frmPreview.pLayout.Width = pLayout.Width

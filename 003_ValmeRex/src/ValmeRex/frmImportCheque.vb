@@ -9,6 +9,11 @@ Imports System.Xml
 Namespace ValmeRex
 Public Class frmImportCheque
     Dim objChq As New ChequeForm
+    ''' <summary>
+    ''' Set by the alignment screen that opens this preview (the tab's frmChequeForm or the
+    ''' ChequeForm dialog): its bank, orientation, quick-align and company/signatory choices.
+    ''' </summary>
+    Friend BankCode, QuickAlign As String, Landscape, ShowCompany, ShowAuthSignatory As Boolean
     Dim oBLPrinter As New BL.clsDefaultPrinter
     Dim dtPrinter As New DataTable
     Dim PrinterName As String
@@ -105,7 +110,7 @@ Public Class frmImportCheque
         Me.pLayout.Invalidate()
         Me.CaptureScreen()
         PrintDocument1.DefaultPageSettings.Margins = New System.Drawing.Printing.Margins(0, 0, 0, 0)
-        If ChequeForm.rdoLandscape.IsChecked Then
+        If Landscape Then
             PrintDocument1.DefaultPageSettings.Landscape = True
             ' PaperSize reports portrait dimensions, so width and height are swapped for
             ' landscape. PrintPage later replaces both with the printable area.
@@ -198,13 +203,14 @@ Public Class frmImportCheque
             ' The template is chosen by the bank name shown in the dropdown, as "Tpl_" plus that
             ' text plus ".xml" under filepath. If the file is missing, the exception goes to the
             ' catch below and nothing is drawn on the page.
-            Dim fs As FileStream = New FileStream(filepath & "Tpl_" & ChequeForm.ddlBank.Text & ".xml", FileMode.Open, FileAccess.Read)
+            Dim fs As FileStream = New FileStream(filepath & "Tpl_" & BankCode & ".xml", FileMode.Open, FileAccess.Read)
             b.Load(fs)
 
             Dim elem As XmlNodeList = b.GetElementsByTagName("Control")
 
             Dim strControl As String
             For counter As Integer = 0 To elem.Count - 1
+                strControl = elem(counter).ChildNodes.Item(0).InnerText.Trim
                 For Each objCtrl As Control In Me.pLayout.Controls
                     If strControl = elem(counter).ChildNodes.Item(0).InnerText.Trim Then
                         If strControl = "pLayout" Then
@@ -227,31 +233,31 @@ Public Class frmImportCheque
             ' Every mode except "Manual" places the panel against the best printable area. Example
             ' for "TC": pwidth 790 and panel width 600 give PaperX 95. An unrecognised value
             ' leaves the origin at 0,0.
-            If ChequeForm.QuickAlign = "Manual" Then
+            If QuickAlign = "Manual" Then
                 PaperX = Me.pLayout.Left
                 PaperY = Me.pLayout.Top
-            ElseIf ChequeForm.QuickAlign = "TL" Then
+            ElseIf QuickAlign = "TL" Then
                 PaperX = 0
                 PaperY = 0
-            ElseIf ChequeForm.QuickAlign = "TC" Then
+            ElseIf QuickAlign = "TC" Then
                 PaperY = 0
                 PaperX = CInt(pwidth / 2 - Me.pLayout.Width / 2)
-            ElseIf ChequeForm.QuickAlign = "TR" Then
+            ElseIf QuickAlign = "TR" Then
                 PaperY = 0
                 PaperX = CInt(pwidth - Me.pLayout.Width)
-            ElseIf ChequeForm.QuickAlign = "CL" Then
+            ElseIf QuickAlign = "CL" Then
                 PaperY = CInt(pheight / 2 - Me.pLayout.Height / 2)
                 PaperX = 0
-            ElseIf ChequeForm.QuickAlign = "CR" Then
+            ElseIf QuickAlign = "CR" Then
                 PaperY = CInt(pheight / 2 - Me.pLayout.Height / 2)
                 PaperX = CInt(pwidth - Me.pLayout.Width)
-            ElseIf ChequeForm.QuickAlign = "BL" Then
+            ElseIf QuickAlign = "BL" Then
                 PaperY = CInt(pheight - Me.pLayout.Height)
                 PaperX = 0
-            ElseIf ChequeForm.QuickAlign = "BC" Then
+            ElseIf QuickAlign = "BC" Then
                 PaperY = CInt(pheight - Me.memoryImage.Height)
                 PaperX = CInt(pwidth / 2 - Me.pLayout.Width / 2)
-            ElseIf ChequeForm.QuickAlign = "BR" Then
+            ElseIf QuickAlign = "BR" Then
                 PaperY = CInt(pheight - Me.pLayout.Height)
                 PaperX = CInt(pwidth - Me.pLayout.Width)
             End If
@@ -261,7 +267,7 @@ Public Class frmImportCheque
             PaperX += x
             PaperY += y
 
-            Dim rectLine As Rectangle = New Rectangle(New Point With {.X = PaperX + ChequeForm.lblLine.Left, .Y = PaperY + ChequeForm.lblLine.Top}, ChequeForm.lblLine.Size)
+            Dim rectLine As Rectangle = New Rectangle(New Point With {.X = PaperX + lblLine.Left, .Y = PaperY + lblLine.Top}, lblLine.Size)
 
             ' Label positions in pixels are used directly as print coordinates, which are
             ' hundredths of an inch under the default page unit. Moving a label on the panel moves
@@ -302,12 +308,12 @@ Public Class frmImportCheque
 
             ' The company and signatory fields depend on the ChequeForm check boxes, not on label
             ' visibility.
-            If ChequeForm.chkCompany.Checked Then
+            If ShowCompany Then
                 e.Graphics.DrawString(lblCompany.Text, lblCompany.Font, Brushes.Black,
                                       New Point(PaperX + lblCompany.Left, PaperY + lblCompany.Top)) 'Write Company Name
             End If
 
-            If ChequeForm.chkAuthSignatory.Checked Then
+            If ShowAuthSignatory Then
                 e.Graphics.DrawString(lblAuthorizedPerson.Text, lblAuthorizedPerson.Font, Brushes.Black,
                                       New Point(PaperX + lblAuthorizedPerson.Left, PaperY + lblAuthorizedPerson.Top)) 'Write Authorised person signatory
             End If

@@ -1,0 +1,106 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Xunit
+Imports GUI
+Imports ValmeRex
+
+' Cheque layout jobs: the Cheque Alignment tab (frmChequeForm) saves a moved field to
+' Cheque\ChqTemplate\Tpl_<bank>.xml, which the reprint (frmEditChequePrinting) reads back; reset
+' restores the default layout; an exported template is imported into another bank.
+<Collection("Database")>
+Public Class ChequeLayoutTests
+    Inherits DatabaseTest
+
+    Private ReadOnly tpl As String = Path.Combine(Application.StartupPath, "Cheque", "ChqTemplate")
+
+    Public Sub New()
+        CompID = 1 : appName = "ValmeRex 8.0" : App_Language = "en-US" : iconPath = "cp.ico"
+        Directory.CreateDirectory(tpl)
+        Directory.CreateDirectory(Path.Combine(Application.StartupPath, "Cheque", "ChequeLogo"))
+        NewAccount(1, "111")
+    End Sub
+
+    ''' <summary>Runs action, answering Yes to each message box it shows.</summary>
+    Private Shared Sub Answering(action As Action)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                   If f.GetType().Name = "MessageBoxForm" Then f.DialogResult = DialogResult.Yes : f.Close()
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Dispose()
+        End Try
+    End Sub
+
+    Private Shared Function Aligned() As frmChequeForm
+        Dim host As New Form With {.Size = New Drawing.Size(1100, 750)}
+        Dim f As New frmChequeForm With {.Dock = DockStyle.Fill}
+        host.Controls.Add(f)
+        host.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    Private Shared Sub Choose(f As frmChequeForm, bank As String)
+        File.Delete(Path.Combine(Application.StartupPath, "Cheque", "ChqTemplate", "Tpl_" & bank & ".xml"))
+        f.ddlBank.Text = bank
+        Answering(Sub() f.btnDelete.PerformClick())     ' reset writes the default template and loads it
+        f.ddlBank.SelectedIndex = f.ddlBank.FindStringExact(bank)
+        Application.DoEvents()
+    End Sub
+
+    <Fact>
+    Public Sub MovedFieldIsSavedAndReadByThePrintingPath()
+        Dim f = Aligned()
+        Choose(f, "B1")
+        f.lblRecipient.Left = 123
+        Answering(Sub() f.btnSave.PerformClick())
+        Dim p As New frmEditChequePrinting
+        p.get_chqinfo(1, "B1", New Date(2011, 2, 1), "Mary", "CROSS", 12.5, 1, 1)
+        p.formLoad()
+        Assert.Equal(123, p.pLayout.Controls("lblRecipient").Left)
+        Assert.Equal("Mary", p.pLayout.Controls("lblRecipient").Text)
+    End Sub
+
+    <Fact>
+    Public Sub ResetRestoresTheDefaultLayout()
+        Dim f = Aligned()
+        Choose(f, "B1")
+        Dim defaultLeft = f.lblRecipient.Left
+        f.lblRecipient.Left = defaultLeft + 50
+        Answering(Sub() f.btnSave.PerformClick())
+        f.ddlBank.Text = "B1"
+        Answering(Sub() f.btnDelete.PerformClick())
+        Assert.Equal(defaultLeft, f.lblRecipient.Left)
+    End Sub
+
+    <Fact>
+    Public Sub ExportedTemplateImportsIntoAnotherBank()
+        Dim f = Aligned()
+        Choose(f, "B1")
+        f.lblAmount.Left = 456
+        Answering(Sub() f.btnSave.PerformClick())
+        ' the export's form: Tpl_ records with the image in BgImage, under Chq_<name>.xml
+        File.Copy(Path.Combine(tpl, "Tpl_B1.xml"), Path.Combine(tpl, "Chq_Sample.xml"), True)
+        Dim imp As New FrmChequeImport
+        imp.ImportTemplate("Sample", "B2")
+        Dim p As New frmEditChequePrinting
+        p.get_chqinfo(1, "B2", New Date(2011, 2, 1), "Mary", "BEARER", 12.5, 1, 1)
+        p.formLoad()
+        Assert.Equal(456, p.pLayout.Controls("lblAmount").Left)
+        Assert.Null(p.pLayout.Controls("lblACPay"))
+    End Sub
+
+    <Fact>
+    Public Sub SaveKeepsTheBanksOffsetsInChqLRTB()
+        Dim f = Aligned()
+        Choose(f, "B1")
+        Answering(Sub() f.btnSave.PerformClick())
+        Assert.Equal(1, New BL.clsChq_LRTB().SelectByBankCode("B1").Rows.Count)
+    End Sub
+End Class
