@@ -3,8 +3,8 @@ Partial Public Class ChequeForm
     Inherits Telerik.WinControls.UI.RadForm
 
 #Region "Page Variable"
-    Dim dtAlignmentDetail As DataTable
-    Dim oBLAlignDetail As BL.clsAlignmentDetail
+    Dim dtAlignmentDetail As New DataTable
+    Dim oBLAlignDetail As New BL.clsAlignmentDetail
     ''' <summary>
     ''' btnPreview_Click_1 reads this as "Format1" through "Format4" to choose which date labels the
     ''' preview shows.
