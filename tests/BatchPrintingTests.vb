@@ -43,8 +43,10 @@ Public Class BatchPrintingTests
                                    If f.GetType().Name = "MessageBoxForm" Then
                                        texts.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
                                        f.Close()
-                                   ElseIf onForm IsNot Nothing AndAlso f.Visible AndAlso onForm(f) Then
-                                       onForm = Nothing
+                                   ElseIf onForm IsNot Nothing AndAlso f.Visible Then
+                                       ' Ticks that come while the dialog is answered only close message boxes.
+                                       Dim answer = onForm : onForm = Nothing
+                                       If Not answer(f) Then onForm = answer
                                    End If
                                Next
                            End Sub
@@ -92,16 +94,16 @@ Public Class BatchPrintingTests
     End Function
 
     ' A sheet of three cheques, written by the program's own export, read back by Import.
-    Private Function Import(bp As frmBatchPrinting) As List(Of String)
+    Private Function Import(bp As frmBatchPrinting, Optional headers() As String = Nothing, Optional onMap As Func(Of Form, Boolean) = Nothing) As List(Of String)
         Dim dt As New DataTable
-        For Each c In {"Date", "Payee", "Amount", "Description"} : dt.Columns.Add(c) : Next
+        For Each c In If(headers, {"Date", "Payee", "Amount", "Description"}) : dt.Columns.Add(c) : Next
         dt.Rows.Add("15-Jan-2025", "Ann", "100", "rent")
         dt.Rows.Add("16-Jan-2025", "Bob", "200", "fees")
         dt.Rows.Add("17-Jan-2025", "Cy", "300", "misc")
         Dim ex As New Export
         ex.ExportToExcel(dt, strSheet)
         GetType(frmBatchPrinting).GetField("filename", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(bp, strSheet)
-        Return Run(Sub() Handler(bp, "ImportFile"))
+        Return Run(Sub() Handler(bp, "ImportFile"), onMap)
     End Function
 
     ' Presses Print and answers the print option dialog.
@@ -166,6 +168,42 @@ Public Class BatchPrintingTests
         Assert.Equal("2", CStr(dt.Rows(0)("Status")))
         Assert.Contains("Bob", frm.lblRecipient.Text)
         Assert.Equal(0, Table("select * from IssuedChq_Voucher").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub OtherHeadingsAreMappedToTheColumns()
+        Dim bp = Screen()
+        Import(bp, {"Cheque Date", "Name", "Value", "Memo"},
+               Function(f)
+                   Dim map = TryCast(f, frmMapBatchPrinting)
+                   If map Is Nothing Then Return False
+                   map.gvMapColumns.Rows(0).Cells(0).Value = "CHEQUE DATE"
+                   map.gvMapColumns.Rows(1).Cells(0).Value = "VALUE"
+                   map.gvMapColumns.Rows(2).Cells(0).Value = "NAME"
+                   map.gvMapColumns.Rows(3).Cells(0).Value = "MEMO"
+                   map.btnOK.PerformClick()
+                   Return True
+               End Function)
+        Assert.Equal(3, bp.gvBatchChq.Rows.Count)
+        Assert.Equal({"Bob", "200", "fees"}, {CStr(bp.gvBatchChq.Rows(1).Cells(1).Value), CStr(bp.gvBatchChq.Rows(1).Cells(3).Value), CStr(bp.gvBatchChq.Rows(1).Cells(5).Value)})
+    End Sub
+
+    <Fact>
+    Public Sub UnmappedDateIsRefused()
+        Dim bp = Screen()
+        Dim msgs = Import(bp, {"Cheque Date", "Name", "Value", "Memo"},
+                          Function(f)
+                              Dim map = TryCast(f, frmMapBatchPrinting)
+                              If map Is Nothing Then Return False
+                              ' Posted, so that the message box OK shows is closed by the next tick.
+                              map.BeginInvoke(Sub()
+                                                  map.btnOK.PerformClick()
+                                                  map.btnClose.PerformClick()
+                                              End Sub)
+                              Return True
+                          End Function)
+        Assert.Contains("Date cannot be empty.", msgs)
+        Assert.Equal(0, bp.gvBatchChq.Rows.Count)
     End Sub
 
     <Fact>
