@@ -638,6 +638,27 @@ Namespace Telerik.WinControls.UI
             End If
         End Sub
 
+        ''' <summary>Mono commits the user's new row only after CellEndEdit, inside EndEdit (then raises its own
+        ''' UserAddedRow): the row is added once that EndEdit is over.</summary>
+        Protected Overrides Sub OnUserAddedRow(e As DataGridViewRowEventArgs)
+            MyBase.OnUserAddedRow(e)
+            Dim added = _userRow
+            If added Is Nothing OrElse added.IsNewRow OrElse added.DataGridView IsNot Me Then Return
+            _userRow = Nothing
+            Dim add = Sub()
+                          If added.DataGridView IsNot Me Then Return
+                          _current = added
+                          Dim args As New GridViewRowCancelEventArgs()
+                          RaiseEvent UserAddingRow(Me, args)
+                          If args.Cancel Then
+                              BeginInvokeRemove(added)
+                          Else
+                              RaiseEvent UserAddedRow(Me, New GridViewRowEventArgs())
+                          End If
+                      End Sub
+            If IsHandleCreated Then BeginInvoke(add) Else add()
+        End Sub
+
         Private Sub BeginInvokeRemove(row As DataGridViewRow)
             Dim remove = Sub()
                              If row.DataGridView Is Me AndAlso Not row.IsNewRow Then MyBase.Rows.Remove(row)
