@@ -61,7 +61,7 @@ Partial Class frmWithdrawalDetail
         Me.ddlAccount.Name = "ddlAccount"
         Me.ddlAccount.Size = New System.Drawing.Size(250, 20)
         Me.ddlAccount.TabIndex = 0
-        Me.ddlAccount.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ddlAccount.DropDownStyle = Telerik.WinControls.RadDropDownStyle.DropDownList
         '
         'RadLabel2
         '
@@ -75,7 +75,7 @@ Partial Class frmWithdrawalDetail
         Me.ddlPayee.Name = "ddlPayee"
         Me.ddlPayee.Size = New System.Drawing.Size(250, 20)
         Me.ddlPayee.TabIndex = 1
-        Me.ddlPayee.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ddlPayee.DropDownStyle = Telerik.WinControls.RadDropDownStyle.DropDownList
         '
         'RadLabel3
         '
@@ -89,7 +89,7 @@ Partial Class frmWithdrawalDetail
         Me.ddlWithdrawalType.Name = "ddlWithdrawalType"
         Me.ddlWithdrawalType.Size = New System.Drawing.Size(250, 20)
         Me.ddlWithdrawalType.TabIndex = 2
-        Me.ddlWithdrawalType.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ddlWithdrawalType.DropDownStyle = Telerik.WinControls.RadDropDownStyle.DropDownList
         '
         'RadLabel4
         '
