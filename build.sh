@@ -7,7 +7,9 @@ export MONO_IOMAP=all
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
 rm -f tests/results.xml
 status=0
-xvfb-run -a mono "$runner" tests/bin/Debug/net48/Tests.dll -noshadow -xml tests/results.xml || status=$?
+# One test at a time (the screens share one display and one program state); a hang fails the run.
+timeout 1800 xvfb-run -a -s "-screen 0 1400x900x24" mono "$runner" tests/bin/Debug/net48/Tests.dll \
+  -noshadow -parallel none -xml tests/results.xml || status=$?
 python3 - <<'PY'
 import xml.etree.ElementTree as ET
 a = ET.parse("tests/results.xml").getroot().find("assembly")
