@@ -1,3 +1,4 @@
+Imports System.IO
 Imports System.Reflection
 Imports System.Windows.Forms
 Imports Xunit
@@ -11,13 +12,24 @@ Public Class BankTests
     Implements IDisposable
 
     Private ReadOnly host As New Form
+    Private ReadOnly copied As New List(Of String)
 
     Public Sub New()
         SoftwareType = "Trial" : producttype = "Trial" : CompID = 1 : appName = "ValmeRex 8.0" : App_Language = "en-US" : LoginName = "admin"
+        ' The Bank tab reads its flags from the program folder, which under the test runner is the
+        ' runner's folder; without Checkered.png its tree stays empty.
+        For Each dir As String In {"flags", "flags disbaled"}
+            Directory.CreateDirectory(Path.Combine(Application.StartupPath, "Image", dir))
+            For Each src As String In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Image", dir))
+                Dim dest As String = Path.Combine(Application.StartupPath, "Image", dir, Path.GetFileName(src))
+                If Not File.Exists(dest) Then File.Copy(src, dest) : copied.Add(dest)
+            Next
+        Next
     End Sub
 
     Public Shadows Sub Dispose() Implements IDisposable.Dispose
         host.Dispose()
+        copied.ForEach(Sub(f) File.Delete(f))
         MyBase.Dispose()
     End Sub
 
@@ -99,12 +111,16 @@ Public Class BankTests
         Assert.Equal({"999", "1"}, bank.ItemArray.Select(Function(v) v.ToString).ToArray)
         Assert.Equal(16, Table("Select * from AlignmentDetail where BankCode='TB(Demo)'").Rows.Count)
 
-        frm.tvAccounts.SelectedNode = Node(Node(frm.tvAccounts.Nodes, "Testland").Nodes, "TB(Demo)")
-        Run(Sub() frm.RadButton2.PerformClick(), Sub(f)
-                                                     Dim a = CType(f, ValmeRex.frmAddEditAccount)
-                                                     a.txtAcctNumber.Text = "777-1" : a.txtStartChqNo.Text = "1" : a.txtEndChqNo.Text = "50"
-                                                     a.btnAdd.PerformClick()
-                                                 End Sub)
+        ' The user clicks the bank (its click enables "Add New Bank Account").
+        Dim bankNode = Node(Node(frm.tvAccounts.Nodes, "Testland").Nodes, "TB(Demo)")
+        frm.tvAccounts.SelectedNode = bankNode
+        Handler(frm, "tvAccounts_NodeMouseClick_1", frm.tvAccounts, New Telerik.WinControls.UI.RadTreeViewEventArgs(bankNode))
+        texts = Run(Sub() frm.RadButton2.PerformClick(), Sub(f)
+                                                             Dim a = CType(f, ValmeRex.frmAddEditAccount)
+                                                             a.txtAcctNumber.Text = "777-1" : a.txtStartChqNo.Text = "1" : a.txtEndChqNo.Text = "50"
+                                                             a.btnAdd.PerformClick()
+                                                         End Sub)
+        Assert.Equal({"Account information has been saved successfully."}, texts)
         Dim acc = Table("Select AccountID, BankCode, CompID, CurrencyCode, MainUnit from Account where AccountNumber='777-1'").Rows(0)
         Assert.Equal({"TB(Demo)", "1", "TSM", "Mark"}, acc.ItemArray.Skip(1).Select(Function(v) v.ToString).ToArray)
         Assert.Equal("50", Table("Select EndNo from ChequeBook where AccountID=" & acc(0).ToString).Rows(0)(0).ToString)

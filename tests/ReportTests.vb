@@ -189,7 +189,7 @@ Public Class ReportJobTests
 
     <Fact>
     Public Sub ReconciliationMarksATickedChequeClear()
-        Cheque(71, day, day, 10)
+        Cheque(71, day, day, 10, "NOT CLEAR")
         Dim f = Shown(Of frmBankRecon)()
         f.dtpFrom.Value = day : f.dtpTo.Value = day
         f.btnGenerate.PerformClick()

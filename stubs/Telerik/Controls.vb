@@ -316,6 +316,18 @@ Namespace Telerik.WinControls.UI
             End Set
         End Property
 
+        ''' <summary>Clamped like MinDate/MaxDate: a designer's Date(0) shows the earliest date.</summary>
+        Public Shadows Property Value As Date
+            Get
+                Return MyBase.Value
+            End Get
+            Set(value As Date)
+                If value < MyBase.MinDate Then value = MyBase.MinDate
+                If value > MyBase.MaxDate Then value = MyBase.MaxDate
+                MyBase.Value = value
+            End Set
+        End Property
+
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit

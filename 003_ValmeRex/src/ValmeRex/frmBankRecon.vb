@@ -84,6 +84,10 @@ Public Class frmBankRecon
             ddlAccount.DisplayMember = "BankAccount"
             ddlAccount.ValueMember = "AccountID"
             ddlAccount.SelectedIndex = 0
+            ' The grids hold this screen's own columns (the fill loops index them); a saved layout
+            ' then sets their headers, widths and order.
+            If gvWithdrawal.Columns.Count = 0 Then gvWithdrawal.Columns.AddRange(colwdlChqNo, colwdlVouNo, colwdlDate, colwdlPayee, colwdlAmount, colwdlReconDate, colwdlStatus, colwdlID)
+            If gvDeposit.Columns.Count = 0 Then gvDeposit.Columns.AddRange(coldeptDate, coldeptPayee, coldeptAmount, coldeptReconDate, coldeptStatus, coldeptID)
             ' Saved layouts are applied before header texts are set, so the language headers below
             ' override any header text stored in the files.
             gvDeposit.LoadLayout(sDeposit)
