@@ -165,7 +165,15 @@ Public Class VoucherTests
         Dim payee = NewPayee(1, "Ann Lee", "Payee")
         Dim type = WithdrawalType("Petty Cash")
         Withdrawal("Ann Lee", "Petty Cash", "Stamps", "20", False)
+        ' The screen reads its grid layouts beside the program, as the program ships them.
+        Dim dir = IO.Path.Combine(Application.StartupPath, "GridLayout")
+        IO.Directory.CreateDirectory(dir)
+        For Each f In {"EditVoucher.xml", "EditVoucherDetail.xml"}
+            If Not IO.File.Exists(IO.Path.Combine(dir, f)) Then IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "GridLayout", f), IO.Path.Combine(dir, f))
+        Next
         Dim frm = Opened(Of ValmeRex.frmVoucherEdit)(main.EditVoucherToolStripMenuItem)
+        Assert.Equal(Today, frm.dtpFrom.Value.Date)
+        Assert.Equal("Withdrawal Type", frm.gvVoucher.Columns(5).HeaderText)
         frm.dtpFrom.Value = #3/1/2024# : frm.dtpTo.Value = #3/31/2024#
         MessagesOf(Sub() frm.btnSearch.PerformClick())
         Assert.Equal(1, frm.gvVoucher.Rows.Count)
