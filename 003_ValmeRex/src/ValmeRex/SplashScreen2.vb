@@ -453,6 +453,9 @@ Public NotInheritable Class SplashScreen2
                 Return False
             Next
 
+        Catch ex As PlatformNotSupportedException
+            ' No folder access rules here (Mono): ask the system whether the folder is writable.
+            Return New Mono.Unix.UnixDirectoryInfo(Application.StartupPath).CanAccess(Mono.Unix.Native.AccessModes.W_OK)
         Catch ex As Exception
 
             Return False
