@@ -72,8 +72,9 @@ Public Class ChequePrintingTests
         cp.Dock = DockStyle.Fill
         host.Controls.Clear()
         host.Size = New Drawing.Size(1000, 700)
-        host.Controls.Add(cp)
+        ' A shown host loads the screen as it is added, so its message boxes come inside Run.
         Run(Sub()
+                host.Controls.Add(cp)
                 host.Show()
                 Application.DoEvents()
             End Sub)
