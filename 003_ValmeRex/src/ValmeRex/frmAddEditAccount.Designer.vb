@@ -58,6 +58,7 @@ Partial Class frmAddEditAccount
         'txtBankCode
         '
         Me.txtBankCode.Location = New System.Drawing.Point(145, 18)
+        Me.txtBankCode.TabIndex = 0
         Me.txtBankCode.Size = New System.Drawing.Size(250, 20)
         Me.txtBankCode.Name = "txtBankCode"
         '
@@ -71,6 +72,7 @@ Partial Class frmAddEditAccount
         'txtAcctNumber
         '
         Me.txtAcctNumber.Location = New System.Drawing.Point(145, 48)
+        Me.txtAcctNumber.TabIndex = 1
         Me.txtAcctNumber.Size = New System.Drawing.Size(250, 20)
         Me.txtAcctNumber.Name = "txtAcctNumber"
         '
@@ -84,6 +86,7 @@ Partial Class frmAddEditAccount
         'txtAuthorizedPerson
         '
         Me.txtAuthorizedPerson.Location = New System.Drawing.Point(145, 78)
+        Me.txtAuthorizedPerson.TabIndex = 2
         Me.txtAuthorizedPerson.Size = New System.Drawing.Size(250, 20)
         Me.txtAuthorizedPerson.Name = "txtAuthorizedPerson"
         '
@@ -97,6 +100,7 @@ Partial Class frmAddEditAccount
         'txtCurrencyCode
         '
         Me.txtCurrencyCode.Location = New System.Drawing.Point(145, 108)
+        Me.txtCurrencyCode.TabIndex = 3
         Me.txtCurrencyCode.Size = New System.Drawing.Size(250, 20)
         Me.txtCurrencyCode.Name = "txtCurrencyCode"
         '
@@ -110,6 +114,7 @@ Partial Class frmAddEditAccount
         'txtMainUnit
         '
         Me.txtMainUnit.Location = New System.Drawing.Point(145, 138)
+        Me.txtMainUnit.TabIndex = 4
         Me.txtMainUnit.Size = New System.Drawing.Size(250, 20)
         Me.txtMainUnit.Name = "txtMainUnit"
         '
@@ -123,6 +128,7 @@ Partial Class frmAddEditAccount
         'txtFractionUnit
         '
         Me.txtFractionUnit.Location = New System.Drawing.Point(145, 168)
+        Me.txtFractionUnit.TabIndex = 5
         Me.txtFractionUnit.Size = New System.Drawing.Size(250, 20)
         Me.txtFractionUnit.Name = "txtFractionUnit"
         '
@@ -136,6 +142,7 @@ Partial Class frmAddEditAccount
         'txtOpeningBalance
         '
         Me.txtOpeningBalance.Location = New System.Drawing.Point(145, 198)
+        Me.txtOpeningBalance.TabIndex = 6
         Me.txtOpeningBalance.Size = New System.Drawing.Size(250, 20)
         Me.txtOpeningBalance.Name = "txtOpeningBalance"
         '
@@ -149,6 +156,7 @@ Partial Class frmAddEditAccount
         'txtStartChqNo
         '
         Me.txtStartChqNo.Location = New System.Drawing.Point(145, 228)
+        Me.txtStartChqNo.TabIndex = 7
         Me.txtStartChqNo.Size = New System.Drawing.Size(100, 20)
         Me.txtStartChqNo.Name = "txtStartChqNo"
         '
@@ -162,12 +170,14 @@ Partial Class frmAddEditAccount
         'txtEndChqNo
         '
         Me.txtEndChqNo.Location = New System.Drawing.Point(295, 228)
+        Me.txtEndChqNo.TabIndex = 8
         Me.txtEndChqNo.Size = New System.Drawing.Size(100, 20)
         Me.txtEndChqNo.Name = "txtEndChqNo"
         '
         'rdoActive
         '
         Me.rdoActive.Location = New System.Drawing.Point(145, 262)
+        Me.rdoActive.TabIndex = 9
         Me.rdoActive.Size = New System.Drawing.Size(80, 20)
         Me.rdoActive.Name = "rdoActive"
         Me.rdoActive.Text = "Active"
@@ -175,6 +185,7 @@ Partial Class frmAddEditAccount
         'rdoDeactive
         '
         Me.rdoDeactive.Location = New System.Drawing.Point(235, 262)
+        Me.rdoDeactive.TabIndex = 10
         Me.rdoDeactive.Size = New System.Drawing.Size(100, 20)
         Me.rdoDeactive.Name = "rdoDeactive"
         Me.rdoDeactive.Text = "Deactive"
@@ -184,10 +195,12 @@ Partial Class frmAddEditAccount
         Me.pButton.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.pButton.Size = New System.Drawing.Size(420, 42)
         Me.pButton.Name = "pButton"
+        Me.pButton.TabIndex = 90
         '
         'btnAdd
         '
         Me.btnAdd.Location = New System.Drawing.Point(205, 8)
+        Me.btnAdd.TabIndex = 11
         Me.btnAdd.Size = New System.Drawing.Size(90, 26)
         Me.btnAdd.Name = "btnAdd"
         Me.btnAdd.Text = "&Save"
@@ -196,6 +209,7 @@ Partial Class frmAddEditAccount
         'btnClose
         '
         Me.btnClose.Location = New System.Drawing.Point(305, 8)
+        Me.btnClose.TabIndex = 12
         Me.btnClose.Size = New System.Drawing.Size(90, 26)
         Me.btnClose.Name = "btnClose"
         Me.btnClose.Text = "&Close"

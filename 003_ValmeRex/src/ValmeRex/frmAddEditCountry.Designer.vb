@@ -50,6 +50,7 @@ Partial Class frmAddEditCountry
         'txtCountryCode
         '
         Me.txtCountryCode.Location = New System.Drawing.Point(145, 18)
+        Me.txtCountryCode.TabIndex = 0
         Me.txtCountryCode.Size = New System.Drawing.Size(250, 20)
         Me.txtCountryCode.Name = "txtCountryCode"
         '
@@ -63,6 +64,7 @@ Partial Class frmAddEditCountry
         'txtCountryName
         '
         Me.txtCountryName.Location = New System.Drawing.Point(145, 48)
+        Me.txtCountryName.TabIndex = 1
         Me.txtCountryName.Size = New System.Drawing.Size(250, 20)
         Me.txtCountryName.Name = "txtCountryName"
         '
@@ -76,6 +78,7 @@ Partial Class frmAddEditCountry
         'txtCurrencyName
         '
         Me.txtCurrencyName.Location = New System.Drawing.Point(145, 78)
+        Me.txtCurrencyName.TabIndex = 2
         Me.txtCurrencyName.Size = New System.Drawing.Size(250, 20)
         Me.txtCurrencyName.Name = "txtCurrencyName"
         '
@@ -89,6 +92,7 @@ Partial Class frmAddEditCountry
         'txtCurrencyCode
         '
         Me.txtCurrencyCode.Location = New System.Drawing.Point(145, 108)
+        Me.txtCurrencyCode.TabIndex = 3
         Me.txtCurrencyCode.Size = New System.Drawing.Size(250, 20)
         Me.txtCurrencyCode.Name = "txtCurrencyCode"
         '
@@ -102,6 +106,7 @@ Partial Class frmAddEditCountry
         'txtMainUnit
         '
         Me.txtMainUnit.Location = New System.Drawing.Point(145, 138)
+        Me.txtMainUnit.TabIndex = 4
         Me.txtMainUnit.Size = New System.Drawing.Size(250, 20)
         Me.txtMainUnit.Name = "txtMainUnit"
         '
@@ -115,6 +120,7 @@ Partial Class frmAddEditCountry
         'txtFractionUnit
         '
         Me.txtFractionUnit.Location = New System.Drawing.Point(145, 168)
+        Me.txtFractionUnit.TabIndex = 5
         Me.txtFractionUnit.Size = New System.Drawing.Size(250, 20)
         Me.txtFractionUnit.Name = "txtFractionUnit"
         '
@@ -123,10 +129,12 @@ Partial Class frmAddEditCountry
         Me.pButton.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.pButton.Size = New System.Drawing.Size(420, 42)
         Me.pButton.Name = "pButton"
+        Me.pButton.TabIndex = 90
         '
         'btnAdd
         '
         Me.btnAdd.Location = New System.Drawing.Point(205, 8)
+        Me.btnAdd.TabIndex = 6
         Me.btnAdd.Size = New System.Drawing.Size(90, 26)
         Me.btnAdd.Name = "btnAdd"
         Me.btnAdd.Text = "&Save"
@@ -135,6 +143,7 @@ Partial Class frmAddEditCountry
         'btnClose
         '
         Me.btnClose.Location = New System.Drawing.Point(305, 8)
+        Me.btnClose.TabIndex = 7
         Me.btnClose.Size = New System.Drawing.Size(90, 26)
         Me.btnClose.Name = "btnClose"
         Me.btnClose.Text = "&Close"

@@ -46,6 +46,7 @@ Partial Class frmAddNewChqBook
         'txtBookName
         '
         Me.txtBookName.Location = New System.Drawing.Point(145, 18)
+        Me.txtBookName.TabIndex = 0
         Me.txtBookName.Size = New System.Drawing.Size(230, 20)
         Me.txtBookName.Name = "txtBookName"
         '
@@ -59,6 +60,7 @@ Partial Class frmAddNewChqBook
         'txtStartNo
         '
         Me.txtStartNo.Location = New System.Drawing.Point(145, 48)
+        Me.txtStartNo.TabIndex = 1
         Me.txtStartNo.Size = New System.Drawing.Size(230, 20)
         Me.txtStartNo.Name = "txtStartNo"
         '
@@ -72,6 +74,7 @@ Partial Class frmAddNewChqBook
         'txtNoofCheque
         '
         Me.txtNoofCheque.Location = New System.Drawing.Point(145, 78)
+        Me.txtNoofCheque.TabIndex = 2
         Me.txtNoofCheque.Size = New System.Drawing.Size(230, 20)
         Me.txtNoofCheque.Name = "txtNoofCheque"
         '
@@ -85,6 +88,7 @@ Partial Class frmAddNewChqBook
         'txtEndNo
         '
         Me.txtEndNo.Location = New System.Drawing.Point(145, 108)
+        Me.txtEndNo.TabIndex = 3
         Me.txtEndNo.Size = New System.Drawing.Size(230, 20)
         Me.txtEndNo.Name = "txtEndNo"
         '
@@ -93,10 +97,12 @@ Partial Class frmAddNewChqBook
         Me.pButton.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.pButton.Size = New System.Drawing.Size(400, 42)
         Me.pButton.Name = "pButton"
+        Me.pButton.TabIndex = 90
         '
         'btnAdd
         '
         Me.btnAdd.Location = New System.Drawing.Point(185, 8)
+        Me.btnAdd.TabIndex = 4
         Me.btnAdd.Size = New System.Drawing.Size(90, 26)
         Me.btnAdd.Name = "btnAdd"
         Me.btnAdd.Text = "&Save"
@@ -105,6 +111,7 @@ Partial Class frmAddNewChqBook
         'btnClose
         '
         Me.btnClose.Location = New System.Drawing.Point(285, 8)
+        Me.btnClose.TabIndex = 5
         Me.btnClose.Size = New System.Drawing.Size(90, 26)
         Me.btnClose.Name = "btnClose"
         Me.btnClose.Text = "&Close"

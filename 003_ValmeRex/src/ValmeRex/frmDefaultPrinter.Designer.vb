@@ -42,6 +42,7 @@ Partial Class frmDefaultPrinter
         'ddlChqPrinter
         '
         Me.ddlChqPrinter.Location = New System.Drawing.Point(160, 28)
+        Me.ddlChqPrinter.TabIndex = 0
         Me.ddlChqPrinter.Size = New System.Drawing.Size(300, 21)
         Me.ddlChqPrinter.Name = "ddlChqPrinter"
         '
@@ -55,6 +56,7 @@ Partial Class frmDefaultPrinter
         'ddlVouPrinter
         '
         Me.ddlVouPrinter.Location = New System.Drawing.Point(160, 63)
+        Me.ddlVouPrinter.TabIndex = 1
         Me.ddlVouPrinter.Size = New System.Drawing.Size(300, 21)
         Me.ddlVouPrinter.Name = "ddlVouPrinter"
         '
@@ -63,10 +65,12 @@ Partial Class frmDefaultPrinter
         Me.pButton.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.pButton.Size = New System.Drawing.Size(900, 40)
         Me.pButton.Name = "pButton"
+        Me.pButton.TabIndex = 90
         '
         'btnSave
         '
         Me.btnSave.Location = New System.Drawing.Point(10, 6)
+        Me.btnSave.TabIndex = 2
         Me.btnSave.Size = New System.Drawing.Size(100, 26)
         Me.btnSave.Name = "btnSave"
         Me.btnSave.Text = "&Save"
@@ -75,6 +79,7 @@ Partial Class frmDefaultPrinter
         'btnClose
         '
         Me.btnClose.Location = New System.Drawing.Point(115, 6)
+        Me.btnClose.TabIndex = 3
         Me.btnClose.Size = New System.Drawing.Size(100, 26)
         Me.btnClose.Name = "btnClose"
         Me.btnClose.Text = "&Close"
