@@ -26,7 +26,11 @@ Public Class ChequeLayoutTests
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                   If f.GetType().Name = "MessageBoxForm" Then f.DialogResult = DialogResult.Yes : f.Close()
+                                   If f.GetType().Name = "MessageBoxForm" Then
+                                       ' Mono's box answers with the button pressed: click Yes, else close it
+                                       Dim yes = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")
+                                       If yes IsNot Nothing Then yes.PerformClick() Else f.Close()
+                                   End If
                                Next
                            End Sub
         t.Start()
@@ -48,10 +52,14 @@ Public Class ChequeLayoutTests
 
     Private Shared Sub Choose(f As frmChequeForm, bank As String)
         File.Delete(Path.Combine(Application.StartupPath, "Cheque", "ChqTemplate", "Tpl_" & bank & ".xml"))
-        f.ddlBank.Text = bank
-        Answering(Sub() f.btnDelete.PerformClick())     ' reset writes the default template and loads it
-        f.ddlBank.SelectedIndex = f.ddlBank.FindStringExact(bank)
-        Application.DoEvents()
+        ' choosing a bank without a template shows the load error; reset writes the default and loads it
+        Answering(Sub()
+                      f.ddlBank.Text = bank
+                      f.btnDelete.PerformClick()
+                      f.ddlBank.SelectedIndex = If(f.ddlBank.FindStringExact(bank) = 0, 1, 0)   ' another bank, then this one again:
+                      f.ddlBank.SelectedIndex = f.ddlBank.FindStringExact(bank)         ' its layout opens for editing
+                      Application.DoEvents()
+                  End Sub)
     End Sub
 
     <Fact>

@@ -703,6 +703,7 @@ Partial Public Class ChequeForm
             Dim centAllow As String = ""
             fs = New System.IO.FileStream(String.Concat(filepath, "Tpl_" & ddlBank.Text & ".xml"), IO.FileMode.Open, IO.FileAccess.Read)
             doc.Load(fs)
+            fs.Close()     ' the template is read; a save rewrites the same file
             ControlsList = doc.GetElementsByTagName("Control")
             CurType = doc.GetElementsByTagName("CPN")
 
