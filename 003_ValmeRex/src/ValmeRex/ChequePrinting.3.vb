@@ -484,6 +484,8 @@ Partial Public Class ChequePrinting
         Dim retval As New RectangleF
         Dim printArea As RectangleF = CType(e.PageSettings.PrintableArea, RectangleF)
         Dim pageBounds As RectangleF = CType(e.PageBounds, RectangleF)
+        ' A printer that reports no printable area (Mono's CUPS printers) prints the page inside its margins.
+        If e.PageSettings.PrintableArea.IsEmpty Then Return tmp
 
         ' whether Landscape or Portrait, reverse the printable area if landscape
         If e.PageSettings.Landscape Then

@@ -7,6 +7,8 @@ Partial Public Class ChequePrinting
 #Region " :Update Click(Find, Next, Prev) or Save Click "
     Private Sub PrintDocument1_PrintPage1(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Try
+        ' Mono's printer graphics count in points (1/72 in), not in the 1/100 in of the page settings.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.ScaleTransform(0.72F, 0.72F)
             PrintDocument1.DefaultPageSettings.Margins = New Margins(0, 0, 0, 0)
             If PageOrientation = "L" Then
                 PrintDocument1.DefaultPageSettings.Landscape = True
@@ -107,8 +109,8 @@ Partial Public Class ChequePrinting
             Dim y_position As Single = lblRecipient.Location.Y
             width = lblRecipient.Width
             height = 100.0F
-            ' A rectangle is used only for the payee, so long names wrap within the label's width
-            ' and are clipped at 100 units high. All other fields are drawn at a point and do not
+            ' A rectangle is used only for the payee, so long names wrap within the label's width and
+            ' are not clipped (NoClip below). All other fields are drawn at a point and do not
             ' wrap.
             drawRect = New RectangleF(left + lblRecipient.Left, top + lblRecipient.Top, width, height)
 
@@ -121,7 +123,8 @@ Partial Public Class ChequePrinting
 
             e.Graphics.DrawRectangle(myPen, d, d0, d1, d2)
 
-            e.Graphics.DrawString(Line1Text, lblRecipient.Font, brush1, drawRect)
+            ' NoClip: Mono's printer graphics draw nothing of a string clipped to its rectangle.
+            e.Graphics.DrawString(Line1Text, lblRecipient.Font, brush1, drawRect, New StringFormat(StringFormatFlags.NoClip))
 
             ' Every field is placed at its label's offset inside the layout plus the aligned left
             ' and top, so moving a label on screen moves it on paper.

@@ -505,6 +505,8 @@ Partial Public Class ChequePrinting_Voucher
         Dim printArea As RectangleF = e.PageSettings.PrintableArea
 
         Dim paperArea As RectangleF = e.PageBounds
+        ' A printer that reports no printable area (Mono's CUPS printers) prints the page inside its margins.
+        If printArea.IsEmpty Then Return realMargin
 
         ' fix the inverted values on the printable area 
         ' rectangle for landscape orientation 

@@ -16,6 +16,8 @@ Partial Public Class ChequePrinting_Voucher
     ''' Visible or checkbox tests.
     ''' </summary>
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        ' Mono's printer graphics count in points (1/72 in), not in the 1/100 in of the page settings.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.ScaleTransform(0.72F, 0.72F)
         ' Bank-specific layout adjustments are reloaded for every page, so a changed BankCode
         ' takes effect on the next print.
         dtChqAdjust.Clear()
@@ -104,7 +106,8 @@ Partial Public Class ChequePrinting_Voucher
         ' A transparent pen makes this rectangle invisible on paper.
         penTXT = New Drawing.Pen(Drawing.Color.Transparent)
         e.Graphics.DrawRectangle(penTXT, LeftMargin + lblRecipient.Left, TopMargin + lblRecipient.Top, strwidth, strHeight)
-        e.Graphics.DrawString(varTemp, lblRecipient.Font, ColorBrush, RectToPrint)
+        ' NoClip: Mono's printer graphics draw nothing of a string clipped to its rectangle.
+        e.Graphics.DrawString(varTemp, lblRecipient.Font, ColorBrush, RectToPrint, New StringFormat(StringFormatFlags.NoClip))
 
         e.Graphics.DrawString(lblAmount.Text, lblAmount.Font, Brushes.Black, New Point(LeftMargin + lblAmount.Left, TopMargin + lblAmount.Top))
 

@@ -697,6 +697,8 @@ Public Class frmLastChqPrinting
       Dim marginBounds As RectangleF = e.MarginBounds
       Dim printableArea As RectangleF = e.PageSettings.PrintableArea
       Dim pageBounds As RectangleF = e.PageBounds
+      ' A printer that reports no printable area (Mono's CUPS printers) prints the page inside its margins.
+      If printableArea.IsEmpty Then Return marginBounds
 
       ' For landscape, X/Y and width/height are swapped so the printable area lines up with the
       ' page bounds.
@@ -735,6 +737,8 @@ Public Class frmLastChqPrinting
    ''' </summary>
    Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
       Try
+      ' Mono's printer graphics count in points (1/72 in), not in the 1/100 in of the page settings.
+      If Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.ScaleTransform(0.72F, 0.72F)
          ' Zero margins make MarginBounds equal the page, so GetBestPrintableArea is limited only
          ' by the printable area.
          Me.PrintDocument1.DefaultPageSettings.Margins = New System.Drawing.Printing.Margins(0, 0, 0, 0)
@@ -822,7 +826,8 @@ Public Class frmLastChqPrinting
          Dim rectF1 As RectangleF = New RectangleF(StrLeft + lblRecipient.Left, StrTop + lblRecipient.Top, _width, _height)
          Dim pen As New Pen(Color.Transparent)
          e.Graphics.DrawRectangle(pen, StrLeft + lblRecipient.Left, StrTop + lblRecipient.Top, _width, _height)
-         e.Graphics.DrawString(_text, lblRecipient.Font, _brush, rectF1)
+         ' NoClip: Mono's printer graphics draw nothing of a string clipped to its rectangle.
+         e.Graphics.DrawString(_text, lblRecipient.Font, _brush, rectF1, New StringFormat(StringFormatFlags.NoClip))
 
          e.Graphics.DrawString(lblAmount.Text, lblAmount.Font, Brushes.Black, New Point(StrLeft + lblAmount.Left, StrTop + lblAmount.Top))
          e.Graphics.DrawString(lblAmountWord1.Text, lblAmountWord1.Font, Brushes.Black, New Point(StrLeft + lblAmountWord1.Left, StrTop + lblAmountWord1.Top))
