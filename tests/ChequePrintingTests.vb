@@ -133,4 +133,36 @@ Public Class ChequePrintingTests
         Assert.Contains("Please enter Payee.", msgs)
         Assert.Equal(0, Table("select * from IssuedChq_Voucher").Rows.Count)
     End Sub
+
+    ' A cheque with a payment voucher (voucher active): two lines typed into the voucher grid, GST ticked on one.
+    <Fact>
+    Public Sub ChequeWithATwoLineVoucherSavesItsLinesAndTotal()
+        Exec("update Voucher_Setup set VoucherActive=1, SaleText1='GST', Rate1=10, Active1=1")
+        Dim cv As New ChequePrinting_Voucher
+        cv.GetAccountInfo("DBS(Demo)", 1)
+        cv.Dock = DockStyle.Fill
+        host.Size = New Drawing.Size(1000, 800)
+        Run(Sub()
+                host.Controls.Add(cv)
+                host.Show()
+                cv.ChequePrinting_Load(cv, EventArgs.Empty)
+            End Sub)
+        Assert.Equal("1", cv.UCVoucherNo.TextBox.Text)
+        cv.rdoNew.IsChecked = True
+        cv.txtPayee.Text = "Eve Lim"
+        For Each line In {({"Paper", "100", "True"}), ({"Ink", "50", "False"})}
+            Dim r = cv.gvVoucher.Rows.AddNew()
+            cv.gvVoucher.CurrentRow = r
+            r.Cells(0).Value = line(0) : r.Cells(3).Value = line(1) : r.Cells(4).Value = CBool(line(2))
+            Run(Sub() Handler(cv, "gvVoucher_CellValueChanged", cv.gvVoucher, Activator.CreateInstance(GetType(Telerik.WinControls.UI.GridViewCellEventArgs), BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, New Object() {cv.gvVoucher, r.Index, 3}, Nothing)))
+        Next
+        Dim msgs = Run(Sub() cv.btnSave.PerformClick())
+        Assert.Contains(msgs, Function(m) m.Contains("saved successfully"))
+        Dim chq = Table("select c.IssuedID, c.VoucherNo, c.ChequeNumber, p.Name from IssuedChq_Voucher c join Customer_Payee p on p.ID=c.PayeeID")
+        Assert.Equal(1, chq.Rows.Count)
+        Assert.Equal({"1", "1", "Eve Lim"}, {chq.Rows(0)("VoucherNo").ToString, chq.Rows(0)("ChequeNumber").ToString, CStr(chq.Rows(0)("Name"))})
+        Dim lines = Table("select Description, Amount, Tax1 from VoucherDetail where IssuedID=" & chq.Rows(0)("IssuedID").ToString & " order by DetailID")
+        Assert.Equal({"Paper", "Ink"}, lines.Rows.Cast(Of DataRow).Select(Function(l) CStr(l("Description"))).ToArray)
+        Assert.Equal(160.0, lines.Rows.Cast(Of DataRow).Sum(Function(l) CDbl(l("Amount")) + CDbl(l("Tax1"))))
+    End Sub
 End Class
