@@ -145,7 +145,6 @@ Public Class ChequePrintingTests
         Run(Sub()
                 host.Controls.Add(cv)
                 host.Show()
-                cv.ChequePrinting_Load(cv, EventArgs.Empty)
             End Sub)
         Assert.Equal("1", cv.UCVoucherNo.TextBox.Text)
         cv.rdoNew.IsChecked = True
@@ -158,9 +157,9 @@ Public Class ChequePrintingTests
         Next
         Dim msgs = Run(Sub() cv.btnSave.PerformClick())
         Assert.Contains(msgs, Function(m) m.Contains("saved successfully"))
-        Dim chq = Table("select c.IssuedID, c.VoucherNo, c.ChequeNumber, p.Name from IssuedChq_Voucher c join Customer_Payee p on p.ID=c.PayeeID")
+        Dim chq = Table("select c.IssuedID, c.VoucherNo, c.ChequeNumber, c.Amount, p.Name from IssuedChq_Voucher c join Customer_Payee p on p.ID=c.PayeeID")
         Assert.Equal(1, chq.Rows.Count)
-        Assert.Equal({"1", "1", "Eve Lim"}, {chq.Rows(0)("VoucherNo").ToString, chq.Rows(0)("ChequeNumber").ToString, CStr(chq.Rows(0)("Name"))})
+        Assert.Equal({"1", "1", "160", "Eve Lim"}, {chq.Rows(0)("VoucherNo").ToString, chq.Rows(0)("ChequeNumber").ToString, chq.Rows(0)("Amount").ToString, CStr(chq.Rows(0)("Name"))})
         Dim lines = Table("select Description, Amount, Tax1 from VoucherDetail where IssuedID=" & chq.Rows(0)("IssuedID").ToString & " order by DetailID")
         Assert.Equal({"Paper", "Ink"}, lines.Rows.Cast(Of DataRow).Select(Function(l) CStr(l("Description"))).ToArray)
         Assert.Equal(160.0, lines.Rows.Cast(Of DataRow).Sum(Function(l) CDbl(l("Amount")) + CDbl(l("Tax1"))))

@@ -196,7 +196,7 @@ Partial Public Class ChequePrinting_Voucher
     ''' This handler has no Handles clause, so it runs only if attached with AddHandler. It reruns
     ''' the load routine on every entry.
     ''' </summary>
-    Private Sub ChequePrinting_Voucher_Enter(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Enter
+    Private Sub ChequePrinting_Voucher_Enter(ByVal sender As Object, ByVal e As EventArgs)
         ChequePrinting_Load(sender, e)
     End Sub
 

@@ -76,7 +76,7 @@ Partial Public Class ChequePrinting_Voucher
     Dim dtAmountFormat As DataTable
     Dim oBLAmountFormat As BL.clsAmountFormat
 
-    Public Sub ChequePrinting_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub ChequePrinting_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
         Try
 
