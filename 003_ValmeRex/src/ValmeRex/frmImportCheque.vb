@@ -133,7 +133,8 @@ Public Class frmImportCheque
             PrintDocument1.Print()
         End If
         ' Disposal runs on every path, including a cancelled dialog, so the form cannot be reused
-        ' after Print is clicked.
+        ' after Print is clicked. Closed first: under Mono a modal form only disposed leaves its owner disabled.
+        Me.Close()
         Me.Dispose()
     End Sub
 
@@ -150,6 +151,8 @@ Public Class frmImportCheque
 
         Dim printerMargins As RectangleF = e.PageSettings.PrintableArea
         Dim paperRect As RectangleF = CType(e.PageBounds, RectangleF)
+        ' A printer that reports no printable area (Mono's CUPS printers) prints the page inside its margins.
+        If e.PageSettings.PrintableArea.IsEmpty Then Return marginsRect
 
         ' Landscape calculations are different, 
         ' mostly because the paper is rotate clockwise 90 degrees from normal
@@ -197,6 +200,8 @@ Public Class frmImportCheque
         ' Any failure in here is swallowed, so a page may come out blank or with only the fields
         ' drawn before the error.
         Try
+            ' Mono's printer graphics count in points (1/72 in), not in the 1/100 in of the page settings.
+            If Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.ScaleTransform(0.72F, 0.72F)
             Dim x As Integer
             Dim y As Integer
             Dim b As XmlDataDocument = New XmlDataDocument
