@@ -1162,6 +1162,8 @@ Public Class frmNewChqBatchPrinting
         Dim rectMargins As RectangleF = e.MarginBounds
         Dim rectPrintable As RectangleF = e.PageSettings.PrintableArea
         Dim rectPage As RectangleF = e.PageBounds
+        ' A printer that reports no printable area (Mono's CUPS printers) prints the page inside its margins.
+        If e.PageSettings.PrintableArea.IsEmpty Then Return rectMargins
 
         If e.PageSettings.Landscape Then
             ' PrintableArea is reported in portrait terms, so its axes are swapped for landscape.
@@ -1192,6 +1194,8 @@ Public Class frmNewChqBatchPrinting
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Try
+            ' Mono's printer graphics count in points (1/72 in), not in the 1/100 in of the page settings.
+            If Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.ScaleTransform(0.72F, 0.72F)
             Dim borderPen As Pen
 
             Dim fontBrush As SolidBrush
@@ -1282,7 +1286,8 @@ Public Class frmNewChqBatchPrinting
 
             borderPen = New Pen(Color.Transparent)
             e.Graphics.DrawRectangle(borderPen, CSng(leftPosition + lblRecipient.Left), CSng(topPosition + lblRecipient.Top), S1width, S1length)
-            e.Graphics.DrawString(ss, lblRecipient.Font, fontBrush, S1dec1)
+            ' NoClip: Mono's printer graphics draw nothing of a string clipped to its rectangle.
+            e.Graphics.DrawString(ss, lblRecipient.Font, fontBrush, S1dec1, New StringFormat(StringFormatFlags.NoClip))
 
             e.Graphics.DrawString(lblAmount.Text, lblAmount.Font, Brushes.Black, New Point(leftPosition + lblAmount.Left, topPosition + lblAmount.Top))
             e.Graphics.DrawString(lblAmountWord1.Text, lblAmountWord1.Font, Brushes.Black, New Point(leftPosition + lblAmountWord1.Left, topPosition + lblAmountWord1.Top))
