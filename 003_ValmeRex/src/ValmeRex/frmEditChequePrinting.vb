@@ -8,7 +8,7 @@ Namespace ValmeRex
 ''' </summary>
 Public Class frmEditChequePrinting
     Dim AccountID, IssuedID, ChequeNumber As Integer
-    Dim Bank, Payee, Chq_Type, QuickAlign As String
+    Dim Bank, Payee, Chq_Type, QuickAlign, Orientation As String
     Dim Chq_Date As Date
     Dim Amount As Double
     Dim Chq_Left, Chq_Top As Integer
@@ -40,6 +40,7 @@ Public Class frmEditChequePrinting
                 Dim name As String = node.ChildNodes.Item(0).InnerText
                 If name = "pLayout" Then
                     pLayout.Size = New Size(CInt(node.ChildNodes.Item(3).InnerText), CInt(node.ChildNodes.Item(4).InnerText))
+                    Orientation = node.ChildNodes.Item(11).InnerText
                     QuickAlign = node.ChildNodes.Item(13).InnerText
                     Chq_Left = CInt(node.ChildNodes.Item(15).InnerText)
                     Chq_Top = CInt(node.ChildNodes.Item(16).InnerText)
@@ -74,6 +75,7 @@ Public Class frmEditChequePrinting
             End If
             PrintDocument1.PrinterSettings.PrinterName = PrinterName
             PrintDocument1.DefaultPageSettings.Margins = New Margins(0, 0, 0, 0)
+            PrintDocument1.DefaultPageSettings.Landscape = (Orientation = "L")
             PrintDocument1.Print()
             oBLIssuedCheque.UpdateChqStatus(IssuedID, "PRINTED")
         Catch ex As Exception
@@ -84,7 +86,13 @@ Public Class frmEditChequePrinting
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles PrintDocument1.PrintPage
         ' Quick-align places the cheque against the page's sides; "Manual" (or none) at the panel's place.
         Dim x As Integer = 0, y As Integer = 0
-        Dim w As Integer = e.PageBounds.Width - pLayout.Width, h As Integer = e.PageBounds.Height - pLayout.Height
+        Dim page As Size = e.PageBounds.Size
+        ' Mono's printer graphics count in points (1/72 in), and give a landscape page its portrait bounds.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then
+            e.Graphics.ScaleTransform(0.72F, 0.72F)
+            If e.PageSettings.Landscape AndAlso page.Width < page.Height Then page = New Size(page.Height, page.Width)
+        End If
+        Dim w As Integer = page.Width - pLayout.Width, h As Integer = page.Height - pLayout.Height
         If QuickAlign <> "" AndAlso QuickAlign <> "Manual" Then
             If QuickAlign.EndsWith("C") Then x = w \ 2
             If QuickAlign.EndsWith("R") Then x = w
