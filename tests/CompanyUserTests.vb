@@ -257,6 +257,16 @@ Public Class CompanyUserTests
     End Sub
 
     <Fact>
+    Public Sub EditUserAddUserButtonOpensTheAddUserTab()
+        Dim main = MainForm()
+        Dim frm = Shown(Of ValmeRex.frmUser)()
+        frm.btnAddUser.PerformClick()
+        Dim page = main.radMainForm.Pages.Cast(Of Telerik.WinControls.UI.RadPageViewPage).Single(Function(p) p.Text = "Add User")
+        Assert.IsType(Of ValmeRex.frmAddUser)(page.Controls(0))
+        main.radMainForm.Pages.Remove(page)
+    End Sub
+
+    <Fact>
     Public Sub EditUserListsTheRightsOfTheEdition()
         SoftwareType = "Lite"
         Dim frm = Shown(Of ValmeRex.frmUser)()
