@@ -46,6 +46,10 @@ Public Class FrmChequeTemplate
                     pLayout.Controls.Add(lbl)
                 End If
             Next
+            ' The buttons sit under the cheque, and the window takes the cheque's size.
+            btnPrevious.Top = pLayout.Bottom + 10 : btnNext.Top = btnPrevious.Top : btnClose.Top = btnPrevious.Top
+            btnClose.Left = pLayout.Right - btnClose.Width
+            Me.ClientSize = New Size(pLayout.Right + 12, btnClose.Bottom + 12)
         Catch ex As Exception
             MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try

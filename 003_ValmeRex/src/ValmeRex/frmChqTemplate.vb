@@ -11,6 +11,9 @@ Public Class frmChqTemplate
 
     Private Sub frmChqTemplate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
+            ' The grid's top padding keeps its header clear of the button bar; a grid that ignores
+            ' padding (the stand-in) docks below the bar instead.
+            pnlButtons.SendToBack()
             ' Load also runs on every Enter, so the table is rebuilt from scratch each time rather
             ' than appended to.
             dtBankImport.Columns.Clear()
