@@ -194,10 +194,14 @@ Public Class ReportJobTests
         f.dtpFrom.Value = day : f.dtpTo.Value = day
         f.btnGenerate.PerformClick()
         Assert.Equal(1, f.gvWithdrawal.Rows.Count)
+        ' The user's click on the row stamps the recon date (text), then the tick.
+        f.GetType().GetMethod("gvWithdrawal_CellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {f.gvWithdrawal, Nothing})
         f.gvWithdrawal.Rows(0).Cells(6).Value = True
         Dim texts = MessagesOf(Sub() f.btnUpdate.PerformClick())
         Assert.Equal({"Reconciliation Update successfully."}, texts)
-        Assert.Equal("CLEAR", CStr(New BL.clsIssuedChq_Voucher().SelectForRecon(day, day, acct).Rows(0)("ReconStatus")))
+        Dim row = New BL.clsIssuedChq_Voucher().SelectForRecon(day, day, acct).Rows(0)
+        Assert.Equal("CLEAR", CStr(row("ReconStatus")))
+        Assert.Equal(Date.Today, CDate(row("ReconDate")))
     End Sub
 
     <Fact>

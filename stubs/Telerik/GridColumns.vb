@@ -172,13 +172,23 @@ Namespace Telerik.WinControls.UI
         End Property
     End Class
 
+    ''' <summary>A date column's cell: a date given as text is kept as a Date, as the column's type is.</summary>
+    Public Class GridViewDateTimeCell
+        Inherits DataGridViewTextBoxCell
+        Protected Overrides Function SetValue(rowIndex As Integer, value As Object) As Boolean
+            Dim d As Date
+            If TypeOf value Is String AndAlso Date.TryParse(CStr(value), d) Then value = d
+            Return MyBase.SetValue(rowIndex, value)
+        End Function
+    End Class
+
     Public Class GridViewDateTimeColumn
         Inherits GridViewDataColumn
         Public Sub New()
             Me.New(Nothing)
         End Sub
         Public Sub New(fieldName As String)
-            MyBase.New(New DataGridViewTextBoxCell(), fieldName)
+            MyBase.New(New GridViewDateTimeCell(), fieldName)
             ValueType = GetType(Date)
             SortMode = DataGridViewColumnSortMode.Automatic
         End Sub

@@ -28,6 +28,15 @@ Public Class frmAddNewChqBook
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The callers make this dialog with New and never dispose it. Under Mono its finalizer would
+    ''' detach it from its owner (the main window) off the UI thread, where laying out the main
+    ''' window fails and ends the program; so it is detached here, as it closes.
+    ''' </summary>
+    Private Sub frmAddNewChqBook_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        Owner = Nothing
+    End Sub
+
     Private Sub set_EndNo()
         Dim startNo, count As Integer
         If Integer.TryParse(txtStartNo.Text, startNo) And Integer.TryParse(txtNoofCheque.Text, count) AndAlso count > 0 Then
