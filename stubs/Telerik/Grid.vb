@@ -604,8 +604,33 @@ Namespace Telerik.WinControls.UI
             If IsCurrentCellDirty AndAlso TypeOf MyBase.CurrentCell Is DataGridViewCheckBoxCell Then CommitEdit(DataGridViewDataErrorContexts.Commit)
         End Sub
 
+        ''' <summary>Mono's bound combo box cell keeps what its editor held (the picked DataRowView or its display
+        ''' text): the item's value member is kept instead, as the column's value. True when it changed.</summary>
+        Private Shared Function KeepComboValue(cell As DataGridViewCell) As Boolean
+            Dim combo = TryCast(cell, DataGridViewComboBoxCell)
+            Dim list = If(combo Is Nothing OrElse combo.ValueMember = "", Nothing, TryCast(combo.DataSource, DataTable))
+            If list Is Nothing OrElse combo.Value Is Nothing Then Return False
+            Dim picked = TryCast(combo.Value, DataRowView)?.Row
+            If picked Is Nothing AndAlso TypeOf combo.Value Is String AndAlso Not list.Rows.Cast(Of DataRow)().Any(Function(r) r(combo.ValueMember).ToString() = CStr(combo.Value)) Then
+                picked = list.Rows.Cast(Of DataRow)().FirstOrDefault(Function(r) r(combo.DisplayMember).ToString() = CStr(combo.Value))
+            End If
+            If picked Is Nothing Then Return False
+            combo.Value = picked(combo.ValueMember)
+            Return True
+        End Function
+
+        ''' <summary>A bound combo box cell shows the display member of the item its value names.</summary>
+        Private Shared Sub ShowComboText(cell As DataGridViewCell, e As DataGridViewCellFormattingEventArgs)
+            Dim combo = TryCast(cell, DataGridViewComboBoxCell)
+            Dim list = If(combo Is Nothing OrElse combo.ValueMember = "" OrElse combo.DisplayMember = "", Nothing, TryCast(combo.DataSource, DataTable))
+            If list Is Nothing OrElse combo.Value Is Nothing Then Return
+            Dim item = list.Rows.Cast(Of DataRow)().FirstOrDefault(Function(r) r(combo.ValueMember).ToString() = combo.Value.ToString())
+            If item IsNot Nothing Then e.Value = item(combo.DisplayMember).ToString() : e.FormattingApplied = True
+        End Sub
+
         ''' <summary>Values typed by the user raise CellValueChanged; every change re-evaluates the summaries.</summary>
         Protected Overrides Sub OnCellValueChanged(e As DataGridViewCellEventArgs)
+            If _userEdit AndAlso e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 AndAlso KeepComboValue(MyBase.Rows(e.RowIndex).Cells(e.ColumnIndex)) Then Return
             MyBase.OnCellValueChanged(e)
             If _userEdit AndAlso e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then
                 RaiseEvent CellValueChanged(Me, New GridViewCellEventArgs(Me, e.RowIndex, e.ColumnIndex))
@@ -627,7 +652,7 @@ Namespace Telerik.WinControls.UI
             Dim added = _userRow
             If added Is Nothing OrElse added.IsNewRow Then Return
             _userRow = Nothing
-            If added.DataGridView IsNot Me Then Return
+            If added.DataGridView IsNot Me OrElse PendsUserRow(added) Then Return
             _current = added
             Dim args As New GridViewRowCancelEventArgs()
             RaiseEvent UserAddingRow(Me, args)
@@ -646,7 +671,7 @@ Namespace Telerik.WinControls.UI
             If added Is Nothing OrElse added.IsNewRow OrElse added.DataGridView IsNot Me Then Return
             _userRow = Nothing
             Dim add = Sub()
-                          If added.DataGridView IsNot Me Then Return
+                          If added.DataGridView IsNot Me OrElse PendsUserRow(added) Then Return
                           _current = added
                           Dim args As New GridViewRowCancelEventArgs()
                           RaiseEvent UserAddingRow(Me, args)
@@ -657,6 +682,42 @@ Namespace Telerik.WinControls.UI
                           End If
                       End Sub
             If IsHandleCreated Then BeginInvoke(add) Else add()
+        End Sub
+
+        ''' <summary>In a grid of more than one editable column the user fills the new row cell by cell: the row
+        ''' is added (UserAddingRow, UserAddedRow) when the user leaves it or the grid.</summary>
+        Private _pendingRow As DataGridViewRow
+        Private Function PendsUserRow(row As DataGridViewRow) As Boolean
+            If MyBase.Columns.Cast(Of DataGridViewColumn)().Count(Function(c) c.Visible AndAlso Not c.ReadOnly) < 2 Then Return False
+            _pendingRow = row
+            Return True
+        End Function
+
+        Private Sub AddPendingRow()
+            Dim added = _pendingRow
+            _pendingRow = Nothing
+            If added Is Nothing OrElse added.DataGridView IsNot Me Then Return
+            For Each cell As DataGridViewCell In added.Cells
+                KeepComboValue(cell)
+            Next
+            _current = added
+            Dim args As New GridViewRowCancelEventArgs()
+            RaiseEvent UserAddingRow(Me, args)
+            If args.Cancel Then
+                BeginInvokeRemove(added)
+            Else
+                RaiseEvent UserAddedRow(Me, New GridViewRowEventArgs())
+            End If
+        End Sub
+
+        Protected Overrides Sub OnRowValidating(e As DataGridViewCellCancelEventArgs)
+            MyBase.OnRowValidating(e)
+            If _pendingRow IsNot Nothing AndAlso _pendingRow.Index = e.RowIndex Then AddPendingRow()
+        End Sub
+
+        Protected Overrides Sub OnLeave(e As EventArgs)
+            MyBase.OnLeave(e)
+            If _pendingRow IsNot Nothing Then AddPendingRow()
         End Sub
 
         Private Sub BeginInvokeRemove(row As DataGridViewRow)
@@ -708,6 +769,7 @@ Namespace Telerik.WinControls.UI
                     End If
                 Next
             Next
+            ShowComboText(row.Cells(e.ColumnIndex), e)
             Dim element As New GridCellElement(row.Cells(e.ColumnIndex))
             Dim args As New CellFormattingEventArgs(element)
             RaiseEvent CellFormatting(Me, args)
