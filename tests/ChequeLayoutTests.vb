@@ -11,6 +11,7 @@ Imports ValmeRex
 <Collection("Database")>
 Public Class ChequeLayoutTests
     Inherits DatabaseTest
+    Implements IDisposable
 
     Private ReadOnly tpl As String = Path.Combine(Application.StartupPath, "Cheque", "ChqTemplate")
 
@@ -41,8 +42,16 @@ Public Class ChequeLayoutTests
         End Try
     End Sub
 
+    Private Shared host As Form
+
+    ''' <summary>Closes the test's window, then drops its database copy.</summary>
+    Public Sub DisposeHost() Implements IDisposable.Dispose
+        If host IsNot Nothing Then host.Dispose() : host = Nothing
+        MyBase.Dispose()
+    End Sub
+
     Private Shared Function Aligned() As frmChequeForm
-        Dim host As New Form With {.Size = New Drawing.Size(1100, 750)}
+        host = New Form With {.Size = New Drawing.Size(1100, 750)}
         Dim f As New frmChequeForm With {.Dock = DockStyle.Fill}
         host.Controls.Add(f)
         host.Show()
