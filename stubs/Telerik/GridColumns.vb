@@ -126,13 +126,27 @@ Namespace Telerik.WinControls.UI
     End Class
 
     ''' <summary>Cells hold the ValueMember value and show the DisplayMember text of the DataSource.</summary>
+    ''' <summary>A combo box column's cell: the display text picked in its editor is parsed to the item's value
+    ''' member (Mono parses the text itself to the value's type).</summary>
+    Public Class GridViewComboBoxCell
+        Inherits DataGridViewComboBoxCell
+        Public Overrides Function ParseFormattedValue(formattedValue As Object, cellStyle As DataGridViewCellStyle, formattedValueTypeConverter As System.ComponentModel.TypeConverter, valueTypeConverter As System.ComponentModel.TypeConverter) As Object
+            Dim list = TryCast(DataSource, DataTable)
+            If list IsNot Nothing AndAlso ValueMember <> "" AndAlso DisplayMember <> "" AndAlso TypeOf formattedValue Is String Then
+                Dim item = list.Rows.Cast(Of DataRow)().FirstOrDefault(Function(r) r(DisplayMember).ToString() = CStr(formattedValue))
+                If item IsNot Nothing Then Return item(ValueMember)
+            End If
+            Return MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter)
+        End Function
+    End Class
+
     Public Class GridViewComboBoxColumn
         Inherits GridViewDataColumn
         Public Sub New()
             Me.New(Nothing)
         End Sub
         Public Sub New(fieldName As String)
-            MyBase.New(New DataGridViewComboBoxCell(), fieldName)
+            MyBase.New(New GridViewComboBoxCell(), fieldName)
         End Sub
 
         Private Sub ForEachCell(action As Action(Of DataGridViewComboBoxCell))
