@@ -31,6 +31,16 @@ Namespace Telerik.WinControls.UI
             End Set
         End Property
         Public Property TextWrap As Boolean = True
+        ''' <summary>A text in the html-like markup ("&lt;html&gt;VOUCHER NO: &lt;b&gt;...") is shown without its tags.</summary>
+        Public Overrides Property Text As String
+            Get
+                Return MyBase.Text
+            End Get
+            Set(value As String)
+                If value IsNot Nothing AndAlso value.StartsWith("<html>", StringComparison.OrdinalIgnoreCase) Then value = System.Text.RegularExpressions.Regex.Replace(value, "<[^>]*>", "")
+                MyBase.Text = value
+            End Set
+        End Property
         Public Property BorderVisible As Boolean
             Get
                 Return BorderStyle <> BorderStyle.None

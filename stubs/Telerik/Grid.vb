@@ -427,6 +427,7 @@ Namespace Telerik.WinControls.UI
         Private _endingEdit As Boolean
         Private _evaluating As Boolean
         Private _editor As RadDropDownListEditor
+        Private _eventRow As DataGridViewRow
 
         Public Sub New()
             Columns = New GridViewColumnCollection(MyBase.Columns)
@@ -476,6 +477,7 @@ Namespace Telerik.WinControls.UI
         ''' <summary>The current data row; AddNew sets it at once, the user's moves follow.</summary>
         Public Shadows Property CurrentRow As GridViewRowInfo
             Get
+                If _eventRow IsNot Nothing AndAlso _eventRow.DataGridView Is Me AndAlso Not _eventRow.IsNewRow Then Return GridViewRowInfo.[For](_eventRow)
                 If _current IsNot Nothing AndAlso _current.DataGridView IsNot Me Then _current = MyBase.CurrentRow
                 If _current Is Nothing OrElse _current.IsNewRow Then Return Nothing
                 Return GridViewRowInfo.[For](_current)
@@ -628,12 +630,25 @@ Namespace Telerik.WinControls.UI
             If item IsNot Nothing Then e.Value = item(combo.DisplayMember).ToString() : e.FormattingApplied = True
         End Sub
 
+        ''' <summary>Raises a cell event with CurrentRow held on the event's row: the row being edited, as the
+        ''' program's handlers expect, even when Mono has already moved the current cell (Tab, a click on
+        ''' another row).</summary>
+        Private Sub RaiseForRow(rowIndex As Integer, raise As Action)
+            Dim outer = _eventRow
+            _eventRow = If(rowIndex >= 0 AndAlso rowIndex < MyBase.Rows.Count, MyBase.Rows(rowIndex), Nothing)
+            Try
+                raise()
+            Finally
+                _eventRow = outer
+            End Try
+        End Sub
+
         ''' <summary>Values typed by the user raise CellValueChanged; every change re-evaluates the summaries.</summary>
         Protected Overrides Sub OnCellValueChanged(e As DataGridViewCellEventArgs)
             If _userEdit AndAlso e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 AndAlso KeepComboValue(MyBase.Rows(e.RowIndex).Cells(e.ColumnIndex)) Then Return
             MyBase.OnCellValueChanged(e)
             If _userEdit AndAlso e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then
-                RaiseEvent CellValueChanged(Me, New GridViewCellEventArgs(Me, e.RowIndex, e.ColumnIndex))
+                RaiseForRow(e.RowIndex, Sub() RaiseEvent CellValueChanged(Me, New GridViewCellEventArgs(Me, e.RowIndex, e.ColumnIndex)))
             End If
             EvaluateSummaries()
         End Sub
@@ -645,7 +660,7 @@ Namespace Telerik.WinControls.UI
             _editor = Nothing
             _endingEdit = True
             Try
-                RaiseEvent CellEndEdit(Me, New GridViewCellEventArgs(Me, e.RowIndex, e.ColumnIndex))
+                RaiseForRow(e.RowIndex, Sub() RaiseEvent CellEndEdit(Me, New GridViewCellEventArgs(Me, e.RowIndex, e.ColumnIndex)))
             Finally
                 _endingEdit = False
             End Try
