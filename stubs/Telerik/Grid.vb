@@ -606,6 +606,13 @@ Namespace Telerik.WinControls.UI
             If IsCurrentCellDirty AndAlso TypeOf MyBase.CurrentCell Is DataGridViewCheckBoxCell Then CommitEdit(DataGridViewDataErrorContexts.Commit)
         End Sub
 
+        ''' <summary>Mono never marks a clicked check box cell dirty and keeps it in edit mode until the row is
+        ''' left: the click's tick ends the edit at once, so its value change comes with the click.</summary>
+        Protected Overrides Sub OnCellContentClick(e As DataGridViewCellEventArgs)
+            MyBase.OnCellContentClick(e)
+            If IsCurrentCellInEditMode AndAlso TypeOf MyBase.CurrentCell Is DataGridViewCheckBoxCell AndAlso MyBase.CurrentCell.RowIndex = e.RowIndex Then EndEdit()
+        End Sub
+
         ''' <summary>Mono's bound combo box cell keeps what its editor held (the picked DataRowView or its display
         ''' text): the item's value member is kept instead, as the column's value. True when it changed.</summary>
         Private Shared Function KeepComboValue(cell As DataGridViewCell) As Boolean
