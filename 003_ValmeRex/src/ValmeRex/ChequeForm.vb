@@ -357,7 +357,7 @@ Partial Public Class ChequeForm
     End Sub
 
 
-    Private Sub ChequeForm_Load(sender As Object, e As EventArgs)
+    Private Sub ChequeForm_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' Any exception in Load is swallowed. The steps after the failing one are skipped and the
         ' form still opens.
         Try

@@ -235,6 +235,9 @@ Partial Public Class FrmMainForm
     ''' "Add New Bank Account". dttempCountry keeps a row per account for readOpenedTab.
     ''' </summary>
     Public Sub add_nodes()
+        ' Mono's tree selects another node as the old ones are cleared; the handler stays off while
+        ' the tree is rebuilt, so the rebuild opens no account's screen.
+        RemoveHandler tvBankAccount.SelectedNodeChanged, AddressOf tvBankAccount_SelectedNodeChanged
         Try
             tvBankAccount.Nodes.Clear()
             dttempCountry = New DataTable
@@ -282,6 +285,7 @@ Partial Public Class FrmMainForm
             tvBankAccount.ExpandAll()
         Catch ex As Exception
         End Try
+        AddHandler tvBankAccount.SelectedNodeChanged, AddressOf tvBankAccount_SelectedNodeChanged
     End Sub
 
 End Class
