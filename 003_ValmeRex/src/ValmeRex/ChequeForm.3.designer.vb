@@ -10,6 +10,7 @@ Partial Class ChequeForm
     Friend WithEvents rdoDot As Telerik.WinControls.UI.RadRadioButton
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents btnDelete As Telerik.WinControls.UI.RadButton
+    Friend WithEvents btnClose As Telerik.WinControls.UI.RadButton
     Friend WithEvents btnCancel As Telerik.WinControls.UI.RadButton
     Friend WithEvents btnSave As Telerik.WinControls.UI.RadButton
     Friend WithEvents btnPreview As Telerik.WinControls.UI.RadButton

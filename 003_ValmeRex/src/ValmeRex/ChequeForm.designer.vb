@@ -103,6 +103,7 @@ Partial Class ChequeForm
         Me.btnExport = New Telerik.WinControls.UI.RadButton()
         Me.btnImport = New Telerik.WinControls.UI.RadButton()
         Me.btnDelete = New Telerik.WinControls.UI.RadButton()
+        Me.btnClose = New Telerik.WinControls.UI.RadButton()
         Me.btnCancel = New Telerik.WinControls.UI.RadButton()
         Me.btnSave = New Telerik.WinControls.UI.RadButton()
         Me.btnPreview = New Telerik.WinControls.UI.RadButton()
@@ -1296,6 +1297,7 @@ Partial Class ChequeForm
         Me.gSelectBank.CausesValidation = False
         Me.gSelectBank.Controls.Add(Me.Panel1)
         Me.gSelectBank.Controls.Add(Me.btnDelete)
+        Me.gSelectBank.Controls.Add(Me.btnClose)
         Me.gSelectBank.Controls.Add(Me.btnCancel)
         Me.gSelectBank.Controls.Add(Me.btnSave)
         Me.gSelectBank.Controls.Add(Me.btnPreview)
@@ -1381,6 +1383,13 @@ Partial Class ChequeForm
         '
         resources.ApplyResources(Me.btnDelete, "btnDelete")
         Me.btnDelete.Name = "btnDelete"
+        '
+        'btnClose
+        '
+        Me.btnClose.Location = New System.Drawing.Point(431, 21)
+        Me.btnClose.Name = "btnClose"
+        Me.btnClose.Size = New System.Drawing.Size(60, 24)
+        Me.btnClose.Text = "Close"
         '
         '
         '
