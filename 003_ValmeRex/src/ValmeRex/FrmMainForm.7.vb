@@ -346,8 +346,10 @@ Partial Public Class FrmMainForm
                     ' Answering No leaves the application running with exitvar False.
                     If MessageBox.Show("Are you sure you want to exit from this application?", SubMain.appName, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                         ' exitvar is set before Application.Exit so it already holds True while
-                        ' the open forms are being closed.
+                        ' the open forms are being closed. Me.Close comes first because Mono's
+                        ' Application.Exit raises no FormClosed, and FormClosed writes the layout.
                         exitvar = True
+                        Me.Close()
                         Application.Exit()
                     Else
                         exitvar = False
@@ -357,6 +359,7 @@ Partial Public Class FrmMainForm
                 ' Users without the backup prompt go straight to this exit confirmation.
                 If MessageBox.Show("Are you sure you want to exit from this application?", SubMain.appName, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                     exitvar = True
+                    Me.Close()
                     Application.Exit()
                 Else
                     exitvar = False
