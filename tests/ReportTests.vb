@@ -213,4 +213,14 @@ Public Class ReportJobTests
         Dim c = Shown(Of frmACCode)()
         Assert.Contains("Office", c.ddlACCat.Items.Cast(Of Object)().Select(Function(i) c.ddlACCat.GetItemText(i)))
     End Sub
+
+    <Fact>
+    Public Sub CodeScreenListsTheFirstCategorysCodesWhenOpened()
+        Dim oBL As New BL.clsACCategory
+        oBL.DBInsert(New Modal.clsAcct_Category With {.CatName = "Office", .Description = ""})
+        Dim catID = CInt(oBL.SelectAll().Rows(0)("CatID"))
+        Call New BL.clsACCode().DBInsert(New Modal.clsAcct_Code With {.CatID = catID, .AcctCode = "OC-100", .Description = "Stationery"})
+        Dim c = Shown(Of frmACCode)()
+        Assert.Contains("OC-100", c.gvACCodes.Rows.Cast(Of Telerik.WinControls.UI.GridViewRowInfo)().Select(Function(r) CStr(r.Cells(0).Value)))
+    End Sub
 End Class

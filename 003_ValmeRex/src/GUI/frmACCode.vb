@@ -47,6 +47,9 @@ Public Class frmACCode
             colACCode.Width = gvACCodes.Width / 2
             gvACCodes.Columns.Add(colACCode)
             gvACCodes.Columns.Add(colDescription)
+            ' The category list was bound before the grid had its columns, so the first
+            ' category's codes are listed now.
+            ddlACCat_SelectedIndexChanged(ddlACCat, Nothing)
             gvACCodes.AllowEditRow = False
             ' The layout is loaded after the columns exist so the saved layout can map onto them.
             ' It runs last, so a failure here leaves the earlier setup in place.
