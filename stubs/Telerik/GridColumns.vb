@@ -132,11 +132,20 @@ Namespace Telerik.WinControls.UI
         Inherits DataGridViewComboBoxCell
         Public Overrides Function ParseFormattedValue(formattedValue As Object, cellStyle As DataGridViewCellStyle, formattedValueTypeConverter As System.ComponentModel.TypeConverter, valueTypeConverter As System.ComponentModel.TypeConverter) As Object
             Dim list = TryCast(DataSource, DataTable)
-            If list IsNot Nothing AndAlso ValueMember <> "" AndAlso DisplayMember <> "" AndAlso TypeOf formattedValue Is String Then
+            If list IsNot Nothing AndAlso DisplayMember <> "" AndAlso TypeOf formattedValue Is String Then
                 Dim item = list.Rows.Cast(Of DataRow)().FirstOrDefault(Function(r) r(DisplayMember).ToString() = CStr(formattedValue))
-                If item IsNot Nothing Then Return item(ValueMember)
+                ' Without a value member the cell holds the display text.
+                If item IsNot Nothing Then Return item(If(ValueMember <> "", ValueMember, DisplayMember))
             End If
             Return MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter)
+        End Function
+        ''' <summary>Mono's editor lists the items without a display member when there is no value member and
+        ''' hands over the picked DataRowView's type name: the picked item's display text is kept.</summary>
+        Protected Overrides Function SetValue(rowIndex As Integer, value As Object) As Boolean
+            Dim editor = If(DataGridView Is Nothing, Nothing, TryCast(DataGridView.EditingControl, ComboBox))
+            Dim picked = If(editor Is Nothing, Nothing, TryCast(editor.SelectedItem, DataRowView))
+            If picked IsNot Nothing AndAlso DisplayMember <> "" AndAlso TypeOf value Is String AndAlso CStr(value) = picked.ToString() Then value = picked(If(ValueMember <> "", ValueMember, DisplayMember))
+            Return MyBase.SetValue(rowIndex, value)
         End Function
     End Class
 
