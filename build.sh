@@ -8,8 +8,14 @@ runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.cons
 rm -f tests/results.xml
 status=0
 # One test at a time (the screens share one display and one program state); a hang fails the run.
-timeout 1800 xvfb-run -a -s "-screen 0 1400x900x24" mono "$runner" tests/bin/Debug/net48/Tests.dll \
-  -noshadow -parallel none -xml tests/results.xml || status=$?
+# Mono may time out finalizing the test domain after the last test, before the results are
+# written; the run is then made once more. A failing test writes its results and is not re-run.
+for attempt in 1 2; do
+  status=0
+  timeout 900 xvfb-run -a -s "-screen 0 1400x900x24" mono "$runner" tests/bin/Debug/net48/Tests.dll \
+    -noshadow -parallel none -xml tests/results.xml || status=$?
+  [ -f tests/results.xml ] && break
+done
 python3 - <<'PY'
 import xml.etree.ElementTree as ET
 a = ET.parse("tests/results.xml").getroot().find("assembly")
