@@ -1,3 +1,4 @@
+Imports System.IO
 Imports System.Reflection
 Imports System.Windows.Forms
 Imports Xunit
@@ -132,6 +133,28 @@ Public Class ChequePrintingTests
         Dim msgs = Run(Sub() cp.btnSave.PerformClick())
         Assert.Contains("Please enter Payee.", msgs)
         Assert.Equal(0, Table("select * from IssuedChq_Voucher").Rows.Count)
+    End Sub
+
+    ' With the bank's template the preview spans the cheque's 690x350; the Print Company Name and
+    ' Print Authorized Signatory boxes lie clear of it, and a click on each shows its label on the cheque.
+    <Fact>
+    Public Sub CompanyAndSignatoryBoxesLieClearOfThePreviewAndShowTheirLabels()
+        Dim tpl = Path.Combine(Application.StartupPath, "Cheque", "ChqTemplate", "Tpl_DBS(Demo).xml")
+        Dim copied = Not File.Exists(tpl)
+        Directory.CreateDirectory(Path.GetDirectoryName(tpl))
+        If copied Then File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Cheque", "ChqTemplate", "Tpl_DBS(Demo).xml"), tpl)
+        Try
+            Dim cp = Screen()
+            Assert.Equal(New Drawing.Size(690, 350), cp.pLayout.Size)
+            For Each chk In {cp.chkCompany, cp.chkAuthPerson}
+                Assert.False(chk.Bounds.IntersectsWith(cp.pLayout.Bounds))
+                Assert.True(cp.RadGroupBox1.ClientRectangle.Contains(chk.Bounds))
+                Handler(chk, "OnClick", EventArgs.Empty)
+            Next
+            Assert.True(cp.lblCompany.Visible And cp.lblAuthorizedPerson.Visible)
+        Finally
+            If copied Then File.Delete(tpl)
+        End Try
     End Sub
 
     ' A cheque with a payment voucher (voucher active): two lines typed into the voucher grid, GST ticked on one.
