@@ -84,6 +84,23 @@ Public Class ChequeLayoutTests
         Assert.Equal("Mary", p.pLayout.Controls("lblRecipient").Text)
     End Sub
 
+    ' Manage Cheque's reprint of a cheque of 15 Dec 2026 on a saved layout of the default date format:
+    ' the date as Cheque Printing prints it (15 12 26, no extra year boxes), Print and Close below the cheque.
+    <Fact>
+    Public Sub ReprintShowsTheDateInTheLayoutsFormatAndItsButtonsBelowTheCheque()
+        Dim f = Aligned()
+        Choose(f, "B1")
+        Answering(Sub() f.btnSave.PerformClick())
+        Dim p As New frmEditChequePrinting
+        p.get_chqinfo(1, "B1", New Date(2026, 12, 15), "Mary", "CROSS", 12.5, 1, 1)
+        p.formLoad()
+        Assert.Equal("151226", String.Concat({"lblD1", "lblD2", "lblM1", "lblM2", "lblY1", "lblY2"}.Select(Function(n) p.pLayout.Controls(n).Text)))
+        Assert.Null(p.pLayout.Controls("lblY3"))
+        For Each btn In {p.btnPrint, p.btnClose}
+            Assert.True(btn.Top > p.pLayout.Bottom AndAlso p.ClientRectangle.Contains(btn.Bounds))
+        Next
+    End Sub
+
     <Fact>
     Public Sub ResetRestoresTheDefaultLayout()
         Dim f = Aligned()

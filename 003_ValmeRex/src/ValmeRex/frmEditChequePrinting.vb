@@ -27,19 +27,38 @@ Public Class frmEditChequePrinting
             Me.Text = "Print Cheque - " & ChequeNumber
             Dim dtAccount As DataTable = New BL.clsAccount().SelectByAcctID(AccountID)
             Dim words As String = New clsAmountInWords().Get_Amount(Amount.ToString("0.00"), dtAccount.Rows(0)("MainUnit").ToString, dtAccount.Rows(0)("FractionUnit").ToString, CBool(dtAccount.Rows(0)("ShowBefore")))
-            Dim d As String = Chq_Date.ToString("ddMMyyyy")
-            Dim values As New Dictionary(Of String, String) From {{"lblRecipient", Payee}, {"lblAmount", "**" & Amount.ToString("#,##0.00")},
-                {"lblAmountWord1", words}, {"lblAmountWord2", ""}, {"lblACPay", "NOT NEGOTIABLE" & vbNewLine & "A/C PAYEE ONLY"},
-                {"lblD1", d.Substring(0, 1)}, {"lblD2", d.Substring(1, 1)}, {"lblM1", d.Substring(2, 1)}, {"lblM2", d.Substring(3, 1)},
-                {"lblY1", d.Substring(4, 1)}, {"lblY2", d.Substring(5, 1)}, {"lblY3", d.Substring(6, 1)}, {"lblY4", d.Substring(7, 1)}}
             pLayout.Controls.Clear()
             Dim doc As New XmlDocument
             doc.XmlResolver = Nothing
             doc.Load(Application.StartupPath & "\Cheque\ChqTemplate\Tpl_" & Bank & ".xml")
+            ' The date is laid out as Cheque Printing lays it out: lblD1's node holds the date format
+            ' (Format1/3 four-digit year, Format2/3 month name in M1-M3, Format4 full month and
+            ' year, any other two-digit month and year) and lblSeparator1's the separator.
+            Dim fmt As String = "", sep As String = ""
+            For Each node As XmlNode In doc.GetElementsByTagName("Control")
+                If node.ChildNodes.Item(0).InnerText = "lblD1" Then fmt = node.ChildNodes.Item(13).InnerText
+                If node.ChildNodes.Item(0).InnerText = "lblSeparator1" Then sep = node.ChildNodes.Item(14).InnerText
+            Next
+            Dim m As String = Chq_Date.ToString(If(fmt = "Format2" Or fmt = "Format3", "MMM", "MM"))
+            Dim y As String = Chq_Date.ToString(If(fmt = "Format1" Or fmt = "Format3" Or fmt = "Format4", "yyyy", "yy"))
+            Dim values As New Dictionary(Of String, String) From {{"lblRecipient", Payee}, {"lblAmount", "**" & Amount.ToString("#,##0.00")},
+                {"lblAmountWord1", words}, {"lblAmountWord2", ""}, {"lblACPay", "NOT NEGOTIABLE" & vbNewLine & "A/C PAYEE ONLY"},
+                {"lblD1", Chq_Date.ToString("dd").Substring(0, 1)}, {"lblD2", Chq_Date.ToString("dd").Substring(1, 1)}, {"lblY1", y.Substring(0, 1)}, {"lblY2", y.Substring(1, 1)}}
+            If fmt = "Format4" Then
+                values.Add("fm", Chq_Date.ToString("MMMM")) : values.Add("CS", ",")
+            Else
+                values.Add("lblM1", m.Substring(0, 1)) : values.Add("lblM2", m.Substring(1, 1))
+            End If
+            If m.Length = 3 Then values.Add("lblM3", m.Substring(2))
+            If y.Length = 4 Then values.Add("lblY3", y.Substring(2, 1)) : values.Add("lblY4", y.Substring(3, 1))
+            If sep <> "" Then values.Add("lblSeparator1", sep) : values.Add("lblSeparator2", sep)
             For Each node As XmlNode In doc.GetElementsByTagName("Control")
                 Dim name As String = node.ChildNodes.Item(0).InnerText
                 If name = "pLayout" Then
                     pLayout.Size = New Size(CInt(node.ChildNodes.Item(3).InnerText), CInt(node.ChildNodes.Item(4).InnerText))
+                    ' The buttons go below the cheque and the dialog takes its size, as the alignment preview does.
+                    btnPrint.Top = pLayout.Bottom + 12 : btnClose.Top = btnPrint.Top
+                    Me.ClientSize = New Size(Math.Max(Me.ClientSize.Width, pLayout.Right + 18), btnPrint.Bottom + 12)
                     Orientation = node.ChildNodes.Item(11).InnerText
                     QuickAlign = node.ChildNodes.Item(13).InnerText
                     Chq_Left = CInt(node.ChildNodes.Item(15).InnerText)
