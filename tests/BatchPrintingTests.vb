@@ -154,6 +154,33 @@ Public Class BatchPrintingTests
         Assert.All(bp.gvBatchChq.Rows, Sub(r) Assert.Equal("2", CStr(r.Cells(4).Value)))
     End Sub
 
+    ' Print per cheque after Ann was printed in a sequence: the dialog shows Bob, Print issues Bob
+    ' alone and shows Cy, Skip All closes; the grid says printed, printed, skipped.
+    <Fact>
+    Public Sub PerChequePrintIssuesTheShownChequeAloneAndShowsTheNextPending()
+        Dim bp = Screen()
+        Import(bp)
+        Print(bp, Sub(o)
+                      o.rdoSequence.IsChecked = True
+                      o.intFrom = 1 : o.intTo = 1
+                  End Sub)
+        Dim shown As New List(Of String)
+        Print(bp, Sub(o) o.rdoPerCheque.IsChecked = True,
+              Function(f)
+                  Dim frm = TryCast(f, frmNewChqBatchPrinting)
+                  If frm Is Nothing Then Return False
+                  shown.Add(frm.lblRecipient.Text)
+                  frm.btnPrint.PerformClick()
+                  shown.Add(frm.lblRecipient.Text)
+                  frm.btnSkipAll.PerformClick()
+                  Return True
+              End Function)
+        Assert.Equal({"Bob", "Cy"}, shown)
+        Dim dt = Table("select p.Name from IssuedChq_Voucher c join Customer_Payee p on p.ID=c.PayeeID order by c.ChequeNumber")
+        Assert.Equal({"Ann", "Bob"}, dt.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Name"))).ToArray())
+        Assert.Equal({"3", "3", "2"}, bp.gvBatchChq.Rows.Select(Function(r) CStr(r.Cells(4).Value)).ToArray())
+    End Sub
+
     <Fact>
     Public Sub SkipLeavesTheChequeUnsavedAndShowsTheNext()
         Dim dt As New DataTable

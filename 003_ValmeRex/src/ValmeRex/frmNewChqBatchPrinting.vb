@@ -1131,6 +1131,18 @@ Public Class frmNewChqBatchPrinting
                 PrintDocument1.Print()
             End If
 
+            ' Shown as a dialog (print per cheque), Print issues the shown cheque alone: the next
+            ' pending cheque is shown as Skip shows it (or the form closes), and the printed row
+            ' is marked printed.
+            If Me.Visible Then
+                Dim printedID As Integer = CurrentID
+                btnSkip_Click(btnSkip, EventArgs.Empty)
+                For Each r As DataRow In dtCheque.Rows
+                    If r(0) = printedID Then r(5) = 3
+                Next
+                Exit Sub
+            End If
+
             index1 = i
             Try
                 setup_Cheque(dtCheque.Rows(index1)(0), dtCheque.Rows(index1)(1), dtCheque.Rows(index1)(2), dtCheque.Rows(index1)(3), _
@@ -1585,9 +1597,9 @@ Public Class frmNewChqBatchPrinting
         Try
             Dim i As Integer
 
-            ' Marks every row skipped, including ones already printed.
+            ' Marks every pending row skipped; rows already printed stay printed.
             For i = 0 To dtCheque.Rows.Count - 1
-                dtCheque.Rows(i)(5) = 2
+                If dtCheque.Rows(i)(5) = 1 Then dtCheque.Rows(i)(5) = 2
             Next
 
             Me.Close()
