@@ -152,4 +152,21 @@ Public Class StartTests
         Assert.Equal("User - admin", CType(frm.Controls.Find("StatusStrip1", True)(0), StatusStrip).Items("tslblUser").Text)
         frm.Dispose()
     End Sub
+
+    <Fact>
+    Public Sub ChangedConnectionOpensTheChosenFileAtTheNextStart()
+        LicenceTests.StartLicenceServer()
+        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & strFile)
+            c.Open()
+            Call New Mono.Data.Sqlite.SqliteCommand("Update Company set CompanyName='Chosen Co' where CompID=1", c).ExecuteNonQuery()
+        End Using
+        Dim settings = CType(GetType(ValmeRex.SplashScreen2).Assembly.GetType("My.MySettings").GetProperty("Default").GetValue(Nothing), Configuration.ApplicationSettingsBase)
+        ' The connection string Change DB Connection saves for the next start.
+        settings("strconn") = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & strFile & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD"
+        Dim splash As New ValmeRex.SplashScreen2()
+        Dim doWork As MethodInfo = GetType(ValmeRex.SplashScreen2).GetMethod("BackgroundWorker1_DoWork", BindingFlags.Instance Or BindingFlags.NonPublic)
+        MessagesOf(Sub() doWork.Invoke(splash, New Object() {Nothing, Nothing}))
+        Assert.Equal("Chosen Co", Ctl(Of Label)(splash, "Label1").Text)
+        splash.Dispose()
+    End Sub
 End Class

@@ -13,21 +13,22 @@ Namespace Global.System.Data.OleDb
         ''' <summary>
         ''' The file named by Data Source: |DataDirectory| is the program folder (or the
         ''' AppDomain's DataDirectory), backslashes are folder separators and a relative path is
-        ''' taken from the program folder.
+        ''' taken from the program folder. A key given twice takes its last value, as in .NET.
         ''' </summary>
         Function DataSource(ByVal connectionString As String) As String
+            Dim strPath As String = Nothing
             For Each part As String In connectionString.Split(";"c)
                 Dim k As Integer = part.IndexOf("="c)
                 If k > 0 AndAlso part.Substring(0, k).Trim().Equals("Data Source", StringComparison.OrdinalIgnoreCase) Then
-                    Dim strPath As String = part.Substring(k + 1).Trim().Trim("'"c, """"c)
-                    Dim strBase As String = AppDomain.CurrentDomain.BaseDirectory
-                    Dim strDir As String = If(TryCast(AppDomain.CurrentDomain.GetData("DataDirectory"), String), strBase)
-                    strPath = Regex.Replace(strPath, "\|DataDirectory\|\\?", Function(m) strDir.TrimEnd("\"c, "/"c) & "\", RegexOptions.IgnoreCase)
-                    strPath = strPath.Replace("\"c, IO.Path.DirectorySeparatorChar)
-                    Return IO.Path.Combine(strBase, strPath)
+                    strPath = part.Substring(k + 1).Trim().Trim("'"c, """"c)
                 End If
             Next
-            Throw New ArgumentException("The connection string has no Data Source.")
+            If strPath Is Nothing Then Throw New ArgumentException("The connection string has no Data Source.")
+            Dim strBase As String = AppDomain.CurrentDomain.BaseDirectory
+            Dim strDir As String = If(TryCast(AppDomain.CurrentDomain.GetData("DataDirectory"), String), strBase)
+            strPath = Regex.Replace(strPath, "\|DataDirectory\|\\?", Function(m) strDir.TrimEnd("\"c, "/"c) & "\", RegexOptions.IgnoreCase)
+            strPath = strPath.Replace("\"c, IO.Path.DirectorySeparatorChar)
+            Return IO.Path.Combine(strBase, strPath)
         End Function
 
         Function IsExcel(ByVal connectionString As String) As Boolean
