@@ -1,9 +1,10 @@
 #!/usr/bin/env bash
 # Installs what a new machine needs to build, test and run ValmeRex (Debian, as root):
-# Mono, Xvfb, CUPS with a PDF printer (the printer stand-in) and SQLite (the database stand-in).
+# Mono, Xvfb, CUPS with a PDF printer (the printer stand-in), SQLite (the database stand-in) and
+# xdg-utils (xdg-open, which Mono's Process.Start hands a web address to).
 set -euo pipefail
 need=""
-for p in mono-complete xvfb xauth cups printer-driver-cups-pdf libsqlite3-0 sqlite3; do
+for p in mono-complete xvfb xauth cups printer-driver-cups-pdf libsqlite3-0 sqlite3 xdg-utils; do
   dpkg -s "$p" >/dev/null 2>&1 || need="$need $p"
 done
 if [ -n "$need" ]; then

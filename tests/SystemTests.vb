@@ -206,4 +206,16 @@ Public Class SystemTests
         End Using
         frm.Close()
     End Sub
+
+    <Fact>
+    Public Sub LikeUsOnFacebookLeavesTheProgramRunning()
+        Dim main As New ValmeRex.FrmMainForm()
+        main.language = "en-US"
+        main.Show()
+        ' Under Mono no browser is started: the link fails quietly.
+        main.LikeInFBToolStripMenuItem.PerformClick()
+        Application.DoEvents()
+        Assert.True(main.Visible)
+        main.Dispose()
+    End Sub
 End Class

@@ -244,7 +244,11 @@ Partial Public Class FrmMainForm
         End Try
     End Sub
     Private Sub LikeInFBToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Process.Start("http://www.facebook.com/plugins/like.php?href=https%3A%2F%2Fwww.facebook.com%2Fexamplevendorpage++&send=false&layout=button_count&width=450&show_faces=false&action=like&colorscheme=light&font&height=21")
+        Try
+            Process.Start("http://www.facebook.com/plugins/like.php?href=https%3A%2F%2Fwww.facebook.com%2Fexamplevendorpage++&send=false&layout=button_count&width=450&show_faces=false&action=like&colorscheme=light&font&height=21")
+        Catch ex As Exception
+
+        End Try
     End Sub
     Private Sub PrintLastChequeToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
