@@ -273,4 +273,21 @@ Public Class CompanyUserTests
         Assert.Equal(25, frm.tvUserRight.Nodes.Count)
         Assert.False(frm.gUserType.Visible)
     End Sub
+
+    <Fact>
+    Public Sub VoucherReceiptMenuFollowsTheUsersOwnRight()
+        Dim setting As New ValmeRex.SoftwareSetting
+        For Each edition In {"Lite", "Enterprise"}
+            SoftwareType = edition
+            setting.Lite_Rights("admin", 1)
+            Assert.True(MainForm.VoucherReceiptToolStripMenuItem.Enabled)
+        Next
+        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & strFile)
+            c.Open()
+            Call New Mono.Data.Sqlite.SqliteCommand("Update User_Rights set Config_Voucher_Receipt=0 where UserName='admin'", c).ExecuteNonQuery()
+        End Using
+        setting.Lite_Rights("admin", 1)
+        Assert.False(MainForm.VoucherReceiptToolStripMenuItem.Enabled)
+        setting.Enable_All()
+    End Sub
 End Class

@@ -98,14 +98,15 @@ Public Class SoftwareSetting
 
     ''' <summary>
     ''' Disables each item whose right is missing from the edition's list or is not granted in the
-    ''' User_Rights row of LoginName. With no rights row only the edition decides.
+    ''' User_Rights row of LoginName. With no rights row only the edition decides; no edition lists
+    ''' Config_Voucher_Receipt, so only the user's row decides that one.
     ''' </summary>
     Public Sub Lite_Rights(ByVal LoginName As String, ByVal CompID As Integer)
         Try
             Dim dtEdition As DataTable = objRights.add_Nodes()
             Dim dtUser As DataTable = oBLUserRights.SelectbyUserID(LoginName)
             For Each right As KeyValuePair(Of String, Object()) In rightItems()
-                Dim allowed As Boolean = hasRight(dtEdition, right.Key)
+                Dim allowed As Boolean = hasRight(dtEdition, right.Key) OrElse right.Key = "Config_Voucher_Receipt"
                 If allowed AndAlso dtUser IsNot Nothing AndAlso dtUser.Rows.Count > 0 AndAlso dtUser.Columns.Contains(right.Key) Then
                     Dim value As Object = dtUser.Rows(0).Item(right.Key)
                     allowed = Not IsDBNull(value) AndAlso CBool(value)
