@@ -23,15 +23,18 @@ Public Class ChequePrintingTests
         MyBase.Dispose()
     End Sub
 
-    ' Runs action; each message box is closed and its text returned.
-    Private Shared Function Run(action As Action) As List(Of String)
+    ' Runs action; each message box is closed and its text returned, a modal dialog handed once to dialog.
+    Private Shared Function Run(action As Action, Optional dialog As Action(Of Form) = Nothing) As List(Of String)
         Dim texts As New List(Of String)
+        Dim done As New HashSet(Of Form)
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                    If f.GetType().Name = "MessageBoxForm" Then
                                        texts.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
                                        f.Close()
+                                   ElseIf f.Modal AndAlso dialog IsNot Nothing AndAlso done.Add(f) Then
+                                       dialog(f)
                                    End If
                                Next
                            End Sub
@@ -163,5 +166,32 @@ Public Class ChequePrintingTests
         Dim lines = Table("select Description, Amount, Tax1 from VoucherDetail where IssuedID=" & chq.Rows(0)("IssuedID").ToString & " order by DetailID")
         Assert.Equal({"Paper", "Ink"}, lines.Rows.Cast(Of DataRow).Select(Function(l) CStr(l("Description"))).ToArray)
         Assert.Equal(160.0, lines.Rows.Cast(Of DataRow).Sum(Function(l) CDbl(l("Amount")) + CDbl(l("Tax1"))))
+    End Sub
+
+    ' Voucher Item: the picker lists the company's saved items; the ticked one comes into the voucher grid.
+    <Fact>
+    Public Sub VoucherItemPicksASavedItemIntoTheVoucher()
+        Exec("update Voucher_Setup set VoucherActive=1")
+        Exec("insert into Voucher_Items (ItemCompID, Item, ACCat, ACCode, Amount) values (1, 'Rent', 0, 0, 800), (1, 'Phone', 0, 0, 45.5), (2, 'Other Co item', 0, 0, 1)")
+        Dim cv As New ChequePrinting_Voucher
+        cv.GetAccountInfo("DBS(Demo)", 1)
+        cv.Dock = DockStyle.Fill
+        host.Size = New Drawing.Size(1000, 800)
+        Run(Sub()
+                host.Controls.Add(cv)
+                host.Show()
+            End Sub)
+        Dim listed As String() = Nothing
+        Run(Sub() cv.btnVItem.PerformClick(),
+            Sub(f)
+                Dim picker = CType(f, FrmVoucherItem)
+                listed = picker.gvItem.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("colItem").Value)).ToArray()
+                picker.gvItem.Rows(1).Cells("colPick").Value = True
+                picker.btnOK.PerformClick()
+            End Sub)
+        Assert.Equal({"Rent", "Phone"}, listed)
+        Assert.Equal(1, cv.gvVoucher.Rows.Count)
+        Assert.Equal("Phone", CStr(cv.gvVoucher.Rows(0).Cells(0).Value))
+        Assert.Equal(45.5, CDbl(cv.gvVoucher.Rows(0).Cells(3).Value))
     End Sub
 End Class

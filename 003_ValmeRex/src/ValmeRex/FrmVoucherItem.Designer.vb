@@ -19,6 +19,7 @@ Partial Class FrmVoucherItem
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.gvItem = New System.Windows.Forms.DataGridView()
+        Me.colPick = New System.Windows.Forms.DataGridViewCheckBoxColumn()
         Me.colItem = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colACCat = New System.Windows.Forms.DataGridViewComboBoxColumn()
         Me.colACCode = New System.Windows.Forms.DataGridViewComboBoxColumn()
@@ -33,9 +34,16 @@ Partial Class FrmVoucherItem
         'gvItem
         '
         Me.gvItem.AutoGenerateColumns = False
-        Me.gvItem.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colItem, Me.colACCat, Me.colACCode, Me.colAmount})
+        Me.gvItem.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colPick, Me.colItem, Me.colACCat, Me.colACCode, Me.colAmount})
         Me.gvItem.Dock = System.Windows.Forms.DockStyle.Fill
         Me.gvItem.Name = "gvItem"
+        '
+        'colPick
+        '
+        Me.colPick.DataPropertyName = "Pick"
+        Me.colPick.HeaderText = ""
+        Me.colPick.Name = "colPick"
+        Me.colPick.Width = 30
         '
         'colItem
         '
@@ -102,6 +110,7 @@ Partial Class FrmVoucherItem
     End Sub
 
     Friend WithEvents gvItem As System.Windows.Forms.DataGridView
+    Friend WithEvents colPick As System.Windows.Forms.DataGridViewCheckBoxColumn
     Friend WithEvents colItem As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colACCat As System.Windows.Forms.DataGridViewComboBoxColumn
     Friend WithEvents colACCode As System.Windows.Forms.DataGridViewComboBoxColumn
