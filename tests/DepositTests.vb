@@ -235,4 +235,20 @@ Public Class DepositJobTests
         Assert.Equal({"Data has been updated successfully."}, MessagesOf(Sub() frm.btnOK.PerformClick()))
         Assert.True(CBool(Table("Select RenewDepositRpt from Company where CompID=1").Rows(0)(0)))
     End Sub
+
+    <Fact>
+    Public Sub DepositDetailsShowTheirTitleAndHeadersWithTheShippedLayout()
+        ' The screen reads its grid layout beside the program, as the program ships it.
+        Dim strLayout As String = Path.Combine(Application.StartupPath, "GridLayout", "DepositDetail.xml")
+        Dim copied As Boolean = Not File.Exists(strLayout)
+        Directory.CreateDirectory(Path.GetDirectoryName(strLayout))
+        If copied Then File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "GridLayout", "DepositDetail.xml"), strLayout)
+        Try
+            Dim frm = Shown(Of ValmeRex.frmDepositDetail)()
+            Assert.Same(frm.PictureBox1, frm.lblHeader1.Parent)
+            Assert.Equal("Bank", frm.gvDeposit.Columns(0).HeaderText)
+        Finally
+            If copied Then File.Delete(strLayout)
+        End Try
+    End Sub
 End Class
