@@ -191,4 +191,14 @@ Public Class PayeeFormTests
             If copied Then File.Delete(strIcon)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub AddCustomerRefusesANameWithAQuoteTwice()
+        Dim frm = Host(New ValmeRex.frmAddCustomer)
+        frm.txtCustName.Text = "Kit O'Dare"
+        Assert.Equal({"Customer information has been saved successfully."}, MessagesOf(Sub() frm.btnAdd.PerformClick()))
+        frm.txtCustName.Text = "Kit O'Dare"
+        Assert.Equal({"Customer Name already exist.Please enter different name."}, MessagesOf(Sub() frm.btnAdd.PerformClick()))
+        Assert.Equal({"Kit O'Dare"}, Rows("Customer").Select(Function(r) CStr(r("Name"))).ToArray())
+    End Sub
 End Class

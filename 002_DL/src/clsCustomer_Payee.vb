@@ -10,8 +10,9 @@ Public Class clsCustomer_Payee
         Return clsCommand.GetTable("Select * from Customer_Payee where Type=? and CompID=?", Type, CompID)
     End Function
 
+    ''' <summary>Name may come with each ' doubled, as for SQL text (Add Customer).</summary>
     Public Function SelectByNameComp(ByVal Type As String, ByVal Name As String, ByVal CompID As Integer) As DataTable
-        Return clsCommand.GetTable("Select * from Customer_Payee where Type=? and Name=? and CompID=?", Type, Name, CompID)
+        Return clsCommand.GetTable("Select * from Customer_Payee where Type=? and Name=? and CompID=?", Type, clsCommand.Plain(Name), CompID)
     End Function
 
     Public Sub DBInsert(ByVal obj As Modal.clsCustomer_Payee)
