@@ -42,6 +42,25 @@ Public Class ChequeLayoutTests
         End Try
     End Sub
 
+    ''' <summary>Runs action, answering its file dialog (Mono's) with file.</summary>
+    Private Shared Sub Picking(file As String, action As Action)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                   If f.GetType().Name = "DialogForm" AndAlso f.Visible Then
+                                       f.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+                                       f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Dispose()
+        End Try
+    End Sub
+
     Private Shared host As Form
 
     ''' <summary>Closes the test's window, then drops its database copy.</summary>
@@ -119,5 +138,25 @@ Public Class ChequeLayoutTests
         Choose(f, "B1")
         Answering(Sub() f.btnSave.PerformClick())
         Assert.Equal(1, New BL.clsChq_LRTB().SelectByBankCode("B1").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub ChequeScanIsSavedAndReopened()
+        ' the build makes the scan folder beside the program, as it makes Cheque\ChqTemplate
+        Assert.True(Directory.Exists(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "003_ValmeRex", "src", "bin", "Debug", "Cheque", "ChequeLogo")))
+        Dim scan As String = Path.Combine(Path.GetTempPath(), "scan_" & Guid.NewGuid().ToString("N") & ".jpg")
+        Using bmp As New Drawing.Bitmap(200, 100)
+            bmp.Save(scan, Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        Dim f = Aligned()
+        Choose(f, "B1")
+        Picking(scan, Sub() f.btnSelectImage.PerformClick())
+        Answering(Sub() f.btnSave.PerformClick())
+        File.Delete(scan)
+        Answering(Sub()
+                      f.ddlBank.SelectedIndex = If(f.ddlBank.FindStringExact("B1") = 0, 1, 0)   ' another bank, then B1 again
+                      f.ddlBank.SelectedIndex = f.ddlBank.FindStringExact("B1")
+                  End Sub)
+        Assert.NotNull(f.pLayout.BackgroundImage)
     End Sub
 End Class

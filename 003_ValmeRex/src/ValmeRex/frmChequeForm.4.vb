@@ -528,8 +528,8 @@ Partial Public Class frmChequeForm
                                 ' The image goes to its own text file under the application
                                 ' folder, not under filepath. The template keeps only the bare
                                 ' file name, through strimg on the next line. Any exception in
-                                ' this block, including a missing ChequeLogo folder, is caught and
-                                ' ignored, and the template save carries on.
+                                ' this block is caught and ignored, and the template save carries
+                                ' on.
                                 Dim filename As String = Application.StartupPath & "\Cheque\ChequeLogo\Cheque_" & ddlBank.Text & ".txt"
                                 strimg = "Cheque_" & ddlBank.Text & ".txt"
                                 Dim bmpResized As Image
