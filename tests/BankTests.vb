@@ -140,6 +140,27 @@ Public Class BankTests
         Assert.Equal("POSB(Demo)", Table("Select BankCode from Account where AccountID=1").Rows(0)(0))
     End Sub
 
+    <Fact>
+    Public Sub BankAddedInTheBankScreenGetsTheWizardsDefaultTemplate()
+        Dim strTemplate As String = Path.Combine(Application.StartupPath, "Cheque", "ChqTemplate", "Tpl_OCBC(Demo).xml")
+        Directory.CreateDirectory(Path.GetDirectoryName(strTemplate))
+        File.Delete(strTemplate)
+        Dim b As New FrmAddEditBank With {.Status = "Save", .CountryCode = 702}
+        b.Show()
+        b.txtBankCode.Text = "OCBC" : b.txtBankName.Text = "OCBC Bank"
+        Run(Sub() b.btnAdd.PerformClick())
+        Dim a As New ValmeRex.frmAddEditAccount With {.AccountID = 0, .BankCode = "OCBC(Demo)", .CountryCode = 702}
+        a.Show()
+        a.txtAcctNumber.Text = "555-7" : a.txtStartChqNo.Text = "1" : a.txtEndChqNo.Text = "50"
+        Run(Sub() a.btnAdd.PerformClick())
+        ' the Cheque Alignment tab opens its layout; the voucher's "not created" offer reads its default date
+        Dim f = Shown(Of ValmeRex.frmChequeForm)()
+        Assert.Empty(Run(Sub() f.ddlBank.SelectedIndex = f.ddlBank.FindStringExact("OCBC(Demo)")))
+        Assert.True(f.pLayout.Visible)
+        Assert.Equal("01/01/2011", Xml.Linq.XDocument.Load(strTemplate).Descendants("DateUpdated").First().Value)
+        File.Delete(strTemplate)
+    End Sub
+
     <Theory>
     <InlineData("", "Any Bank", "Please enter Bank Code.")>
     <InlineData("DBS", "Dup", "Bank Code already exist in database.")>

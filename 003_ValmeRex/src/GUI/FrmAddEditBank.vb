@@ -65,6 +65,8 @@ Public Class FrmAddEditBank
                         ' Only a newly inserted bank gets a default layout. Updating a bank leaves
                         ' its existing layout rows alone.
                         save_alignment()
+                        ' Its default template is written as the new company wizard writes its bank's.
+                        frmWizardFormUC.save_alignment(BankCode)
                     End If
                 ElseIf Status = "Update" Then
                     oBLBank.DBUpdate(oBank)

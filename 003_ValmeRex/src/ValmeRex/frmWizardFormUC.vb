@@ -40,7 +40,7 @@ Public Class frmWizardFormUC
     Private tmpBank As New DataTable
     Private tmpUser As New DataTable
     ''' <summary>
-    ''' This field is shared with save_alignment, which names the template file from it.
+    ''' This field is handed to save_alignment, which names the template file from it.
     ''' </summary>
     Private bankcode As String
     Private amtformatcode As Integer
@@ -398,7 +398,7 @@ Public Class frmWizardFormUC
                     oBLBank.DBInsert(objBank)
                     ' This must follow the assignment of bankcode above, because the template file
                     ' is named from that field.
-                    save_alignment()
+                    save_alignment(bankcode)
                 End If
 
                 'insert bank account information
@@ -507,7 +507,7 @@ Public Class frmWizardFormUC
     ''' XmlWriter.Create replaces an existing file of that name. Any failure, such as a missing
     ''' folder, is swallowed here so the wizard still finishes.
     ''' </summary>
-    Private Sub save_alignment()
+    Friend Shared Sub save_alignment(ByVal bankcode As String)
         'Control's Name and Node's Name must be same
         Try
             Dim fullpath As String
