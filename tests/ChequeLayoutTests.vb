@@ -1,5 +1,6 @@
 Imports System.IO
 Imports System.Reflection
+Imports System.Xml.Linq
 Imports System.Windows.Forms
 Imports Xunit
 Imports GUI
@@ -158,5 +159,22 @@ Public Class ChequeLayoutTests
                       f.ddlBank.SelectedIndex = f.ddlBank.FindStringExact("B1")
                   End Sub)
         Assert.NotNull(f.pLayout.BackgroundImage)
+    End Sub
+
+    ' The alignment dialog that Cheque Printing with voucher opens (ChequeForm).
+    <Fact>
+    Public Sub AlignmentDialogHasTheTabsTextsAndPlacesAndKeepsTheCrossingLine()
+        Choose(Aligned(), "B1")
+        Dim d As New ChequeForm
+        d.From_Cheque_Printing("B1")
+        Answering(Sub() d.Show())
+        Assert.Equal({"Select", "Clear", "Font", "WIDTH:", "HEIGHT:", ""}, {d.btnSelectImage.Text, d.RadButton1.Text, d.RadDropDownButton1.Text, d.RadLabel4.Text, d.RadLabel3.Text, d.btnNewTop.Text})
+        ' the date formats lie inside their group, clear of the star check boxes
+        Assert.True(d.groupbox2.ClientRectangle.Contains(d.rdoDateFormat4.Bounds))
+        Assert.False(d.groupbox2.Bounds.IntersectsWith(d.chkstarPayee.Bounds))
+        Answering(Sub() d.btnSave.PerformClick())
+        d.Dispose()
+        Dim line = XDocument.Load(Path.Combine(tpl, "Tpl_B1.xml")).Descendants("Control").First(Function(c) c.Element("ControlName").Value = "lblLine")
+        Assert.Equal({"37", "3"}, {line.Element("Width").Value, line.Element("Height").Value})
     End Sub
 End Class
