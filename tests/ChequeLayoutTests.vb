@@ -1,5 +1,6 @@
 Imports System.IO
 Imports System.Reflection
+Imports System.Xml.Linq
 Imports System.Windows.Forms
 Imports Xunit
 Imports GUI
@@ -31,6 +32,25 @@ Public Class ChequeLayoutTests
                                        ' Mono's box answers with the button pressed: click Yes, else close it
                                        Dim yes = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")
                                        If yes IsNot Nothing Then yes.PerformClick() Else f.Close()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>Runs action, answering its file dialog (Mono's) with file.</summary>
+    Private Shared Sub Picking(file As String, action As Action)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                   If f.GetType().Name = "DialogForm" AndAlso f.Visible Then
+                                       f.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+                                       f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
                                    End If
                                Next
                            End Sub
@@ -136,5 +156,42 @@ Public Class ChequeLayoutTests
         Choose(f, "B1")
         Answering(Sub() f.btnSave.PerformClick())
         Assert.Equal(1, New BL.clsChq_LRTB().SelectByBankCode("B1").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub ChequeScanIsSavedAndReopened()
+        ' the build makes the scan folder beside the program, as it makes Cheque\ChqTemplate
+        Assert.True(Directory.Exists(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "003_ValmeRex", "src", "bin", "Debug", "Cheque", "ChequeLogo")))
+        Dim scan As String = Path.Combine(Path.GetTempPath(), "scan_" & Guid.NewGuid().ToString("N") & ".jpg")
+        Using bmp As New Drawing.Bitmap(200, 100)
+            bmp.Save(scan, Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        Dim f = Aligned()
+        Choose(f, "B1")
+        Picking(scan, Sub() f.btnSelectImage.PerformClick())
+        Answering(Sub() f.btnSave.PerformClick())
+        File.Delete(scan)
+        Answering(Sub()
+                      f.ddlBank.SelectedIndex = If(f.ddlBank.FindStringExact("B1") = 0, 1, 0)   ' another bank, then B1 again
+                      f.ddlBank.SelectedIndex = f.ddlBank.FindStringExact("B1")
+                  End Sub)
+        Assert.NotNull(f.pLayout.BackgroundImage)
+    End Sub
+
+    ' The alignment dialog that Cheque Printing with voucher opens (ChequeForm).
+    <Fact>
+    Public Sub AlignmentDialogHasTheTabsTextsAndPlacesAndKeepsTheCrossingLine()
+        Choose(Aligned(), "B1")
+        Dim d As New ChequeForm
+        d.From_Cheque_Printing("B1")
+        Answering(Sub() d.Show())
+        Assert.Equal({"Select", "Clear", "Font", "WIDTH:", "HEIGHT:", ""}, {d.btnSelectImage.Text, d.RadButton1.Text, d.RadDropDownButton1.Text, d.RadLabel4.Text, d.RadLabel3.Text, d.btnNewTop.Text})
+        ' the date formats lie inside their group, clear of the star check boxes
+        Assert.True(d.groupbox2.ClientRectangle.Contains(d.rdoDateFormat4.Bounds))
+        Assert.False(d.groupbox2.Bounds.IntersectsWith(d.chkstarPayee.Bounds))
+        Answering(Sub() d.btnSave.PerformClick())
+        d.Dispose()
+        Dim line = XDocument.Load(Path.Combine(tpl, "Tpl_B1.xml")).Descendants("Control").First(Function(c) c.Element("ControlName").Value = "lblLine")
+        Assert.Equal({"37", "3"}, {line.Element("Width").Value, line.Element("Height").Value})
     End Sub
 End Class
