@@ -134,6 +134,39 @@ Public Class ChequePrintingTests
         Assert.Equal(0, Table("select * from IssuedChq_Voucher").Rows.Count)
     End Sub
 
+    ' A voucher line of the Trial over 999 is refused once, however often the screen repaints, and can be corrected.
+    <Fact>
+    Public Sub TrialVoucherLineOver999IsRefusedOnceAndCanBeCorrected()
+        Exec("update Voucher_Setup set VoucherActive=1")
+        Dim cv As New ChequePrinting_Voucher
+        cv.GetAccountInfo("DBS(Demo)", 1)
+        cv.Dock = DockStyle.Fill
+        host.Size = New Drawing.Size(1000, 800)
+        Run(Sub()
+                host.Controls.Add(cv)
+                host.Show()
+            End Sub)
+        Dim grid As DataGridView = cv.gvVoucher
+        Dim typeAmount = Sub(text As String)
+                             grid.Focus()
+                             grid.CurrentCell = grid.Rows(0).Cells(3)
+                             grid.BeginEdit(True)
+                             grid.EditingControl.Text = text
+                             grid.NotifyCurrentCellDirty(True)
+                             grid.EndEdit()
+                             For i = 1 To 10
+                                 grid.Invalidate()
+                                 Application.DoEvents()
+                                 Threading.Thread.Sleep(30)
+                             Next
+                         End Sub
+        Assert.Empty(Run(Sub() typeAmount("500")))
+        Assert.Equal({"30 days Trial Expire. Maximum Amount that can be print limited to 999."}, Run(Sub() typeAmount("1234.5")))
+        Assert.Equal("0.00", cv.lblAmount.Text)
+        Assert.Empty(Run(Sub() typeAmount("500")))
+        Assert.Equal("500.00", cv.lblAmount.Text)
+    End Sub
+
     ' A cheque with a payment voucher (voucher active): two lines typed into the voucher grid, GST ticked on one.
     <Fact>
     Public Sub ChequeWithATwoLineVoucherSavesItsLinesAndTotal()
@@ -155,6 +188,7 @@ Public Class ChequePrintingTests
             r.Cells(0).Value = line(0) : r.Cells(3).Value = line(1) : r.Cells(4).Value = CBool(line(2))
             Run(Sub() Handler(cv, "gvVoucher_CellValueChanged", cv.gvVoucher, Activator.CreateInstance(GetType(Telerik.WinControls.UI.GridViewCellEventArgs), BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, New Object() {cv.gvVoucher, r.Index, 3}, Nothing)))
         Next
+        Application.DoEvents()   ' the summary row shows the lines' total
         Dim msgs = Run(Sub() cv.btnSave.PerformClick())
         Assert.Contains(msgs, Function(m) m.Contains("saved successfully"))
         Dim chq = Table("select c.IssuedID, c.VoucherNo, c.ChequeNumber, c.Amount, p.Name from IssuedChq_Voucher c join Customer_Payee p on p.ID=c.PayeeID")

@@ -129,11 +129,11 @@ Public Class DepositJobTests
         Dim frm = Shown(Of ValmeRex.frmDepositDetail)()
         Assert.Equal({"There is no data to save."}, MessagesOf(Sub() frm.btnSave.PerformClick()))
         Dim grid As DataGridView = frm.gvDeposit
-        ' The row is filled cell by cell: it is checked when the user leaves it.
-        Assert.Empty(MessagesOf(Sub() TypeInto(grid, grid.Rows.Count - 1, 3, "Sale")))
-        Assert.Equal({"Field(s) can not be Null/Invalid.."}, MessagesOf(Sub() frm.btnSave.Focus()))
+        ' The row is checked as the user moves on from it; a Save click after it does its own job.
+        Assert.Equal({"Field(s) can not be Null/Invalid.."}, MessagesOf(Sub() TypeInto(grid, grid.Rows.Count - 1, 3, "Sale")))
         Application.DoEvents()
         Assert.Equal(0, frm.gvDeposit.Rows.Count)
+        Assert.Equal({"There is no data to save."}, MessagesOf(Sub() frm.btnSave.PerformClick()))
     End Sub
 
     <Fact>

@@ -79,6 +79,22 @@ Public Class PayeeFormTests
     End Sub
 
     <Fact>
+    Public Sub AddPayeeStoresNoCountryUntilOneIsPickedAndThenTheFirstOne()
+        Dim frm = Host(New ValmeRex.frmAddPayee)
+        Assert.Equal("SELECT .....", frm.ddlCountry.Text)
+        Assert.Equal(-1, frm.ddlCountry.SelectedIndex)
+        frm.txtName.Text = "Alpha Ltd"
+        MessagesOf(Sub() frm.btnAdd.PerformClick())
+        Assert.Equal("", Rows("Payee").Single()("Country"))
+        Dim first = frm.ddlCountry.GetItemText(frm.ddlCountry.Items(0))
+        frm.ddlCountry.SelectedIndex = 0
+        Assert.Equal(first, frm.ddlCountry.Text)
+        frm.txtName.Text = "Beta Ltd"
+        MessagesOf(Sub() frm.btnAdd.PerformClick())
+        Assert.Equal(first, Rows("Payee").Single(Function(r) r("Name").ToString = "Beta Ltd")("Country"))
+    End Sub
+
+    <Fact>
     Public Sub AddPayeeRefusesAnEmptyNameAndABadEmailAndSharesWithCompany0()
         Dim frm = Host(New ValmeRex.frmAddPayee)
         Assert.Equal({"Please enter Payee name."}, MessagesOf(Sub() frm.btnAdd.PerformClick()))

@@ -205,6 +205,17 @@ Public Class ReportJobTests
     End Sub
 
     <Fact>
+    Public Sub ReconciliationShowsAClearedChequeTickedAndKeepsItClear()
+        Cheque(72, day, day, 10, "CLEAR")
+        Dim f = Shown(Of frmBankRecon)()
+        f.dtpFrom.Value = day : f.dtpTo.Value = day
+        f.btnGenerate.PerformClick()
+        Assert.Equal(True, f.gvWithdrawal.Rows(0).Cells(6).Value)
+        Assert.Equal({"Reconciliation Update successfully."}, MessagesOf(Sub() f.btnUpdate.PerformClick()))
+        Assert.Equal("CLEAR", CStr(New BL.clsIssuedChq_Voucher().SelectForRecon(day, day, acct).Rows(0)("ReconStatus")))
+    End Sub
+
+    <Fact>
     Public Sub CategoryAndCodeScreensListTheCategories()
         Dim oBL As New BL.clsACCategory
         oBL.DBInsert(New Modal.clsAcct_Category With {.CatName = "Office", .Description = ""})
@@ -222,5 +233,39 @@ Public Class ReportJobTests
         Call New BL.clsACCode().DBInsert(New Modal.clsAcct_Code With {.CatID = catID, .AcctCode = "OC-100", .Description = "Stationery"})
         Dim c = Shown(Of frmACCode)()
         Assert.Contains("OC-100", c.gvACCodes.Rows.Cast(Of Telerik.WinControls.UI.GridViewRowInfo)().Select(Function(r) CStr(r.Cells(0).Value)))
+    End Sub
+
+    ''' <summary>Types text into the grid's current cell, as the user does, leaving the edit open.</summary>
+    Private Shared Sub Type(grid As DataGridView, text As String)
+        grid.BeginEdit(True)
+        grid.EditingControl.Text = text
+        grid.NotifyCurrentCellDirty(True)
+    End Sub
+
+    ''' <summary>Presses a key (Tab, Enter) in the grid as the user does.</summary>
+    Private Shared Sub Press(grid As DataGridView, key As Keys)
+        GetType(DataGridView).GetMethod("ProcessDataGridViewKey", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, {New KeyEventArgs(key)})
+        Application.DoEvents()
+    End Sub
+
+    <Fact>
+    Public Sub CodesTypedIntoTheNewRowAreEachStoredWithTheirDescriptions()
+        Dim oBL As New BL.clsACCategory
+        oBL.DBInsert(New Modal.clsAcct_Category With {.CatName = "Office", .Description = ""})
+        oBL.DBInsert(New Modal.clsAcct_Category With {.CatName = "Travel", .Description = ""})
+        Dim c = Shown(Of frmACCode)()
+        Dim grid As DataGridView = c.gvACCodes
+        grid.Focus()
+        Dim texts = MessagesOf(Sub()
+                                   For Each line In {({"OS-102", "Stationery"}), ({"OS-103", "Toner"})}
+                                       grid.CurrentCell = grid.Rows(grid.Rows.Count - 1).Cells(0)   ' a click on the new row
+                                       Type(grid, line(0)) : Press(grid, Keys.Tab)
+                                       Type(grid, line(1)) : Press(grid, Keys.Enter)
+                                   Next
+                                   c.ddlACCat.SelectedIndex = 1
+                               End Sub)
+        Assert.Equal({"Account code is saved successfully saved in database.", "Account code is saved successfully saved in database."}, texts)
+        Dim codes = New BL.clsACCode().SelectAll().Rows.Cast(Of DataRow)().Select(Function(r) r("AcctCode").ToString & " " & r("Description").ToString)
+        Assert.Equal({"OS-102 Stationery", "OS-103 Toner"}, codes.OrderBy(Function(x) x).ToArray())
     End Sub
 End Class

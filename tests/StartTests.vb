@@ -152,4 +152,24 @@ Public Class StartTests
         Assert.Equal("User - admin", CType(frm.Controls.Find("StatusStrip1", True)(0), StatusStrip).Items("tslblUser").Text)
         frm.Dispose()
     End Sub
+
+    <Fact>
+    Public Sub ATabClosedFromTheStripIsOpenedAnewWithFreshData()
+        SetGlobal("CompID", 1) : SetGlobal("LoginName", "admin") : SetGlobal("App_Language", "en-US")
+        Dim frm As New ValmeRex.FrmMainForm()
+        frm.language = "en-US"
+        frm.Show()
+        MessagesOf(Sub() frm.ManageACCategoriesToolStripMenuItem.PerformClick())
+        Dim first = frm.radMainForm.SelectedPage.Controls(0)
+        Call New BL.clsACCategory().DBInsert(New Modal.clsAcct_Category With {.CatName = "Office", .Description = ""})
+        ' The user clicks the close button at the right end of the screen's tab.
+        Dim tab = frm.radMainForm.GetTabRect(0)
+        GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm.radMainForm, {New MouseEventArgs(MouseButtons.Left, 1, tab.Right - 10, tab.Top + tab.Height \ 2, 0)})
+        Assert.Empty(frm.radMainForm.Pages)
+        MessagesOf(Sub() frm.ManageACCategoriesToolStripMenuItem.PerformClick())
+        Dim again = CType(frm.radMainForm.SelectedPage.Controls(0), GUI.frmACCategory)
+        Assert.NotSame(first, again)
+        Assert.Equal({"Office"}, again.gvACCategory.Rows.Select(Function(r) CStr(r.Cells(0).Value)).ToArray())
+        frm.Dispose()
+    End Sub
 End Class

@@ -1,5 +1,6 @@
-' Stands in for Telerik UI for WinForms: the page view (over TabControl), the split panels and the tree
-' view (over TreeView, with per-node check boxes shown through the tree's check boxes).
+' Stands in for Telerik UI for WinForms: the page view (over TabControl, its tabs closable from the
+' strip), the split panels and the tree view (over TreeView, with per-node check boxes shown through
+' the tree's check boxes).
 Imports System.ComponentModel
 Imports Telerik.WinControls.Enumerations
 
@@ -34,12 +35,63 @@ Namespace Telerik.WinControls.UI
         Inherits CancelEventArgs
     End Class
 
+    ''' <summary>The strip of tabs of a page view: with ShowItemCloseButton each tab shows a close button (x)
+    ''' that removes its page, as the user closes a page from the strip.</summary>
+    Public Class RadPageViewStripElement
+        Inherits RadElement
+        Private ReadOnly _owner As RadPageView
+        Friend Sub New(owner As RadPageView)
+            _owner = owner
+        End Sub
+        Public Property ShowItemCloseButton As Boolean
+            Get
+                Return _owner.DrawMode = TabDrawMode.OwnerDrawFixed
+            End Get
+            Set(value As Boolean)
+                _owner.DrawMode = If(value, TabDrawMode.OwnerDrawFixed, TabDrawMode.Normal)
+                _owner.Padding = New Point(If(value, 16, 6), 3)
+            End Set
+        End Property
+    End Class
+
     Public Class RadPageView
         Inherits TabControl
         Implements ISupportInitialize
         Public ReadOnly Property Pages As RadPageViewPageCollection
+        Public ReadOnly Property RootElement As New RootRadElement()
         Public Sub New()
             Pages = New RadPageViewPageCollection(Me)
+            RootElement.Children.Add(New RadPageViewStripElement(Me))
+        End Sub
+        Public Function GetChildAt(index As Integer) As RadElement
+            Return RootElement.GetChildAt(index)
+        End Function
+
+        ''' <summary>A tab's close button: a small square at its right end.</summary>
+        Private Function CloseButtonBounds(index As Integer) As Rectangle
+            Dim tab = GetTabRect(index)
+            Return New Rectangle(tab.Right - 16, tab.Top + (tab.Height - 12) \ 2, 12, 12)
+        End Function
+
+        Protected Overrides Sub OnDrawItem(e As DrawItemEventArgs)
+            MyBase.OnDrawItem(e)
+            Dim tab = GetTabRect(e.Index)
+            TextRenderer.DrawText(e.Graphics, TabPages(e.Index).Text, Font, New Rectangle(tab.X + 4, tab.Y, tab.Width - 20, tab.Height), ForeColor, TextFormatFlags.VerticalCenter)
+            Dim box = CloseButtonBounds(e.Index)
+            e.Graphics.DrawLine(SystemPens.ControlText, box.Left + 3, box.Top + 3, box.Right - 3, box.Bottom - 3)
+            e.Graphics.DrawLine(SystemPens.ControlText, box.Left + 3, box.Bottom - 3, box.Right - 3, box.Top + 3)
+        End Sub
+
+        ''' <summary>A click on a tab's close button removes its page; a screen opened again gets a new page.</summary>
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            MyBase.OnMouseDown(e)
+            If DrawMode <> TabDrawMode.OwnerDrawFixed OrElse e.Button <> MouseButtons.Left Then Return
+            For i = 0 To TabCount - 1
+                If CloseButtonBounds(i).Contains(e.Location) Then
+                    TabPages.RemoveAt(i)
+                    Return
+                End If
+            Next
         End Sub
 
         Public Event SelectedPageChanged As EventHandler

@@ -361,14 +361,45 @@ Namespace Telerik.WinControls.UI
 
         Public Shadows Event SelectedIndexChanged(sender As Object, e As Data.PositionChangedEventArgs)
 
+        ''' <summary>A pick-only list draws its items itself, so that with no item selected it shows its text.</summary>
         Public Shadows Property DropDownStyle As RadDropDownStyle
             Get
                 Return If(MyBase.DropDownStyle = ComboBoxStyle.DropDownList, RadDropDownStyle.DropDownList, RadDropDownStyle.DropDown)
             End Get
             Set(value As RadDropDownStyle)
                 MyBase.DropDownStyle = If(value = RadDropDownStyle.DropDownList, ComboBoxStyle.DropDownList, ComboBoxStyle.DropDown)
+                DrawMode = If(value = RadDropDownStyle.DropDownList, DrawMode.OwnerDrawFixed, DrawMode.Normal)
             End Set
         End Property
+
+        ''' <summary>A text that names no item (a placeholder such as "SELECT .....") is shown as it is with no
+        ''' item selected (SelectedIndex -1, without a SelectedIndexChanged), in both styles, so that picking any
+        ''' item selects it.</summary>
+        Public Overrides Property Text As String
+            Get
+                If SelectedIndex < 0 AndAlso MyBase.DropDownStyle = ComboBoxStyle.DropDownList Then Return If(_text, "")
+                Return MyBase.Text
+            End Get
+            Set(value As String)
+                If FindStringExact(value) < 0 Then
+                    _text = value
+                    _settingText = True
+                    SelectedIndex = -1
+                    _settingText = False
+                    Invalidate()
+                End If
+                MyBase.Text = value
+            End Set
+        End Property
+        Private _text As String
+        Private _settingText As Boolean
+
+        Protected Overrides Sub OnDrawItem(e As DrawItemEventArgs)
+            e.DrawBackground()
+            TextRenderer.DrawText(e.Graphics, If(e.Index < 0, Text, GetItemText(Items(e.Index))), e.Font, e.Bounds, e.ForeColor, TextFormatFlags.VerticalCenter)
+            e.DrawFocusRectangle()
+            MyBase.OnDrawItem(e)
+        End Sub
 
         ''' <summary>The selected item, or Nothing when none is selected.</summary>
         Public Shadows ReadOnly Property SelectedItem As RadListDataItem
@@ -380,7 +411,7 @@ Namespace Telerik.WinControls.UI
 
         Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
             MyBase.OnSelectedIndexChanged(e)
-            RaiseEvent SelectedIndexChanged(Me, New Data.PositionChangedEventArgs())
+            If Not _settingText Then RaiseEvent SelectedIndexChanged(Me, New Data.PositionChangedEventArgs())
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit

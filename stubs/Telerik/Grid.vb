@@ -1,6 +1,6 @@
 ' Stands in for Telerik UI for WinForms: RadGridView over DataGridView. Rows and cells are reached
 ' through row/cell info objects; Rows.AddNew() makes the new row current at once (even before the
-' grid is shown); summary rows are evaluated into GroupSummaryEvaluate whenever values change; the
+' grid is shown); summary rows are evaluated into GroupSummaryEvaluate once after values change; the
 ' cell/row events carry the argument types the program's handlers declare.
 Imports System.ComponentModel
 Imports System.Xml
@@ -94,12 +94,22 @@ Namespace Telerik.WinControls.UI
         Friend Sub New(cell As DataGridViewCell)
             _cell = cell
         End Sub
+
+        Private Shared ReadOnly HeldValue As Reflection.FieldInfo = GetType(DataGridViewCell).GetField("valuex", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        ''' <summary>A cell's value. Mono reads the cells of the new row as empty until it commits the row, though
+        ''' each keeps the value the user or the program put in: that value is read, as the new row shows it.</summary>
+        Friend Shared Function ValueOf(cell As DataGridViewCell) As Object
+            If cell.OwningRow IsNot Nothing AndAlso cell.OwningRow.IsNewRow Then Return HeldValue.GetValue(cell)
+            Return cell.Value
+        End Function
+
+        ''' <summary>Setting the value the cell already holds changes nothing (no repaint, no summary).</summary>
         Public Property Value As Object
             Get
-                Return _cell.Value
+                Return ValueOf(_cell)
             End Get
             Set(value As Object)
-                _cell.Value = value
+                If Not Equals(ValueOf(_cell), value) Then _cell.Value = value
             End Set
         End Property
         Public Property [ReadOnly] As Boolean
@@ -136,7 +146,7 @@ Namespace Telerik.WinControls.UI
         End Property
         Public Property Value As Object
             Get
-                Return Cell.Value
+                Return GridViewCellInfo.ValueOf(Cell)
             End Get
             Set(value As Object)
                 Cell.Value = value
@@ -162,7 +172,7 @@ Namespace Telerik.WinControls.UI
             Dim baseGrid As DataGridView = grid
             If rowIndex >= 0 AndAlso rowIndex < baseGrid.Rows.Count Then Row = GridViewRowInfo.[For](baseGrid.Rows(rowIndex))
             If columnIndex >= 0 AndAlso columnIndex < baseGrid.Columns.Count Then Column = TryCast(baseGrid.Columns(columnIndex), GridViewDataColumn)
-            If Row IsNot Nothing AndAlso Column IsNot Nothing Then Value = baseGrid.Rows(rowIndex).Cells(columnIndex).Value
+            If Row IsNot Nothing AndAlso Column IsNot Nothing Then Value = GridViewCellInfo.ValueOf(baseGrid.Rows(rowIndex).Cells(columnIndex))
             Me.ColumnIndex = columnIndex
         End Sub
         Public ReadOnly Property Row As GridViewRowInfo
@@ -423,9 +433,9 @@ Namespace Telerik.WinControls.UI
         Inherits DataGridView
         Private _current As DataGridViewRow
         Private _userEdit As Boolean
-        Private _userRow As DataGridViewRow
         Private _endingEdit As Boolean
         Private _evaluating As Boolean
+        Private _evaluationDue As Boolean
         Private _editor As RadDropDownListEditor
         Private _eventRow As DataGridViewRow
 
@@ -459,14 +469,8 @@ Namespace Telerik.WinControls.UI
         Public Event CurrentRowChanged(sender As Object, e As CurrentRowChangedEventArgs)
         Public Event GroupSummaryEvaluate(sender As Object, e As GroupSummaryEvaluationEventArgs)
 
-        Public Property AllowEditRow As Boolean
-            Get
-                Return Not [ReadOnly]
-            End Get
-            Set(value As Boolean)
-                [ReadOnly] = Not value
-            End Set
-        End Property
+        ''' <summary>False locks the rows already added; the new row stays open to the user's input.</summary>
+        Public Property AllowEditRow As Boolean = True
 
         Public Shadows ReadOnly Property RowCount As Integer
             Get
@@ -474,12 +478,13 @@ Namespace Telerik.WinControls.UI
             End Get
         End Property
 
-        ''' <summary>The current data row; AddNew sets it at once, the user's moves follow.</summary>
+        ''' <summary>The current data row; AddNew sets it at once, the user's moves follow; the new row the user
+        ''' types into is the current row while it is edited.</summary>
         Public Shadows Property CurrentRow As GridViewRowInfo
             Get
-                If _eventRow IsNot Nothing AndAlso _eventRow.DataGridView Is Me AndAlso Not _eventRow.IsNewRow Then Return GridViewRowInfo.[For](_eventRow)
+                If _eventRow IsNot Nothing AndAlso _eventRow.DataGridView Is Me Then Return GridViewRowInfo.[For](_eventRow)
                 If _current IsNot Nothing AndAlso _current.DataGridView IsNot Me Then _current = MyBase.CurrentRow
-                If _current Is Nothing OrElse _current.IsNewRow Then Return Nothing
+                If _current Is Nothing OrElse (_current.IsNewRow AndAlso _current IsNot _userRow) Then Return Nothing
                 Return GridViewRowInfo.[For](_current)
             End Get
             Set(value As GridViewRowInfo)
@@ -523,8 +528,17 @@ Namespace Telerik.WinControls.UI
             End Get
         End Property
 
+        ''' <summary>A change of the grid's values has the summaries evaluated once, when the code that changed them
+        ''' is done (as the summary row is laid out anew): GroupSummaryEvaluate is raised with each summary's sum.</summary>
         Friend Sub EvaluateSummaries()
-            If _evaluating OrElse SummaryRowsBottom.Count = 0 Then Return
+            If SummaryRowsBottom.Count = 0 OrElse _evaluationDue Then Return
+            _evaluationDue = IsHandleCreated
+            If _evaluationDue Then BeginInvoke(New MethodInvoker(AddressOf RaiseSummaries)) Else RaiseSummaries()
+        End Sub
+
+        Private Sub RaiseSummaries()
+            _evaluationDue = False
+            If _evaluating Then Return
             _evaluating = True
             Try
                 For Each summaryRow In SummaryRowsBottom
@@ -579,6 +593,7 @@ Namespace Telerik.WinControls.UI
         Protected Overrides Sub OnCurrentCellChanged(e As EventArgs)
             MyBase.OnCurrentCellChanged(e)
             Dim row = MyBase.CurrentRow
+            If _userRow IsNot Nothing AndAlso row IsNot _userRow Then BeginInvokeAddUserRow()
             If row Is _current Then Return
             _current = row
             RaiseEvent CurrentRowChanged(Me, New CurrentRowChangedEventArgs())
@@ -586,11 +601,13 @@ Namespace Telerik.WinControls.UI
 
         Protected Overrides Sub OnCellBeginEdit(e As DataGridViewCellCancelEventArgs)
             MyBase.OnCellBeginEdit(e)
+            Dim row = MyBase.Rows(e.RowIndex)
+            If Not AllowEditRow AndAlso Not row.IsNewRow AndAlso row IsNot _userRow Then e.Cancel = True
+            If row.IsNewRow AndAlso Not e.Cancel Then _userRow = row
             Dim args As New GridViewCellCancelEventArgs(Me, e.RowIndex, e.ColumnIndex)
-            RaiseEvent CellBeginEdit(Me, args)
+            If Not e.Cancel Then RaiseForRow(e.RowIndex, Sub() RaiseEvent CellBeginEdit(Me, args))
             e.Cancel = e.Cancel OrElse args.Cancel
             _userEdit = Not e.Cancel
-            If _userEdit AndAlso MyBase.Rows(e.RowIndex).IsNewRow Then _userRow = MyBase.Rows(e.RowIndex)
         End Sub
 
         Protected Overrides Sub OnEditingControlShowing(e As DataGridViewEditingControlShowingEventArgs)
@@ -660,7 +677,6 @@ Namespace Telerik.WinControls.UI
             EvaluateSummaries()
         End Sub
 
-        ''' <summary>A row the user typed into the empty new row is added when its first edit ends.</summary>
         Protected Overrides Sub OnCellEndEdit(e As DataGridViewCellEventArgs)
             MyBase.OnCellEndEdit(e)
             _userEdit = False
@@ -671,54 +687,33 @@ Namespace Telerik.WinControls.UI
             Finally
                 _endingEdit = False
             End Try
-            Dim added = _userRow
-            If added Is Nothing OrElse added.IsNewRow Then Return
-            _userRow = Nothing
-            If added.DataGridView IsNot Me OrElse PendsUserRow(added) Then Return
-            _current = added
-            Dim args As New GridViewRowCancelEventArgs()
-            RaiseEvent UserAddingRow(Me, args)
-            If args.Cancel Then
-                BeginInvokeRemove(added)
-            Else
-                RaiseEvent UserAddedRow(Me, New GridViewRowEventArgs())
-            End If
         End Sub
 
-        ''' <summary>Mono commits the user's new row only after CellEndEdit, inside EndEdit (then raises its own
-        ''' UserAddedRow): the row is added once that EndEdit is over.</summary>
+        ''' <summary>The row the user types into the empty new row. Mono commits it only after CellEndEdit, inside
+        ''' EndEdit (then raises its own UserAddedRow); it is added (UserAddingRow, UserAddedRow) when the user
+        ''' moves on from it: Enter, Tab out of its last cell, a click on another row, or leaving the grid. A
+        ''' grid of one editable column adds it as its edit ends.</summary>
+        Private _userRow As DataGridViewRow
+
         Protected Overrides Sub OnUserAddedRow(e As DataGridViewRowEventArgs)
             MyBase.OnUserAddedRow(e)
-            Dim added = _userRow
-            If added Is Nothing OrElse added.IsNewRow OrElse added.DataGridView IsNot Me Then Return
-            _userRow = Nothing
+            If _userRow IsNot Nothing Then BeginInvokeAddUserRow()
+        End Sub
+
+        ''' <summary>Adds the user's row once Mono's moves within the key or click are over, if the user has left it.</summary>
+        Private Sub BeginInvokeAddUserRow()
             Dim add = Sub()
-                          If added.DataGridView IsNot Me OrElse PendsUserRow(added) Then Return
-                          _current = added
-                          Dim args As New GridViewRowCancelEventArgs()
-                          RaiseEvent UserAddingRow(Me, args)
-                          If args.Cancel Then
-                              BeginInvokeRemove(added)
-                          Else
-                              RaiseEvent UserAddedRow(Me, New GridViewRowEventArgs())
-                          End If
+                          If _userRow Is Nothing OrElse (MyBase.CurrentRow Is _userRow AndAlso MyBase.Columns.Cast(Of DataGridViewColumn)().Count(Function(c) c.Visible AndAlso Not c.ReadOnly) > 1) Then Return
+                          AddUserRow()
                       End Sub
             If IsHandleCreated Then BeginInvoke(add) Else add()
         End Sub
 
-        ''' <summary>In a grid of more than one editable column the user fills the new row cell by cell: the row
-        ''' is added (UserAddingRow, UserAddedRow) when the user leaves it or the grid.</summary>
-        Private _pendingRow As DataGridViewRow
-        Private Function PendsUserRow(row As DataGridViewRow) As Boolean
-            If MyBase.Columns.Cast(Of DataGridViewColumn)().Count(Function(c) c.Visible AndAlso Not c.ReadOnly) < 2 Then Return False
-            _pendingRow = row
-            Return True
-        End Function
-
-        Private Sub AddPendingRow()
-            Dim added = _pendingRow
-            _pendingRow = Nothing
-            If added Is Nothing OrElse added.DataGridView IsNot Me Then Return
+        Private Sub AddUserRow()
+            Dim added = _userRow
+            If added Is Nothing OrElse added.IsNewRow Then Return
+            _userRow = Nothing
+            If added.DataGridView IsNot Me Then Return
             For Each cell As DataGridViewCell In added.Cells
                 KeepComboValue(cell)
             Next
@@ -732,14 +727,9 @@ Namespace Telerik.WinControls.UI
             End If
         End Sub
 
-        Protected Overrides Sub OnRowValidating(e As DataGridViewCellCancelEventArgs)
-            MyBase.OnRowValidating(e)
-            If _pendingRow IsNot Nothing AndAlso _pendingRow.Index = e.RowIndex Then AddPendingRow()
-        End Sub
-
         Protected Overrides Sub OnLeave(e As EventArgs)
             MyBase.OnLeave(e)
-            If _pendingRow IsNot Nothing Then AddPendingRow()
+            AddUserRow()
         End Sub
 
         Private Sub BeginInvokeRemove(row As DataGridViewRow)

@@ -115,13 +115,22 @@ Namespace Telerik.WinControls.UI
         End Sub
     End Class
 
+    ''' <summary>A check box column's cell holds a Boolean: a number set into it (1, 0) is kept as True or False.</summary>
+    Public Class GridViewCheckBoxCell
+        Inherits DataGridViewCheckBoxCell
+        Protected Overrides Function SetValue(rowIndex As Integer, value As Object) As Boolean
+            If value IsNot Nothing AndAlso Not TypeOf value Is Boolean AndAlso IsNumeric(value) Then value = CBool(value)
+            Return MyBase.SetValue(rowIndex, value)
+        End Function
+    End Class
+
     Public Class GridViewCheckBoxColumn
         Inherits GridViewDataColumn
         Public Sub New()
             Me.New(Nothing)
         End Sub
         Public Sub New(fieldName As String)
-            MyBase.New(New DataGridViewCheckBoxCell(), fieldName)
+            MyBase.New(New GridViewCheckBoxCell(), fieldName)
         End Sub
     End Class
 

@@ -1213,6 +1213,7 @@ Partial Class FrmMainForm
         '
         Me.radMainForm.Dock = System.Windows.Forms.DockStyle.Fill
         Me.radMainForm.Name = "radMainForm"
+        CType(Me.radMainForm.GetChildAt(0), Telerik.WinControls.UI.RadPageViewStripElement).ShowItemCloseButton = True
         '
         'pic1
         '
