@@ -188,7 +188,6 @@ Public Class ChequePrintingTests
             r.Cells(0).Value = line(0) : r.Cells(3).Value = line(1) : r.Cells(4).Value = CBool(line(2))
             Run(Sub() Handler(cv, "gvVoucher_CellValueChanged", cv.gvVoucher, Activator.CreateInstance(GetType(Telerik.WinControls.UI.GridViewCellEventArgs), BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, New Object() {cv.gvVoucher, r.Index, 3}, Nothing)))
         Next
-        Application.DoEvents()   ' the summary row shows the lines' total
         Dim msgs = Run(Sub() cv.btnSave.PerformClick())
         Assert.Contains(msgs, Function(m) m.Contains("saved successfully"))
         Dim chq = Table("select c.IssuedID, c.VoucherNo, c.ChequeNumber, c.Amount, p.Name from IssuedChq_Voucher c join Customer_Payee p on p.ID=c.PayeeID")

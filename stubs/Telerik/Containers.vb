@@ -82,16 +82,17 @@ Namespace Telerik.WinControls.UI
             e.Graphics.DrawLine(SystemPens.ControlText, box.Left + 3, box.Bottom - 3, box.Right - 3, box.Top + 3)
         End Sub
 
-        ''' <summary>A click on a tab's close button removes its page; a screen opened again gets a new page.</summary>
+        ''' <summary>A click on a tab's close button closes its page, screen and all (a closed selected page hands the
+        ''' selection to its neighbour); a screen opened again gets a new page.</summary>
         Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
-            MyBase.OnMouseDown(e)
-            If DrawMode <> TabDrawMode.OwnerDrawFixed OrElse e.Button <> MouseButtons.Left Then Return
             For i = 0 To TabCount - 1
-                If CloseButtonBounds(i).Contains(e.Location) Then
-                    TabPages.RemoveAt(i)
+                If DrawMode = TabDrawMode.OwnerDrawFixed AndAlso e.Button = MouseButtons.Left AndAlso CloseButtonBounds(i).Contains(e.Location) Then
+                    If i = SelectedIndex AndAlso TabCount > 1 Then SelectedIndex = If(i + 1 < TabCount, i + 1, i - 1)
+                    TabPages(i).Dispose()
                     Return
                 End If
             Next
+            MyBase.OnMouseDown(e)
         End Sub
 
         Public Event SelectedPageChanged As EventHandler

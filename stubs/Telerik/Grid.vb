@@ -1,6 +1,6 @@
 ' Stands in for Telerik UI for WinForms: RadGridView over DataGridView. Rows and cells are reached
 ' through row/cell info objects; Rows.AddNew() makes the new row current at once (even before the
-' grid is shown); summary rows are evaluated into GroupSummaryEvaluate once after values change; the
+' grid is shown); summary rows are evaluated into GroupSummaryEvaluate once per change of values; the
 ' cell/row events carry the argument types the program's handlers declare.
 Imports System.ComponentModel
 Imports System.Xml
@@ -435,7 +435,7 @@ Namespace Telerik.WinControls.UI
         Private _userEdit As Boolean
         Private _endingEdit As Boolean
         Private _evaluating As Boolean
-        Private _evaluationDue As Boolean
+        Private _changing As Integer
         Private _editor As RadDropDownListEditor
         Private _eventRow As DataGridViewRow
 
@@ -528,17 +528,10 @@ Namespace Telerik.WinControls.UI
             End Get
         End Property
 
-        ''' <summary>A change of the grid's values has the summaries evaluated once, when the code that changed them
-        ''' is done (as the summary row is laid out anew): GroupSummaryEvaluate is raised with each summary's sum.</summary>
+        ''' <summary>Raises GroupSummaryEvaluate with each summary's sum: once for a change of the grid's values, after
+        ''' the program's CellValueChanged has made its own changes to the row.</summary>
         Friend Sub EvaluateSummaries()
-            If SummaryRowsBottom.Count = 0 OrElse _evaluationDue Then Return
-            _evaluationDue = IsHandleCreated
-            If _evaluationDue Then BeginInvoke(New MethodInvoker(AddressOf RaiseSummaries)) Else RaiseSummaries()
-        End Sub
-
-        Private Sub RaiseSummaries()
-            _evaluationDue = False
-            If _evaluating Then Return
+            If _evaluating OrElse _changing > 0 OrElse SummaryRowsBottom.Count = 0 Then Return
             _evaluating = True
             Try
                 For Each summaryRow In SummaryRowsBottom
@@ -670,10 +663,15 @@ Namespace Telerik.WinControls.UI
         ''' <summary>Values typed by the user raise CellValueChanged; every change re-evaluates the summaries.</summary>
         Protected Overrides Sub OnCellValueChanged(e As DataGridViewCellEventArgs)
             If _userEdit AndAlso e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 AndAlso KeepComboValue(MyBase.Rows(e.RowIndex).Cells(e.ColumnIndex)) Then Return
-            MyBase.OnCellValueChanged(e)
-            If _userEdit AndAlso e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then
-                RaiseForRow(e.RowIndex, Sub() RaiseEvent CellValueChanged(Me, New GridViewCellEventArgs(Me, e.RowIndex, e.ColumnIndex)))
-            End If
+            _changing += 1
+            Try
+                MyBase.OnCellValueChanged(e)
+                If _userEdit AndAlso e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then
+                    RaiseForRow(e.RowIndex, Sub() RaiseEvent CellValueChanged(Me, New GridViewCellEventArgs(Me, e.RowIndex, e.ColumnIndex)))
+                End If
+            Finally
+                _changing -= 1
+            End Try
             EvaluateSummaries()
         End Sub
 
@@ -724,6 +722,7 @@ Namespace Telerik.WinControls.UI
                 BeginInvokeRemove(added)
             Else
                 RaiseEvent UserAddedRow(Me, New GridViewRowEventArgs())
+                EvaluateSummaries()
             End If
         End Sub
 
