@@ -3,16 +3,19 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 dotnet build ValmeRex.sln -nologo -clp:ErrorsOnly
-export MONO_IOMAP=all
+# MONO_NO_UNLOAD: the test domain is not unloaded after the last test. Unloading finalizes every
+# form the tests left in any order, and a dialog finalized after its owner's font fails under Mono,
+# which then times out and ends the runner before the results are written.
+export MONO_IOMAP=all MONO_NO_UNLOAD=1
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
 rm -f tests/results.xml
 status=0
 # One test at a time (the screens share one display and one program state); a hang fails the run.
-# Mono may time out finalizing the test domain after the last test, before the results are
-# written; the run is then made once more. A failing test writes its results and is not re-run.
+# A run that Mono ends before the results are written (a crash in its GDI+ library) is made once
+# more. A failing test writes its results and is not re-run.
 for attempt in 1 2; do
   status=0
-  timeout 900 xvfb-run -a -s "-screen 0 1400x900x24" mono "$runner" tests/bin/Debug/net48/Tests.dll \
+  timeout 300 xvfb-run -a -s "-screen 0 1400x900x24" mono "$runner" tests/bin/Debug/net48/Tests.dll \
     -noshadow -parallel none -xml tests/results.xml || status=$?
   [ -f tests/results.xml ] && break
 done
