@@ -86,6 +86,10 @@ Namespace Telerik.WinControls.UI
         Public Property TextWrap As Boolean
         Public Property AllowShowFocusCues As Boolean
         Public Property ThemeName As String
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            ButtonText.Draw(Me, e)
+        End Sub
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
@@ -420,6 +424,16 @@ Namespace Telerik.WinControls.UI
         End Sub
     End Class
 
+    ''' <summary>
+    ''' A Telerik button shows its text however low it is; Mono's Button draws none in a button lower
+    ''' than its font's height + 9 (the alignment dialog's 20-pixel buttons), so the text is drawn here.
+    ''' </summary>
+    Friend Module ButtonText
+        Sub Draw(btn As ButtonBase, e As PaintEventArgs)
+            If btn.ClientSize.Height < btn.Font.Height + 9 Then TextRenderer.DrawText(e.Graphics, btn.Text, btn.Font, btn.ClientRectangle, If(btn.Enabled, btn.ForeColor, SystemColors.GrayText), TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter Or TextFormatFlags.SingleLine)
+        End Sub
+    End Module
+
     ''' <summary>A menu entry of a RadDropDownButton.</summary>
     Public Class RadMenuItem
         Inherits RadButtonItem
@@ -449,6 +463,10 @@ Namespace Telerik.WinControls.UI
                 End If
             Next
             menu.Show(Me, New Point(0, Height))
+        End Sub
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            ButtonText.Draw(Me, e)
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
