@@ -17,3 +17,5 @@ if [ -n "${DISPLAY:-}" ]; then
 else
   xvfb-run -a mono 003_ValmeRex/src/bin/Debug/ValmeRex.exe "$@"
 fi
+# A restart of the program (Change DB Connection) runs on as a new process: the server stays until it ends.
+while pgrep -f "bin/Debug/ValmeRex.exe" >/dev/null; do sleep 1; done
