@@ -23,8 +23,9 @@ Public Class ChequeLayoutTests
         NewAccount(1, "111")
     End Sub
 
-    ''' <summary>Runs action, answering Yes to each message box it shows.</summary>
-    Private Shared Sub Answering(action As Action)
+    ''' <summary>Runs action, answering Yes to each message box it shows, and its file dialog (Mono's)
+    ''' with file where one is given.</summary>
+    Private Shared Sub Answering(action As Action, Optional file As String = Nothing)
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
@@ -32,23 +33,7 @@ Public Class ChequeLayoutTests
                                        ' Mono's box answers with the button pressed: click Yes, else close it
                                        Dim yes = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")
                                        If yes IsNot Nothing Then yes.PerformClick() Else f.Close()
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            action()
-        Finally
-            t.Dispose()
-        End Try
-    End Sub
-
-    ''' <summary>Runs action, answering its file dialog (Mono's) with file.</summary>
-    Private Shared Sub Picking(file As String, action As Action)
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                   If f.GetType().Name = "DialogForm" AndAlso f.Visible Then
+                                   ElseIf file IsNot Nothing AndAlso f.GetType().Name = "DialogForm" AndAlso f.Visible Then
                                        f.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
                                        f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
                                    End If
@@ -168,7 +153,7 @@ Public Class ChequeLayoutTests
         End Using
         Dim f = Aligned()
         Choose(f, "B1")
-        Picking(scan, Sub() f.btnSelectImage.PerformClick())
+        Answering(Sub() f.btnSelectImage.PerformClick(), scan)
         Answering(Sub() f.btnSave.PerformClick())
         File.Delete(scan)
         Answering(Sub()

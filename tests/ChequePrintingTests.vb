@@ -85,6 +85,19 @@ Public Class ChequePrintingTests
         Return cp
     End Function
 
+    ''' <summary>Cheque Printing Voucher for the demo account, loaded in the shown host.</summary>
+    Private Function VoucherScreen() As ChequePrinting_Voucher
+        Dim cv As New ChequePrinting_Voucher
+        cv.GetAccountInfo("DBS(Demo)", 1)
+        cv.Dock = DockStyle.Fill
+        host.Size = New Drawing.Size(1000, 800)
+        Run(Sub()
+                host.Controls.Add(cv)
+                host.Show()
+            End Sub)
+        Return cv
+    End Function
+
     Private Shared Function Fill(cp As ChequePrinting, payee As String, amount As String) As List(Of String)
         cp.rdoNew.IsChecked = True
         cp.txtPayee.Text = payee
@@ -164,14 +177,7 @@ Public Class ChequePrintingTests
     <Fact>
     Public Sub TrialVoucherLineOver999IsRefusedOnceAndCanBeCorrected()
         Exec("update Voucher_Setup set VoucherActive=1")
-        Dim cv As New ChequePrinting_Voucher
-        cv.GetAccountInfo("DBS(Demo)", 1)
-        cv.Dock = DockStyle.Fill
-        host.Size = New Drawing.Size(1000, 800)
-        Run(Sub()
-                host.Controls.Add(cv)
-                host.Show()
-            End Sub)
+        Dim cv = VoucherScreen()
         Dim grid As DataGridView = cv.gvVoucher
         Dim typeAmount = Sub(text As String)
                              grid.Focus()
@@ -197,14 +203,7 @@ Public Class ChequePrintingTests
     <Fact>
     Public Sub ChequeWithATwoLineVoucherSavesItsLinesAndTotal()
         Exec("update Voucher_Setup set VoucherActive=1, SaleText1='GST', Rate1=10, Active1=1")
-        Dim cv As New ChequePrinting_Voucher
-        cv.GetAccountInfo("DBS(Demo)", 1)
-        cv.Dock = DockStyle.Fill
-        host.Size = New Drawing.Size(1000, 800)
-        Run(Sub()
-                host.Controls.Add(cv)
-                host.Show()
-            End Sub)
+        Dim cv = VoucherScreen()
         Assert.Equal("1", cv.UCVoucherNo.TextBox.Text)
         cv.rdoNew.IsChecked = True
         cv.txtPayee.Text = "Eve Lim"
@@ -229,14 +228,7 @@ Public Class ChequePrintingTests
     Public Sub VoucherItemPicksASavedItemIntoTheVoucher()
         Exec("update Voucher_Setup set VoucherActive=1")
         Exec("insert into Voucher_Items (ItemCompID, Item, ACCat, ACCode, Amount) values (1, 'Rent', 0, 0, 800), (1, 'Phone', 0, 0, 45.5), (2, 'Other Co item', 0, 0, 1)")
-        Dim cv As New ChequePrinting_Voucher
-        cv.GetAccountInfo("DBS(Demo)", 1)
-        cv.Dock = DockStyle.Fill
-        host.Size = New Drawing.Size(1000, 800)
-        Run(Sub()
-                host.Controls.Add(cv)
-                host.Show()
-            End Sub)
+        Dim cv = VoucherScreen()
         Dim listed As String() = Nothing
         Run(Sub() cv.btnVItem.PerformClick(),
             Sub(f)
