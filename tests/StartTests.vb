@@ -19,19 +19,58 @@ Public Class StartTests
         SubMain.GetField(name).SetValue(Nothing, value)
     End Sub
 
+    Private Shared ReadOnly SettingsType As Type = GetType(ValmeRex.SplashScreen2).Assembly.GetType("My.MySettings")
+    Private Shared ReadOnly Settings As Configuration.ApplicationSettingsBase = CType(SettingsType.GetProperty("Default").GetValue(Nothing), Configuration.ApplicationSettingsBase)
+
+    ''' <summary>The settings as the next start of the program reads them from the saved file.</summary>
+    Private Shared Function NextStartSettings() As Configuration.ApplicationSettingsBase
+        Return CType(Activator.CreateInstance(SettingsType), Configuration.ApplicationSettingsBase)
+    End Function
+
+    ''' <summary>Deletes the saved user settings of the tests' domain, where Mono keeps them:
+    ''' (local or roaming app data)/(company)/Tests_(evidence)_(hash)/user.config.</summary>
+    Private Shared Sub ForgetSavedSettings()
+        For Each folder In {Environment.SpecialFolder.LocalApplicationData, Environment.SpecialFolder.ApplicationData}
+            For Each company As String In Directory.GetDirectories(Environment.GetFolderPath(folder))
+                For Each dir As String In Directory.GetDirectories(company, GetType(StartTests).Assembly.GetName().Name & "_*")
+                    Directory.Delete(dir, True)
+                Next
+            Next
+        Next
+    End Sub
+
+    Private Shared Sub DoWork(splash As ValmeRex.SplashScreen2)
+        GetType(ValmeRex.SplashScreen2).GetMethod("BackgroundWorker1_DoWork", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(splash, New Object() {Nothing, Nothing})
+    End Sub
+
     Private Shared Function Ctl(Of T As Control)(frm As Form, name As String) As T
         Return CType(frm.Controls.Find(name, True)(0), T)
     End Function
 
-    ''' <summary>Runs action on this thread, closing each message box it shows; returns their texts.</summary>
-    Private Shared Function MessagesOf(action As Action) As List(Of String)
+    ''' <summary>Runs action on this thread, answering Yes to each message box it shows (or closing it);
+    ''' returns their texts, and the name of the connection form where it shows. That form is closed, or
+    ''' changed to the chosen file where one is given.</summary>
+    Private Shared Function MessagesOf(action As Action, Optional chosen As String = Nothing) As List(Of String)
         Dim texts As New List(Of String)
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                    If f.GetType().Name = "MessageBoxForm" Then
                                        texts.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
-                                       f.Close()
+                                       Dim yes = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")
+                                       If yes IsNot Nothing Then yes.PerformClick() Else f.Close()
+                                   ElseIf TypeOf f Is ValmeRex.frmConnectionString AndAlso f.Visible AndAlso Not texts.Contains(f.Name) Then
+                                       texts.Add(f.Name)
+                                       Dim frm = CType(f, ValmeRex.frmConnectionString)
+                                       If chosen Is Nothing Then
+                                           frm.Close()
+                                       Else
+                                           ' The file Browse picks, then Change (once this tick is over, so that the
+                                           ' timer answers the question it asks).
+                                           frm.txtLocation.Text = chosen
+                                           GetType(ValmeRex.frmConnectionString).GetField("strselectfile", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(frm, chosen)
+                                           frm.BeginInvoke(New Action(AddressOf frm.btnChange.PerformClick))
+                                       End If
                                    End If
                                Next
                            End Sub
@@ -69,11 +108,9 @@ Public Class StartTests
         End If
         Try
             SetGlobal("SoftwareType", "Ultimate") : SetGlobal("producttype", "ULTI") : SetGlobal("TrialEnd", "30") : SetGlobal("isRegistered", True)
-            Dim settings = CType(GetType(ValmeRex.SplashScreen2).Assembly.GetType("My.MySettings").GetProperty("Default").GetValue(Nothing), Configuration.ApplicationSettingsBase)
-            settings("strconn") = strFile
+            Settings("strconn") = strFile
             Dim splash As New ValmeRex.SplashScreen2()
-            Dim doWork As MethodInfo = GetType(ValmeRex.SplashScreen2).GetMethod("BackgroundWorker1_DoWork", BindingFlags.Instance Or BindingFlags.NonPublic)
-            MessagesOf(Sub() doWork.Invoke(splash, New Object() {Nothing, Nothing}))
+            MessagesOf(Sub() DoWork(splash))
 
             Assert.Equal("Trial", Global_("SoftwareType"))
             Assert.Equal("Trial", Global_("producttype"))
@@ -160,14 +197,63 @@ Public Class StartTests
             c.Open()
             Call New Mono.Data.Sqlite.SqliteCommand("Update Company set CompanyName='Chosen Co' where CompID=1", c).ExecuteNonQuery()
         End Using
-        Dim settings = CType(GetType(ValmeRex.SplashScreen2).Assembly.GetType("My.MySettings").GetProperty("Default").GetValue(Nothing), Configuration.ApplicationSettingsBase)
         ' The connection string Change DB Connection saves for the next start.
-        settings("strconn") = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & strFile & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD"
+        Settings("strconn") = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & strFile & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD"
         Dim splash As New ValmeRex.SplashScreen2()
-        Dim doWork As MethodInfo = GetType(ValmeRex.SplashScreen2).GetMethod("BackgroundWorker1_DoWork", BindingFlags.Instance Or BindingFlags.NonPublic)
-        MessagesOf(Sub() doWork.Invoke(splash, New Object() {Nothing, Nothing}))
+        MessagesOf(Sub() DoWork(splash))
         Assert.Equal("Chosen Co", Ctl(Of Label)(splash, "Label1").Text)
         splash.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub ASettingsSaveKeepsTheDatabaseAndTheSavedValuesForTheNextStart()
+        ForgetSavedSettings()
+        Dim start = NextStartSettings()
+        Dim strconn As String = CStr(start("strconn"))
+        ' The tutorial link closed with its x, and a report's dates, saved.
+        start("ShowTutorial") = "Hide" : start("PrintDept") = "3/1/2024*3/10/2024"
+        start.Save()
+        Dim again = NextStartSettings()
+        Assert.Equal("|DataDirectory|Database\dbValmeRex.mdb", strconn)
+        Assert.Equal(strconn, again("strconn"))
+        Assert.Equal("Hide", again("ShowTutorial"))
+        Assert.Equal("3/1/2024*3/10/2024", again("PrintDept"))
+        ForgetSavedSettings()
+    End Sub
+
+    <Fact>
+    Public Sub AMissingDatabaseOffersTheConnectionFormAtTheStart()
+        LicenceTests.StartLicenceServer()
+        Settings("strconn") = strFile & ".missing"
+        Dim splash As New ValmeRex.SplashScreen2()
+        Assert.Equal({"Connect to wrong database. Please choose correct database", "You want to re-select Database?", "frmConnectionString"}, MessagesOf(Sub() DoWork(splash)))
+        splash.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub TheRecoveryEndsTheProgramAndTheNextStartOpensTheChosenFile()
+        Dim chosen As String = Environment.GetEnvironmentVariable("RECOVERY_CHOSEN_DB")
+        If chosen IsNot Nothing Then
+            ' In the second runner started below: the recovery from a missing database, which ends it.
+            LicenceTests.StartLicenceServer()
+            Settings("strconn") = strFile & ".missing"
+            MessagesOf(Sub() DoWork(New ValmeRex.SplashScreen2()), chosen)
+            Return
+        End If
+        ForgetSavedSettings()
+        Dim results As String = strFile & ".xml"
+        Dim info As New ProcessStartInfo("mono", String.Format("""{0}"" ""{1}"" -noshadow -method ""{2}"" -xml ""{3}""",
+            Environment.GetCommandLineArgs()(0), GetType(StartTests).Assembly.Location, GetType(StartTests).FullName & ".TheRecoveryEndsTheProgramAndTheNextStartOpensTheChosenFile", results)) With {.UseShellExecute = False}
+        info.EnvironmentVariables("RECOVERY_CHOSEN_DB") = strFile
+        Using p As Process = Process.Start(info)
+            Dim ended As Boolean = p.WaitForExit(60000)
+            If Not ended Then p.Kill()
+            Assert.True(ended)
+        End Using
+        ' It ended within the recovery: the runner wrote no results.
+        Assert.False(File.Exists(results))
+        Assert.Contains("Data Source=" & strFile & ";", CStr(NextStartSettings()("strconn")))
+        ForgetSavedSettings()
     End Sub
 
     <Fact>

@@ -9,8 +9,16 @@ Public Class clsCompany
         Return clsCommand.GetTable("Select " & strColumns & " from Company")
     End Function
 
+    ''' <summary>
+    ''' Nothing when the database cannot be read, as the selects of clsBank: the splash screen then
+    ''' offers to choose another database.
+    ''' </summary>
     Public Function SelectByID(ByVal CompID As Integer) As DataTable
-        Return clsCommand.GetTable("Select " & strColumns & " from Company where CompID=?", CompID)
+        Try
+            Return clsCommand.GetTable("Select " & strColumns & " from Company where CompID=?", CompID)
+        Catch ex As Exception
+            Return Nothing
+        End Try
     End Function
 
     ''' <summary>

@@ -265,7 +265,10 @@ Public NotInheritable Class SplashScreen2
                 frmConnectionString.FormName = "Login"
                 frmConnectionString.ShowDialog()
             Else
+                ' This runs on the worker thread, where Mono's Application.Exit ends only this thread's
+                ' message loop and the main thread would stay in the splash: End ends the program.
                 Application.Exit()
+                End
             End If
 
         End Try

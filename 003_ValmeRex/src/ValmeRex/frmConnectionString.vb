@@ -8,7 +8,10 @@ Public Class frmConnectionString
 
     Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnCancel.Click
         Try
+            ' Shown from the splash's worker thread, where Mono's Application.Exit does not end the
+            ' main thread: End ends the program, here and after a change.
             Application.Exit()
+            End
         Catch ex As Exception
         End Try
     End Sub
@@ -74,11 +77,13 @@ Public Class frmConnectionString
 
                     My.Settings.Reload()
                     Application.Exit()
+                    End
                 Else
                     ' Load has already closed the login and splash screens here, so declining
                     ' leaves nothing open to return to.
                     If FormName = "Login" Then
                         Application.Exit()
+                        End
                     End If
                 End If
             End If
