@@ -106,6 +106,20 @@ Public Class ChequeLayoutTests
         Next
     End Sub
 
+    ' Manage Cheque's reprint of 321.09 prints the amount and its words as Cheque Printing prints them,
+    ' with stars only where the layout asks for them (here on the amount).
+    <Fact>
+    Public Sub ReprintPrintsTheAmountAndWordsAsChequePrintingDoes()
+        Dim f = Aligned()
+        Choose(f, "B1")
+        f.chkstarAmount.Checked = True
+        Answering(Sub() f.btnSave.PerformClick())
+        Dim p As New frmEditChequePrinting
+        p.get_chqinfo(1, "B1", New Date(2026, 12, 15), "Kim Traders", "CROSS", 321.09, 1, 1)
+        p.formLoad()
+        Assert.Equal({"***321.09***", "Three Hundred Twenty One Dollar and Nine Cent Only"}, {p.pLayout.Controls("lblAmount").Text, p.pLayout.Controls("lblAmountWord1").Text})
+    End Sub
+
     <Fact>
     Public Sub ResetRestoresTheDefaultLayout()
         Dim f = Aligned()

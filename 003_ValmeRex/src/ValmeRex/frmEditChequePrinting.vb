@@ -26,22 +26,44 @@ Public Class frmEditChequePrinting
         Try
             Me.Text = "Print Cheque - " & ChequeNumber
             Dim dtAccount As DataTable = New BL.clsAccount().SelectByAcctID(AccountID)
-            Dim words As String = New clsAmountInWords().Get_Amount(Amount.ToString("0.00"), dtAccount.Rows(0)("MainUnit").ToString, dtAccount.Rows(0)("FractionUnit").ToString, CBool(dtAccount.Rows(0)("ShowBefore")))
             pLayout.Controls.Clear()
             Dim doc As New XmlDocument
             doc.XmlResolver = Nothing
             doc.Load(Application.StartupPath & "\Cheque\ChqTemplate\Tpl_" & Bank & ".xml")
             ' The date is laid out as Cheque Printing lays it out: lblD1's node holds the date format
             ' (Format1/3 four-digit year, Format2/3 month name in M1-M3, Format4 full month and
-            ' year, any other two-digit month and year) and lblSeparator1's the separator.
-            Dim fmt As String = "", sep As String = ""
+            ' year, any other two-digit month and year) and lblSeparator1's the separator; the stars
+            ' (item 8) and capitals (item 9) of the amount and its words come from their nodes.
+            Dim fmt As String = "", sep As String = "", starAmount, starWords, allCap As Boolean
             For Each node As XmlNode In doc.GetElementsByTagName("Control")
                 If node.ChildNodes.Item(0).InnerText = "lblD1" Then fmt = node.ChildNodes.Item(13).InnerText
                 If node.ChildNodes.Item(0).InnerText = "lblSeparator1" Then sep = node.ChildNodes.Item(14).InnerText
+                If node.ChildNodes.Item(0).InnerText = "lblAmount" Then starAmount = CBool(node.ChildNodes.Item(8).InnerText)
+                If node.ChildNodes.Item(0).InnerText = "lblAmountWord1" Then starWords = CBool(node.ChildNodes.Item(8).InnerText) : allCap = CBool(node.ChildNodes.Item(9).InnerText)
             Next
+            ' The amount and its words as Cheque Printing makes them (UCAmount_KeyUp): the bank's amount
+            ' format (1 where it has none) gives the decimals; company format 1 takes DollarsToString and
+            ' groups of three, any other Get_AmountForconnedian and the grouping of its NumberFormat (0
+            ' threes, 1 three then twos, 2 one comma, 3 none). A template CPN of 1 prints the words of
+            ' Get_AmountForconnedian without stars or capitals.
+            Dim AmountFormat As Integer = 1
+            For Each bnk As DataRow In New BL.clsBank().SelectAll.Select("BankCode = '" & Bank & "'")
+                If Not IsDBNull(bnk("AmountFormat")) Then AmountFormat = CInt(bnk("AmountFormat"))
+            Next
+            Dim dtFormat As DataTable = New BL.clsAmountFormat().SelectAllFormat
+            Dim CompFormat As Integer = CInt(New BL.clsCompany().SelectByID(CompID).Rows(0)("AmountFormatID"))
+            Dim cpn As Boolean = doc.GetElementsByTagName("CPN").Count > 0 AndAlso doc.GetElementsByTagName("CPN")(0).InnerText = "1"
+            Dim nfi As Globalization.NumberFormatInfo = CType(Globalization.NumberFormatInfo.CurrentInfo.Clone, Globalization.NumberFormatInfo)
+            nfi.NumberGroupSizes = If(CompFormat = 1, {3}, {({3}), ({3, 2}), ({3, 0}), ({0})}(CInt(dtFormat.Select("FormatID=" & CompFormat)(0)("NumberFormat"))))
+            Dim amt As String = Amount.ToString(If(CInt(dtFormat.Select("FormatID=" & AmountFormat)(0)("NoOfDigit")) <> 3, "#,##0.00", If(CompFormat = 1, "#,##0.000", "0.000")), nfi)
+            Dim words As String = If(CompFormat = 1 And Not cpn, New clsAmountToWords().DollarsToString(CStr(Amount), dtAccount.Rows(0)("MainUnit").ToString, dtAccount.Rows(0)("FractionUnit").ToString, True, CBool(dtAccount.Rows(0)("ShowBefore"))),
+                New clsAmountInWords().Get_AmountForconnedian(CStr(Amount), dtAccount.Rows(0)("MainUnit").ToString, dtAccount.Rows(0)("FractionUnit").ToString, CBool(dtAccount.Rows(0)("ShowBefore")), Bank, AmountFormat))
+            If starWords And Not cpn Then words = "***" & words & "***"
+            If allCap And Not cpn Then words = words.ToUpper
+            If starAmount Then amt = "***" & amt & "***"
             Dim m As String = Chq_Date.ToString(If(fmt = "Format2" Or fmt = "Format3", "MMM", "MM"))
             Dim y As String = Chq_Date.ToString(If(fmt = "Format1" Or fmt = "Format3" Or fmt = "Format4", "yyyy", "yy"))
-            Dim values As New Dictionary(Of String, String) From {{"lblRecipient", Payee}, {"lblAmount", "**" & Amount.ToString("#,##0.00")},
+            Dim values As New Dictionary(Of String, String) From {{"lblRecipient", Payee}, {"lblAmount", amt},
                 {"lblAmountWord1", words}, {"lblAmountWord2", ""}, {"lblACPay", "NOT NEGOTIABLE" & vbNewLine & "A/C PAYEE ONLY"},
                 {"lblD1", Chq_Date.ToString("dd").Substring(0, 1)}, {"lblD2", Chq_Date.ToString("dd").Substring(1, 1)}, {"lblY1", y.Substring(0, 1)}, {"lblY2", y.Substring(1, 1)}}
             If fmt = "Format4" Then
