@@ -121,6 +121,27 @@ Public Class ChequePrintingTests
         Assert.Equal("2", Screen().UCChequeNo.TextBox.Text)
     End Sub
 
+    ' A payee another company adds with Share ticked (CompID 0) is listed beside this company's own
+    ' and is picked for its cheque.
+    <Fact>
+    Public Sub PayeeSharedByAnotherCompanyIsPickedForACheque()
+        NewPayee(1, "Own", "Payee")
+        CompID = NewCompany("Acme")
+        Dim ap As New frmAddPayee
+        host.Controls.Add(ap)
+        host.Show()
+        ap.txtName.Text = "Kim Traders" : ap.chkShare.Checked = True
+        Run(Sub() ap.btnAdd.PerformClick())
+        CompID = 1
+        Dim cp = Screen()
+        Assert.Equal({"Own", "Kim Traders"}, cp.ddlPayee.Items.Cast(Of Object).Select(Function(i) cp.ddlPayee.GetItemText(i)).ToArray())
+        cp.ddlPayee.SelectedIndex = 1
+        cp.UCAmount.TextBox.Text = "321.09"
+        Run(Sub() Handler(cp, "UCAmount_KeyUp", cp.UCAmount, New KeyEventArgs(Keys.D0)))
+        Assert.Contains(Run(Sub() cp.btnSave.PerformClick()), Function(m) m.Contains("saved successfully"))
+        Assert.Equal("Kim Traders", CStr(Table("select p.Name from IssuedChq_Voucher c join Customer_Payee p on p.ID=c.PayeeID").Rows(0)(0)))
+    End Sub
+
     <Fact>
     Public Sub DuplicateChequeNumberIsRefused()
         Exec("insert into Customer_Payee (Name, Type, CompID) values ('Ann', 'Payee', 1)")

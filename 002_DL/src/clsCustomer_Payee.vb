@@ -6,13 +6,14 @@ Public Class clsCustomer_Payee
         Return clsCommand.GetTable("Select * from Customer_Payee where Type=?", Type)
     End Function
 
+    ''' <summary>A company's rows are its own and the shared ones (CompID 0).</summary>
     Public Function SelectByTypeComp(ByVal Type As String, ByVal CompID As Integer) As DataTable
-        Return clsCommand.GetTable("Select * from Customer_Payee where Type=? and CompID=?", Type, CompID)
+        Return clsCommand.GetTable("Select * from Customer_Payee where Type=? and (CompID=? or CompID=0)", Type, CompID)
     End Function
 
-    ''' <summary>Name may come with each ' doubled, as for SQL text (Add Customer).</summary>
+    ''' <summary>Name may come with each ' doubled, as for SQL text (Add Customer); shared rows count as the company's.</summary>
     Public Function SelectByNameComp(ByVal Type As String, ByVal Name As String, ByVal CompID As Integer) As DataTable
-        Return clsCommand.GetTable("Select * from Customer_Payee where Type=? and Name=? and CompID=?", Type, clsCommand.Plain(Name), CompID)
+        Return clsCommand.GetTable("Select * from Customer_Payee where Type=? and Name=? and (CompID=? or CompID=0)", Type, clsCommand.Plain(Name), CompID)
     End Function
 
     Public Sub DBInsert(ByVal obj As Modal.clsCustomer_Payee)

@@ -32,10 +32,9 @@ Public Class frmEditCust
         End Try
     End Sub
 
-    ' The company's rows of this type, then the shared ones (CompID 0).
+    ' The company's rows of this type and the shared ones (CompID 0).
     Private Sub Fill_List()
         dtList = SelectByComp(SubMain.CompID)
-        If SubMain.CompID <> 0 Then dtList.Merge(SelectByComp(0))
         ddlName.DataSource = dtList
         ddlName.DisplayMember = "Name"
         ddlName.ValueMember = "ID"
