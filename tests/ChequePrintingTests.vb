@@ -242,4 +242,22 @@ Public Class ChequePrintingTests
         Assert.Equal("Phone", CStr(cv.gvVoucher.Rows(0).Cells(0).Value))
         Assert.Equal(45.5, CDbl(cv.gvVoucher.Rows(0).Cells(3).Value))
     End Sub
+
+    ' A picked voucher item counts as a typed line: its total and GST, the cheque's amount and words.
+    <Fact>
+    Public Sub PickedVoucherItemCountsInTheTotalTaxAmountAndWords()
+        Exec("update Voucher_Setup set VoucherActive=1, SaleText1='GST', Rate1=10, Active1=1")
+        Exec("insert into Voucher_Items (ItemCompID, Item, ACCat, ACCode, Amount) values (1, 'Rent', 0, 0, 800)")
+        Dim cv = VoucherScreen()
+        Run(Sub() cv.btnVItem.PerformClick(),
+            Sub(f)
+                Dim picker = CType(f, FrmVoucherItem)
+                picker.gvItem.Rows(0).Cells("colPick").Value = True
+                picker.btnOK.PerformClick()
+            End Sub)
+        cv.gvVoucher.Rows(0).Cells(4).Value = True
+        Assert.Equal({"880.00", "80.00"}, {CStr(cv.gvVoucher.Rows(0).Cells(7).Value), CStr(cv.gvVoucher.Rows(0).Cells(8).Value)})
+        Assert.Equal("880.00", cv.lblAmount.Text)
+        Assert.Equal("Eight Hundred Eighty Dollar Only", cv.lblAmountWord1.Text)
+    End Sub
 End Class

@@ -660,13 +660,13 @@ Namespace Telerik.WinControls.UI
             End Try
         End Sub
 
-        ''' <summary>Values typed by the user raise CellValueChanged; every change re-evaluates the summaries.</summary>
+        ''' <summary>A value typed by the user or set by the program raises CellValueChanged; every change re-evaluates the summaries.</summary>
         Protected Overrides Sub OnCellValueChanged(e As DataGridViewCellEventArgs)
             If _userEdit AndAlso e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 AndAlso KeepComboValue(MyBase.Rows(e.RowIndex).Cells(e.ColumnIndex)) Then Return
             _changing += 1
             Try
                 MyBase.OnCellValueChanged(e)
-                If _userEdit AndAlso e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then
+                If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then
                     RaiseForRow(e.RowIndex, Sub() RaiseEvent CellValueChanged(Me, New GridViewCellEventArgs(Me, e.RowIndex, e.ColumnIndex)))
                 End If
             Finally

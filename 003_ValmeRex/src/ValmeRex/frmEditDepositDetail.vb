@@ -79,7 +79,6 @@ Public Class frmEditDepositDetail
         End If
         Try
             gvDeposit.Rows.Clear()
-            changed.Clear()
             dtDeposit = oBLDeposit.SelectByCompDate(dtFromDate.Value.Date, dtToDate.Value.Date, CompID)
             For Each row As DataRow In dtDeposit.Rows
                 Dim r = gvDeposit.Rows.AddNew()
@@ -92,6 +91,7 @@ Public Class frmEditDepositDetail
                 r.Cells(6).Value = CDate(row("DepositDate"))
                 r.Cells(7).Value = row("ReceiptNo").ToString & "/" & row("ReceiptYear").ToString
             Next
+            changed.Clear()
             gvDeposit.CurrentRow = Nothing
             If dtDeposit.Rows.Count = 0 Then
                 MessageBox.Show("There is no deposit in this date range.", appName, MessageBoxButtons.OK, MessageBoxIcon.Information)
