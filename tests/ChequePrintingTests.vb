@@ -260,4 +260,26 @@ Public Class ChequePrintingTests
         Assert.Equal("880.00", cv.lblAmount.Text)
         Assert.Equal("Eight Hundred Eighty Dollar Only", cv.lblAmountWord1.Text)
     End Sub
+
+    ' A line of the Trial over 999 typed into the new row (its description, then its amount) is refused once, when the row
+    ' is added as the user moves on.
+    <Fact>
+    Public Sub TrialVoucherLineTypedIntoTheNewRowIsRefusedOnce()
+        Exec("update Voucher_Setup set VoucherActive=1")
+        Dim cv = VoucherScreen()
+        Dim grid As DataGridView = cv.gvVoucher
+        Dim msgs = Run(Sub()
+                           grid.Focus()
+                           grid.CurrentCell = grid.Rows(0).Cells(0)
+                           grid.BeginEdit(True)
+                           grid.EditingControl.Text = "Rent"
+                           grid.NotifyCurrentCellDirty(True)
+                           grid.CurrentCell = grid.Rows(0).Cells(3)
+                           VoucherTests.TypeInto(grid, 0, 3, "1234.5")
+                           grid.CurrentCell = grid.Rows(1).Cells(0)
+                           Application.DoEvents()
+                       End Sub)
+        Assert.Equal({"30 days Trial Expire. Maximum Amount that can be print limited to 999."}, msgs)
+        Assert.Equal(1, cv.gvVoucher.Rows.Count)
+    End Sub
 End Class

@@ -69,7 +69,7 @@ Public Class VoucherTests
         Return Table(strSQL).Rows(0)(0).ToString
     End Function
 
-    Private Shared Sub TypeInto(grid As DataGridView, row As Integer, column As Integer, text As String)
+    Friend Shared Sub TypeInto(grid As DataGridView, row As Integer, column As Integer, text As String)
         grid.Focus()
         grid.CurrentCell = grid.Rows(row).Cells(column)
         grid.BeginEdit(True)

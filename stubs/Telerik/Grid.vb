@@ -529,7 +529,8 @@ Namespace Telerik.WinControls.UI
         End Property
 
         ''' <summary>Raises GroupSummaryEvaluate with each summary's sum: once for a change of the grid's values, after
-        ''' the program's CellValueChanged has made its own changes to the row.</summary>
+        ''' the program's CellValueChanged has made its own changes to the row. The row typed into the new row counts
+        ''' once it is added.</summary>
         Friend Sub EvaluateSummaries()
             If _evaluating OrElse _changing > 0 OrElse SummaryRowsBottom.Count = 0 Then Return
             _evaluating = True
@@ -539,7 +540,7 @@ Namespace Telerik.WinControls.UI
                         Dim column = Columns(summary.Name)
                         If column Is Nothing Then Continue For
                         Dim sum As Decimal = 0
-                        For Each row In Rows
+                        For Each row In Rows.Where(Function(r) r.Row IsNot _userRow)
                             Dim v = row.Row.Cells(column.Index).Value
                             If v IsNot Nothing AndAlso Not TypeOf v Is DBNull AndAlso IsNumeric(v) Then sum += CDec(v)
                         Next
