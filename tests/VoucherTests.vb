@@ -150,6 +150,35 @@ Public Class VoucherTests
         Assert.Equal({"Payment Voucher No. 2 has been saved successfully."}, Withdrawal("Ann Lee", "Petty Cash", "Fuel", "5", False))
     End Sub
 
+    ' With three sales taxes the Add Withdrawal Details grid is wider than a small window: the end of its scroll bar
+    ' brings the third tax into view, and a click there ticks it.
+    <Fact>
+    Public Sub WithdrawalDetailScrollsToItsThirdTaxWhichAClickTicks()
+        Call New BL.clsVoucherSetup().DBUpdate(New Modal.clsVocherSetup With {.CompID = 1, .VoucherActive = True, .SaleText1 = "GST", .Rate1 = 10, .Active1 = True,
+                                                                             .SaleText2 = "PST", .Rate2 = 5, .Active2 = True, .SaleText3 = "VAT", .Rate3 = 2, .Active3 = True})
+        NewPayee(1, "Ann Lee", "Payee") : WithdrawalType("Petty Cash")
+        Dim frm = Opened(Of ValmeRex.frmWithdrawalDetail)(main.AddWithdwlDetailToolStripMenuItem)
+        frm.ddlPayee.SelectedIndex = 0 : frm.ddlWithdrawalType.SelectedIndex = 0
+        Dim r = frm.gvVoucher.Rows.AddNew()
+        r.Cells(0).Value = "Stamps" : r.Cells(3).Value = "50"
+        main.Width = 1200
+        Application.DoEvents()
+        Dim grid As DataGridView = frm.gvVoucher
+        Dim press = Sub(c As Control, x As Integer, y As Integer)
+                        For Each name In {"OnMouseDown", "OnMouseClick", "OnMouseUp"}
+                            c.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
+                        Next
+                        Application.DoEvents()
+                    End Sub
+        Dim bar = grid.Controls.OfType(Of HScrollBar)().Single(Function(b) b.Visible)
+        press(bar, bar.Width - 5, bar.Height \ 2)
+        Dim cell = grid.GetCellDisplayRectangle(6, 0, False)
+        Assert.True(grid.ClientRectangle.Contains(cell))
+        press(grid, cell.X + cell.Width \ 2, cell.Y + cell.Height \ 2)
+        Assert.Equal({"Payment Voucher No. 1 has been saved successfully."}, MessagesOf(Sub() frm.btnSave.PerformClick()))
+        Assert.Equal("1 1", Scalar("Select Tax3 from VoucherDetail") & " " & Scalar("Select TotalTax from IssuedChq_Voucher"))
+    End Sub
+
     <Fact>
     Public Sub WithdrawalDetailRefusesAMissingPayeeAnEmptyVoucherAndAnEmptyAmount()
         Dim type = WithdrawalType("Petty Cash")

@@ -445,6 +445,7 @@ Namespace Telerik.WinControls.UI
             MasterTemplate = New GridViewTemplate(Me)
             SummaryRowsBottom = New GridViewSummaryRowItemCollection(Me)
             SelectionMode = DataGridViewSelectionMode.FullRowSelect
+            AddHandler HorizontalScrollBar.Scroll, AddressOf OnHorizontalScroll
         End Sub
 
         Public ReadOnly Property RootElement As New RootRadElement()
@@ -582,6 +583,21 @@ Namespace Telerik.WinControls.UI
                 c.Visible = CBool(node.GetAttribute("Visible"))
                 c.DisplayIndex = Math.Min(CInt(node.GetAttribute("DisplayIndex")), MyBase.Columns.Count - 1)
             Next
+        End Sub
+
+        Private Shared ReadOnly FirstColumn As Reflection.FieldInfo = GetType(DataGridView).GetField("first_col_index", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        ''' <summary>The cells follow the horizontal scroll bar to its end. Mono shows whole columns from the one under the
+        ''' scrolled offset, so a first column wider than the part cut off kept the last columns out of reach: they are shown
+        ''' from the first column at or past the offset.</summary>
+        Private Sub OnHorizontalScroll(sender As Object, e As ScrollEventArgs)
+            Dim left = 0, first = 0
+            For Each column In MyBase.Columns.Cast(Of DataGridViewColumn)().OrderBy(Function(c) c.DisplayIndex)
+                If left >= e.NewValue OrElse first = MyBase.Columns.Count - 1 Then Exit For
+                If column.Visible Then left += column.Width
+                first += 1
+            Next
+            FirstColumn.SetValue(Me, first)
+            Invalidate()
         End Sub
 
         Protected Overrides Sub OnCurrentCellChanged(e As EventArgs)
