@@ -445,6 +445,7 @@ Namespace Telerik.WinControls.UI
             MasterTemplate = New GridViewTemplate(Me)
             SummaryRowsBottom = New GridViewSummaryRowItemCollection(Me)
             SelectionMode = DataGridViewSelectionMode.FullRowSelect
+            AddHandler HorizontalScrollBar.Scroll, AddressOf OnHorizontalScroll
         End Sub
 
         Public ReadOnly Property RootElement As New RootRadElement()
@@ -529,7 +530,8 @@ Namespace Telerik.WinControls.UI
         End Property
 
         ''' <summary>Raises GroupSummaryEvaluate with each summary's sum: once for a change of the grid's values, after
-        ''' the program's CellValueChanged has made its own changes to the row.</summary>
+        ''' the program's CellValueChanged has made its own changes to the row. The row typed into the new row counts
+        ''' once it is added.</summary>
         Friend Sub EvaluateSummaries()
             If _evaluating OrElse _changing > 0 OrElse SummaryRowsBottom.Count = 0 Then Return
             _evaluating = True
@@ -539,7 +541,7 @@ Namespace Telerik.WinControls.UI
                         Dim column = Columns(summary.Name)
                         If column Is Nothing Then Continue For
                         Dim sum As Decimal = 0
-                        For Each row In Rows
+                        For Each row In Rows.Where(Function(r) r.Row IsNot _userRow)
                             Dim v = row.Row.Cells(column.Index).Value
                             If v IsNot Nothing AndAlso Not TypeOf v Is DBNull AndAlso IsNumeric(v) Then sum += CDec(v)
                         Next
@@ -581,6 +583,21 @@ Namespace Telerik.WinControls.UI
                 c.Visible = CBool(node.GetAttribute("Visible"))
                 c.DisplayIndex = Math.Min(CInt(node.GetAttribute("DisplayIndex")), MyBase.Columns.Count - 1)
             Next
+        End Sub
+
+        Private Shared ReadOnly FirstColumn As Reflection.FieldInfo = GetType(DataGridView).GetField("first_col_index", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        ''' <summary>The cells follow the horizontal scroll bar to its end. Mono shows whole columns from the one under the
+        ''' scrolled offset, so a first column wider than the part cut off kept the last columns out of reach: they are shown
+        ''' from the first column at or past the offset.</summary>
+        Private Sub OnHorizontalScroll(sender As Object, e As ScrollEventArgs)
+            Dim left = 0, first = 0
+            For Each column In MyBase.Columns.Cast(Of DataGridViewColumn)().OrderBy(Function(c) c.DisplayIndex)
+                If left >= e.NewValue OrElse first = MyBase.Columns.Count - 1 Then Exit For
+                If column.Visible Then left += column.Width
+                first += 1
+            Next
+            FirstColumn.SetValue(Me, first)
+            Invalidate()
         End Sub
 
         Protected Overrides Sub OnCurrentCellChanged(e As EventArgs)
@@ -660,13 +677,13 @@ Namespace Telerik.WinControls.UI
             End Try
         End Sub
 
-        ''' <summary>Values typed by the user raise CellValueChanged; every change re-evaluates the summaries.</summary>
+        ''' <summary>A value typed by the user or set by the program raises CellValueChanged; every change re-evaluates the summaries.</summary>
         Protected Overrides Sub OnCellValueChanged(e As DataGridViewCellEventArgs)
             If _userEdit AndAlso e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 AndAlso KeepComboValue(MyBase.Rows(e.RowIndex).Cells(e.ColumnIndex)) Then Return
             _changing += 1
             Try
                 MyBase.OnCellValueChanged(e)
-                If _userEdit AndAlso e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then
+                If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then
                     RaiseForRow(e.RowIndex, Sub() RaiseEvent CellValueChanged(Me, New GridViewCellEventArgs(Me, e.RowIndex, e.ColumnIndex)))
                 End If
             Finally
