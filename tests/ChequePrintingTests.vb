@@ -176,22 +176,47 @@ Public Class ChequePrintingTests
     ' Print Authorized Signatory boxes lie clear of it, and a click on each shows its label on the cheque.
     <Fact>
     Public Sub CompanyAndSignatoryBoxesLieClearOfThePreviewAndShowTheirLabels()
+        WithDemoTemplate(Sub()
+                             Dim cp = Screen()
+                             Assert.Equal(New Drawing.Size(690, 350), cp.pLayout.Size)
+                             For Each chk In {cp.chkCompany, cp.chkAuthPerson}
+                                 Assert.False(chk.Bounds.IntersectsWith(cp.pLayout.Bounds))
+                                 Assert.True(cp.RadGroupBox1.ClientRectangle.Contains(chk.Bounds))
+                                 Handler(chk, "OnClick", EventArgs.Empty)
+                             Next
+                             Assert.True(cp.lblCompany.Visible And cp.lblAuthorizedPerson.Visible)
+                         End Sub)
+    End Sub
+
+    ''' <summary>Runs action with the demo bank's shipped template where the program reads it.</summary>
+    Private Shared Sub WithDemoTemplate(action As Action)
         Dim tpl = Path.Combine(Application.StartupPath, "Cheque", "ChqTemplate", "Tpl_DBS(Demo).xml")
         Dim copied = Not File.Exists(tpl)
         Directory.CreateDirectory(Path.GetDirectoryName(tpl))
         If copied Then File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Cheque", "ChqTemplate", "Tpl_DBS(Demo).xml"), tpl)
         Try
-            Dim cp = Screen()
-            Assert.Equal(New Drawing.Size(690, 350), cp.pLayout.Size)
-            For Each chk In {cp.chkCompany, cp.chkAuthPerson}
-                Assert.False(chk.Bounds.IntersectsWith(cp.pLayout.Bounds))
-                Assert.True(cp.RadGroupBox1.ClientRectangle.Contains(chk.Bounds))
-                Handler(chk, "OnClick", EventArgs.Empty)
-            Next
-            Assert.True(cp.lblCompany.Visible And cp.lblAuthorizedPerson.Visible)
+            action()
         Finally
             If copied Then File.Delete(tpl)
         End Try
+    End Sub
+
+    ' Manage Cheque's reprint of 777.77 lays its words over the two lines as Cheque Printing lays
+    ' them while the amount is typed into it.
+    <Fact>
+    Public Sub ReprintLaysTheWordsOverTwoLinesAsChequePrintingDoes()
+        WithDemoTemplate(Sub()
+                             Dim cp = Screen()
+                             cp.ActiveControl = cp.UCAmount
+                             For Each typed In {"7", "77", "777", "777.", "777.7", "777.77"}
+                                 Fill(cp, "Bob", typed)
+                             Next
+                             Dim p As New frmEditChequePrinting
+                             p.get_chqinfo(1, "DBS(Demo)", Today, "Bob", "CROSS", 777.77, 1, 1)
+                             p.formLoad()
+                             Assert.Equal({"Seven Hundred Seventy Seven Dollar and", " Seventy Seven Cent Only"}, {cp.lblAmountWord1.Text, cp.lblAmountWord2.Text})
+                             Assert.Equal({cp.lblAmountWord1.Text, cp.lblAmountWord2.Text}, {p.pLayout.Controls("lblAmountWord1").Text, p.pLayout.Controls("lblAmountWord2").Text})
+                         End Sub)
     End Sub
 
     ' A voucher line of the Trial over 999 is refused once, however often the screen repaints, and can be corrected.

@@ -56,10 +56,13 @@ Public Class frmEditChequePrinting
             Dim nfi As Globalization.NumberFormatInfo = CType(Globalization.NumberFormatInfo.CurrentInfo.Clone, Globalization.NumberFormatInfo)
             nfi.NumberGroupSizes = If(CompFormat = 1, {3}, {({3}), ({3, 2}), ({3, 0}), ({0})}(CInt(dtFormat.Select("FormatID=" & CompFormat)(0)("NumberFormat"))))
             Dim amt As String = Amount.ToString(If(CInt(dtFormat.Select("FormatID=" & AmountFormat)(0)("NoOfDigit")) <> 3, "#,##0.00", If(CompFormat = 1, "#,##0.000", "0.000")), nfi)
-            Dim words As String = If(CompFormat = 1 And Not cpn, New clsAmountToWords().DollarsToString(CStr(Amount), dtAccount.Rows(0)("MainUnit").ToString, dtAccount.Rows(0)("FractionUnit").ToString, True, CBool(dtAccount.Rows(0)("ShowBefore"))),
-                New clsAmountInWords().Get_AmountForconnedian(CStr(Amount), dtAccount.Rows(0)("MainUnit").ToString, dtAccount.Rows(0)("FractionUnit").ToString, CBool(dtAccount.Rows(0)("ShowBefore")), Bank, AmountFormat))
-            If starWords And Not cpn Then words = "***" & words & "***"
-            If allCap And Not cpn Then words = words.ToUpper
+            Dim toWords = Function(text As String) As String
+                              Dim w As String = If(CompFormat = 1 And Not cpn, New clsAmountToWords().DollarsToString(text, dtAccount.Rows(0)("MainUnit").ToString, dtAccount.Rows(0)("FractionUnit").ToString, True, CBool(dtAccount.Rows(0)("ShowBefore"))),
+                                  New clsAmountInWords().Get_AmountForconnedian(text, dtAccount.Rows(0)("MainUnit").ToString, dtAccount.Rows(0)("FractionUnit").ToString, CBool(dtAccount.Rows(0)("ShowBefore")), Bank, AmountFormat))
+                              If starWords And Not cpn Then w = "***" & w & "***"
+                              Return If(allCap And Not cpn, w.ToUpper, w)
+                          End Function
+            Dim words As String = toWords(CStr(Amount))
             If starAmount Then amt = "***" & amt & "***"
             Dim m As String = Chq_Date.ToString(If(fmt = "Format2" Or fmt = "Format3", "MMM", "MM"))
             Dim y As String = Chq_Date.ToString(If(fmt = "Format1" Or fmt = "Format3" Or fmt = "Format4", "yyyy", "yy"))
@@ -94,6 +97,23 @@ Public Class frmEditChequePrinting
                     pLayout.Controls.Add(lbl)
                 End If
             Next
+            ' The words go over two lines as Cheque Printing lays them while the amount is typed
+            ' (UCAmount_KeyUp): words that do not fit lblAmountWord1's width (with its two units of
+            ' slack) are cut at the length they had at the last keystroke at which they fitted, moved
+            ' back to the last space before it; the second line starts with that space.
+            Dim word1 As Control = pLayout.Controls("lblAmountWord1"), word2 As Control = pLayout.Controls("lblAmountWord2")
+            If word1 IsNot Nothing AndAlso word2 IsNot Nothing Then
+                Dim g As Graphics = word1.CreateGraphics, lastLength As Integer = 0
+                Dim fits = Function(w As String) g.MeasureString(w, word1.Font).Width + 2.0F <= word1.Width
+                For i As Integer = 1 To CStr(Amount).Length
+                    If fits(toWords(CStr(Amount).Substring(0, i))) Then lastLength = toWords(CStr(Amount).Substring(0, i)).Length
+                Next
+                If Not fits(words) Then
+                    Dim cut As Integer = If(words(lastLength) <> " ", words.Substring(0, lastLength).LastIndexOf(" "), lastLength)
+                    word1.Text = words.Substring(0, cut) : word2.Text = words.Substring(cut)
+                End If
+                g.Dispose()
+            End If
             btnPrint.Enabled = True
         Catch ex As Exception
             btnPrint.Enabled = False
