@@ -47,17 +47,17 @@ Public Class StartTests
         Return CType(frm.Controls.Find(name, True)(0), T)
     End Function
 
-    ''' <summary>Runs action on this thread, answering Yes to each message box it shows (or closing it);
-    ''' returns their texts, and the name of the connection form where it shows. That form is closed, or
-    ''' changed to the chosen file where one is given.</summary>
-    Private Shared Function MessagesOf(action As Action, Optional chosen As String = Nothing) As List(Of String)
+    ''' <summary>Runs action on this thread, answering Yes (or answer) to each message box it shows (or
+    ''' closing it); returns their texts, and the name of the connection form where it shows. That form is
+    ''' closed, or changed to the chosen file where one is given.</summary>
+    Private Shared Function MessagesOf(action As Action, Optional chosen As String = Nothing, Optional answer As String = "Yes") As List(Of String)
         Dim texts As New List(Of String)
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                    If f.GetType().Name = "MessageBoxForm" Then
                                        texts.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
-                                       Dim yes = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")
+                                       Dim yes = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = answer)
                                        If yes IsNot Nothing Then yes.PerformClick() Else f.Close()
                                    ElseIf TypeOf f Is ValmeRex.frmConnectionString AndAlso f.Visible AndAlso Not texts.Contains(f.Name) Then
                                        texts.Add(f.Name)
@@ -254,6 +254,33 @@ Public Class StartTests
         Assert.False(File.Exists(results))
         Assert.Contains("Data Source=" & strFile & ";", CStr(NextStartSettings()("strconn")))
         ForgetSavedSettings()
+    End Sub
+
+    ' No to "You want to re-select Database?" ends the program from the splash's own thread, which is
+    ' in the splash's dialog, and not from the worker that asks it.
+    <Fact>
+    Public Sub NoToTheRecoveryEndsTheProgramFromTheSplashsThread()
+        Dim ended As String = Environment.GetEnvironmentVariable("RECOVERY_NO_ENDED")
+        If ended IsNot Nothing Then
+            ' In the second runner started below: the splash shown as the start shows it, over a missing database.
+            LicenceTests.StartLicenceServer()
+            Settings("strconn") = strFile & ".missing"
+            Dim splashThread = Threading.Thread.CurrentThread
+            AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() File.WriteAllText(ended, (Threading.Thread.CurrentThread Is splashThread).ToString)
+            MessagesOf(Sub() Call New ValmeRex.SplashScreen2().ShowDialog(), answer:="No")
+            Return
+        End If
+        Dim results As String = strFile & ".xml"
+        Dim info As New ProcessStartInfo("mono", String.Format("""{0}"" ""{1}"" -noshadow -method ""{2}"" -xml ""{3}""",
+            Environment.GetCommandLineArgs()(0), GetType(StartTests).Assembly.Location, GetType(StartTests).FullName & ".NoToTheRecoveryEndsTheProgramFromTheSplashsThread", results)) With {.UseShellExecute = False}
+        info.EnvironmentVariables("RECOVERY_NO_ENDED") = strFile & ".ended"
+        Using p As Process = Process.Start(info)
+            Dim exited As Boolean = p.WaitForExit(60000)
+            If Not exited Then p.Kill()
+            Assert.True(exited)
+        End Using
+        Assert.False(File.Exists(results))
+        Assert.Equal("True", File.ReadAllText(strFile & ".ended"))
     End Sub
 
     <Fact>

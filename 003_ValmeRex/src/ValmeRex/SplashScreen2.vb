@@ -265,10 +265,13 @@ Public NotInheritable Class SplashScreen2
                 frmConnectionString.FormName = "Login"
                 frmConnectionString.ShowDialog()
             Else
-                ' This runs on the worker thread, where Mono's Application.Exit ends only this thread's
-                ' message loop and the main thread would stay in the splash: End ends the program.
-                Application.Exit()
-                End
+                ' This runs on the worker thread: the splash's own thread ends the program, as Mono's
+                ' Application.Exit on this one ends only this thread's message loop, and an End here
+                ' can wait on a window the splash's thread is still painting.
+                Me.Invoke(New MethodInvoker(Sub()
+                                                Application.Exit()
+                                                End
+                                            End Sub))
             End If
 
         End Try
