@@ -228,6 +228,32 @@ Public Class DepositJobTests
     End Sub
 
     <Fact>
+    Public Sub EditDepositKeepsATypeAndCustomerOpenedAndLeftWithoutAPick()
+        DepositType("Cash In")
+        Dim type = DepositType("Cheque In")
+        NewPayee(1, "Alpha", "Customer")
+        Dim id = Deposit(Account(), type, NewPayee(1, "Beta", "Customer"), Date.Today, 5D)
+        Dim frm = Shown(Of ValmeRex.frmEditDepositDetail)()
+        frm.btnSearch.PerformClick()
+        Dim grid As DataGridView = frm.gvDeposit
+        ' Each cell is clicked until its list opens (the first click binds the grid), then left without a pick.
+        For Each column In {2, 3}
+            Do
+                grid.CurrentCell = grid.Rows(0).Cells(column)
+                grid.BeginEdit(True)
+            Loop Until grid.EditingControl IsNot Nothing
+            grid.EndEdit()
+        Next
+        Assert.Equal({"There is no data to save."}, MessagesOf(Sub() frm.btnUpdate.PerformClick()))
+        grid.CurrentCell = grid.Rows(0).Cells(2)
+        grid.BeginEdit(True)
+        CType(grid.EditingControl, ComboBox).SelectedIndex = 0
+        grid.EndEdit()
+        Assert.Equal({"1 Deposit(s) have been updated successfully."}, MessagesOf(Sub() frm.btnUpdate.PerformClick()))
+        Assert.Equal({"Cash In", "Beta"}, Table("Select DepositName, Name from Deposit, DepositType, Customer_Payee where Deposit.DepositTypeID=DepositType.DepositTypeID and PayeeID=ID and DepositID=" & id).Rows(0).ItemArray.Select(Function(v) v.ToString).ToArray)
+    End Sub
+
+    <Fact>
     Public Sub ReceiptNumberingIsStoredForTheCompany()
         Dim frm = Shown(Of ValmeRex.frmConfigDepositReceipts)()
         Assert.False(frm.chkDeptRpt.Checked)

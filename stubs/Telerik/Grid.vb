@@ -623,6 +623,15 @@ Namespace Telerik.WinControls.UI
         Protected Overrides Sub OnEditingControlShowing(e As DataGridViewEditingControlShowingEventArgs)
             MyBase.OnEditingControlShowing(e)
             Dim combo = TryCast(e.Control, ComboBox)
+            ' A bound list opens on the cell's value, on none if it holds none. Mono's opens on its first item or the one picked
+            ' last, and moves from none to its first item unless it is there already.
+            Dim cell = TryCast(MyBase.CurrentCell, DataGridViewComboBoxCell)
+            Dim key = If(cell Is Nothing OrElse TypeOf cell.DataSource IsNot DataTable, "", If(cell.ValueMember <> "", cell.ValueMember, cell.DisplayMember))
+            If combo IsNot Nothing AndAlso key <> "" AndAlso combo.Items.Count > 0 Then
+                Dim index = combo.Items.Cast(Of DataRowView)().ToList().FindIndex(Function(r) r(key).ToString() = cell.Value & "")
+                combo.SelectedIndex = Math.Max(index, 0)
+                combo.SelectedIndex = index
+            End If
             _editor = If(combo Is Nothing, Nothing, New RadDropDownListEditor(combo))
             RaiseEvent CellEditorInitialized(Me, New GridViewCellEventArgs(Me, MyBase.CurrentCell.RowIndex, MyBase.CurrentCell.ColumnIndex))
         End Sub

@@ -154,6 +154,9 @@ Namespace Telerik.WinControls.UI
             Dim editor = If(DataGridView Is Nothing, Nothing, TryCast(DataGridView.EditingControl, ComboBox))
             Dim picked = If(editor Is Nothing, Nothing, TryCast(editor.SelectedItem, DataRowView))
             If picked IsNot Nothing AndAlso DisplayMember <> "" AndAlso TypeOf value Is String AndAlso CStr(value) = picked.ToString() Then value = picked(If(ValueMember <> "", ValueMember, DisplayMember))
+            ' The cell's own value again (an edit left without a pick) is no change, as in RadGridView; nor is what the
+            ' editor held before it was shown (Mono ends a grid's first edit as the editor's list binds the form).
+            If GetValue(rowIndex) & "" = value & "" OrElse (editor IsNot Nothing AndAlso CType(DataGridView, RadGridView).ActiveEditor Is Nothing) Then Return False
             Return MyBase.SetValue(rowIndex, value)
         End Function
     End Class
