@@ -25,8 +25,8 @@ Public Class VoucherTests
         MyBase.Dispose()
     End Sub
 
-    ''' <summary>Runs action, closing each message box it shows (answering Yes) and handing a modal dialog to dialog once; returns the texts.</summary>
-    Private Shared Function MessagesOf(action As Action, Optional dialog As Action(Of Form) = Nothing) As List(Of String)
+    ''' <summary>Runs action, closing each message box it shows (answering Yes, or answer) and handing a modal dialog to dialog once; returns the texts.</summary>
+    Private Shared Function MessagesOf(action As Action, Optional dialog As Action(Of Form) = Nothing, Optional answer As DialogResult = DialogResult.Yes) As List(Of String)
         Dim texts As New List(Of String)
         Dim done As New HashSet(Of Form)
         Dim t As New Timer With {.Interval = 100}
@@ -34,7 +34,7 @@ Public Class VoucherTests
                                For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                    If f.GetType().Name = "MessageBoxForm" Then
                                        texts.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
-                                       f.DialogResult = DialogResult.Yes
+                                       f.DialogResult = answer
                                        f.Close()
                                    ElseIf f.Modal AndAlso dialog IsNot Nothing AndAlso done.Add(f) Then
                                        dialog(f)
@@ -285,5 +285,31 @@ Public Class VoucherTests
         dlg.Dispose()
         Assert.Equal({"Please enter a start voucher number of 1 or more."}, texts)
         Assert.Equal("1", Scalar("Select StartVoucherNo from Company where CompID=1"))
+    End Sub
+
+    ' One click on an account of the main window's tree, with the voucher active and no cheque alignment: each of the
+    ' tree's two handlers (the selection change, the click) builds the voucher screen, which asks about the alignment.
+    <Fact>
+    Public Sub AClickOnAnAccountAsksForTheAlignmentOncePerHandler()
+        Call New BL.clsVoucherSetup().DBUpdate(New Modal.clsVocherSetup With {.CompID = 1, .VoucherActive = True})
+        ' The bank's shipped template, not yet aligned.
+        Dim tpl = IO.Path.Combine(Application.StartupPath, "Cheque", "ChqTemplate", "Tpl_DBS(Demo).xml")
+        Dim copied = Not IO.File.Exists(tpl)
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(tpl))
+        If copied Then IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Cheque", "ChqTemplate", "Tpl_DBS(Demo).xml"), tpl)
+        Try
+            main.tvBankAccount.Nodes(0).Expand()
+            Application.DoEvents()
+            Dim bounds = main.tvBankAccount.Nodes(0).Nodes(0).Bounds
+            Dim e As New MouseEventArgs(MouseButtons.Left, 1, bounds.X + 5, bounds.Y + bounds.Height \ 2, 0)
+            Dim texts = MessagesOf(Sub()
+                                       GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main.tvBankAccount, {e})
+                                       GetType(Control).GetMethod("OnMouseUp", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main.tvBankAccount, {e})
+                                   End Sub, answer:=DialogResult.No)
+            Assert.Equal(2, texts.Where(Function(t) t.StartsWith("Cheque Alignment has not been created")).Count)
+            Assert.Equal("Cheque Printing Voucher", main.radMainForm.SelectedPage.Text)
+        Finally
+            If copied Then IO.File.Delete(tpl)
+        End Try
     End Sub
 End Class

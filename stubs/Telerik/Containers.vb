@@ -360,6 +360,7 @@ Namespace Telerik.WinControls.UI
         Private _dataSource As Object
         Private _displayMember As String
         Private _hover As RadTreeNode
+        Private _selected As TreeNode
 
         Public ReadOnly Property RootElement As New RootRadElement()
         Public Property ThemeName As String
@@ -447,8 +448,12 @@ Namespace Telerik.WinControls.UI
             RaiseEvent NodeMouseDoubleClick(Me, New RadTreeViewEventArgs(TryCast(e.Node, RadTreeNode)))
         End Sub
 
+        ''' <summary>SelectedNodeChanged is raised once for a change of the selected node: Mono's mouse-up selects again
+        ''' the node the click has already selected.</summary>
         Protected Overrides Sub OnAfterSelect(e As TreeViewEventArgs)
             MyBase.OnAfterSelect(e)
+            If e.Node Is _selected Then Return
+            _selected = e.Node
             RaiseEvent SelectedNodeChanged(Me, New RadTreeViewEventArgs(TryCast(e.Node, RadTreeNode)))
         End Sub
 
