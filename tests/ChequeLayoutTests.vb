@@ -193,4 +193,27 @@ Public Class ChequeLayoutTests
         Dim line = XDocument.Load(Path.Combine(tpl, "Tpl_B1.xml")).Descendants("Control").First(Function(c) c.Element("ControlName").Value = "lblLine")
         Assert.Equal({"37", "3"}, {line.Element("Width").Value, line.Element("Height").Value})
     End Sub
+
+    ' The amount in words ticked starred and in capitals, saved, and opened in a new Cheque Alignment tab: its boxes and
+    ' words show both, and a save without a change keeps both in the template.
+    <Fact>
+    Public Sub StarredCapitalWordsAreReopenedAndSavedAgain()
+        Dim f = Aligned()
+        Choose(f, "B1")
+        For Each chk In {f.chkstarAmountinWords, f.chkprintAllCapt}
+            chk.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(chk, {EventArgs.Empty})
+        Next
+        Answering(Sub() f.btnSave.PerformClick())
+        host.Dispose()
+        Dim g = Aligned()
+        Answering(Sub()
+                      g.ddlBank.SelectedIndex = If(g.ddlBank.FindStringExact("B1") = 0, 1, 0)
+                      g.ddlBank.SelectedIndex = g.ddlBank.FindStringExact("B1")
+                  End Sub)
+        Assert.True(g.chkstarAmountinWords.Checked And g.chkprintAllCapt.Checked)
+        Assert.Equal("*** AMOUNT IN WORDS#1 ***", g.lblAmountWord1.Text)
+        Answering(Sub() g.btnSave.PerformClick())
+        Dim words = XDocument.Load(Path.Combine(tpl, "Tpl_B1.xml")).Descendants("Control").First(Function(c) c.Element("ControlName").Value = "lblAmountWord1")
+        Assert.Equal({"True", "True"}, {words.Element("Star").Value, words.Element("AllCap").Value})
+    End Sub
 End Class

@@ -171,6 +171,17 @@ Namespace Telerik.WinControls.UI
             End Set
         End Property
 
+        ''' <summary>Checked sets the toggle state, so a box ticked from code raises ToggleStateChanged too (Mono's
+        ''' CheckBox.Checked raises no CheckStateChanged).</summary>
+        Public Shadows Property Checked As Boolean
+            Get
+                Return MyBase.Checked
+            End Get
+            Set(value As Boolean)
+                ToggleState = If(value, ToggleState.On, ToggleState.Off)
+            End Set
+        End Property
+
         Protected Overrides Sub OnCheckStateChanged(e As EventArgs)
             MyBase.OnCheckStateChanged(e)
             RaiseEvent ToggleStateChanged(Me, New StateChangedEventArgs())
