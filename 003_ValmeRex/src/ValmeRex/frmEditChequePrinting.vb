@@ -106,7 +106,8 @@ Public Class frmEditChequePrinting
                 Dim g As Graphics = word1.CreateGraphics, lastLength As Integer = 0
                 Dim fits = Function(w As String) g.MeasureString(w, word1.Font).Width + 2.0F <= word1.Width
                 For i As Integer = 1 To CStr(Amount).Length
-                    If fits(toWords(CStr(Amount).Substring(0, i))) Then lastLength = toWords(CStr(Amount).Substring(0, i)).Length
+                    Dim typed As String = toWords(CStr(Amount).Substring(0, i))
+                    If fits(typed) Then lastLength = typed.Length
                 Next
                 If Not fits(words) Then
                     Dim cut As Integer = If(words(lastLength) <> " ", words.Substring(0, lastLength).LastIndexOf(" "), lastLength)
