@@ -189,7 +189,7 @@ Public Class ChequePrintingTests
     End Sub
 
     ''' <summary>Runs action with the demo bank's shipped template where the program reads it.</summary>
-    Private Shared Sub WithDemoTemplate(action As Action)
+    Friend Shared Sub WithDemoTemplate(action As Action)
         Dim tpl = Path.Combine(Application.StartupPath, "Cheque", "ChqTemplate", "Tpl_DBS(Demo).xml")
         Dim copied = Not File.Exists(tpl)
         Directory.CreateDirectory(Path.GetDirectoryName(tpl))

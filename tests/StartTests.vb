@@ -94,6 +94,21 @@ Public Class StartTests
         Return frm
     End Function
 
+    ''' <summary>Runs this class's test method in a second test runner with the variable set to value: the
+    ''' runner ends within a minute, inside the program's recovery, before it writes its results.</summary>
+    Private Sub EndsInASecondRunner(method As String, variable As String, value As String)
+        Dim results As String = strFile & ".xml"
+        Dim info As New ProcessStartInfo("mono", String.Format("""{0}"" ""{1}"" -noshadow -method ""{2}"" -xml ""{3}""",
+            Environment.GetCommandLineArgs()(0), GetType(StartTests).Assembly.Location, GetType(StartTests).FullName & "." & method, results)) With {.UseShellExecute = False}
+        info.EnvironmentVariables(variable) = value
+        Using p As Process = Process.Start(info)
+            Dim ended As Boolean = p.WaitForExit(60000)
+            If Not ended Then p.Kill()
+            Assert.True(ended)
+        End Using
+        Assert.False(File.Exists(results))
+    End Sub
+
     <Fact>
     Public Sub StartPathOnTheShippedDatabaseEndsInTrial()
         LicenceTests.StartLicenceServer()
@@ -241,17 +256,7 @@ Public Class StartTests
             Return
         End If
         ForgetSavedSettings()
-        Dim results As String = strFile & ".xml"
-        Dim info As New ProcessStartInfo("mono", String.Format("""{0}"" ""{1}"" -noshadow -method ""{2}"" -xml ""{3}""",
-            Environment.GetCommandLineArgs()(0), GetType(StartTests).Assembly.Location, GetType(StartTests).FullName & ".TheRecoveryEndsTheProgramAndTheNextStartOpensTheChosenFile", results)) With {.UseShellExecute = False}
-        info.EnvironmentVariables("RECOVERY_CHOSEN_DB") = strFile
-        Using p As Process = Process.Start(info)
-            Dim ended As Boolean = p.WaitForExit(60000)
-            If Not ended Then p.Kill()
-            Assert.True(ended)
-        End Using
-        ' It ended within the recovery: the runner wrote no results.
-        Assert.False(File.Exists(results))
+        EndsInASecondRunner("TheRecoveryEndsTheProgramAndTheNextStartOpensTheChosenFile", "RECOVERY_CHOSEN_DB", strFile)
         Assert.Contains("Data Source=" & strFile & ";", CStr(NextStartSettings()("strconn")))
         ForgetSavedSettings()
     End Sub
@@ -270,16 +275,7 @@ Public Class StartTests
             MessagesOf(Sub() Call New ValmeRex.SplashScreen2().ShowDialog(), answer:="No")
             Return
         End If
-        Dim results As String = strFile & ".xml"
-        Dim info As New ProcessStartInfo("mono", String.Format("""{0}"" ""{1}"" -noshadow -method ""{2}"" -xml ""{3}""",
-            Environment.GetCommandLineArgs()(0), GetType(StartTests).Assembly.Location, GetType(StartTests).FullName & ".NoToTheRecoveryEndsTheProgramFromTheSplashsThread", results)) With {.UseShellExecute = False}
-        info.EnvironmentVariables("RECOVERY_NO_ENDED") = strFile & ".ended"
-        Using p As Process = Process.Start(info)
-            Dim exited As Boolean = p.WaitForExit(60000)
-            If Not exited Then p.Kill()
-            Assert.True(exited)
-        End Using
-        Assert.False(File.Exists(results))
+        EndsInASecondRunner("NoToTheRecoveryEndsTheProgramFromTheSplashsThread", "RECOVERY_NO_ENDED", strFile & ".ended")
         Assert.Equal("True", File.ReadAllText(strFile & ".ended"))
     End Sub
 

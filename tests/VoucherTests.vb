@@ -293,23 +293,17 @@ Public Class VoucherTests
     Public Sub AClickOnAnAccountAsksForTheAlignmentOncePerHandler()
         Call New BL.clsVoucherSetup().DBUpdate(New Modal.clsVocherSetup With {.CompID = 1, .VoucherActive = True})
         ' The bank's shipped template, not yet aligned.
-        Dim tpl = IO.Path.Combine(Application.StartupPath, "Cheque", "ChqTemplate", "Tpl_DBS(Demo).xml")
-        Dim copied = Not IO.File.Exists(tpl)
-        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(tpl))
-        If copied Then IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Cheque", "ChqTemplate", "Tpl_DBS(Demo).xml"), tpl)
-        Try
-            main.tvBankAccount.Nodes(0).Expand()
-            Application.DoEvents()
-            Dim bounds = main.tvBankAccount.Nodes(0).Nodes(0).Bounds
-            Dim e As New MouseEventArgs(MouseButtons.Left, 1, bounds.X + 5, bounds.Y + bounds.Height \ 2, 0)
-            Dim texts = MessagesOf(Sub()
-                                       GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main.tvBankAccount, {e})
-                                       GetType(Control).GetMethod("OnMouseUp", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main.tvBankAccount, {e})
-                                   End Sub, answer:=DialogResult.No)
-            Assert.Equal(2, texts.Where(Function(t) t.StartsWith("Cheque Alignment has not been created")).Count)
-            Assert.Equal("Cheque Printing Voucher", main.radMainForm.SelectedPage.Text)
-        Finally
-            If copied Then IO.File.Delete(tpl)
-        End Try
+        ChequePrintingTests.WithDemoTemplate(Sub()
+                                                 main.tvBankAccount.Nodes(0).Expand()
+                                                 Application.DoEvents()
+                                                 Dim bounds = main.tvBankAccount.Nodes(0).Nodes(0).Bounds
+                                                 Dim e As New MouseEventArgs(MouseButtons.Left, 1, bounds.X + 5, bounds.Y + bounds.Height \ 2, 0)
+                                                 Dim texts = MessagesOf(Sub()
+                                                                            GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main.tvBankAccount, {e})
+                                                                            GetType(Control).GetMethod("OnMouseUp", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main.tvBankAccount, {e})
+                                                                        End Sub, answer:=DialogResult.No)
+                                                 Assert.Equal(2, texts.Where(Function(t) t.StartsWith("Cheque Alignment has not been created")).Count)
+                                                 Assert.Equal("Cheque Printing Voucher", main.radMainForm.SelectedPage.Text)
+                                             End Sub)
     End Sub
 End Class
