@@ -270,4 +270,30 @@ Public Class BankTests
         Assert.Equal({"Please enter No. of Digits from 0 to 4."}, Run(Sub() d.btnAdd.PerformClick()))
         Assert.Equal(1, Table("Select * from AmountFormat").Rows.Count)
     End Sub
+    ' A row typed into Amount Format's new row, with Tab between its cells and after the last, is added; the next new
+    ' row only clicked into and left adds nothing, so Save stores the format with its one row.
+    <Fact>
+    Public Sub AmountFormatNewRowOnlyClickedIntoIsNotAdded()
+        Dim frm = Shown(Of ValmeRex.frmAmountFormat)()
+        Dim msgs = Run(Sub() frm.btnAdd.PerformClick(), Sub(f)
+                                                            Dim d = CType(f, FrmAmountFormatDetail)
+                                                            Dim grid As DataGridView = d.gvAmountFormat
+                                                            d.txtAmtFormatName.Text = "Fmt Two" : d.ddlNumberFormat.SelectedIndex = 1 : d.txtNoofDigit.Text = "2"
+                                                            grid.Focus()
+                                                            grid.CurrentCell = grid.Rows(0).Cells(1)
+                                                            For Each typed In {"Lakh", "2", "1"}
+                                                                grid.BeginEdit(True)
+                                                                grid.EditingControl.Text = typed
+                                                                grid.NotifyCurrentCellDirty(True)
+                                                                GetType(DataGridView).GetMethod("ProcessDataGridViewKey", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, {New KeyEventArgs(Keys.Tab)})
+                                                                Application.DoEvents()
+                                                            Next
+                                                            grid.BeginEdit(True)
+                                                            grid.EndEdit()
+                                                            Application.DoEvents()
+                                                            d.btnAdd.PerformClick()
+                                                        End Sub)
+        Assert.Equal({"Amount Format has been saved successfully."}, msgs)
+        Assert.Equal({"Lakh 2 1"}, Table("Select AmountName, Size, Sequence from AmountFormatDetail d join AmountFormat f on f.FormatID=d.FormatID where f.FormatName like 'Fmt Two%'").Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)).ToArray)
+    End Sub
 End Class

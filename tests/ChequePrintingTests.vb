@@ -328,4 +328,38 @@ Public Class ChequePrintingTests
         Assert.Equal({"30 days Trial Expire. Maximum Amount that can be print limited to 999."}, msgs)
         Assert.Equal(1, cv.gvVoucher.Rows.Count)
     End Sub
+    ' A voucher item saved without a category shows A/C Cat and A/C Code 0, in neither list: each opened and left with no
+    ' pick keeps its 0 and lets the grid move on, and a real pick of a category and a code is stored with the voucher.
+    <Fact>
+    Public Sub VoucherComboOpenedOnAValueNotInItsListIsLeftKeepingIt()
+        Exec("update Voucher_Setup set VoucherActive=1")
+        Exec("insert into ACCategory (CatName) values ('Office')")
+        Exec("insert into ACCode (CatID, AcctCode) values (1, 'C100')")
+        Exec("insert into Voucher_Items (ItemCompID, Item, ACCat, ACCode, Amount) values (1, 'Paper', 0, 0, 20)")
+        Dim cv = VoucherScreen()
+        Run(Sub() cv.btnVItem.PerformClick(),
+            Sub(f)
+                Dim picker = CType(f, FrmVoucherItem)
+                picker.gvItem.Rows(0).Cells("colPick").Value = True
+                picker.btnOK.PerformClick()
+            End Sub)
+        Dim grid As DataGridView = cv.gvVoucher
+        Dim leave = Sub(column As Integer, pick As Integer)
+                        grid.Focus()
+                        grid.CurrentCell = grid.Rows(0).Cells(column)
+                        grid.BeginEdit(True)
+                        CType(grid.EditingControl, ComboBox).SelectedIndex = pick
+                        grid.CurrentCell = grid.Rows(0).Cells(3)
+                        Application.DoEvents()
+                    End Sub
+        For Each column In {1, 2}
+            leave(column, -1)
+            Assert.Equal({"3", "0"}, {grid.CurrentCell.ColumnIndex.ToString, grid.Rows(0).Cells(column).Value.ToString})
+        Next
+        leave(1, 0) : leave(2, 0)
+        cv.rdoNew.IsChecked = True
+        cv.txtPayee.Text = "Eve Lim"
+        Assert.Contains(Run(Sub() cv.btnSave.PerformClick()), Function(m) m.Contains("saved successfully"))
+        Assert.Equal("Paper 1 20", String.Join(" ", Table("select Description, AcctCode, Amount from VoucherDetail").Rows(0).ItemArray))
+    End Sub
 End Class

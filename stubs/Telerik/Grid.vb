@@ -738,6 +738,8 @@ Namespace Telerik.WinControls.UI
             If added Is Nothing OrElse added.IsNewRow Then Return
             _userRow = Nothing
             If added.DataGridView IsNot Me Then Return
+            ' One left with nothing entered stays the empty new row, as in RadGridView.
+            If added.Cells.Cast(Of DataGridViewCell)().All(Function(c) c.Value & "" = "") Then MyBase.Rows.Remove(added) : Return
             For Each cell As DataGridViewCell In added.Cells
                 KeepComboValue(cell)
             Next

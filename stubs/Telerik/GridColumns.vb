@@ -143,8 +143,8 @@ Namespace Telerik.WinControls.UI
             Dim list = TryCast(DataSource, DataTable)
             If list IsNot Nothing AndAlso DisplayMember <> "" AndAlso TypeOf formattedValue Is String Then
                 Dim item = list.Rows.Cast(Of DataRow)().FirstOrDefault(Function(r) r(DisplayMember).ToString() = CStr(formattedValue))
-                ' Without a value member the cell holds the display text.
-                If item IsNot Nothing Then Return item(If(ValueMember <> "", ValueMember, DisplayMember))
+                ' Without a value member the cell holds the display text; an editor left without a pick keeps the cell's value.
+                Return If(item Is Nothing, Value, item(If(ValueMember <> "", ValueMember, DisplayMember)))
             End If
             Return MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter)
         End Function
