@@ -169,6 +169,21 @@ Public Class PayeeFormTests
         Assert.Equal({"Cust B", "Payee A"}, Rows("Customer").Select(Function(r) r("Name").ToString).OrderBy(Function(s) s).ToArray())
     End Sub
 
+    ' A shared payee renamed to a name the company already lists is refused; to a new name it stays shared.
+    <Fact>
+    Public Sub EditPayeeRefusesASharedPayeesRenameToTheCompanysName()
+        NewPayee(0, "Orla Pennick", "Payee")
+        NewPayee(1, "Kit O'Brannan", "Payee")
+        Dim frm = Host(New ValmeRex.frmEditCust)
+        frm.ddlName.SelectedIndex = 0
+        Assert.True(frm.chkShare.Checked)
+        frm.txtName.Text = "Kit O'Brannan"
+        Assert.Equal({"Payee Name already exist.Please enter different name."}, MessagesOf(Sub() frm.btnUpdate.PerformClick()))
+        frm.txtName.Text = "Orla Pennick-Hale"
+        MessagesOf(Sub() frm.btnUpdate.PerformClick())
+        Assert.Equal({"0 Orla Pennick-Hale", "1 Kit O'Brannan"}, Rows("Payee").Select(Function(r) r("CompID").ToString & " " & r("Name").ToString).OrderBy(Function(s) s).ToArray())
+    End Sub
+
     Private Shared Function Sheet(ParamArray names() As String) As String
         Dim dt As New DataTable
         dt.Columns.Add("Name") : dt.Columns.Add("Email")

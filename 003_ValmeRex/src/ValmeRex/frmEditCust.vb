@@ -99,8 +99,8 @@ Public Class frmEditCust
             txtName.Focus()
             Return False
         End If
-        ' Another row of this type with the same name in the company it is saved under.
-        For Each dup As DataRow In SelectByNameComp(txtName.Text.Trim, If(chkShare.Checked, 0, SubMain.CompID)).Rows
+        ' Another row of this type with the same name in the company or shared, as Add Payee and Add Customer look it up.
+        For Each dup As DataRow In SelectByNameComp(txtName.Text.Trim, SubMain.CompID).Rows
             If CInt(dup("ID")) <> CInt(row("ID")) Then
                 MessageBox.Show(strType & " Name already exist.Please enter different name.", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txtName.Focus()
