@@ -98,6 +98,18 @@ Public Class ChequePrintingTests
         Return cv
     End Function
 
+    ' The voucher screen with the first saved voucher item ticked in Voucher Item's picker.
+    Private Function VoucherScreenWithFirstItem() As ChequePrinting_Voucher
+        Dim cv = VoucherScreen()
+        Run(Sub() cv.btnVItem.PerformClick(),
+            Sub(f)
+                Dim picker = CType(f, FrmVoucherItem)
+                picker.gvItem.Rows(0).Cells("colPick").Value = True
+                picker.btnOK.PerformClick()
+            End Sub)
+        Return cv
+    End Function
+
     Private Shared Function Fill(cp As ChequePrinting, payee As String, amount As String) As List(Of String)
         cp.rdoNew.IsChecked = True
         cp.txtPayee.Text = payee
@@ -294,13 +306,7 @@ Public Class ChequePrintingTests
     Public Sub PickedVoucherItemCountsInTheTotalTaxAmountAndWords()
         Exec("update Voucher_Setup set VoucherActive=1, SaleText1='GST', Rate1=10, Active1=1")
         Exec("insert into Voucher_Items (ItemCompID, Item, ACCat, ACCode, Amount) values (1, 'Rent', 0, 0, 800)")
-        Dim cv = VoucherScreen()
-        Run(Sub() cv.btnVItem.PerformClick(),
-            Sub(f)
-                Dim picker = CType(f, FrmVoucherItem)
-                picker.gvItem.Rows(0).Cells("colPick").Value = True
-                picker.btnOK.PerformClick()
-            End Sub)
+        Dim cv = VoucherScreenWithFirstItem()
         cv.gvVoucher.Rows(0).Cells(4).Value = True
         Assert.Equal({"880.00", "80.00"}, {CStr(cv.gvVoucher.Rows(0).Cells(7).Value), CStr(cv.gvVoucher.Rows(0).Cells(8).Value)})
         Assert.Equal("880.00", cv.lblAmount.Text)
@@ -336,13 +342,7 @@ Public Class ChequePrintingTests
         Exec("insert into ACCategory (CatName) values ('Office')")
         Exec("insert into ACCode (CatID, AcctCode) values (1, 'C100')")
         Exec("insert into Voucher_Items (ItemCompID, Item, ACCat, ACCode, Amount) values (1, 'Paper', 0, 0, 20)")
-        Dim cv = VoucherScreen()
-        Run(Sub() cv.btnVItem.PerformClick(),
-            Sub(f)
-                Dim picker = CType(f, FrmVoucherItem)
-                picker.gvItem.Rows(0).Cells("colPick").Value = True
-                picker.btnOK.PerformClick()
-            End Sub)
+        Dim cv = VoucherScreenWithFirstItem()
         Dim grid As DataGridView = cv.gvVoucher
         Dim leave = Sub(column As Integer, pick As Integer)
                         grid.Focus()
