@@ -282,11 +282,7 @@ Public Class BankTests
                                                             grid.Focus()
                                                             grid.CurrentCell = grid.Rows(0).Cells(1)
                                                             For Each typed In {"Lakh", "2", "1"}
-                                                                grid.BeginEdit(True)
-                                                                grid.EditingControl.Text = typed
-                                                                grid.NotifyCurrentCellDirty(True)
-                                                                GetType(DataGridView).GetMethod("ProcessDataGridViewKey", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, {New KeyEventArgs(Keys.Tab)})
-                                                                Application.DoEvents()
+                                                                ReportJobTests.Type(grid, typed) : ReportJobTests.Press(grid, Keys.Tab)
                                                             Next
                                                             grid.BeginEdit(True)
                                                             grid.EndEdit()

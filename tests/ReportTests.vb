@@ -236,14 +236,14 @@ Public Class ReportJobTests
     End Sub
 
     ''' <summary>Types text into the grid's current cell, as the user does, leaving the edit open.</summary>
-    Private Shared Sub Type(grid As DataGridView, text As String)
+    Friend Shared Sub Type(grid As DataGridView, text As String)
         grid.BeginEdit(True)
         grid.EditingControl.Text = text
         grid.NotifyCurrentCellDirty(True)
     End Sub
 
     ''' <summary>Presses a key (Tab, Enter) in the grid as the user does.</summary>
-    Private Shared Sub Press(grid As DataGridView, key As Keys)
+    Friend Shared Sub Press(grid As DataGridView, key As Keys)
         GetType(DataGridView).GetMethod("ProcessDataGridViewKey", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, {New KeyEventArgs(key)})
         Application.DoEvents()
     End Sub
