@@ -49,6 +49,13 @@ Public Class ControlsTests
         click.Invoke(grid, New Object() {e})
         Assert.False(CBool(grid.Rows(0).Cells(0).Value) Or CBool(grid.Rows(1).Cells(0).Value))
     End Sub
+
+    <Fact>
+    Public Sub ToolTipTextBoxWidenedKeepsItsLightbulbAtTheRightEdge()
+        Dim box As New eldenia.Controls.iToolTip.ToolTipTextBox()
+        box.Width = 300
+        Assert.Equal(300, box.Controls("help").Right)
+    End Sub
 End Class
 
 <Collection("Database")>

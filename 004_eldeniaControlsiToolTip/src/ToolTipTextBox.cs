@@ -91,6 +91,7 @@ namespace eldenia.Controls.iToolTip
             // The control's height always follows the inner text box's height, which depends on
             // its font.
             if (Height != textBox.Height) Height = textBox.Height;
+            base.OnSizeChanged(e);
         }
 
         protected override void OnHandleCreated(EventArgs e)
@@ -171,9 +172,9 @@ namespace eldenia.Controls.iToolTip
             get
             {
                 Message m = Message.Create(textBox.Handle, EM_LINECOUNT, IntPtr.Zero, IntPtr.Zero);
-                // Sent through DefWndProc with textBox's handle so the edit control answers; the
+                // Sent to textBox's handle so the edit control answers; the
                 // result is the value the message returns.
-                base.DefWndProc(ref m);
+                m.Result = SendMessage(m.HWnd, m.Msg, m.WParam, m.LParam);
                 return m.Result.ToInt32();
             }
         }
@@ -181,14 +182,14 @@ namespace eldenia.Controls.iToolTip
         public int LineIndex(int index)
         {
             Message m = Message.Create(textBox.Handle, EM_LINEINDEX, (IntPtr)index, IntPtr.Zero);
-            base.DefWndProc(ref m);
+            m.Result = SendMessage(m.HWnd, m.Msg, m.WParam, m.LParam);
             return m.Result.ToInt32();
         }
 
         public int LineLength(int index)
         {
             Message m = Message.Create(textBox.Handle, EM_LINELENGTH, (IntPtr)index, IntPtr.Zero);
-            base.DefWndProc(ref m);
+            m.Result = SendMessage(m.HWnd, m.Msg, m.WParam, m.LParam);
             return m.Result.ToInt32();
         }
     }
