@@ -29,6 +29,7 @@ namespace eldenia.Controls.iToolTip
             // Resizing to anything else is undone here, so layout or the designer cannot stretch
             // the image.
             if (!Size.Equals(lightbulb.Size)) Size = lightbulb.Size;
+            base.OnSizeChanged(e);
         }
 
         [Description("Changes the image to display.")]
