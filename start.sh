@@ -4,7 +4,7 @@
 # program runs as Trial unless a licence file says otherwise.
 set -euo pipefail
 cd "$(dirname "$0")"
-port=18733   # the port of the service URLs in 003_ValmeRex/src/app.config
+port=18733   # the port of the service URLs in ValmeRex/app.config
 mono stubs/LicenceServer/bin/Debug/net48/LicenceServer.exe "$port" &
 server=$!
 trap 'kill "$server" 2>/dev/null || true' EXIT
@@ -13,9 +13,9 @@ for _ in $(seq 50); do (: >"/dev/tcp/127.0.0.1/$port") 2>/dev/null && break; sle
 # leaves this machine.
 export http_proxy="http://127.0.0.1:$port" MONO_IOMAP=all
 if [ -n "${DISPLAY:-}" ]; then
-  mono 003_ValmeRex/src/bin/Debug/ValmeRex.exe "$@"
+  mono ValmeRex/bin/Debug/ValmeRex.exe "$@"
 else
-  xvfb-run -a mono 003_ValmeRex/src/bin/Debug/ValmeRex.exe "$@"
+  xvfb-run -a mono ValmeRex/bin/Debug/ValmeRex.exe "$@"
 fi
 # A restart of the program (Change DB Connection) runs on as a new process: the server stays until it ends.
 while pgrep -f "bin/Debug/ValmeRex.exe" >/dev/null; do sleep 1; done

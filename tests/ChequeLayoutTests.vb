@@ -160,7 +160,7 @@ Public Class ChequeLayoutTests
     <Fact>
     Public Sub ChequeScanIsSavedAndReopened()
         ' the build makes the scan folder beside the program, as it makes Cheque\ChqTemplate
-        Assert.True(Directory.Exists(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "003_ValmeRex", "src", "bin", "Debug", "Cheque", "ChequeLogo")))
+        Assert.True(Directory.Exists(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "ValmeRex", "bin", "Debug", "Cheque", "ChequeLogo")))
         Dim scan As String = Path.Combine(Path.GetTempPath(), "scan_" & Guid.NewGuid().ToString("N") & ".jpg")
         Using bmp As New Drawing.Bitmap(200, 100)
             bmp.Save(scan, Drawing.Imaging.ImageFormat.Jpeg)

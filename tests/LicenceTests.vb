@@ -83,7 +83,7 @@ Public Class LicenceTests
 
     <Fact>
     Public Sub ShippedSettingsPointEveryServiceAtTheLoopbackServer()
-        Dim config = XDocument.Load(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "003_ValmeRex", "src", "app.config"))
+        Dim config = XDocument.Load(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "ValmeRex", "app.config"))
         Dim urls = config.Descendants("setting").Where(Function(s) s.Value.Contains("://")).ToList()
         Assert.Equal(5, urls.Count)
         Assert.All(urls, Sub(s) Assert.StartsWith("http://127.0.0.1:18733/", s.Value.Trim()))
