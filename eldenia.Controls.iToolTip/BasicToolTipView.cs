@@ -135,7 +135,7 @@ namespace eldenia.Controls.iToolTip
             else
             {
                 // overlap the tooltip to a control without setting it to foreground.
-                ShowWindow((IntPtr)Handle, SW_SHOWNOACTIVATE);
+                ShowWindow(Handle, SW_SHOWNOACTIVATE);
                 // Topmost without activation keeps keyboard focus in the owning form.
                 SetWindowPos(Handle.ToInt32(), HWND_TOPMOST, Left, Top, Width, Height, SWP_NOACTIVATE);
             }

@@ -78,7 +78,6 @@ namespace eldenia.Controls.iToolTip
             path.AddLine(rect.Width - 1, 4, rect.Width - 1, rect.Height - 13);
             path.AddArc(rect.Width - 9, rect.Height - 17, 8, 8, 0, 90);
 
-            GraphicsPath pth = path;
             // Pointer points: the base runs at Height - 9 and the tip is at Height - 1, so it fits
             // inside the bounds. Example: for 100x50 the tip is at (50, 49).
             Point[] points = new Point[] {
@@ -88,7 +87,7 @@ namespace eldenia.Controls.iToolTip
                 new Point(rect.Width / 2 - 4, rect.Height - 9),
                 new Point(4, rect.Height - 9)
             };
-            pth.AddLines(points);
+            path.AddLines(points);
 
             path.AddArc(0, rect.Height - 17, 8, 8, 90, 90);
             path.AddLine(0, rect.Height - 13, 0, 4);
