@@ -41,8 +41,6 @@ Public Class clsAmountFormat
     Public Function SelectFormatDetail(ByVal ID As Integer) As DataTable
         objConnect.conn.ConnectionString = objConnect.strConnectionString
         Try
-            Dim strSQL As String
-            strSQL = "Select * from AmountFormatDetail where FormatID=" & ID & " "
             da = New OleDbDataAdapter("Select * from AmountFormatDetail where FormatID=" & ID & " ", objConnect.conn)
 
             da.Fill(dtSelectFormat)
@@ -59,8 +57,6 @@ Public Class clsAmountFormat
     Public Function SelectFormatDefault(ByVal ID As Integer) As DataTable
         objConnect.conn.ConnectionString = objConnect.strConnectionString
         Try
-            Dim strSQL As String
-            strSQL = "Select * from AmountFormatDetail where FormatID=" & ID & " "
             da = New OleDbDataAdapter("Select * from AmountFormatDetail where FormatID=" & ID & " ", objConnect.conn)
 
             da.Fill(dtDefault)
