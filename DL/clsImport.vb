@@ -4,7 +4,7 @@ Imports System.Data.OleDb
 Public Class clsImport
     Private MyConnection As OleDbConnection
     Private dt As New DataTable
-    Private MyCommand As OleDbDataAdapter
+    Private MyAdapter As OleDbDataAdapter
 
     Function LoadImportFile(ByVal obj As Modal.clsImport) As DataTable
         Try
@@ -12,8 +12,8 @@ Public Class clsImport
             ' same table.
             dt.Clear()
             MyConnection = New OleDbConnection("provider=Microsoft.Jet.OLEDB.4.0;Data Source='" & obj.filename & "';Extended Properties=Excel 8.0;")
-            MyCommand = New OleDbDataAdapter("select * from [Sheet1$]", MyConnection)
-            MyCommand.Fill(dt)
+            MyAdapter = New OleDbDataAdapter("select * from [Sheet1$]", MyConnection)
+            MyAdapter.Fill(dt)
 
             Return dt
         Catch ex As Exception
