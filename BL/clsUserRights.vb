@@ -20,7 +20,7 @@ Public Class clsUserRights
         objDL.DBUpdateBackupPrompt(prompt, uname)
     End Sub
 
-    Public Sub DBUpdateSave_User_Form(ByVal prompt As Boolean, ByVal uname As String)
-        objDL.DBUpdateSave_User_Form(prompt, uname)
+    Public Sub DBUpdateSave_User_Form(ByVal saveUserForm As Boolean, ByVal uname As String)
+        objDL.DBUpdateSave_User_Form(saveUserForm, uname)
     End Sub
 End Class

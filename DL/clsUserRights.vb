@@ -179,11 +179,11 @@ Public Class clsUserRights
     ''' <summary>
     ''' Same pattern as DBUpdateBackupPrompt, for the Save_User_Form column only.
     ''' </summary>
-    Public Sub DBUpdateSave_User_Form(ByVal prompt As Boolean, ByVal uname As String)
+    Public Sub DBUpdateSave_User_Form(ByVal saveUserForm As Boolean, ByVal uname As String)
         objConnect.connectDB()
         Trans = objConnect.conn.BeginTransaction
         Try
-            strSQL = "Update User_Rights set Save_User_Form=" & prompt & " where UserName=?"
+            strSQL = "Update User_Rights set Save_User_Form=" & saveUserForm & " where UserName=?"
             Cmd = New OleDbCommand(strSQL, objConnect.conn)
             Cmd.Parameters.AddWithValue("@UserName", If(uname, ""))
             Cmd.Transaction = Trans
