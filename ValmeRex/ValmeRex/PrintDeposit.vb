@@ -50,7 +50,7 @@ Public Class PrintDeposit
             m_streams = Nothing
         End If
     End Sub
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrintDeposit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         dt.Clear()
 
         dtCompany.Clear()

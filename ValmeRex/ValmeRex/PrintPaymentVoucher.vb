@@ -29,7 +29,7 @@ Public Class PrintPaymentVoucher
     ''' Closes the page streams made by Export; setting m_streams to Nothing stops a later close
     ''' from touching closed streams.
     ''' </summary>
-    Private Sub PrintDeposit_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub PrintPaymentVoucher_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         If Not (m_streams Is Nothing) Then
             For Each stream As IO.Stream In m_streams
                 stream.Close()
@@ -38,7 +38,7 @@ Public Class PrintPaymentVoucher
         End If
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrintPaymentVoucher_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             dt.Clear()
             dtCompany.Clear()
