@@ -476,8 +476,8 @@ Partial Public Class ChequeForm
         ' X / 10 is a Double and CInt rounds it to the nearest whole number, taking halves to the
         ' even one: 47 gives 5, 25 gives 2 and 35 gives 4. The result is that count times
         ' GRID_SPACING, and Y is handled the same way.
-        X = GRID_SPACING * CInt(X / 10)
-        Y = GRID_SPACING * CInt(Y / 10)
+        X = GRID_SPACING * CInt(X / GRID_SPACING)
+        Y = GRID_SPACING * CInt(Y / GRID_SPACING)
     End Sub
     Private Sub DrawGrid(ByVal bm As Drawing.Bitmap)
 

@@ -332,8 +332,8 @@ Partial Public Class ChequeForm
     Private Sub SnapToGrid(ByRef X As Integer, ByRef Y As Integer)
         ' CInt rounds half to even, so with a divisor of 10, X = 25 gives 2 * GRID_SPACING and X =
         ' 35 gives 4 * GRID_SPACING.
-        X = GRID_SPACING * CInt(X / 10)
-        Y = GRID_SPACING * CInt(Y / 10)
+        X = GRID_SPACING * CInt(X / GRID_SPACING)
+        Y = GRID_SPACING * CInt(Y / GRID_SPACING)
     End Sub
     Private Sub DrawGrid(ByVal bm As Bitmap)
         ' One pixel is set per grid intersection; with the grid off the dots are white, so they
