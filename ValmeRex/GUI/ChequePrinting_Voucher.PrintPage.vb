@@ -29,41 +29,41 @@ Partial Public Class ChequePrinting_Voucher
     ''' inch. An unmatched value leaves both offsets at 0, the same as "TL".
     ''' </summary>
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
-        Dim Pw As Integer
-        Dim Ph As Integer
+        Dim pleft As Integer
+        Dim ptop As Integer
         If QuickAlign = "Manual" Then
-            Pw = pLayoutLeft
-            Ph = pLayoutTop
+            pleft = pLayoutLeft
+            ptop = pLayoutTop
         ElseIf QuickAlign = "TL" Then
-            Pw = 0
-            Ph = 0
+            pleft = 0
+            ptop = 0
         ElseIf QuickAlign = "TC" Then
-            Ph = 0
+            ptop = 0
             ' The halves are Doubles and are rounded into Integer. With pwidth 850 and a 600-wide
-            ' panel, Pw = 425 - 300 = 125.
-            Pw = pwidth / 2 - pLayout.Width / 2
+            ' panel, pleft = 425 - 300 = 125.
+            pleft = pwidth / 2 - pLayout.Width / 2
         ElseIf QuickAlign = "TR" Then
-            Ph = 0
-            Pw = pwidth - pLayout.Width
+            ptop = 0
+            pleft = pwidth - pLayout.Width
         ElseIf QuickAlign = "CL" Then
-            Ph = pheight / 2 - pLayout.Height / 2
-            Pw = 0
+            ptop = pheight / 2 - pLayout.Height / 2
+            pleft = 0
         ElseIf QuickAlign = "CR" Then
-            Ph = pheight / 2 - pLayout.Height / 2
-            Pw = pwidth - pLayout.Width
+            ptop = pheight / 2 - pLayout.Height / 2
+            pleft = pwidth - pLayout.Width
         ElseIf QuickAlign = "BL" Then
             ' The bottom alignments sit 50 units above the page edge rather than flush with it.
-            Ph = pheight - pLayout.Height - 50
-            Pw = 0
+            ptop = pheight - pLayout.Height - 50
+            pleft = 0
         ElseIf QuickAlign = "BC" Then
-            Ph = pheight - pLayout.Height - 50
-            Pw = pwidth / 2 - pLayout.Width / 2
+            ptop = pheight - pLayout.Height - 50
+            pleft = pwidth / 2 - pLayout.Width / 2
         ElseIf QuickAlign = "BR" Then
-            Ph = pheight - pLayout.Height - 50
-            Pw = pwidth - pLayout.Width
+            ptop = pheight - pLayout.Height - 50
+            pleft = pwidth - pLayout.Width
         End If
 
-        e.Graphics.DrawImage(memoryImage, Pw, Ph)
+        e.Graphics.DrawImage(memoryImage, pleft, ptop)
     End Sub
     Private Function check_Trail() As Boolean
         Try

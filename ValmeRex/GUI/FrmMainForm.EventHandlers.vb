@@ -105,9 +105,9 @@ Partial Public Class FrmMainForm
                     SplitPanel2.Controls.Remove(ctrl)
                 End If
             Next
-            Dim frmEditPayee As New frmVoucherSetup
-            frmEditPayee.Dock = DockStyle.Fill
-            SplitPanel2.Controls.Add(frmEditPayee)
+            Dim frmVoucher As New frmVoucherSetup
+            frmVoucher.Dock = DockStyle.Fill
+            SplitPanel2.Controls.Add(frmVoucher)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
