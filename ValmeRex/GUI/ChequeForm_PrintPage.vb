@@ -306,8 +306,8 @@ Partial Public Class ChequeForm
 
     End Function
     Private Sub ChequeForm_KeyDown(sender As Object, e As KeyEventArgs)
-        ' 17 is the value of Keys.ControlKey; holding Ctrl turns on multiple selection.
-        If e.KeyCode = 17 Then ' Control=17
+        ' Holding Ctrl turns on multiple selection.
+        If e.KeyCode = Keys.ControlKey Then
             isMultipleSelect = True
 
         End If
