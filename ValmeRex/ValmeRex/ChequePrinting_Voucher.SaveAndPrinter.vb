@@ -537,10 +537,10 @@ Partial Public Class ChequePrinting_Voucher
         ' i.e. printing area of something larger than zero. 
         ' Try to fix printing area larger than zero in Win XP/ Win 7.
         ' It's a hard code but is working in PC. without bar_code issue.
-        Dim topMargin As Single = Math.Max(result.Left, paperArea.Right - result.Right)
-        Dim leftMargin As Single = Math.Max(result.Top, paperArea.Bottom - result.Bottom)
+        Dim xMargin As Single = Math.Max(result.Left, paperArea.Right - result.Right)
+        Dim yMargin As Single = Math.Max(result.Top, paperArea.Bottom - result.Bottom)
 
-        result = RectangleF.FromLTRB(topMargin, leftMargin, paperArea.Right - topMargin, paperArea.Bottom - leftMargin)
+        result = RectangleF.FromLTRB(xMargin, yMargin, paperArea.Right - xMargin, paperArea.Bottom - yMargin)
 
         Return result
     End Function

@@ -607,13 +607,13 @@ Partial Public Class ChequePrinting_Voucher
                     ' text, so intCharactersFitted counts all of it. An empty AmtinWord makes this
                     ' 0/0, CInt then throws, and the outer Catch leaves both word labels
                     ' unchanged.
-                    Dim lblfitted As Integer = CInt(StringSize.Width / intCharactersFitted)
+                    Dim avgCharWidth As Integer = CInt(StringSize.Width / intCharactersFitted)
                     Try
                         ' Number of characters that fit in lblAmountWord1, keeping one character
                         ' of slack and then two more. Example: 100 characters measuring 600 px are
                         ' 6 px each; a 400 px label gives CInt(394 * 100 / 600) = 66, so
                         ' lastLength = 64.
-                        lastLength = CInt((lblAmountWord1.Width - lblfitted) * intCharactersFitted / StringSize.Width)
+                        lastLength = CInt((lblAmountWord1.Width - avgCharWidth) * intCharactersFitted / StringSize.Width)
                         lastLength -= 2
                     Catch ex As Exception
 

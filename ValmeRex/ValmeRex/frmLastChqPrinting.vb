@@ -313,7 +313,7 @@ Public Class frmLastChqPrinting
    Private Sub AmountToWords(ByVal wamount As Double)
 
       Try
-         Dim cent As Integer
+         Dim avgCharWidth As Integer
          Dim cheight As Integer
 
          ' The amount becomes text under the current culture before conversion to words.
@@ -409,13 +409,13 @@ Public Class frmLastChqPrinting
 
          NewStringFormat.FormatFlags = StringFormatFlags.NoWrap
          StringSize = g.MeasureString(getamount, lblAmountWord1.Font, LayoutArea, NewStringFormat, intCharactersFitted, intLinesFilled)
-         ' cent is the average character width. Example: words measuring 600 wide with 100
-         ' characters give cent 6. A label 300 wide then gives lastLength (300 - 6) * 100 / 600 =
+         ' avgCharWidth is the average character width. Example: words measuring 600 wide with 100
+         ' characters give 6. A label 300 wide then gives lastLength (300 - 6) * 100 / 600 =
          ' 49, and 47 after the margin of 2. If no character was measured, this division throws
          ' and the outer Catch leaves both word labels unchanged.
-         cent = CInt(StringSize.Width / intCharactersFitted)
+         avgCharWidth = CInt(StringSize.Width / intCharactersFitted)
          Try
-            lastLength = CInt(((lblAmountWord1.Width - cent) * intCharactersFitted / StringSize.Width))
+            lastLength = CInt(((lblAmountWord1.Width - avgCharWidth) * intCharactersFitted / StringSize.Width))
             lastLength = lastLength - 2
          Catch ex As Exception
 

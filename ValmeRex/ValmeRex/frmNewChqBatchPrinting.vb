@@ -1,4 +1,3 @@
-Imports si = System.IO
 Imports System.Xml
 Imports BL
 Imports Modal
@@ -675,13 +674,13 @@ Public Class frmNewChqBatchPrinting
 
             ' Holds the average pixel width of one character. Example: 300 px over 60 characters
             ' gives 5.
-            Dim numCharsPerLable As Integer = StringSize.Width / intCharactersFitted
+            Dim avgCharWidth As Integer = StringSize.Width / intCharactersFitted
 
             Try
                 ' Characters that fit in the label, less one character's width, less 2 more.
                 ' Example: text 300 px for 60 characters gives 5 px each; a 200 px label gives
                 ' (200 - 5) * 60 / 300 = 39, so lastLength is 37.
-                lastLength = ((lblAmountWord1.Width - numCharsPerLable) * intCharactersFitted / StringSize.Width)
+                lastLength = ((lblAmountWord1.Width - avgCharWidth) * intCharactersFitted / StringSize.Width)
                 lastLength = lastLength - 2
             Catch ex As Exception
 
@@ -800,7 +799,7 @@ Public Class frmNewChqBatchPrinting
             ' The template is chosen by bank code: Cheque\ChqTemplate\Tpl_<BankCode>.xml under the
             ' startup folder.
             m_path = filepath & "Tpl_" & BankCode.Trim & ".xml"
-            Dim tplStream As New si.FileStream(m_path, FileMode.Open, FileAccess.Read)
+            Dim tplStream As New FileStream(m_path, FileMode.Open, FileAccess.Read)
             xmlDoc.Load(tplStream)
 
             ctrlNodes = xmlDoc.GetElementsByTagName("Control")
