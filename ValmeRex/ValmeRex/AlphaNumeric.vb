@@ -6,7 +6,7 @@ Public Class AlphaNumeric
     ''' True only for 3 to 16 characters, each a letter, digit, space or underscore; "ab" or 17
     ''' characters fail.
     ''' </summary>
-    Public Function q(ByVal text As String) As Boolean
+    Public Function IsValidText(ByVal text As String) As Boolean
         Dim regex1 As String = "^[a-zA-Z 0-9_]{3,16}$"
         Dim m As Match = Regex.Match(text, regex1)
 
@@ -19,7 +19,7 @@ Public Class AlphaNumeric
     Private Sub TextBox_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox.Leave
         ' Empty text skips the check; invalid text keeps focus in the box.
         If TextBox.Text <> "" Then
-            If q(TextBox.Text) = False Then
+            If IsValidText(TextBox.Text) = False Then
                 MessageBox.Show("Invalid Character.")
                 TextBox.Focus()
             End If
