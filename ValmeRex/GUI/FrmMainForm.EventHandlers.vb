@@ -14,7 +14,7 @@ Partial Public Class FrmMainForm
             ' When checkPanelControls returns False, the current panel stays and nothing else
             ' runs.
             If checkPanelControls() = False Then Exit Sub
-            hide_splitpanel()
+            show_splitpanel()
             For Each ctrl In SplitPanel2.Controls
                 If ctrl.Name <> "lblToolTipText" Then
 
@@ -58,7 +58,7 @@ Partial Public Class FrmMainForm
             ' Handlers whose Catch is empty show nothing on failure, so the panel area may be left
             ' cleared.
             If checkPanelControls() = False Then Exit Sub
-            hide_splitpanel()
+            show_splitpanel()
             For Each ctrl In SplitPanel2.Controls
                 If ctrl.Name <> "lblToolTipText" Then
 
@@ -78,7 +78,7 @@ Partial Public Class FrmMainForm
         Try
 
             If checkPanelControls() = False Then Exit Sub
-            hide_splitpanel()
+            show_splitpanel()
             For Each ctrl In SplitPanel2.Controls
                 If ctrl.Name <> "lblToolTipText" Then
 
@@ -98,7 +98,7 @@ Partial Public Class FrmMainForm
         Try
 
             If checkPanelControls() = False Then Exit Sub
-            hide_splitpanel()
+            show_splitpanel()
             For Each ctrl In SplitPanel2.Controls
                 If ctrl.Name <> "lblToolTipText" Then
 
@@ -118,7 +118,7 @@ Partial Public Class FrmMainForm
         Try
 
             If checkPanelControls() = False Then Exit Sub
-            hide_splitpanel()
+            show_splitpanel()
             For Each ctrl In SplitPanel2.Controls
                 If ctrl.Name <> "lblToolTipText" Then
 
@@ -135,7 +135,7 @@ Partial Public Class FrmMainForm
     End Sub
 
     ''' <summary>
-    ''' Unlike most menu handlers, this one does not call hide_splitpanel before swapping panels.
+    ''' Unlike most menu handlers, this one does not call show_splitpanel before swapping panels.
     ''' </summary>
     Private Sub lblRecon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblRecon.Click
         Try
@@ -160,7 +160,7 @@ Partial Public Class FrmMainForm
         Try
 
             If checkPanelControls() = False Then Exit Sub
-            hide_splitpanel()
+            show_splitpanel()
             For Each ctrl In SplitPanel2.Controls
                 If ctrl.Name <> "lblToolTipText" Then
 
@@ -184,7 +184,7 @@ Partial Public Class FrmMainForm
         Try
 
             If checkPanelControls() = False Then Exit Sub
-            hide_splitpanel()
+            show_splitpanel()
             For Each ctrl In SplitPanel2.Controls
                 If ctrl.Name <> "lblToolTipText" Then
 
@@ -220,7 +220,7 @@ Partial Public Class FrmMainForm
         Try
 
             If checkPanelControls() = False Then Exit Sub
-            hide_splitpanel()
+            show_splitpanel()
             For Each ctrl In SplitPanel2.Controls
                 If ctrl.Name <> "lblToolTipText" Then
 
@@ -237,7 +237,7 @@ Partial Public Class FrmMainForm
     End Sub
 
     ''' <summary>
-    ''' Like lblRecon_Click, this handler skips hide_splitpanel.
+    ''' Like lblRecon_Click, this handler skips show_splitpanel.
     ''' </summary>
     Private Sub lblCancelVoucher_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblCancelVoucher.Click
         Try
@@ -259,7 +259,7 @@ Partial Public Class FrmMainForm
     End Sub
 
     ''' <summary>
-    ''' Skips hide_splitpanel like the other edit and cancel handlers.
+    ''' Skips show_splitpanel like the other edit and cancel handlers.
     ''' </summary>
     Private Sub lblEditDeposit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblEditDeposit.Click
         Try
@@ -284,7 +284,7 @@ Partial Public Class FrmMainForm
         Try
 
             If checkPanelControls() = False Then Exit Sub
-            hide_splitpanel()
+            show_splitpanel()
             For Each ctrl In SplitPanel2.Controls
                 If ctrl.Name <> "lblToolTipText" Then
 
@@ -318,7 +318,7 @@ Partial Public Class FrmMainForm
         Try
 
             If checkPanelControls() = False Then Exit Sub
-            hide_splitpanel()
+            show_splitpanel()
             For Each ctrl In SplitPanel2.Controls
                 If ctrl.Name <> "lblToolTipText" Then
 
@@ -338,7 +338,7 @@ Partial Public Class FrmMainForm
         Try
 
             If checkPanelControls() = False Then Exit Sub
-            hide_splitpanel()
+            show_splitpanel()
             For Each ctrl In SplitPanel2.Controls
                 If ctrl.Name <> "lblToolTipText" Then
 
@@ -360,7 +360,7 @@ Partial Public Class FrmMainForm
         Try
 
             If checkPanelControls() = False Then Exit Sub
-            hide_splitpanel()
+            show_splitpanel()
             For Each ctrl In SplitPanel2.Controls
                 If ctrl.Name <> "lblToolTipText" Then
 
@@ -377,7 +377,7 @@ Partial Public Class FrmMainForm
     End Sub
 
     ''' <summary>
-    ''' Skips hide_splitpanel like the other cancel and edit handlers.
+    ''' Skips show_splitpanel like the other cancel and edit handlers.
     ''' </summary>
     Private Sub lblCancelCheque_Click_1(ByVal sender As Object, ByVal e As EventArgs) Handles lblCancelCheque.Click
         Try

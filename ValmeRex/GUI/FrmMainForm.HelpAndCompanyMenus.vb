@@ -141,7 +141,7 @@ Partial Public Class FrmMainForm
     Private Sub EditCompanyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditCompanyToolStripMenuItem.Click
         Try
             If checkPanelControls() = False Then Exit Sub
-            hide_splitpanel()
+            show_splitpanel()
             ' As with the voucher views, only the tooltip label survives before the company view
             ' is added.
             For Each c In Me.SplitPanel2.Controls

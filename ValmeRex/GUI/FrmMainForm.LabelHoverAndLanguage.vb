@@ -251,7 +251,7 @@ Partial Public Class FrmMainForm
         FrmConfigVouReceipt.ShowDialog()
     End Sub
 
-    Private Sub hide_splitpanel()
+    Private Sub show_splitpanel()
         SplitPanel3.Collapsed = False
         SplitPanel1.Collapsed = False
         SplitPanel1.Show()
@@ -284,7 +284,7 @@ Partial Public Class FrmMainForm
         End If
         ' Despite its name, this expands and shows the side panels so the tree and account info
         ' are visible next to the new screen.
-        hide_splitpanel()
+        show_splitpanel()
         ' The hint label stays in the panel; everything else is dropped before the new screen is
         ' added.
         For Each ctrl As Object In SplitPanel2.Controls
@@ -302,7 +302,7 @@ Partial Public Class FrmMainForm
             Exit Sub
         End If
 
-        hide_splitpanel()
+        show_splitpanel()
         For Each ctrl As Object In SplitPanel2.Controls
             If (ctrl.Name <> "lblToolTipText") Then
                 SplitPanel2.Controls.Remove(ctrl)
@@ -317,7 +317,7 @@ Partial Public Class FrmMainForm
         If Not checkPanelControls() Then
             Exit Sub
         End If
-        hide_splitpanel()
+        show_splitpanel()
         For Each ctrl As Object In SplitPanel2.Controls
             If (ctrl.Name <> "lblToolTipText") Then
                 SplitPanel2.Controls.Remove(ctrl)
@@ -332,7 +332,7 @@ Partial Public Class FrmMainForm
         If Not checkPanelControls() Then
             Exit Sub
         End If
-        hide_splitpanel()
+        show_splitpanel()
         For Each ctrl As Object In SplitPanel2.Controls
             If (ctrl.Name <> "lblToolTipText") Then
                 SplitPanel2.Controls.Remove(ctrl)
@@ -347,7 +347,7 @@ Partial Public Class FrmMainForm
         If Not checkPanelControls() Then
             Exit Sub
         End If
-        hide_splitpanel()
+        show_splitpanel()
         For Each ctrl As Object In SplitPanel2.Controls
             If (ctrl.Name <> "lblToolTipText") Then
                 SplitPanel2.Controls.Remove(ctrl)

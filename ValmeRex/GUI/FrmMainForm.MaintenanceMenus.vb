@@ -20,8 +20,8 @@ Partial Public Class FrmMainForm
         If checkPanelControls() = False Then
             Exit Sub
         End If
-        ' hide_splitpanel runs before the old screen is removed, while it is still in the panel.
-        Call hide_splitpanel()
+        ' show_splitpanel runs before the old screen is removed, while it is still in the panel.
+        Call show_splitpanel()
 
         ' Every control except the tooltip label is removed, so the panel never holds two screens
         ' at once.
@@ -47,7 +47,7 @@ Partial Public Class FrmMainForm
         If checkPanelControls() = False Then
             Exit Sub
         End If
-        Call hide_splitpanel()
+        Call show_splitpanel()
 
         For Each c In SplitPanel2.Controls
             If c.Name <> "lblToolTipText" Then
@@ -73,7 +73,7 @@ Partial Public Class FrmMainForm
         If checkPanelControls() = False Then
             Exit Sub
         End If
-        Call hide_splitpanel()
+        Call show_splitpanel()
 
         For Each c In SplitPanel2.Controls
             If c.Name <> "lblToolTipText" Then
@@ -96,7 +96,7 @@ Partial Public Class FrmMainForm
         If checkPanelControls() = False Then
             Exit Sub
         End If
-        Call hide_splitpanel()
+        Call show_splitpanel()
 
         For Each c In SplitPanel2.Controls
             If c.Name <> "lblToolTipText" Then
@@ -116,7 +116,7 @@ Partial Public Class FrmMainForm
         If checkPanelControls() = False Then
             Exit Sub
         End If
-        Call hide_splitpanel()
+        Call show_splitpanel()
 
         For Each c In SplitPanel2.Controls
             If c.Name <> "lblToolTipText" Then
@@ -146,7 +146,7 @@ Partial Public Class FrmMainForm
             If checkPanelControls() = False Then
                 Exit Sub
             End If
-            Call hide_splitpanel()
+            Call show_splitpanel()
 
             For Each c In SplitPanel2.Controls
                 If c.Name <> "lblToolTipText" Then
@@ -178,7 +178,7 @@ Partial Public Class FrmMainForm
             If checkPanelControls() = False Then
                 Exit Sub
             End If
-            Call hide_splitpanel()
+            Call show_splitpanel()
 
             For Each c In SplitPanel2.Controls
                 If c.Name <> "lblToolTipText" Then
@@ -204,7 +204,7 @@ Partial Public Class FrmMainForm
             If checkPanelControls() = False Then
                 Exit Sub
             End If
-            Call hide_splitpanel()
+            Call show_splitpanel()
 
             For Each c In SplitPanel2.Controls
                 If c.Name <> "lblToolTipText" Then
@@ -230,7 +230,7 @@ Partial Public Class FrmMainForm
             If checkPanelControls() = False Then
                 Exit Sub
             End If
-            Call hide_splitpanel()
+            Call show_splitpanel()
 
             For Each c In SplitPanel2.Controls
                 If c.Name <> "lblToolTipText" Then
@@ -248,7 +248,7 @@ Partial Public Class FrmMainForm
     End Sub
 
     ''' <summary>
-    ''' Unlike the system maintenance screens, this handler does not call hide_splitpanel before
+    ''' Unlike the system maintenance screens, this handler does not call show_splitpanel before
     ''' switching.
     ''' </summary>
     Private Sub DepositReportToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles DepositReportToolStripMenuItem1.Click
@@ -279,7 +279,7 @@ Partial Public Class FrmMainForm
     End Sub
 
     ''' <summary>
-    ''' This handler also skips hide_splitpanel before clearing the panel.
+    ''' This handler also skips show_splitpanel before clearing the panel.
     ''' </summary>
     Private Sub BankReconciliationToolStripMenuItem3_Click(sender As Object, e As EventArgs) Handles BankReconciliationToolStripMenuItem3.Click
         Try
@@ -317,7 +317,7 @@ Partial Public Class FrmMainForm
             If checkPanelControls() = False Then
                 Exit Sub
             End If
-            Call hide_splitpanel()
+            Call show_splitpanel()
 
             For Each c In SplitPanel2.Controls
                 If c.Name <> "lblToolTipText" Then
@@ -346,7 +346,7 @@ Partial Public Class FrmMainForm
             If checkPanelControls() = False Then
                 Exit Sub
             End If
-            Call hide_splitpanel()
+            Call show_splitpanel()
 
             For Each c In SplitPanel2.Controls
                 If c.Name <> "lblToolTipText" Then
@@ -378,7 +378,7 @@ Partial Public Class FrmMainForm
 
 
     ''' <summary>
-    ''' Like the report screens, this switch does not call hide_splitpanel.
+    ''' Like the report screens, this switch does not call show_splitpanel.
     ''' </summary>
     Private Sub PostDatedToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PostDatedToolStripMenuItem.Click
         Try
@@ -409,7 +409,7 @@ Partial Public Class FrmMainForm
 
 #Region "deposit reports"
     ''' <summary>
-    ''' The deposit report screens switch without calling hide_splitpanel.
+    ''' The deposit report screens switch without calling show_splitpanel.
     ''' </summary>
     Private Sub PayeeWiseReportToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles PayeeWiseReportToolStripMenuItem1.Click
         Try
@@ -490,7 +490,7 @@ Partial Public Class FrmMainForm
 #Region "Cheque Printing + Detail"
 
     ''' <summary>
-    ''' This report switches without calling hide_splitpanel, the same as the deposit reports.
+    ''' This report switches without calling show_splitpanel, the same as the deposit reports.
     ''' </summary>
     Private Sub ChequeBookReportToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ChequeBookReportToolStripMenuItem.Click
         Try

@@ -281,7 +281,7 @@ Partial Public Class FrmMainForm
     ''' <summary>
     ''' Expands and shows SplitPanel1 and SplitPanel3. Both are left visible.
     ''' </summary>
-    Private Sub hide_splitpanel()
+    Private Sub show_splitpanel()
         SplitPanel3.Collapsed = False
         SplitPanel1.Collapsed = False
         SplitPanel1.Show()
