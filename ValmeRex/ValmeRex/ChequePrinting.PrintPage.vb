@@ -116,12 +116,8 @@ Partial Public Class ChequePrinting
 
             'For debugging 
             Dim myPen = New Pen(Drawing.Color.Transparent)
-            Dim d As Single = left + lblRecipient.Left
-            Dim d0 As Single = top + lblRecipient.Top
-            Dim d1 = width
-            Dim d2 = height
 
-            e.Graphics.DrawRectangle(myPen, d, d0, d1, d2)
+            e.Graphics.DrawRectangle(myPen, left + lblRecipient.Left, top + lblRecipient.Top, width, height)
 
             ' NoClip: Mono's printer graphics draw nothing of a string clipped to its rectangle.
             e.Graphics.DrawString(Line1Text, lblRecipient.Font, brush1, drawRect, New StringFormat(StringFormatFlags.NoClip))

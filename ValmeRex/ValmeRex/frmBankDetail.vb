@@ -488,8 +488,7 @@ Public Class frmBankDetail
     ''' Closing removes this control from the main form's SplitPanel2.
     ''' </summary>
     Private Sub btnClose_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim ReportView As frmMainForm = frmMainForm
-        ReportView.SplitPanel2.Controls.Remove(Me)
+        frmMainForm.SplitPanel2.Controls.Remove(Me)
     End Sub
 
     Private Sub frmBankDetail_Enter(sender As Object, e As System.EventArgs) Handles Me.Enter
