@@ -482,7 +482,7 @@ Partial Public Class ChequePrinting
         Dim tmp As RectangleF = e.MarginBounds
 
         Dim retval As New RectangleF
-        Dim printArea As RectangleF = CType(e.PageSettings.PrintableArea, RectangleF)
+        Dim printArea As RectangleF = e.PageSettings.PrintableArea
         Dim pageBounds As RectangleF = CType(e.PageBounds, RectangleF)
         ' A printer that reports no printable area (Mono's CUPS printers) prints the page inside its margins.
         If e.PageSettings.PrintableArea.IsEmpty Then Return tmp
@@ -497,10 +497,10 @@ Partial Public Class ChequePrinting
         Dim remY As Single
 
         ' figure out best printing area based on MarginBounds and printable area
-        retval = RectangleF.FromLTRB(Convert.ToSingle(Math.Max(tmp.Left, printArea.Left)), _
-                Convert.ToSingle(Math.Max(tmp.Top, printArea.Top)), _
-                Convert.ToSingle(Math.Min(tmp.Right, printArea.Right)), _
-                Convert.ToSingle(Math.Min(tmp.Bottom, printArea.Bottom)))
+        retval = RectangleF.FromLTRB(Math.Max(tmp.Left, printArea.Left), _
+                Math.Max(tmp.Top, printArea.Top), _
+                Math.Min(tmp.Right, printArea.Right), _
+                Math.Min(tmp.Bottom, printArea.Bottom))
 
 
         ' Each side takes the larger of its two margins so the area is centred. On an 850-wide

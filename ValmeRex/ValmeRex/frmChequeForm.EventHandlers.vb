@@ -197,7 +197,7 @@ Partial Public Class frmChequeForm
 
             If objopendialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
-                Dim selpic As String = CType(objopendialog.FileName, String)
+                Dim selpic As String = objopendialog.FileName
                 Try
 
                     ' The file is opened twice, so bgImage and setupImage are separate Image

@@ -169,20 +169,20 @@ Public Class frmImportCheque
         ' Margins can't overlap the physical page or go beyond the physical unprintable area,
         ' So we take the greater of the two boundaries for the beginning and the
         ' less of the physical bottom of the page or the phscial page printable area (whichever is smaller)
-        bestRect = RectangleF.FromLTRB(Convert.ToSingle(Math.Max(marginsRect.Left, printerMargins.Left)), _
-                                       Convert.ToSingle(Math.Max(marginsRect.Top, printerMargins.Top)), _
-                                       Convert.ToSingle(Math.Min(marginsRect.Right, printerMargins.Right)), _
-                                       Convert.ToSingle(Math.Min(marginsRect.Bottom, printerMargins.Bottom)))
+        bestRect = RectangleF.FromLTRB(Math.Max(marginsRect.Left, printerMargins.Left), _
+                                       Math.Max(marginsRect.Top, printerMargins.Top), _
+                                       Math.Min(marginsRect.Right, printerMargins.Right), _
+                                       Math.Min(marginsRect.Bottom, printerMargins.Bottom))
 
         ' The bottom and right use the less of the bottom and completely right of the margin rectangle.
         ' They may go beyond the physical printable area of the page
         ' We need to set the right and bottom of the rectangle to be at least	the printer margins (those are already
         ' within the "printer's physical printable area" but could go	beyond marginBounds.
 
-        Dim xMargin As Single = CSng(Math.Max(bestRect.Left, paperRect.Right - bestRect.Right))
+        Dim xMargin As Single = Math.Max(bestRect.Left, paperRect.Right - bestRect.Right)
         ' Taking the larger gap on each axis keeps the rectangle centred on the paper, at the cost
         ' of the smaller side's extra space.
-        Dim yMargin As Single = CSng(Math.Max(bestRect.Top, paperRect.Bottom - bestRect.Bottom))
+        Dim yMargin As Single = Math.Max(bestRect.Top, paperRect.Bottom - bestRect.Bottom)
 
         bestRect = RectangleF.FromLTRB(xMargin, yMargin, paperRect.Right - xMargin, paperRect.Bottom - yMargin)
 
@@ -249,22 +249,22 @@ Public Class frmImportCheque
                 PaperX = CInt(pwidth / 2 - Me.pLayout.Width / 2)
             ElseIf QuickAlign = "TR" Then
                 PaperY = 0
-                PaperX = CInt(pwidth - Me.pLayout.Width)
+                PaperX = pwidth - Me.pLayout.Width
             ElseIf QuickAlign = "CL" Then
                 PaperY = CInt(pheight / 2 - Me.pLayout.Height / 2)
                 PaperX = 0
             ElseIf QuickAlign = "CR" Then
                 PaperY = CInt(pheight / 2 - Me.pLayout.Height / 2)
-                PaperX = CInt(pwidth - Me.pLayout.Width)
+                PaperX = pwidth - Me.pLayout.Width
             ElseIf QuickAlign = "BL" Then
-                PaperY = CInt(pheight - Me.pLayout.Height)
+                PaperY = pheight - Me.pLayout.Height
                 PaperX = 0
             ElseIf QuickAlign = "BC" Then
-                PaperY = CInt(pheight - Me.memoryImage.Height)
+                PaperY = pheight - Me.memoryImage.Height
                 PaperX = CInt(pwidth / 2 - Me.pLayout.Width / 2)
             ElseIf QuickAlign = "BR" Then
-                PaperY = CInt(pheight - Me.pLayout.Height)
-                PaperX = CInt(pwidth - Me.pLayout.Width)
+                PaperY = pheight - Me.pLayout.Height
+                PaperX = pwidth - Me.pLayout.Width
             End If
 
             ' The template offset is added after alignment, so it shifts the chosen alignment

@@ -1184,8 +1184,8 @@ Public Class frmNewChqBatchPrinting
         Dim rectBestPrintable As New RectangleF
 
         rectBestPrintable = rectPrintable.FromLTRB( _
-           Convert.ToSingle(Math.Max(rectMargins.Left, rectPrintable.Left)), Convert.ToSingle(Math.Max(rectMargins.Top, rectPrintable.Top)), _
-           Convert.ToSingle(Math.Min(rectMargins.Right, rectPrintable.Right)), Convert.ToSingle(Math.Min(rectMargins.Bottom, rectPrintable.Bottom)))
+           Math.Max(rectMargins.Left, rectPrintable.Left), Math.Max(rectMargins.Top, rectPrintable.Top), _
+           Math.Min(rectMargins.Right, rectPrintable.Right), Math.Min(rectMargins.Bottom, rectPrintable.Bottom))
 
         lngLeft = Math.Max(rectBestPrintable.Left, rectPage.Right - rectBestPrintable.Right)
         lngTop = Math.Max(rectBestPrintable.Top, rectPage.Bottom - rectBestPrintable.Bottom)
