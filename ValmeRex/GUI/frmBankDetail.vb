@@ -107,8 +107,7 @@ Partial Public Class frmBankDetail
             ' Select below skips deleted rows by default, so these get no node.
             If SubMain.CompID > 1 Then
                 For n As Integer = 0 To dtBank.Rows.Count - 1
-                    Dim x As Boolean = dtBank.Rows(n).Item("BankCode").ToString.Contains("(Demo)")
-                    If x Then
+                    If dtBank.Rows(n).Item("BankCode").ToString.Contains("(Demo)") Then
                         dtBank.Rows(n).Delete()
                     End If
                 Next

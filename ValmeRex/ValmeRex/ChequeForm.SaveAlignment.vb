@@ -900,8 +900,7 @@ Partial Public Class ChequeForm
                                 Dim sign As String = ControlsList(counter).ChildNodes.Item(17).InnerText
                                 If sign <> String.Empty Then
                                     Dim enSign As Byte() = Convert.FromBase64String(sign)
-                                    Dim test As Image = Image.FromStream(New MemoryStream(enSign))
-                                    Me.lblDigitalSignature.BackgroundImage = test
+                                    Me.lblDigitalSignature.BackgroundImage = Image.FromStream(New MemoryStream(enSign))
                                     Me.lblDigitalSignature.BackgroundImageLayout = ImageLayout.Stretch
                                     Me.lblDigitalSignature.Text = ""
                                     Me.lblDigitalSignature.Visible = True

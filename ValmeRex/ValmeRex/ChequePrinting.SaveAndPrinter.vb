@@ -82,10 +82,7 @@ Partial Public Class ChequePrinting
                     Next
                 Next
 
-                Dim FullFormatString As String
-
-                FullFormatString = FormatString + pointFormat
-                NumberFormat = FullFormatString
+                NumberFormat = FormatString + pointFormat
                 NumberFormat = NumberFormat.Replace("9", "#")
                 ' With group sizes 3,3,3 and two decimals the pattern goes 999,999,999.00 to
                 ' ###,###,###.00 to ###,###,###0.00 to ###,###,##0.00, so at least one integer
