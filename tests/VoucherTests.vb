@@ -138,8 +138,7 @@ Public Class VoucherTests
 
     <Fact>
     Public Sub WithdrawalDetailIsSavedAsANumberedVoucherWithItsLinesAndTax()
-        Dim setup As New Modal.clsVocherSetup With {.CompID = 1, .VoucherActive = True, .SaleText1 = "GST", .Rate1 = 10, .Active1 = True}
-        Call New BL.clsVoucherSetup().DBUpdate(setup)
+        Call New BL.clsVoucherSetup().DBUpdate(New Modal.clsVocherSetup With {.CompID = 1, .VoucherActive = True, .SaleText1 = "GST", .Rate1 = 10, .Active1 = True})
         Dim payee = NewPayee(1, "Ann Lee", "Payee")
         Dim type = WithdrawalType("Petty Cash")
         Assert.Equal({"Payment Voucher No. 1 has been saved successfully."}, Withdrawal("Ann Lee", "Petty Cash", "Stamps", "20", True, "Taxi", "12.50", False))
@@ -181,8 +180,8 @@ Public Class VoucherTests
 
     <Fact>
     Public Sub WithdrawalDetailRefusesAMissingPayeeAnEmptyVoucherAndAnEmptyAmount()
-        Dim type = WithdrawalType("Petty Cash")
-        Dim payee = NewPayee(1, "Ann Lee", "Payee")
+        WithdrawalType("Petty Cash")
+        NewPayee(1, "Ann Lee", "Payee")
         Assert.Equal({"Please select a payee."}, Withdrawal("", "Petty Cash", "Stamps", "20", False))
         Assert.Equal({"There is no data for Payment Voucher."}, Withdrawal("Ann Lee", "Petty Cash"))
         Assert.Equal({"Amout cannot be empty."}, Withdrawal("Ann Lee", "Petty Cash", "Stamps", "", False))
@@ -191,8 +190,8 @@ Public Class VoucherTests
 
     <Fact>
     Public Sub ManageVoucherFindsEditsAndCancelsAVoucher()
-        Dim payee = NewPayee(1, "Ann Lee", "Payee")
-        Dim type = WithdrawalType("Petty Cash")
+        NewPayee(1, "Ann Lee", "Payee")
+        WithdrawalType("Petty Cash")
         Withdrawal("Ann Lee", "Petty Cash", "Stamps", "20", False)
         ' The screen reads its grid layouts beside the program, as the program ships them.
         Dim dir = IO.Path.Combine(Application.StartupPath, "GridLayout")
