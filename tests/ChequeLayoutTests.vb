@@ -201,7 +201,7 @@ Public Class ChequeLayoutTests
         Dim f = Aligned()
         Choose(f, "B1")
         For Each chk In {f.chkstarAmountinWords, f.chkprintAllCapt}
-            chk.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(chk, {EventArgs.Empty})
+            ChequePrintingTests.Handler(chk, "OnClick", EventArgs.Empty)
         Next
         Answering(Sub() f.btnSave.PerformClick())
         host.Dispose()

@@ -65,7 +65,7 @@ Public Class ChequePrintingTests
         Return dt
     End Function
 
-    Private Shared Sub Handler(target As Object, name As String, ParamArray args() As Object)
+    Friend Shared Sub Handler(target As Object, name As String, ParamArray args() As Object)
         target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(target, args)
     End Sub
 

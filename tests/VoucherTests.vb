@@ -165,7 +165,7 @@ Public Class VoucherTests
         Dim grid As DataGridView = frm.gvVoucher
         Dim press = Sub(c As Control, x As Integer, y As Integer)
                         For Each name In {"OnMouseDown", "OnMouseClick", "OnMouseUp"}
-                            c.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
+                            ChequePrintingTests.Handler(c, name, New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
                         Next
                         Application.DoEvents()
                     End Sub
@@ -298,8 +298,8 @@ Public Class VoucherTests
                                                  Dim bounds = main.tvBankAccount.Nodes(0).Nodes(0).Bounds
                                                  Dim e As New MouseEventArgs(MouseButtons.Left, 1, bounds.X + 5, bounds.Y + bounds.Height \ 2, 0)
                                                  Dim texts = MessagesOf(Sub()
-                                                                            GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main.tvBankAccount, {e})
-                                                                            GetType(Control).GetMethod("OnMouseUp", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main.tvBankAccount, {e})
+                                                                            ChequePrintingTests.Handler(main.tvBankAccount, "OnMouseDown", e)
+                                                                            ChequePrintingTests.Handler(main.tvBankAccount, "OnMouseUp", e)
                                                                         End Sub, answer:=DialogResult.No)
                                                  Assert.Equal(2, texts.Where(Function(t) t.StartsWith("Cheque Alignment has not been created")).Count)
                                                  Assert.Equal("Cheque Printing Voucher", main.radMainForm.SelectedPage.Text)
