@@ -17,7 +17,7 @@ Public Class clsAmountFormat
     Dim strSQL As String
     Dim FormatID As Integer
     ''' <summary>
-    ''' On any error the empty Catch lets the function return Nothing.
+    ''' On any error the message is shown and the function returns Nothing.
     ''' </summary>
     Public Function SelectAllFormat() As DataTable
         objConnect.conn.ConnectionString = objConnect.strConnectionString
@@ -29,7 +29,7 @@ Public Class clsAmountFormat
             objConnect.conn.Close()
             Return dt
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Function
@@ -49,7 +49,7 @@ Public Class clsAmountFormat
 
             Return dtSelectFormat
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Function
@@ -217,6 +217,7 @@ Public Class clsAmountFormat
             objConnect.conn.Close()
             Return True
         Catch ex As Exception
+            objConnect.conn.Close()
             Return False
         End Try
 
