@@ -17,6 +17,7 @@ Public Class clsBank
 
             da = New OleDbDataAdapter("Select * from Bank order by BankCode", objConnect.conn)
 
+            dt.Clear()
             da.Fill(dt)
             objConnect.conn.Close()
 
@@ -34,6 +35,7 @@ Public Class clsBank
 
             da = New OleDbDataAdapter("Select * from Bank where CountryCode=" & countrycode & " order by BankCode", objConnect.conn)
 
+            dtSelectByCountryCode.Clear()
             da.Fill(dtSelectByCountryCode)
             objConnect.conn.Close()
 
@@ -103,6 +105,7 @@ Public Class clsBank
 
             Trans.Rollback()
             objConnect.conn.Close()
+            Throw
         End Try
         objConnect.conn.Close()
     End Sub
