@@ -8,9 +8,9 @@ Public Class clsImport
 
     Function LoadImportFile(ByVal obj As Modal.clsImport) As DataTable
         Try
-            ' Clears rows only; columns from an earlier import remain, and every call returns this
+            ' Resets rows and columns from an earlier import; every call returns this
             ' same table.
-            dt.Clear()
+            dt.Reset()
             MyConnection = New OleDbConnection("provider=Microsoft.Jet.OLEDB.4.0;Data Source='" & obj.filename & "';Extended Properties=Excel 8.0;")
             MyAdapter = New OleDbDataAdapter("select * from [Sheet1$]", MyConnection)
             MyAdapter.Fill(dt)
