@@ -476,7 +476,7 @@ Public Class clsUserRights
                 Cmd = New OleDbCommand(strSQL, objConnect.conn)
                 Cmd.Transaction = Trans
                 Cmd.ExecuteNonQuery()
-                Trans.Commit()
+                If Trans IsNot Nothing AndAlso Trans.Connection IsNot Nothing Then Trans.Commit()
             End If
         Catch ex As System.Exception
             ' An error skips the remaining groups. On the next call every group is checked again
@@ -484,6 +484,7 @@ Public Class clsUserRights
             objConnect.conn.Close()
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
+        objConnect.conn.Close()
     End Sub
 
 End Class

@@ -67,7 +67,7 @@ Namespace Global.System.Data.OleDb
 
         Public Function BeginTransaction() As OleDbTransaction
             If Sqlite Is Nothing OrElse Sqlite.State <> ConnectionState.Open Then Throw New InvalidOperationException("The connection is not open.")
-            Return New OleDbTransaction(Sqlite.BeginTransaction())
+            Return New OleDbTransaction(Sqlite.BeginTransaction(), Me)
         End Function
 
         Public Shared Sub ReleaseObjectPool()
@@ -82,10 +82,20 @@ Namespace Global.System.Data.OleDb
         Implements IDisposable
 
         Friend Sqlite As SqliteTransaction
+        Private objConnection As OleDbConnection
 
-        Friend Sub New(ByVal trans As SqliteTransaction)
+        Friend Sub New(ByVal trans As SqliteTransaction, ByVal connection As OleDbConnection)
             Sqlite = trans
+            objConnection = connection
         End Sub
+
+        ' Nothing once the transaction is committed or rolled back, as OleDb's.
+        Public ReadOnly Property Connection() As OleDbConnection
+            Get
+                If Sqlite.Connection Is Nothing Then Return Nothing
+                Return objConnection
+            End Get
+        End Property
 
         Public Sub Commit()
             Sqlite.Commit()
