@@ -97,52 +97,56 @@ Partial Public Class ChequeForm
     Private Sub btnMouse_Over(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             Dim btn As Control = CType(sender, Control)
+            Dim oldImage As Image = Nothing
             Me.Cursor = Cursors.Hand
             ' Buttons are matched by their Name string, spelling included ("btnBottonR"). Renaming
             ' a control in the designer stops its image swap without any error.
             If (btn.Name = "btnTopL") Then
                 ' A missing image file throws, the Catch swallows it and the old image stays.
                 ' Image.FromFile keeps the file open while the image is in use.
-                btnTopL.Image = Image.FromFile(Application.StartupPath + "/MouseOver/TopLeftt-B.jpg")
+                oldImage = btnTopL.Image : btnTopL.Image = Image.FromFile(Application.StartupPath + "/MouseOver/TopLeftt-B.jpg")
             ElseIf (btn.Name = "btnTopC") Then
-                btnTopC.Image = Image.FromFile(Application.StartupPath + "/MouseOver/TopCentre-B.jpg")
+                oldImage = btnTopC.Image : btnTopC.Image = Image.FromFile(Application.StartupPath + "/MouseOver/TopCentre-B.jpg")
             ElseIf (btn.Name = "btnTopR") Then
-                btnTopR.Image = Image.FromFile(Application.StartupPath + "/MouseOver/Topright-B.jpg")
+                oldImage = btnTopR.Image : btnTopR.Image = Image.FromFile(Application.StartupPath + "/MouseOver/Topright-B.jpg")
             ElseIf (btn.Name = "btnCenterL") Then
-                btnCenterL.Image = Image.FromFile(Application.StartupPath + "/MouseOver/CenterLeft-B.jpg")
+                oldImage = btnCenterL.Image : btnCenterL.Image = Image.FromFile(Application.StartupPath + "/MouseOver/CenterLeft-B.jpg")
             ElseIf (btn.Name = "btnCenterR") Then
-                btnCenterR.Image = Image.FromFile(Application.StartupPath + "/MouseOver/CenterRight-B.jpg")
+                oldImage = btnCenterR.Image : btnCenterR.Image = Image.FromFile(Application.StartupPath + "/MouseOver/CenterRight-B.jpg")
             ElseIf (btn.Name = "btnBottomL") Then
-                btnBottomL.Image = Image.FromFile(Application.StartupPath + "/MouseOver/BottomLeft-B.jpg")
+                oldImage = btnBottomL.Image : btnBottomL.Image = Image.FromFile(Application.StartupPath + "/MouseOver/BottomLeft-B.jpg")
             ElseIf (btn.Name = "btnBottomC") Then
-                btnBottomC.Image = Image.FromFile(Application.StartupPath + "/MouseOver/BottomCentre-B.jpg")
+                oldImage = btnBottomC.Image : btnBottomC.Image = Image.FromFile(Application.StartupPath + "/MouseOver/BottomCentre-B.jpg")
             ElseIf (btn.Name = "btnBottonR") Then
-                btnBottonR.Image = Image.FromFile(Application.StartupPath + "/MouseOver/BottomRight-B.jpg")
+                oldImage = btnBottonR.Image : btnBottonR.Image = Image.FromFile(Application.StartupPath + "/MouseOver/BottomRight-B.jpg")
             End If
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         Catch ex As Exception
         End Try
     End Sub
     Private Sub btnMouse_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             Dim btn As Control = CType(sender, Control)
+            Dim oldImage As Image = Nothing
             Me.Cursor = Cursors.Default
             If (btn.Name = "btnTopL") Then
-                btnTopL.Image = Image.FromFile(Application.StartupPath + "/Normal/TopLeftt-A.jpg")
+                oldImage = btnTopL.Image : btnTopL.Image = Image.FromFile(Application.StartupPath + "/Normal/TopLeftt-A.jpg")
             ElseIf (btn.Name = "btnTopC") Then
-                btnTopC.Image = Image.FromFile(Application.StartupPath + "/Normal/TopCentre-A.jpg")
+                oldImage = btnTopC.Image : btnTopC.Image = Image.FromFile(Application.StartupPath + "/Normal/TopCentre-A.jpg")
             ElseIf (btn.Name = "btnTopR") Then
-                btnTopR.Image = Image.FromFile(Application.StartupPath + "/Normal/Topright-A.jpg")
+                oldImage = btnTopR.Image : btnTopR.Image = Image.FromFile(Application.StartupPath + "/Normal/Topright-A.jpg")
             ElseIf (btn.Name = "btnCenterL") Then
-                btnCenterL.Image = Image.FromFile(Application.StartupPath + "/Normal/CenterLeft-A.jpg")
+                oldImage = btnCenterL.Image : btnCenterL.Image = Image.FromFile(Application.StartupPath + "/Normal/CenterLeft-A.jpg")
             ElseIf (btn.Name = "btnCenterR") Then
-                btnCenterR.Image = Image.FromFile(Application.StartupPath + "/Normal/CenterRight-A.jpg")
+                oldImage = btnCenterR.Image : btnCenterR.Image = Image.FromFile(Application.StartupPath + "/Normal/CenterRight-A.jpg")
             ElseIf (btn.Name = "btnBottomL") Then
-                btnBottomL.Image = Image.FromFile(Application.StartupPath + "/Normal/BottomLeft-A.jpg")
+                oldImage = btnBottomL.Image : btnBottomL.Image = Image.FromFile(Application.StartupPath + "/Normal/BottomLeft-A.jpg")
             ElseIf (btn.Name = "btnBottomC") Then
-                btnBottomC.Image = Image.FromFile(Application.StartupPath + "/Normal/BottomCentre-A.jpg")
+                oldImage = btnBottomC.Image : btnBottomC.Image = Image.FromFile(Application.StartupPath + "/Normal/BottomCentre-A.jpg")
             ElseIf (btn.Name = "btnBottonR") Then
-                btnBottonR.Image = Image.FromFile(Application.StartupPath + "/Normal/BottomRight-A.jpg")
+                oldImage = btnBottonR.Image : btnBottonR.Image = Image.FromFile(Application.StartupPath + "/Normal/BottomRight-A.jpg")
             End If
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         Catch ex As Exception
         End Try
     End Sub
@@ -236,7 +240,7 @@ Partial Public Class ChequeForm
             ' An empty box leaves the block where it is. Non-numeric text makes CDbl throw, and
             ' the Catch leaves the block unmoved.
             If UCX.TextBox.Text <> "" Then
-                If (CDbl(UCX.TextBox.Text) > dblbordx) Then
+                If (CDbl(UCX.TextBox.Text) > dblbordx) Or (CDbl(UCX.TextBox.Text) < 0) Then
                     MessageBox.Show("Your X location is out of border, please reduce.", "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     ' The block is not moved. The box is cleared and refocused so that a new value
                     ' has to be typed.
@@ -257,7 +261,7 @@ Partial Public Class ChequeForm
             ' Largest allowed Y is grid height minus block height. The same rules apply as for X.
             DblbordY = pGrid.Height - pLayout.Height
             If UCY.TextBox.Text <> "" Then
-                If (CDbl(UCY.TextBox.Text) > DblbordY) Then
+                If (CDbl(UCY.TextBox.Text) > DblbordY) Or (CDbl(UCY.TextBox.Text) < 0) Then
                     MessageBox.Show("Your Y location is out of border, please reduce.", "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     UCY.TextBox.Text = ""
                     UCY.TextBox.Focus()
