@@ -89,15 +89,17 @@ Partial Public Class ChequeForm
 
                             fs = New System.IO.StreamReader(filename)
                             Dim base64 As String = fs.ReadToEnd()
+                            fs.Close()
                             Dim strnew As String = ""
                             Dim imgbyte As Byte() = Convert.FromBase64String(base64)
                             Me.setupImage = System.Drawing.Image.FromStream(New System.IO.MemoryStream(imgbyte))
                             img2 = New System.Drawing.Bitmap(Me.setupImage)
-                            Dim cloneRect As New Rectangle(0, 0, 500, 60)
+                            Dim cloneRect As New Rectangle(0, 0, Math.Min(500, img2.Width), Math.Min(60, img2.Height))
                             Dim cloneBmp As System.Drawing.Bitmap = img2.Clone(cloneRect, img2.PixelFormat)
+                            cloneBmp.Dispose()
+                            img2.Dispose()
                             pLayout.BackgroundImage = Me.setupImage
                             pLayout.BackgroundImageLayout = ImageLayout.None
-                            fs.Close()
                             Me.ImagePath = dtAlignmentDetail.Rows(i)("BgImage").ToString()
                         Catch ex As Exception
                             pLayout.BackgroundImage = Nothing
@@ -168,8 +170,8 @@ Partial Public Class ChequeForm
             ' every row.
             check_quickalign()
 
-            ' If save_alignment throws, the Catch below skips the message and the screen stays in
-            ' edit mode. Rows written before the failure stay written.
+            ' If save_alignment throws, the Catch below shows the error instead of the success
+            ' message and the screen stays in edit mode. Rows written before the failure stay written.
             save_alignment()
 
             MessageBox.Show("Cheque Alignment is saved successfully.", "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -189,7 +191,7 @@ Partial Public Class ChequeForm
             btnClose.Enabled = True
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -464,8 +466,8 @@ Partial Public Class ChequeForm
                     If isImageChange = True Then
 
                         Dim patht As String = System.Windows.Forms.Application.StartupPath & "\Cheque\ChequeLogo\Cheque_" & ddlBank.Text & ".txt"
-                        ' strimg names the new file before it is written, so a failed write below
-                        ' still saves this name to the database.
+                        ' strimg names the new file before it is written; a failed write below
+                        ' ends the save before this name reaches the database.
                         strimg = "Cheque_" & ddlBank.Text & ".txt"
                         Dim bmpimgt As Image
                         Dim filestreamt As IO.FileStream
@@ -493,8 +495,10 @@ Partial Public Class ChequeForm
 
                     End If
                 Catch ex As Exception
+                    Throw
                 End Try
             Catch ex As Exception
+                Throw
             End Try
 
         Else
