@@ -285,6 +285,7 @@ Partial Public Class ChequeForm
             End Try
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
      
     End Sub
@@ -319,7 +320,7 @@ Partial Public Class ChequeForm
             dtAll = oBLAlignDetail.SelectToExport
             For i = 0 To dtAll.Rows.Count - 1
                 If dtAll.Rows(i)("ControlName") = "pLayout" Then
-                    If dtAll.Rows(i)("BgImage") <> Nothing Then
+                    If Not IsDBNull(dtAll.Rows(i)("BgImage")) AndAlso dtAll.Rows(i)("BgImage") <> Nothing Then
                         drbankcode = dtBankCode.NewRow
                         drbankcode(0) = dtAll.Rows(i)("BankCode")
                         dtBankCode.Rows.Add(drbankcode)
@@ -381,17 +382,20 @@ Partial Public Class ChequeForm
                                 Dim setPath As [String] = System.Windows.Forms.Application.StartupPath & "\Cheque\ChequeLogo\" & BankImage
 
                                 Dim sr As StreamReader = New StreamReader(setPath)
-                                Dim strs As [String] = sr.ReadToEnd()
-                                Dim chqImage As Image
+                                Dim chqImage As Image = Nothing
+                                Try
+                                    Dim strs As [String] = sr.ReadToEnd()
 
-                                Dim bitmap As Byte() = Convert.FromBase64String(strs)
-                                chqImage = Image.FromStream(New MemoryStream(bitmap))
-                                chqImage.Save(ms, ImageFormat.Jpeg)
-                                Dim imageBase64 = Convert.ToBase64String(ms.ToArray())
-                                writer.WriteElementString("BgImage", imageBase64)
-                                sr.Close()
+                                    Dim bitmap As Byte() = Convert.FromBase64String(strs)
+                                    chqImage = Image.FromStream(New MemoryStream(bitmap))
+                                    chqImage.Save(ms, ImageFormat.Jpeg)
+                                    Dim imageBase64 = Convert.ToBase64String(ms.ToArray())
+                                    writer.WriteElementString("BgImage", imageBase64)
+                                Finally
+                                    sr.Close()
 
-                                chqImage.Dispose()
+                                    If chqImage IsNot Nothing Then chqImage.Dispose()
+                                End Try
              
                             Else
                                 writer.WriteElementString("BgImage", "")
@@ -431,6 +435,7 @@ Partial Public Class ChequeForm
                 save_alignment()
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
  
     End Sub
