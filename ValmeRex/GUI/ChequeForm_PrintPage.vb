@@ -225,9 +225,8 @@ Partial Public Class ChequeForm
 #Region "Move by Arrow Keys"
 
     ''' <summary>
-    ''' Each arrow press moves every selected control by 5 pixels. No value is returned, so the
-    ''' function yields False and the key is not reported as handled; other keys pass through
-    ''' untouched.
+    ''' Each arrow press moves every selected control by 5 pixels. While any control is selected
+    ''' an arrow key is reported as handled; other keys go on to the base class.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
         If (keyData = Keys.Left) Then
@@ -303,6 +302,10 @@ Partial Public Class ChequeForm
             Next
 
         End If
+        If (keyData = Keys.Left OrElse keyData = Keys.Right OrElse keyData = Keys.Up OrElse keyData = Keys.Down) AndAlso Selectedlist.Count > 0 Then
+            Return True
+        End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
 
     End Function
     Private Sub ChequeForm_KeyDown(sender As Object, e As KeyEventArgs)
@@ -326,22 +329,31 @@ Partial Public Class ChequeForm
         If objopendialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
             myImage = objopendialog.FileName
 
+            Dim newBgImage As Image = Nothing
+            Dim newSetupImage As Image = Nothing
             Try
-                bgImage = Image.FromFile(myImage)
+                newBgImage = Image.FromFile(myImage)
                 ' The file is loaded twice so bgImage and setupImage are separate Image objects.
                 ' Image.FromFile keeps the file open until the image is disposed.
-                setupImage = Image.FromFile(myImage)
+                newSetupImage = Image.FromFile(myImage)
 
-                Dim myimage1 As Bitmap
-                myimage1 = New Bitmap(bgImage)
+                Using myimage1 As New Bitmap(newBgImage)
 
-                Dim crop As Rectangle
-                ' Bitmap.Clone throws when the crop rectangle leaves the bitmap, so an image
-                ' narrower than 500 or shorter than 60 pixels ends in the Catch.
-                crop = New Rectangle(0, 0, 500, 60)
-                Dim newBitmap As Bitmap = myimage1.Clone(crop, myimage1.PixelFormat)
+                    Dim crop As Rectangle
+                    ' The crop is kept inside the bitmap, as Bitmap.Clone throws when it leaves it,
+                    ' so an image narrower than 500 or shorter than 60 pixels still loads.
+                    crop = New Rectangle(0, 0, Math.Min(500, myimage1.Width), Math.Min(60, myimage1.Height))
+                    Dim newBitmap As Bitmap = myimage1.Clone(crop, myimage1.PixelFormat)
+                    newBitmap.Dispose()
+                End Using
 
+                Dim oldBgImage As Image = bgImage
+                Dim oldSetupImage As Image = setupImage
+                bgImage = newBgImage
+                setupImage = newSetupImage
                 pLayout.BackgroundImage = bgImage
+                If oldBgImage IsNot Nothing Then oldBgImage.Dispose()
+                If oldSetupImage IsNot Nothing Then oldSetupImage.Dispose()
                 ' None draws the image at its own size from the top-left corner, so a label
                 ' position within pLayout matches the same pixel on the scan.
                 pLayout.BackgroundImageLayout = ImageLayout.None
@@ -350,7 +362,9 @@ Partial Public Class ChequeForm
                 ImagePath = myImage
                 isImageChange = True
             Catch ex As Exception
-                Throw ex
+                If newBgImage IsNot Nothing AndAlso newBgImage IsNot bgImage Then newBgImage.Dispose()
+                If newSetupImage IsNot Nothing AndAlso newSetupImage IsNot setupImage Then newSetupImage.Dispose()
+                MessageBox.Show(ex.Message)
             End Try
         End If
 
@@ -423,6 +437,7 @@ Partial Public Class ChequeForm
             ' clears it to white while the grid is off.
             Dim g As System.Drawing.Graphics = pGrid.CreateGraphics
             g.Clear(Color.White)
+            g.Dispose()
         End If
     End Sub
 
@@ -435,6 +450,7 @@ Partial Public Class ChequeForm
         ' Create the new bitmap and associated graphics object
         ' in here user containter size can be used, instead of any fixed value
         Dim bm As New Bitmap(pGrid.Size.Width, pGrid.Size.Height)
+        If (m_BufferGraphics IsNot Nothing) Then m_BufferGraphics.Dispose()
         m_BufferGraphics = Graphics.FromImage(bm)
 
         ' Clear the bitmap
@@ -448,6 +464,7 @@ Partial Public Class ChequeForm
         End If
 
         ' Save the new picture.
+        If (m_BufferBitmap IsNot Nothing) Then m_BufferBitmap.Dispose()
         m_BufferBitmap = bm
     End Sub
 
