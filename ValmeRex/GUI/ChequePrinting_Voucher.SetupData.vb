@@ -95,7 +95,9 @@ Partial Public Class ChequePrinting_Voucher
                 get_ChqNumber()
                 ' Everything in the side panel except lblBI is removed before the BICheque for
                 ' this book is added.
-                For Each ctl In FrmMainForm.SplitPanel3.Controls
+                Dim panelCtls(FrmMainForm.SplitPanel3.Controls.Count - 1) As Control
+                FrmMainForm.SplitPanel3.Controls.CopyTo(panelCtls, 0)
+                For Each ctl In panelCtls
                     If ctl.Name <> "lblBI" Then
                         FrmMainForm.SplitPanel3.Controls.Remove(ctl)
                     End If
@@ -400,6 +402,7 @@ Partial Public Class ChequePrinting_Voucher
                             Dim sr As New System.IO.StreamReader(retrstr)
 
                             Dim rstr As String = sr.ReadToEnd()
+                            sr.Close()
                             Dim rdata As String = ""
 
                             Dim image1 As Byte() = Convert.FromBase64String(rstr)
@@ -407,8 +410,10 @@ Partial Public Class ChequePrinting_Voucher
 
 
                             Dim bp As New Bitmap(setupimg)
-                            Dim nectanglef As New Rectangle(0, 0, 500, 60)
+                            Dim nectanglef As New Rectangle(0, 0, Math.Min(500, bp.Width), Math.Min(60, bp.Height))
                             Dim area As Bitmap = bp.Clone(nectanglef, bp.PixelFormat)
+                            area.Dispose()
+                            bp.Dispose()
                             pLayout.BackgroundImage = setupimg
 
                             pLayout.BackgroundImageLayout = ImageLayout.None
