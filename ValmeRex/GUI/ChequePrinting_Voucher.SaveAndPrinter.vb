@@ -49,9 +49,16 @@ Partial Public Class ChequePrinting_Voucher
     Private Sub gvVoucher_CellValueChanged1(ByVal sender As Object, ByVal e As Telerik.WinControls.UI.GridViewCellEventArgs) Handles gvVoucher.CellValueChanged
         Try
             ' Cell 3 is the line amount and cell 7 the amount including tax. Editing the amount
-            ' sets cell 7 back to the plain amount.
+            ' sets cell 7 to the plain amount plus the taxes that are checked.
             If e.ColumnIndex = 3 Then
                 gvVoucher.CurrentRow.Cells(7).Value = e.Value
+                For t As Integer = 1 To 3
+                    If gvVoucher.CurrentRow.Cells("Tax" & t).Value = True Then
+                        Dim lineTax As Double = (CDbl(e.Value) / 100) * dtVoucherSetup.Rows(0)("Rate" & t).ToString
+                        gvVoucher.CurrentRow.Cells(7 + t).Value = lineTax
+                        gvVoucher.CurrentRow.Cells(7).Value = CDbl(gvVoucher.CurrentRow.Cells(7).Value) + lineTax
+                    End If
+                Next
             End If
 
             Dim TaxAmount As Double = 0.0
@@ -139,6 +146,7 @@ Partial Public Class ChequePrinting_Voucher
                     ' label's width, less one average character and then two more as a margin.
                     ' Example: text 600 px wide with 100 characters and a 300 px label gives
                     ' charWidth 6 and lastLength (300 - 6) * 100 / 600 - 2 = 47.
+                    If g IsNot Nothing Then g.Dispose()
                     g = Graphics.FromHwnd(Me.ActiveControl.Handle)
                     StringSize = g.MeasureString(newAmount, lblAmountWord1.Font)
                     LayoutArea.Width = StringSize.Width
@@ -339,6 +347,7 @@ Partial Public Class ChequePrinting_Voucher
 
                 ' Grid columns 0, 2 and 3 and the tax cells 8 to 10 are copied by index into the
                 ' create_Temp layout. Empty account codes and taxes are stored as 0.
+                dt.Clear()
                 For i As Integer = 0 To gvVoucher.Rows.Count - 1 Step 1
                     dr = dt.NewRow
                     dr(0) = UCVoucherNo.TextBox.Text
@@ -377,6 +386,7 @@ Partial Public Class ChequePrinting_Voucher
                 Return True
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Function
 
@@ -436,7 +446,7 @@ Partial Public Class ChequePrinting_Voucher
                     If PayeeName.Contains("&") = True Then
                         count1 = PayeeName.IndexOf("&")
 
-                        PayeeName = PayeeName.Insert(count1, "&")
+                        PayeeName = PayeeName.Replace("&", "&&")
                     End If
 
                     If StarPayee = True Then
@@ -457,6 +467,7 @@ Partial Public Class ChequePrinting_Voucher
     Private Sub CaptureScreen()
         Dim myGraphics As Graphics = Me.pLayout.CreateGraphics()
         Dim s As Size = Me.pLayout.Size
+        If memoryImage IsNot Nothing Then memoryImage.Dispose()
         memoryImage = New Bitmap(s.Width, s.Height, myGraphics)
         Dim memoryGraphics As Graphics = Graphics.FromImage(memoryImage)
         Dim dc1 As IntPtr = myGraphics.GetHdc
@@ -466,6 +477,8 @@ Partial Public Class ChequePrinting_Voucher
         BitBlt(dc2, 0, 0, Me.pLayout.ClientRectangle.Width, Me.pLayout.ClientRectangle.Height, dc1, 0, 0, 13369376)
         myGraphics.ReleaseHdc(dc1)
         memoryGraphics.ReleaseHdc(dc2)
+        memoryGraphics.Dispose()
+        myGraphics.Dispose()
         ' At 100 dpi one pixel equals one hundredth of an inch, which is the unit PrintDocument
         ' pages use.
         memoryImage.SetResolution(100, 100)
