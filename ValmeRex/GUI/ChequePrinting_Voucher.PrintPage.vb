@@ -138,6 +138,7 @@ Partial Public Class ChequePrinting_Voucher
     End Sub
 
     Private Sub btnPrintNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrintNew.Click
+        Dim blnSaved As Boolean = False
         Try
             If check_null() = True Then
 
@@ -151,10 +152,15 @@ Partial Public Class ChequePrinting_Voucher
                     End If
                 End If
 
-                ' The cheque is saved as PRINTED before printing. Cancelling the printer dialog
-                ' still leaves it saved.
+                set_Printer()
+                If PrinterName = "Prompt for Printer" Then
+                    If PrintDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then
+                        Exit Sub
+                    End If
+                End If
+                ' The cheque is saved as PRINTED before printing, once a printer has been chosen.
                 If save_cheque("PRINTED") Then
-                    set_Printer()
+                    blnSaved = True
 
                     ' The background image is removed and the panel repainted before
                     ' CaptureScreen, so the printed bitmap holds only the cheque fields.
@@ -176,10 +182,8 @@ Partial Public Class ChequePrinting_Voucher
                     ' "Prompt for Printer" is a setting value, not a printer name; it asks the
                     ' user each time.
                     If PrinterName = "Prompt for Printer" Then
-                        If PrintDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                            PrintDocument1.PrinterSettings.PrinterName = PrintDialog1.PrinterSettings.PrinterName
-                            PrintDocument1.Print()
-                        End If
+                        PrintDocument1.PrinterSettings.PrinterName = PrintDialog1.PrinterSettings.PrinterName
+                        PrintDocument1.Print()
                     Else
                         PrintDocument1.PrinterSettings.PrinterName = PrinterName
                         PrintDocument1.Print()
@@ -190,7 +194,7 @@ Partial Public Class ChequePrinting_Voucher
                     Dim dr() As DataRow
                     ' The highest IssuedID is taken as the cheque just saved, and the first column
                     ' of that row is passed to the voucher report. An empty table makes dr(0)
-                    ' throw, which skips the voucher and the reset.
+                    ' throw, which skips the voucher.
                     dr = dt.Select("IssuedID=Max(IssuedID)")
 
                     PrintPaymentVoucher.RptIssuedID = CType(dr(0)(0).ToString, Integer)
@@ -204,7 +208,16 @@ Partial Public Class ChequePrinting_Voucher
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            If blnSaved Then
+                Try
+                    clear_data()
+                    get_accountinfo()
+                    get_ChqNumber()
+                    setup_cheque()
+                Catch ex2 As Exception
+                End Try
+            End If
         End Try
     End Sub
     Private Sub txtPayee_Leave(sender As Object, e As EventArgs) Handles txtPayee.Leave
@@ -212,11 +225,11 @@ Partial Public Class ChequePrinting_Voucher
             Dim strValue As String
             strValue = txtPayee.Text
             Dim index As Integer
-            ' Only the first "&" is doubled so the label shows it instead of treating it as a
-            ' mnemonic prefix. "A&B&C" becomes "A&&B&C".
+            ' Every "&" is doubled so the label shows it instead of treating it as a
+            ' mnemonic prefix. "A&B&C" becomes "A&&B&&C".
             If strValue.Contains("&") Then
                 index = strValue.IndexOf("&")
-                strValue = strValue.Insert(index, "&")
+                strValue = strValue.Replace("&", "&&")
             End If
             If StarPayee Then
                 lblRecipient.Text = "***" & strValue & "***"
@@ -232,7 +245,8 @@ Partial Public Class ChequePrinting_Voucher
             Dim objs As Object
             ' Every control in SplitPanel3 except lblBI is replaced by a new BICheque for the
             ' selected book.
-            For Each objs In FrmMainForm.SplitPanel3.Controls
+            For i As Integer = FrmMainForm.SplitPanel3.Controls.Count - 1 To 0 Step -1
+                objs = FrmMainForm.SplitPanel3.Controls(i)
                 If objs.Name <> "lblBI" Then
                     FrmMainForm.SplitPanel3.Controls.Remove(objs)
                 End If
@@ -273,10 +287,11 @@ Partial Public Class ChequePrinting_Voucher
                 Else
                     ChequeNo = dr(0)("ChequeNumber").ToString
                     ChequeNo = ChequeNo + 1
-                    ' EndNo itself is never offered. With StartNo 1001 and EndNo 1050, a last
-                    ' cheque of 1049 gives 1050, and the book is marked complete. The box then
-                    ' keeps its previous text.
-                    If (ChequeNo >= EndNo) Then
+                    ' EndNo itself is offered. With StartNo 1001 and EndNo 1050, a last
+                    ' cheque of 1050 gives 1051, and the book is marked complete. The box then
+                    ' is emptied.
+                    If (ChequeNo > EndNo) Then
+                        UCChequeNo.TextBox.Text = ""
                         MessageBox.Show("Cheque book is completed, please update Cheque Start and End Number.", "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         oBLAccount.UpdateCompleteChqBook(CInt(ddlChequeBook.SelectedValue))
                     Else
