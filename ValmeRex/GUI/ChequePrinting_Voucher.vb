@@ -120,6 +120,7 @@ Partial Public Class ChequePrinting_Voucher
             add_tooltip()
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 #End Region
