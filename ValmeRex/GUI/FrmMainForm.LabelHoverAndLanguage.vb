@@ -10,6 +10,7 @@ Partial Public Class FrmMainForm
     ''' </summary>
     Dim oBLVoucher As BL.clsVoucherSetup
     Dim dtVoucher As DataTable
+    Dim nodeFont As New Font("Tahoma", 8.0F)
 
     ''' <summary>
     ''' Tiles are matched by their Name string, so renaming a label in the designer also needs the
@@ -19,53 +20,58 @@ Partial Public Class FrmMainForm
     Private Sub Label_Leave(sender As Object, e As EventArgs)
         Dim label As Control = CType(sender, Control)
         Cursor = Cursors.Default
-        label.BackgroundImage = Image.FromFile(Application.StartupPath & "/Image/Normal/background.jpg")
+        label.BackgroundImage = LoadTileImage(label.BackgroundImage, Application.StartupPath & "/Image/Normal/background.jpg")
         ' Clears the hint shown while the pointer was over a tile.
         lblToolTipText.Text = ""
         If (label.Name = "lblPayee") Then
-            lblPayee.Image = Image.FromFile(Application.StartupPath & "/Image/Normal/payee.jpg")
+            lblPayee.Image = LoadTileImage(lblPayee.Image, Application.StartupPath & "/Image/Normal/payee.jpg")
         ElseIf (label.Name = "lblCust") Then
-            lblCust.Image = Image.FromFile(Application.StartupPath & "/Image/Normal/client.jpg")
+            lblCust.Image = LoadTileImage(lblCust.Image, Application.StartupPath & "/Image/Normal/client.jpg")
         ElseIf (label.Name = "lblDeposit") Then
-            lblDeposit.Image = Image.FromFile(Application.StartupPath & "/Image/Normal/deposit.jpg")
+            lblDeposit.Image = LoadTileImage(lblDeposit.Image, Application.StartupPath & "/Image/Normal/deposit.jpg")
         ElseIf (label.Name = "lblWithdrawal") Then
-            lblWithdrawal.Image = Image.FromFile(Application.StartupPath & "/Image/Normal/withdrawal.jpg")
+            lblWithdrawal.Image = LoadTileImage(lblWithdrawal.Image, Application.StartupPath & "/Image/Normal/withdrawal.jpg")
         ElseIf (label.Name = "lblRecon") Then
-            lblRecon.Image = Image.FromFile(Application.StartupPath & "/Image/Normal/recon.jpg")
+            lblRecon.Image = LoadTileImage(lblRecon.Image, Application.StartupPath & "/Image/Normal/recon.jpg")
         ElseIf (label.Name = "lblBatch") Then
-            lblBatch.Image = Image.FromFile(Application.StartupPath & "/Image/Normal/batch.jpg")
+            lblBatch.Image = LoadTileImage(lblBatch.Image, Application.StartupPath & "/Image/Normal/batch.jpg")
         ElseIf (label.Name = "lblAlign") Then
-            lblAlign.Image = Image.FromFile(Application.StartupPath & "/Image/Normal/align.jpg")
+            lblAlign.Image = LoadTileImage(lblAlign.Image, Application.StartupPath & "/Image/Normal/align.jpg")
         ElseIf (label.Name = "lblCompany") Then
-            lblCompany.Image = Image.FromFile(Application.StartupPath & "/Image/Normal/company.jpg")
+            lblCompany.Image = LoadTileImage(lblCompany.Image, Application.StartupPath & "/Image/Normal/company.jpg")
         ElseIf (label.Name = "lblEditUser") Then
-            lblEditUser.Image = Image.FromFile(Application.StartupPath & "/Image/Normal/edituser.jpg")
+            lblEditUser.Image = LoadTileImage(lblEditUser.Image, Application.StartupPath & "/Image/Normal/edituser.jpg")
         ElseIf (label.Name = "lblBank") Then
-            lblBank.Image = Image.FromFile(Application.StartupPath & "/Image/Normal/bank.jpg")
+            lblBank.Image = LoadTileImage(lblBank.Image, Application.StartupPath & "/Image/Normal/bank.jpg")
         ElseIf (label.Name = "lblVoucher") Then
-            lblVoucher.Image = Image.FromFile(Application.StartupPath & "/Image/Normal/voucher.jpg")
+            lblVoucher.Image = LoadTileImage(lblVoucher.Image, Application.StartupPath & "/Image/Normal/voucher.jpg")
         ElseIf (label.Name = "lblCancelCheque") Then
-            lblCancelCheque.Image = Image.FromFile(Application.StartupPath & "/Image/Normal/cancelcheque.jpg")
+            lblCancelCheque.Image = LoadTileImage(lblCancelCheque.Image, Application.StartupPath & "/Image/Normal/cancelcheque.jpg")
         ElseIf (label.Name = "lblCancelVoucher") Then
-            lblCancelVoucher.Image = Image.FromFile(Application.StartupPath & "/Image/Normal/cancelvoucher.jpg")
+            lblCancelVoucher.Image = LoadTileImage(lblCancelVoucher.Image, Application.StartupPath & "/Image/Normal/cancelvoucher.jpg")
         ElseIf (label.Name = "lblEditDeposit") Then
-            lblEditDeposit.Image = Image.FromFile(Application.StartupPath & "/Image/Normal/editdeposit.jpg")
+            lblEditDeposit.Image = LoadTileImage(lblEditDeposit.Image, Application.StartupPath & "/Image/Normal/editdeposit.jpg")
         ElseIf (label.Name = "lblBackupDB") Then
-            lblBackupDB.Image = Image.FromFile(Application.StartupPath & "/Image/Normal/backup.jpg")
+            lblBackupDB.Image = LoadTileImage(lblBackupDB.Image, Application.StartupPath & "/Image/Normal/backup.jpg")
         ElseIf (label.Name = "lblDefaultPrinter") Then
-            lblDefaultPrinter.Image = Image.FromFile(Application.StartupPath & "/Image/Normal/setprinter.jpg")
+            lblDefaultPrinter.Image = LoadTileImage(lblDefaultPrinter.Image, Application.StartupPath & "/Image/Normal/setprinter.jpg")
         ElseIf (label.Name = "lblSupport") Then
-            lblSupport.Image = Image.FromFile(Application.StartupPath & "/Image/Normal/support.jpg")
+            lblSupport.Image = LoadTileImage(lblSupport.Image, Application.StartupPath & "/Image/Normal/support.jpg")
         ElseIf (label.Name = "lblErpt") Then
-            lblErpt.Image = Image.FromFile(Application.StartupPath & "/Image/Normal/supportticket.jpg")
+            lblErpt.Image = LoadTileImage(lblErpt.Image, Application.StartupPath & "/Image/Normal/supportticket.jpg")
         ElseIf (label.Name = "lblBuyNow") Then
-            lblBuyNow.Image = Image.FromFile(Application.StartupPath & "/Image/Normal/buynow.jpg")
+            lblBuyNow.Image = LoadTileImage(lblBuyNow.Image, Application.StartupPath & "/Image/Normal/buynow.jpg")
         ElseIf (label.Name = "lblRegKey") Then
-            lblRegKey.Image = Image.FromFile(Application.StartupPath & "/Image/Normal/registration.jpg")
+            lblRegKey.Image = LoadTileImage(lblRegKey.Image, Application.StartupPath & "/Image/Normal/registration.jpg")
         ElseIf (label.Name = "lblExit") Then
-            lblExit.Image = Image.FromFile(Application.StartupPath & "/Image/Normal/exit.jpg")
+            lblExit.Image = LoadTileImage(lblExit.Image, Application.StartupPath & "/Image/Normal/exit.jpg")
         End If
     End Sub
+    Private Shared Function LoadTileImage(oldImage As Image, path As String) As Image
+        Dim newImage As Image = Image.FromFile(path)
+        If oldImage IsNot Nothing Then oldImage.Dispose()
+        Return newImage
+    End Function
     Private Sub ExitToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         Application.Exit()
     End Sub
@@ -107,7 +113,7 @@ Partial Public Class FrmMainForm
 
         ' This runs for each node as it is formatted. ItemHeight applies to the whole tree, so
         ' every row is 30 pixels high.
-        e.NodeElement.Font = New Font("Tahoma", 8.0F)
+        e.NodeElement.Font = nodeFont
         e.TreeElement.ItemHeight = 30
     End Sub
 
@@ -181,6 +187,7 @@ Partial Public Class FrmMainForm
             For Each ctrl As Object In SplitPanel3.Controls
                 If (ctrl.Name <> "lblBI") Then
                     SplitPanel3.Controls.Remove(ctrl)
+                    ctrl.Dispose()
                 End If
             Next
             Dim bi As New BICheque
@@ -199,6 +206,7 @@ Partial Public Class FrmMainForm
             For Each ctrl As Object In SplitPanel2.Controls
                 If (ctrl.Name <> "lblToolTipText") Then
                     SplitPanel2.Controls.Remove(ctrl)
+                    ctrl.Dispose()
                 End If
             Next
 
@@ -237,7 +245,7 @@ Partial Public Class FrmMainForm
                 SplitPanel2.SizeInfo.AbsoluteSize = New System.Drawing.Size(800, Me.Height)
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -270,6 +278,7 @@ Partial Public Class FrmMainForm
         For Each ctrl As Object In SplitPanel2.Controls
             If (ctrl.Name <> "lblToolTipText") Then
                 SplitPanel2.Controls.Remove(ctrl)
+                ctrl.Dispose()
             End If
         Next
         Dim banR As New GUI.frmBankRecon_Rpt
@@ -290,6 +299,7 @@ Partial Public Class FrmMainForm
         For Each ctrl As Object In SplitPanel2.Controls
             If (ctrl.Name <> "lblToolTipText") Then
                 SplitPanel2.Controls.Remove(ctrl)
+                ctrl.Dispose()
             End If
         Next
         Dim p As New GUI.frmAddPayee
@@ -306,9 +316,10 @@ Partial Public Class FrmMainForm
         For Each ctrl As Object In SplitPanel2.Controls
             If (ctrl.Name <> "lblToolTipText") Then
                 SplitPanel2.Controls.Remove(ctrl)
+                ctrl.Dispose()
             End If
         Next
-        Dim p As New GUI.frmEditCust
+        Dim p As New GUI.frmEditPayee
         p.Dock = DockStyle.Fill
         SplitPanel2.Controls.Add(p)
     End Sub
@@ -321,6 +332,7 @@ Partial Public Class FrmMainForm
         For Each ctrl As Object In SplitPanel2.Controls
             If (ctrl.Name <> "lblToolTipText") Then
                 SplitPanel2.Controls.Remove(ctrl)
+                ctrl.Dispose()
             End If
         Next
         Dim pi As New GUI.frmImportPayee
@@ -336,6 +348,7 @@ Partial Public Class FrmMainForm
         For Each ctrl As Object In SplitPanel2.Controls
             If (ctrl.Name <> "lblToolTipText") Then
                 SplitPanel2.Controls.Remove(ctrl)
+                ctrl.Dispose()
             End If
         Next
         Dim c As New GUI.frmAddCustomer
@@ -351,9 +364,10 @@ Partial Public Class FrmMainForm
         For Each ctrl As Object In SplitPanel2.Controls
             If (ctrl.Name <> "lblToolTipText") Then
                 SplitPanel2.Controls.Remove(ctrl)
+                ctrl.Dispose()
             End If
         Next
-        Dim ec As New GUI.frmEditPayee
+        Dim ec As New GUI.frmEditCust
         ec.Dock = DockStyle.Fill
         SplitPanel2.Controls.Add(ec)
     End Sub
