@@ -18,7 +18,8 @@ Partial Public Class FrmMainForm
             If checkPanelControls() = False Then Exit Sub
             ' Every view except the tooltip label is removed, so only the new view fills the work
             ' area.
-            For Each c In Me.SplitPanel2.Controls
+            For i As Integer = Me.SplitPanel2.Controls.Count - 1 To 0 Step -1
+                Dim c As Control = Me.SplitPanel2.Controls(i)
                 If c.Name <> "lblToolTipText" Then
                     Me.SplitPanel2.Controls.Remove(c)
                 End If
@@ -30,7 +31,7 @@ Partial Public Class FrmMainForm
             ' appears.
             Me.SplitPanel2.Controls.Add(vcType)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -40,7 +41,8 @@ Partial Public Class FrmMainForm
             If checkPanelControls() = False Then Exit Sub
             ' The tooltip label is kept while other views are removed, so only the voucher editor
             ' fills the work area.
-            For Each c In Me.SplitPanel2.Controls
+            For i As Integer = Me.SplitPanel2.Controls.Count - 1 To 0 Step -1
+                Dim c As Control = Me.SplitPanel2.Controls(i)
                 If c.Name <> "lblToolTipText" Then
                     Me.SplitPanel2.Controls.Remove(c)
                 End If
@@ -50,7 +52,7 @@ Partial Public Class FrmMainForm
 
             Me.SplitPanel2.Controls.Add(evc)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -144,7 +146,8 @@ Partial Public Class FrmMainForm
             show_splitpanel()
             ' As with the voucher views, only the tooltip label survives before the company view
             ' is added.
-            For Each c In Me.SplitPanel2.Controls
+            For i As Integer = Me.SplitPanel2.Controls.Count - 1 To 0 Step -1
+                Dim c As Control = Me.SplitPanel2.Controls(i)
                 If c.Name <> "lblToolTipText" Then
                     Me.SplitPanel2.Controls.Remove(c)
                 End If
@@ -153,7 +156,7 @@ Partial Public Class FrmMainForm
             Me.SplitPanel2.Controls.Add(pd)
             pd.Dock = DockStyle.Fill
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
