@@ -78,6 +78,7 @@ Partial Public Class FrmMainForm
             Me.lblActiveBanks.Text = Me.lblActiveBanks.Text & " (" & dttempAccount.Rows.Count & ")"
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -146,6 +147,7 @@ Partial Public Class FrmMainForm
             Me.SplitPanel2.SizeInfo.AbsoluteSize = New Size(800, Me.Height)
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
