@@ -77,6 +77,7 @@ Public Class frmACCategory
                 Next
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -106,7 +107,9 @@ Public Class frmACCategory
                 Dim drCATdup() As DataRow = dt.Select("CatName='" & Replace(CStr(gvACCategory.CurrentRow.Cells(0).Value), "'", "''") & "' ")
                 If drCATdup.Length > 0 Then
                     MessageBox.Show("Updated A/C categories name is already used.", "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                    Me.gvACCategory.CurrentRow.Cells(0).Value = oldValue
+                    tmp = oldValue
+                    oldValue = Nothing
+                    Me.gvACCategory.CurrentRow.Cells(0).Value = tmp
                 Else
                     objACCategory.CatID = drold(0)(0).ToString
                     tmp = gvACCategory.CurrentCell.Value
@@ -114,6 +117,10 @@ Public Class frmACCategory
                     ' accepted.
                     If tmp.Length > 249 Then
                         MessageBox.Show("Category Name is too big to save in Database.", "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        tmp = oldValue
+                        oldValue = Nothing
+                        Me.gvACCategory.CurrentRow.Cells(0).Value = tmp
+                        Me.gvACCategory.AllowEditRow = False
                         Exit Sub
                     End If
 
@@ -156,6 +163,7 @@ Public Class frmACCategory
                 tmp = gvACCategory.CurrentCell.Value
                 If tmp.Length > 249 Then
                     MessageBox.Show("Category Name is too big to save in Database.", "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    e.Cancel = True
                     Exit Sub
                 End If
                 objACCategory.CatName = gvACCategory.CurrentCell.Value
@@ -169,7 +177,8 @@ Public Class frmACCategory
                 dt = oBL.SelectAll()
             End If
         Catch ex As Exception
-
+            e.Cancel = True
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -218,7 +227,7 @@ Public Class frmACCategory
                 MessageBox.Show("There is no data to export.", "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 End Class
