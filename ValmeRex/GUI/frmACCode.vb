@@ -55,6 +55,7 @@ Public Class frmACCode
             ' It runs last, so a failure here leaves the earlier setup in place.
             gvACCodes.LoadLayout(s)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -143,6 +144,8 @@ Public Class frmACCode
                 ' still found after the code cell changes. Single quotes are doubled so the code
                 ' cannot break the DataTable.Select filter.
                 finalrow = dtCode.Select("AcctCode='" + Replace(oldAcctCode, "'", "''") + "'")
+                ' A row typed into the new row is not stored yet: UserAddingRow inserts it.
+                If finalrow.Length = 0 Then Exit Sub
                 ' Column 1 is the description. The code itself is unchanged here, so no duplicate
                 ' check is needed.
                 If e.ColumnIndex = 1 Then
@@ -169,7 +172,10 @@ Public Class frmACCode
                     If dr.Length > 0 Then
                         MessageBox.Show("Updated A/C code is already used.", "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         ' The previous code is put back so the grid matches the stored record.
-                        gvACCodes.CurrentRow.Cells(0).Value = oldAcctCode
+                        Dim restoreCode As String = oldAcctCode
+                        oldAcctCode = Nothing
+                        oldDescription = Nothing
+                        gvACCodes.CurrentRow.Cells(0).Value = restoreCode
                     Else
                         tmp = gvACCodes.CurrentRow.Cells(0).Value.ToString
                         If tmp.Length > 249 Then
@@ -198,6 +204,7 @@ Public Class frmACCode
             i = ddlACCat.SelectedValue
             dtCode = oBLACode.SelectbyACCatID(i.ToString)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -217,8 +224,11 @@ Public Class frmACCode
             objACode.AcctCode = gvACCodes.CurrentRow.Cells(0).Value
             objACode.Description = gvACCodes.CurrentRow.Cells(1).Value
             oBLACode.DBInsert(objACode)
+            dtCode = oBLACode.SelectbyACCatID(ddlACCat.SelectedValue.ToString)
             MessageBox.Show("Account code is saved successfully saved in database.", "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            e.Cancel = True
         End Try
     End Sub
 
