@@ -71,7 +71,7 @@ Public Class frmAmountFormat
             ' The grid is reloaded after the editor closes, so new formats and changes appear.
             load_data()
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -82,11 +82,12 @@ Public Class frmAmountFormat
             If e.Row.Cells(2).Value <> "Default Format" Then
                 FrmAmountFormatDetail.get_formatid(CInt(gvAmountFormat.CurrentRow.Cells(0).Value), CStr(gvAmountFormat.CurrentRow.Cells(2).Value))
                 FrmAmountFormatDetail.ShowDialog()
+                load_data()
             Else
                 MessageBox.Show("You cannot edit Default Format.", "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
        
     End Sub
@@ -128,7 +129,7 @@ Public Class frmAmountFormat
                 End If
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
         
     End Sub
