@@ -7,7 +7,11 @@ Public Class frmBackupDB
     Private Sub frmBackupDB_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Try
             '------change language-----'
-            ChangeLanguage(SubMain.App_Language)
+            Try
+                ChangeLanguage(SubMain.App_Language)
+            Catch exLang As Exception
+                MessageBox.Show(exLang.Message)
+            End Try
             '-----------------------'
 
             lblHeader1.Parent = PictureBox1
@@ -22,6 +26,7 @@ Public Class frmBackupDB
 
             txtBackupDB.Text = dbName
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
     End Sub
