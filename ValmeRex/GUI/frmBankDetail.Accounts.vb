@@ -109,6 +109,7 @@ Partial Public Class frmBankDetail
                 clickAcctID = CInt(e.Node.Value)
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
     End Sub
@@ -173,6 +174,7 @@ Partial Public Class frmBankDetail
             AddCountrywithBanks()
             tvAccounts.ExpandAll()
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
     End Sub
@@ -259,6 +261,7 @@ Partial Public Class frmBankDetail
         If tvAccounts.Nodes.Count > 0 Then
             tvAccounts.SelectedNode = tvAccounts.Nodes(0)
             editform = "country"
+            clickCountry = CInt(tvAccounts.Nodes(0).Value)
         End If
 
     End Sub
