@@ -70,6 +70,7 @@ Partial Public Class frmBankDetail
             chkBankCountry.Checked = True
             tvAccounts.ExpandAll()
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
     End Sub
