@@ -94,7 +94,9 @@ Public Class frmDepositDetail
             gvDeposit.SummaryRowsBottom.Add(summaryRowItem)
             ' The saved layout is loaded only after the columns and summary row exist, so it can
             ' apply to them. If it throws, the catch skips the language and label steps below.
-            gvDeposit.LoadLayout(layoutFile)
+            If System.IO.File.Exists(layoutFile) Then
+                gvDeposit.LoadLayout(layoutFile)
+            End If
             ' This runs after the layout load, so headers follow the chosen language rather than
             ' any header text saved in the layout.
             ChangeLanguage(App_Language)
@@ -190,6 +192,7 @@ Public Class frmDepositDetail
         Try
             If MessageBox.Show("Are you sure you want to delete?", "ValmeRex", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
                 gvDeposit.Rows.Remove(gvDeposit.CurrentRow)
+                e.Cancel = True
             Else
                 e.Cancel = True
             End If
@@ -202,8 +205,8 @@ Public Class frmDepositDetail
         FrmMainForm.SplitPanel2.Controls.Remove(Me)
     End Sub
     Private Sub btnSave_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        Dim count As Integer = 0
         Try
-            Dim count As Integer = 0
             Dim receiptnumber As Integer
             ' With no rows, nothing is saved.
             If gvDeposit.Rows.Count = 0 Then
@@ -228,8 +231,8 @@ Public Class frmDepositDetail
                     objDeposit.ReceiptNo = receiptnumber
                     objDeposit.ReceiptYear = objDeposit.DepositDate.Year
 
-                    ' If any row throws, the catch ends the loop without a message. Rows before it
-                    ' are already inserted and the grid is not cleared.
+                    ' If any row throws, the catch ends the loop and shows the error. Rows before it
+                    ' are already inserted and are removed from the grid.
                     oBLDepositDetail.DBInsert(objDeposit)
                     count = count + 1
                 Next
@@ -239,6 +242,10 @@ Public Class frmDepositDetail
                 gvDeposit.Rows.Clear()
             End If
         Catch ex As Exception
+            For k As Integer = 1 To count
+                gvDeposit.Rows.RemoveAt(0)
+            Next
+            MessageBox.Show(ex.Message, "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     Private Sub btnSaveLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveLayout.Click
@@ -246,6 +253,7 @@ Public Class frmDepositDetail
             gvDeposit.SaveLayout(layoutFile)
             MessageBox.Show("Grid Layout has been saved successfully.", "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     Private Sub btnExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -279,6 +287,7 @@ Public Class frmDepositDetail
                 End If
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
