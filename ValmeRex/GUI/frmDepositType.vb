@@ -35,6 +35,7 @@ Public Class frmDepositType
             ' each edit.
             gvDepositType.AllowEditRow = False
         Catch ex
+            MessageBox.Show(ex.Message, "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -112,6 +113,8 @@ Public Class frmDepositType
             dt = oBL.SelectAll
 
         Catch ex As Exception
+            gvDepositType.AllowEditRow = False
+            MessageBox.Show(ex.Message, "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -126,7 +129,7 @@ Public Class frmDepositType
             dt.Clear()
             dt = oBL.SelectAll
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -169,6 +172,7 @@ Public Class frmDepositType
             End If
 
         Catch ex
+            MessageBox.Show(ex.Message, "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 End Class
