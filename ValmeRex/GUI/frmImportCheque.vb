@@ -146,6 +146,7 @@ Public Class frmImportCheque
         Dim myGraphics As Graphics = pLayout.CreateGraphics()
         ' Create a memory bitmap.
         Dim s As Size = pLayout.Size
+        If memoryImage IsNot Nothing Then memoryImage.Dispose()
         memoryImage = New Bitmap(s.Width, s.Height, myGraphics)
         ' Create a graphics instance based on the memorybitmap.
         Dim memoryGraphics As Graphics = Graphics.FromImage(memoryImage)
@@ -159,6 +160,8 @@ Public Class frmImportCheque
         ' Release the GDI device context 
         myGraphics.ReleaseHdc(dc1)
         memoryGraphics.ReleaseHdc(dc2)
+        memoryGraphics.Dispose()
+        myGraphics.Dispose()
         ' Setting the resolution of the image.
         memoryImage.SetResolution(100.0F, 100.0F)
     End Sub
