@@ -34,6 +34,7 @@ Public Class frmWithdrawalType
             gvWithdwlType.AllowEditRow = False
             Call ChangeLanguage(App_Language)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
     End Sub
@@ -110,6 +111,9 @@ Public Class frmWithdrawalType
             ' name.
             dt = oBL.SelectAll
         Catch ex As Exception
+            oldValue = Nothing
+            gvWithdwlType.AllowEditRow = False
+            MessageBox.Show(ex.Message, "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
 
@@ -126,6 +130,7 @@ Public Class frmWithdrawalType
             dt.Clear()
             dt = oBL.SelectAll
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
 
@@ -161,6 +166,7 @@ Public Class frmWithdrawalType
                 End If
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
     End Sub
@@ -169,6 +175,7 @@ Public Class frmWithdrawalType
         Dim app As New Microsoft.Office.Interop.Excel.Application
         Dim wb As Microsoft.Office.Interop.Excel.Workbook = app.Workbooks.Add
         Dim ws As Microsoft.Office.Interop.Excel.Worksheet = wb.ActiveSheet
+        Try
         Dim xRw As Integer = 0
         Dim xCl As Integer
         With dtTemp
@@ -198,9 +205,11 @@ Public Class frmWithdrawalType
             System.IO.File.Delete(filename)
         End If
         wb.SaveAs(filename)
-        wb.Close()
+        Finally
+        wb.Close(False)
         ' Quit ends the Excel instance started for this export.
         app.Quit()
+        End Try
 
     End Sub
 

@@ -24,6 +24,8 @@ Namespace Microsoft.Office.Interop.Excel
             End Get
         End Property
 
+        Public Property DisplayAlerts As Boolean = True
+
         Public Sub Quit()
             m_activeWorkbook = Nothing
         End Sub
@@ -67,7 +69,7 @@ Namespace Microsoft.Office.Interop.Excel
             End Using
         End Sub
 
-        Public Sub Close()
+        Public Sub Close(Optional SaveChanges As Object = Nothing)
             m_book.Close()
         End Sub
     End Class
