@@ -47,7 +47,7 @@ Public Class BatchPrintOption
 
     Private Sub UCFrom_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UCFrom.Leave
         Try
-            ' Non-numeric text makes CDbl throw; the Catch ignores it, no message is shown and
+            ' Non-numeric text makes CDbl throw; the Catch shows the message and
             ' intFrom keeps its old value.
             If (UCFrom.TextBox.Text = "" OrElse CDbl(UCFrom.TextBox.Text) = 0) Then
                 MessageBox.Show("Please enter valid start number!", appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -57,14 +57,15 @@ Public Class BatchPrintOption
                 intFrom = UCFrom.TextBox.Text
             End If
         Catch ex As Exception
-
+            MessageBox.Show("Please enter valid start number!", appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            UCFrom.Focus()
         End Try
     End Sub
 
     Private Sub UCTO_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UCTO.Leave
         Try
             ' Or evaluates every conversion, so empty or non-numeric text in either box throws,
-            ' the Catch swallows it and intTo keeps its old value. Equal ends are accepted: from 5
+            ' the Catch shows the message and intTo keeps its old value. Equal ends are accepted: from 5
             ' to 5 passes.
             If (CInt(UCFrom.TextBox.Text) > CInt(UCTO.TextBox.Text) Or CDbl(UCTO.TextBox.Text) = 0) Then
                 MessageBox.Show("Please enter valid end number!", appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -73,7 +74,8 @@ Public Class BatchPrintOption
                 intTo = UCTO.TextBox.Text
             End If
         Catch ex As Exception
-
+            MessageBox.Show("Please enter valid end number!", appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            UCTO.Focus()
         End Try
     End Sub
 
@@ -87,7 +89,9 @@ Public Class BatchPrintOption
     End Sub
 
     Private Sub rdoPerCheque_ToggleStateChanged(ByVal sender As System.Object, ByVal args As Telerik.WinControls.UI.StateChangedEventArgs) Handles rdoPerCheque.ToggleStateChanged
-        PrintOpiton = "cheque"
+        If Me.rdoPerCheque.IsChecked = True Then
+            PrintOpiton = "cheque"
+        End If
     End Sub
 End Class
 End Namespace
