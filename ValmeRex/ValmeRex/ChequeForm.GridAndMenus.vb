@@ -78,7 +78,7 @@ Partial Public Class ChequeForm
             ' bank.
             ddlBank.Text = " --- Select Bank --- "
         Catch ex As Exception
-
+            MessageBox.Show(ex.ToString)
         End Try
     End Sub
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
@@ -178,6 +178,10 @@ Partial Public Class ChequeForm
             Next
 
         End If
+        If Selectedlist.Count > 0 AndAlso (keyData = Keys.Left OrElse keyData = Keys.Right OrElse keyData = Keys.Up OrElse keyData = Keys.Down) Then
+            Return True
+        End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
     Private Sub ChequeForm_KeyDown(sender As Object, e As KeyEventArgs)
         ' Holding Ctrl turns on multi-select; any key release turns it off again.
@@ -203,9 +207,13 @@ Partial Public Class ChequeForm
 
                     ' The file is opened twice, so bgImage and setupImage are separate Image
                     ' objects and changes to one do not reach the other.
+                    Dim oldBgImage As Image = bgImage
+                    Dim oldSetupImage As Image = setupImage
                     bgImage = Image.FromFile(selpic)
                     setupImage = Image.FromFile(selpic)
                     pLayout.BackgroundImage = bgImage
+                    If oldBgImage IsNot Nothing Then oldBgImage.Dispose()
+                    If oldSetupImage IsNot Nothing Then oldSetupImage.Dispose()
                     ' None draws the scan at its own size from the top-left, so a field's pixel
                     ' position over the image stays fixed.
                     pLayout.BackgroundImageLayout = ImageLayout.None
@@ -290,13 +298,16 @@ Partial Public Class ChequeForm
 
             ' This clear is not kept; the next Paint also clears to white while the box is off, so
             ' both paths show the same result.
-            pGrid.CreateGraphics.Clear(Color.White)
+            Using g As Graphics = pGrid.CreateGraphics
+                g.Clear(Color.White)
+            End Using
 
         End If
     End Sub
     Private Sub SaveSnapshot()
         ' Save a snapshot of what is in picGrid.
         Dim new_bm As New Bitmap(pGrid.Size.Width, pGrid.Size.Height)
+        If m_BufferGraphics IsNot Nothing Then m_BufferGraphics.Dispose()
         m_BufferGraphics = Graphics.FromImage(new_bm)
         m_BufferGraphics.Clear(pGrid.BackColor)
 
@@ -309,6 +320,7 @@ Partial Public Class ChequeForm
         End If
 
         ' Save the bitmap.
+        If m_BufferBitmap IsNot Nothing Then m_BufferBitmap.Dispose()
         m_BufferBitmap = new_bm
     End Sub
     ' Draw the snapshot onto the Graphics object.
@@ -493,6 +505,8 @@ Partial Public Class ChequeForm
         ' image.
         ImagePath = ""
         pLayout.BackgroundImage = Nothing
+        If bgImage IsNot Nothing Then bgImage.Dispose()
+        bgImage = Nothing
     End Sub
     Private Sub chkstarPayee_ToggleStateChanged(sender As System.Object, args As Telerik.WinControls.UI.StateChangedEventArgs) Handles chkstarPayee.ToggleStateChanged
         Try
