@@ -156,13 +156,14 @@ Partial Public Class ChequeForm
     ''' </summary>
     Public Shared Function ResizeImage(ByVal originalImage As Image, ByVal width As Integer, ByVal height As Integer, format As ImageFormat) As Image
         Dim newImage As Image = New Bitmap(width, height)
-        Dim gr As Graphics = Graphics.FromImage(newImage)
+        Using gr As Graphics = Graphics.FromImage(newImage)
         gr.CompositingQuality = CompositingQuality.HighQuality
         gr.SmoothingMode = SmoothingMode.HighQuality
         gr.InterpolationMode = InterpolationMode.HighQualityBicubic
 
         Dim rect As Rectangle = New Rectangle(0, 0, width, height)
         gr.DrawImage(originalImage, rect)
+        End Using
         Return newImage
     End Function
 #End Region
@@ -271,8 +272,9 @@ Partial Public Class ChequeForm
                 ' Positions and fonts come from the saved Tpl_ file for the selected bank, not
                 ' from the controls on screen. Only the background image and the A/C Pay
                 ' visibility come from the form.
-                Dim fstream As New FileStream(xmlfilepath & "Tpl_" & ddlBank.Text & ".xml", FileMode.Open, FileAccess.Read)
-                doc.Load(fstream)
+                Using fstream As New FileStream(xmlfilepath & "Tpl_" & ddlBank.Text & ".xml", FileMode.Open, FileAccess.Read)
+                    doc.Load(fstream)
+                End Using
                 Dim Node As XmlNodeList = doc.GetElementsByTagName("Control")
 
                 Using writer As XmlWriter = XmlWriter.Create(xmlfile, xmlws)
@@ -282,7 +284,7 @@ Partial Public Class ChequeForm
                     ' Template children are read by position, not by name, so every Control in the
                     ' Tpl_ file must keep the order ControlName, Left, Top, ... DigitalSign, with
                     ' at least 18 children. If a child is missing, InnerText on Nothing throws and
-                    ' the outer Catch ends the export with no message.
+                    ' the outer Catch ends the export and shows the error.
                     For i = 0 To Node.Count - 1
                         writer.WriteStartElement("Control")
 
@@ -351,7 +353,7 @@ Partial Public Class ChequeForm
 
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -412,8 +414,9 @@ Partial Public Class ChequeForm
                     ' The same document is reused for each bank, so it is cleared before the next
                     ' template loads.
                     doc.RemoveAll()
-                    Dim fstream As New FileStream(xmlfilepath & "Tpl_" & dtExport.Rows(j)(0).ToString & ".xml", FileMode.Open, FileAccess.Read)
-                    doc.Load(fstream)
+                    Using fstream As New FileStream(xmlfilepath & "Tpl_" & dtExport.Rows(j)(0).ToString & ".xml", FileMode.Open, FileAccess.Read)
+                        doc.Load(fstream)
+                    End Using
                     Dim Node As XmlNodeList = doc.GetElementsByTagName("Control")
 
 
@@ -450,12 +453,16 @@ Partial Public Class ChequeForm
                                     ' decoded and then re-encoded as base64 JPEG so the Chq_ file
                                     ' embeds the image itself.
                                     Dim logoPath As String = Application.StartupPath & "\Cheque\ChequeLogo\" & strimage
-                                    Dim objReader As New System.IO.StreamReader(logoPath)
-                                    Dim Base64String As String = objReader.ReadToEnd()
+                                    Dim Base64String As String
+                                    Using objReader As New System.IO.StreamReader(logoPath)
+                                        Base64String = objReader.ReadToEnd()
+                                    End Using
                                     Dim temp As Byte() = Convert.FromBase64String(Base64String)
-                                    Dim memStream As MemoryStream = New MemoryStream(temp)
-                                    Dim logoImage As Image = Image.FromStream(memStream)
-                                    logoImage.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
+                                    Using memStream As MemoryStream = New MemoryStream(temp)
+                                        Using logoImage As Image = Image.FromStream(memStream)
+                                            logoImage.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
+                                        End Using
+                                    End Using
                                     Dim ImageinString As String = Convert.ToBase64String(ms.ToArray())
                                     writer.WriteElementString("BgImage", ImageinString)
                                 Else
@@ -488,11 +495,11 @@ Partial Public Class ChequeForm
 
                 Next
 
-                MessageBox.Show("Total Templates Exported: " & dvAccount.Rows.Count & vbCrLf & "Destination Folder: " & selected, appName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("Total Templates Exported: " & dtExport.Rows.Count & vbCrLf & "Destination Folder: " & selected, appName, MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
