@@ -208,14 +208,18 @@ Partial Public Class ChequeForm
             If tbSetting.SelectedIndex = e.Index Then
                 br = New SolidBrush(Color.Black)
                 g.FillRectangle(br, e.Bounds)
+                br.Dispose()
                 br = New SolidBrush(Color.White)
                 g.DrawString(strTitle, tbSetting.Font, br, r, sf)
             Else
                 br = New SolidBrush(Color.White)
                 g.FillRectangle(br, e.Bounds)
+                br.Dispose()
                 br = New SolidBrush(Color.Black)
                 g.DrawString(strTitle, tbSetting.Font, br, r, sf)
             End If
+            br.Dispose()
+            sf.Dispose()
         Catch ex As Exception
 
         End Try
@@ -435,14 +439,17 @@ Partial Public Class ChequeForm
                 f.fm.Visible = False
                 f.CS.Visible = False
             End If
-            ' New Icon throws if the file cannot be loaded. The Catch below then discards the
+            ' New Icon throws if the file cannot be loaded. The Catch below then reports the
             ' error and the preview dialog is not shown.
-            f.Icon = New Icon(Application.StartupPath() & "\" & iconPath)
+            Dim ico As New Icon(Application.StartupPath() & "\" & iconPath)
+            f.Icon = ico
             f.ShowDialog()
+            f.Dispose()
+            ico.Dispose()
 
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -477,7 +484,7 @@ Partial Public Class ChequeForm
             ddlBank.Text = " --- Select Bank --- "
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -497,7 +504,7 @@ Partial Public Class ChequeForm
             setup_Cheque()
             Cancel_ChqAdjust()
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -512,7 +519,7 @@ Partial Public Class ChequeForm
                 Exit Sub
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
