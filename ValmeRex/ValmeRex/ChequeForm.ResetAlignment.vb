@@ -34,7 +34,7 @@ Partial Public Class ChequeForm
             ' Create makes or truncates the file before any content is written. A failure partway
             ' through therefore leaves a partial file behind. Using still closes the file in that
             ' case. A missing ChqTemplate folder is not created here: it raises an exception,
-            ' which is swallowed.
+            ' which is reported to the user.
             Using writer As XmlWriter = XmlWriter.Create(FilePath, setting)
                 writer.WriteStartDocument()
 
@@ -433,6 +433,7 @@ Partial Public Class ChequeForm
                 writer.WriteEndDocument()
             End Using
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
     End Sub
@@ -452,7 +453,9 @@ Partial Public Class ChequeForm
             ' pGrid's own back colour. The result lasts only until the panel next repaints, for
             ' example after being covered, resized or invalidated. Whatever its paint handling
             ' draws then replaces the white.
-            Me.pGrid.CreateGraphics.Clear(Color.White)
+            Using g As Graphics = Me.pGrid.CreateGraphics()
+                g.Clear(Color.White)
+            End Using
         End If
 
     End Sub
