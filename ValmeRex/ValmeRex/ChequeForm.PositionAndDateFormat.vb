@@ -259,8 +259,10 @@ Partial Public Class ChequeForm
             Try
                 ' Image.FromFile keeps the file open for as long as the image exists, so the
                 ' chosen file stays locked while digitalsignature holds it.
+                Dim oldsignature As Image = digitalsignature
                 digitalsignature = Image.FromFile(path)
                 lblDigitalSignature.BackgroundImage = digitalsignature
+                If oldsignature IsNot Nothing Then oldsignature.Dispose()
                 lblDigitalSignature.BackgroundImageLayout = ImageLayout.Stretch
                 lblDigitalSignature.Text = ""
                 ' This is set only after the image has loaded, so a failed load leaves the flag
@@ -302,6 +304,10 @@ Partial Public Class ChequeForm
             fm.Visible = True
             lblY3.Visible = True
             lblY4.Visible = True
+        Else
+            lblM2.Visible = True
+            lblM1.Visible = True
+            fm.Visible = False
         End If
     End Sub
 End Class
