@@ -33,8 +33,9 @@ Partial Public Class ChequePrinting
             ' The template path is filepath, then "Tpl_", then BankCode, then ".xml", so filepath
             ' must end with a path separator. For example, BankCode "07" reads
             ' "<filepath>Tpl_07.xml".
-            Dim FS As New FileStream(filepath & "Tpl_" & BankCode & ".xml", FileMode.Open, FileAccess.Read)
-            XDoc.Load(FS)
+            Using FS As New FileStream(filepath & "Tpl_" & BankCode & ".xml", FileMode.Open, FileAccess.Read)
+                XDoc.Load(FS)
+            End Using
             nodes = XDoc.GetElementsByTagName("Control")
 
             If XDoc.GetElementsByTagName("CPN").Count > 0 Then
@@ -103,6 +104,8 @@ Partial Public Class ChequePrinting
                                 ' The date format comes from lblD1's node alone. Any value other
                                 ' than Format1 to Format4 is laid out the same way as Default.
                                 date_format = nodes(i).ChildNodes.Item(13).InnerText
+                                lblM1.Visible = True
+                                lblM2.Visible = True
                                 ' This is the default Month Fomat
                                 If date_format = "Default" Then
                                     lblM3.Visible = False
@@ -279,6 +282,7 @@ Partial Public Class ChequePrinting
 
                             Dim s = New StreamReader(path)
                             Dim imgXmlString As String = s.ReadToEnd()
+                            s.Close()
                             Dim imgXmlString1 As String = ""
                             Dim b() As Byte = Convert.FromBase64String(imgXmlString)
                             setupimg = Image.FromStream(New System.IO.MemoryStream(b))
