@@ -15,6 +15,17 @@ Partial Public Class ChequePrinting
         Try
             ' The text is converted to a number for this test. Text that doesn't convert throws,
             ' and the outer Catch leaves the display as it was.
+            If UCAmount.TextBox.Text.Length = 0 OrElse (Double.TryParse(UCAmount.TextBox.Text, dblValue) AndAlso dblValue <= 0) Then
+                amountwords = Nothing
+                lblAmount.Text = Nothing
+                lblAmountWord1.Text = Nothing
+                lblAmountWord2.Text = Nothing
+                printAmount = 0
+                checkamount = 0
+                btnSave.Enabled = False
+                btnSavePrint.Enabled = False
+                Exit Sub
+            End If
             If UCAmount.TextBox.Text > 0 Then
 
                 If UCAmount.TextBox.Text.Length <= 0 Then
@@ -214,6 +225,7 @@ Partial Public Class ChequePrinting
                 End If
                 ' Measuring needs ActiveControl to be set; without it this throws and the words
                 ' are not laid out.
+                If g IsNot Nothing Then g.Dispose()
                 g = Graphics.FromHwnd(Me.ActiveControl.Handle)
 
 
@@ -462,9 +474,11 @@ Partial Public Class ChequePrinting
         ' Copies the pixels currently on screen over the panel, so anything covering it is
         ' captured too.
         BitBlt(dc2, 0, 0, Me.pLayout.ClientRectangle.Width, Me.pLayout.ClientRectangle.Height, dc1, 0, 0, 13369376)
-        ' The device contexts are released so both Graphics objects can be used again.
+        ' The device contexts are released before both Graphics objects are disposed.
         myGraphics.ReleaseHdc(dc1)
         memoryGraphics.ReleaseHdc(dc2)
+        memoryGraphics.Dispose()
+        myGraphics.Dispose()
     End Sub
 
     Private Sub set_Printer()
