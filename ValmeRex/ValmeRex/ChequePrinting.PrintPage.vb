@@ -193,6 +193,8 @@ Partial Public Class ChequePrinting
             End Try
 
         Catch ex As Exception
+            e.Cancel = True
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     Private Sub chkCompany_ToggleStateChanged_1(ByVal sender As System.Object, ByVal args As Telerik.WinControls.UI.StateChangedEventArgs) Handles chkCompany.ToggleStateChanged
