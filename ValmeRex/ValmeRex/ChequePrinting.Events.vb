@@ -130,7 +130,7 @@ Partial Public Class ChequePrinting
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -237,7 +237,7 @@ Partial Public Class ChequePrinting
             End If
            
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
