@@ -40,9 +40,10 @@ Partial Public Class ChequePrinting_Voucher
 
             Dim DA As New XmlDataDocument()
             Dim Cat As String = ""
-            Dim fs1 As New FileStream(filepath & "Tpl_" & BankCode & ".xml", FileMode.Open, FileAccess.Read)
+            Using fs1 As New FileStream(filepath & "Tpl_" & BankCode & ".xml", FileMode.Open, FileAccess.Read)
 
-            DA.Load(fs1)
+                DA.Load(fs1)
+            End Using
             Dim xList As XmlNodeList = DA.GetElementsByTagName("Control")
             ' Without a CPN element cpn is "0". A value of "1" makes the summary handler rebuild
             ' the words just before they are measured.
@@ -283,17 +284,18 @@ Partial Public Class ChequePrinting_Voucher
                             Dim fullName As String = Application.StartupPath & "\Cheque\ChequeLogo\" & LogoPath
                             Dim strm As StreamReader = New StreamReader(fullName)
                             Dim eTxt As String = strm.ReadToEnd()
+                            strm.Close()
                             Dim base64String As String = ""
                             Dim bytes As Byte() = Convert.FromBase64String(eTxt)
                             setupimg = Image.FromStream(New MemoryStream(bytes))
                             Dim bmp As Bitmap
                             bmp = New Bitmap(setupimg)
+                            bmp.Dispose()
                             Dim bmp_rect As Rectangle
                             bmp_rect = New Rectangle(0, 0, 500, 60)
 
                             pLayout.BackgroundImage = setupimg
                             pLayout.BackgroundImageLayout = ImageLayout.Stretch
-                            strm.Close()
 
 
                         Catch ex As Exception
@@ -602,6 +604,7 @@ Partial Public Class ChequePrinting_Voucher
                     LayoutArea.Height = lblAmountWord1.Font.GetHeight(g)
                     NewStringFormat.FormatFlags = StringFormatFlags.NoWrap
                     StringSize = g.MeasureString(AmtinWord, lblAmountWord1.Font, LayoutArea, NewStringFormat, intCharactersFitted, intLinesFilled)
+                    g.Dispose()
 
                     ' Average pixel width of one character. LayoutArea is as wide as the whole
                     ' text, so intCharactersFitted counts all of it. An empty AmtinWord makes this
