@@ -130,13 +130,14 @@ Partial Public Class ChequePrinting_Voucher
     End Sub
 
     ''' <summary>
-    ''' Exit Try and a swallowed exception both reach the end of the function, so it returns True
+    ''' Exit Try and a reported exception both reach the end of the function, so it returns True
     ''' only after DBInsert_Voucher has run.
     ''' </summary>
     Private Function save_cheque(ByVal status As String) As Boolean
         Try
 
             Dim drName() As DataRow
+            Dim newPayee As Boolean = False
             If check_null() = True Then
                 'Issued
                 oIssuedCheque.AccountID = AccountID
@@ -175,17 +176,8 @@ Partial Public Class ChequePrinting_Voucher
                     ' filter literal. When no match exists, the new payee is inserted and the list
                     ' reloaded to read back its ID by name.
                     If drName.Length = 0 Then
-                        'insert new payee to database 
-                        oPayee.Name = txtPayee.Text
-                        oPayee.Type = "Payee"
-                        oPayee.CompID = CompID
-                        oBLPayee.DBInsert(oPayee)
-
-                        ' The reloaded list also lets the next save see this payee as an existing
-                        ' one.
-                        dtPayee = oBLPayee.Payee_SelectAll
-                        Dim row() As DataRow = dtPayee.Select("Name='" & ReplacePayname & "'")
-                        oIssuedCheque.PayeeID = row(0)("ID").ToString
+                        'insert new payee to database once the cheque passes validation
+                        newPayee = True
 
                     Else
                         MessageBox.Show("Payee Name already exist in database. Please select from database", appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -318,6 +310,21 @@ Partial Public Class ChequePrinting_Voucher
 
                 Next
 
+                If newPayee Then
+                    'insert new payee to database 
+                    Dim ReplacePayname As String = Replace(txtPayee.Text, "'", "''")
+                    oPayee.Name = txtPayee.Text
+                    oPayee.Type = "Payee"
+                    oPayee.CompID = CompID
+                    oBLPayee.DBInsert(oPayee)
+
+                    ' The reloaded list also lets the next save see this payee as an existing
+                    ' one.
+                    dtPayee = oBLPayee.Payee_SelectAll
+                    Dim row() As DataRow = dtPayee.Select("Name='" & ReplacePayname & "'")
+                    oIssuedCheque.PayeeID = row(0)("ID").ToString
+                End If
+
                 oVouDetail.VoucherDetail = dt
 
                 _issuewid = oBLIssuedCheque.DBInsert_Voucher(oIssuedCheque, oVouDetail)
@@ -328,6 +335,7 @@ Partial Public Class ChequePrinting_Voucher
             End If
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Function
 
@@ -478,6 +486,7 @@ Partial Public Class ChequePrinting_Voucher
     Private Sub CaptureScreen()
         Dim myGraphics As Graphics = Me.pLayout.CreateGraphics()
         Dim s As Size = Me.pLayout.Size
+        If memoryImage IsNot Nothing Then memoryImage.Dispose()
         memoryImage = New Bitmap(s.Width, s.Height, myGraphics)
         Dim memoryGraphics As Graphics = Graphics.FromImage(memoryImage)
         Dim dc1 As IntPtr = myGraphics.GetHdc
@@ -488,6 +497,8 @@ Partial Public Class ChequePrinting_Voucher
         ' Both device contexts are released before either Graphics object is used again.
         myGraphics.ReleaseHdc(dc1)
         memoryGraphics.ReleaseHdc(dc2)
+        memoryGraphics.Dispose()
+        myGraphics.Dispose()
     End Sub
 
     'set printer name for printing
