@@ -85,7 +85,7 @@ Partial Public Class ChequePrinting_Voucher
                 End If
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -245,6 +245,7 @@ Partial Public Class ChequePrinting_Voucher
             End If
             objBICheque = New BICheque
         Catch ex As Exception
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -322,27 +323,28 @@ Partial Public Class ChequePrinting_Voucher
 
     Private Sub gvVoucher_CellFormatting(ByVal sender As Object, ByVal e As Telerik.WinControls.UI.CellFormattingEventArgs) Handles gvVoucher.CellFormatting
         Try
-            ' This runs for every cell being formatted, but it always rewrites the current row's
-            ' fourth cell, not the cell in e.
-            If Not gvVoucher.CurrentRow.Cells(3).Value Is Nothing Then
+            ' This runs for every cell being formatted and rewrites the fourth cell of the row
+            ' that the cell in e belongs to.
+            Dim row As GridViewRowInfo = e.CellElement.RowInfo
+            If row IsNot Nothing AndAlso Not row.Cells(3).Value Is Nothing Then
                 ' Non-numeric text in the amount cell is discarded.
-                If Not IsNumeric(gvVoucher.CurrentRow.Cells(3).Value) Then
-                    gvVoucher.CurrentRow.Cells(3).Value = ""
+                If Not IsNumeric(row.Cells(3).Value) Then
+                    row.Cells(3).Value = ""
                 Else
                     Dim reg As New Regex("$[^\w\.\,!""%^&*\(\)-_+=::@']")
                     Dim replacement As String = " "
-                    Dim newstr As String = reg.Replace(gvVoucher.CurrentRow.Cells(3).Value.ToString(), replacement)
+                    Dim newstr As String = reg.Replace(row.Cells(3).Value.ToString(), replacement)
                     ' Any value that still contains "$" after the replace is blanked rather than
                     ' converted.
                     If newstr.Contains("$") Then
-                        gvVoucher.CurrentRow.Cells(3).Value = ""
+                        row.Cells(3).Value = ""
                     Else
                         ' For example, 12.5 becomes "12.500" with three digits and "12.50"
                         ' otherwise. 0.5 keeps its leading zero as "0.50".
                         If Noofdigit = 3 Then
-                            gvVoucher.CurrentRow.Cells(3).Value = Convert.ToDecimal(newstr).ToString("##0.000")
+                            row.Cells(3).Value = Convert.ToDecimal(newstr).ToString("##0.000")
                         Else
-                            gvVoucher.CurrentRow.Cells(3).Value = Convert.ToDecimal(newstr).ToString("##0.00")
+                            row.Cells(3).Value = Convert.ToDecimal(newstr).ToString("##0.00")
                         End If
                     End If
                 End If

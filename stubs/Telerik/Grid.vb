@@ -144,6 +144,11 @@ Namespace Telerik.WinControls.UI
                 Return Cell.ColumnIndex
             End Get
         End Property
+        Public ReadOnly Property RowInfo As GridViewRowInfo
+            Get
+                Return GridViewRowInfo.[For](Cell.OwningRow)
+            End Get
+        End Property
         Public Property Value As Object
             Get
                 Return GridViewCellInfo.ValueOf(Cell)
