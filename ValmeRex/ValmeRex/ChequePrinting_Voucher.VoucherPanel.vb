@@ -29,7 +29,7 @@ Partial Public Class ChequePrinting_Voucher
     ''' <summary>
     ''' Recomputes the current row when its amount (cell 3) or a tax box changes. Cells 4, 5 and 6
     ''' are the Tax1 to Tax3 boxes, cells 8, 9 and 10 hold their tax amounts, and cell 7 is the
-    ''' total. Any exception ends the handler silently, and cells already written keep their new
+    ''' total. Any exception ends the handler with a message, and cells already written keep their new
     ''' values.
     ''' </summary>
     Private Sub gvVoucher_CellValueChanged(ByVal sender As Object, ByVal e As Telerik.WinControls.UI.GridViewCellEventArgs) Handles gvVoucher.CellValueChanged
@@ -186,7 +186,7 @@ Partial Public Class ChequePrinting_Voucher
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Voucher", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
 
 
