@@ -75,6 +75,7 @@ Partial Public Class ChequePrinting_Voucher
     Dim Noofdigit As Integer
     Dim dtAmountFormat As DataTable
     Dim oBLAmountFormat As BL.clsAmountFormat
+    Dim hoverImage As Image
 
     Public Sub ChequePrinting_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
@@ -88,7 +89,7 @@ Partial Public Class ChequePrinting_Voucher
 
             Dim rowDigit() As DataRow
             ' Picks the company's amount format. If no format row matches, or NoOfDigit is not
-            ' numeric, the exception skips the rest of the load without a message, because the
+            ' numeric, the exception skips the rest of the load and a message is shown, because the
             ' whole routine shares one Try.
             rowDigit = dtAmountFormat.Select("FormatID=" & CInt(dtCompany.Rows(0)("AmountFormatID").ToString()) & "")
             Noofdigit = rowDigit(0)("NoOfDigit").ToString()
@@ -200,6 +201,7 @@ Partial Public Class ChequePrinting_Voucher
             LastVoucherNo()
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -222,9 +224,12 @@ Partial Public Class ChequePrinting_Voucher
             Dim lbl As Control
             lbl = CType(sender, Control)
             Me.Cursor = Cursors.Hand
-            ' The image is reloaded from disk on every mouse move. If the file is absent, the
+            ' The image is loaded from disk once and reused. If the file is absent, the
             ' exception is swallowed and the button keeps its look.
-            lbl.BackgroundImage = Image.FromFile(Application.StartupPath & "\Image\Toolbar\Bgyellow.jpg")
+            If hoverImage Is Nothing Then
+                hoverImage = Image.FromFile(Application.StartupPath & "\Image\Toolbar\Bgyellow.jpg")
+            End If
+            lbl.BackgroundImage = hoverImage
         Catch ex As Exception
 
         End Try
