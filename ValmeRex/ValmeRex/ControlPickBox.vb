@@ -98,6 +98,7 @@ Friend Class ControlPickBox
         AddHandler m_control.MouseMove, AddressOf ctl_MouseMove
         AddHandler m_control.MouseUp, AddressOf ctl_MouseUp
         ' Clicking the container background hides the handles through Remove.
+        RemoveHandler m_control.Parent.Click, AddressOf Parent_Click
         AddHandler m_control.Parent.Click, AddressOf Parent_Click
 
         MoveHandles()
@@ -131,6 +132,7 @@ Friend Class ControlPickBox
                 AddHandler m_control.MouseDown, AddressOf ctl_MouseDown
                 AddHandler m_control.MouseMove, AddressOf ctl_MouseMove
                 AddHandler m_control.MouseUp, AddressOf ctl_MouseUp
+                RemoveHandler m_control.Parent.Click, AddressOf Parent_Click
                 AddHandler m_control.Parent.Click, AddressOf Parent_Click
 
                 MoveHandles()
@@ -186,7 +188,7 @@ Friend Class ControlPickBox
             Return New Point(iX, iY)
         End If
 
-        Return m_control.Location
+        Return m_control.FindForm().PointToClient(m_control.Parent.PointToScreen(m_control.Location))
     End Function
 
     ''' <summary>
@@ -290,17 +292,16 @@ Friend Class ControlPickBox
                     Else
                         t = start_Top + start_Height - MIN_SIZE
                     End If
-                    ' Uses m_control.Left as it stands before this move's SetBounds, not the new
-                    ' l.
-                    w = start_Left + start_Width - m_control.Left
-                    h = start_Top + start_Height - m_control.Top
+                    ' Uses the new l and t, so the opposite edges stay fixed.
+                    w = start_Left + start_Width - l
+                    h = start_Top + start_Height - t
                 Case 1
                     If start_Top + e.Y < start_Top + start_Height - MIN_SIZE Then
                         t = start_Top + e.Y
                     Else
                         t = start_Top + start_Height - MIN_SIZE
                     End If
-                    h = start_Top + start_Height - m_control.Top
+                    h = start_Top + start_Height - t
                 Case 2
                     If start_Width + e.X > MIN_SIZE Then
                         w = start_Width + e.X
@@ -312,7 +313,7 @@ Friend Class ControlPickBox
                     Else
                         t = start_Top + start_Height - MIN_SIZE
                     End If
-                    h = start_Top + start_Height - m_control.Top
+                    h = start_Top + start_Height - t
                 Case 3
                     If start_Width + e.X > MIN_SIZE Then
                         w = start_Width + e.X
@@ -342,7 +343,7 @@ Friend Class ControlPickBox
                     Else
                         l = start_Left + start_Width - MIN_SIZE
                     End If
-                    w = start_Left + start_Width - m_control.Left
+                    w = start_Left + start_Width - l
 
                     If start_Height + e.Y > MIN_SIZE Then
                         h = start_Height + e.Y
@@ -355,7 +356,7 @@ Friend Class ControlPickBox
                     Else
                         l = start_Left + start_Width - MIN_SIZE
                     End If
-                    w = start_Left + start_Width - m_control.Left
+                    w = start_Left + start_Width - l
 
             End Select
             ' Only the position is clamped to 0; w and h are left as computed.
