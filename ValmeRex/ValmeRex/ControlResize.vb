@@ -70,6 +70,7 @@ Public Class ControlResize
                     mOutlineDrawn = False
                 End If
         End Select
+        grfx.Dispose()
 
         ' mEdge is recomputed only while the button is up, so the edge chosen at the press holds
         ' for the whole drag.
