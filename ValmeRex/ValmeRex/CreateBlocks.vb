@@ -49,16 +49,16 @@ Public Class CreateBlocks
     Protected Overrides Sub OnPaint(ByVal pevent As System.Windows.Forms.PaintEventArgs)
         MyBase.OnPaint(pevent)
 
-        Dim pLine As New Pen(mLineColor, 1)
+        Using pLine As New Pen(mLineColor, 1)
         ' The box is fixed at 200x18 whatever the control's size. Setting Region to it clips the
         ' control to that area.
         Dim rBox As New Rectangle(0, 0, 200, 18)
-        Using g As Graphics = Me.CreateGraphics()
+        Dim g As Graphics = pevent.Graphics
             'outline
             Using gPath As New GraphicsPath()
                 Using r As New Region()
                     gPath.AddRectangle(rBox)
-                    Me.Region = New Region(gPath)
+                    If Me.Region Is Nothing Then Me.Region = New Region(gPath)
                 End Using
             End Using
             'inner fill
@@ -68,7 +68,9 @@ Public Class CreateBlocks
                 g.DrawPath(pLine, gPath2)
                 g.FillRectangle(mFillbrush, rBox)
                 ' DrawString wraps and clips the text to the inset box.
-                g.DrawString(mString, New Font("Tahoma", 8), Brushes.Black, rBox)
+                Using f As New Font("Tahoma", 8)
+                    g.DrawString(mString, f, Brushes.Black, rBox)
+                End Using
             End Using
         End Using
     End Sub
