@@ -17,7 +17,9 @@ Partial Public Class CustomRuler
 
         ' The caption sits in the 20x20 corner that neither strip covers, so the white fills below
         ' leave it visible.
-        g.DrawString("In", New Font("Tahoma", 8), Brushes.Black, New Point(0, 0))
+        Using captionFont As New Font("Tahoma", 8)
+            g.DrawString("In", captionFont, Brushes.Black, New Point(0, 0))
+        End Using
 
         ' Each strip is filled before its ticks are drawn so the ticks land on white.
         g.FillRectangle(Brushes.White, rectHoriz)
@@ -35,7 +37,9 @@ Partial Public Class CustomRuler
             If (idx Mod 10 = 0) Then
                 Dim tickText As String = (idx / 10).ToString
                 g.DrawLine(Pens.Blue, New Point(x, 1), New Point(x, 10))
-                g.DrawString(tickText, New Font("Tahoma", 8), Brushes.Black, New Point(x, 0))
+                Using tickFont As New Font("Tahoma", 8)
+                    g.DrawString(tickText, tickFont, Brushes.Black, New Point(x, 0))
+                End Using
             Else
                 g.DrawLine(Pens.Blue, New Point(x, 6), New Point(x, 1))
             End If
@@ -52,10 +56,11 @@ Partial Public Class CustomRuler
         While ver < Me.Height
             If (idx Mod 10 = 0) Then
                 Dim tickText As String = (idx / 10).ToString
-                Dim strFormat As New StringFormat(StringFormatFlags.DirectionVertical)
+                Using strFormat As New StringFormat(StringFormatFlags.DirectionVertical), tickFont As New Font("Tahoma", 8)
 
-                g.DrawLine(Pens.Blue, New Point(1, ver), New Point(10, ver))
-                g.DrawString(tickText, New Font("Tahoma", 8), Brushes.Black, New Point(0, ver), strFormat)
+                    g.DrawLine(Pens.Blue, New Point(1, ver), New Point(10, ver))
+                    g.DrawString(tickText, tickFont, Brushes.Black, New Point(0, ver), strFormat)
+                End Using
             Else
                 g.DrawLine(Pens.Blue, New Point(6, ver), New Point(1, ver))
             End If
