@@ -12,6 +12,7 @@ Public Class Export
         Dim oexcel As New Excel.Application
         Dim obook As Excel.Workbook
         Dim osheet As Excel.Worksheet
+        Try
         obook = oexcel.Workbooks.Add
         osheet = obook.ActiveSheet
 
@@ -49,8 +50,12 @@ Public Class Export
             IO.File.Delete(filename)
         End If
         obook.SaveAs(filename)
-        obook.Close()
-        oexcel.Quit()
+        Finally
+            If obook IsNot Nothing Then
+                obook.Close(False)
+            End If
+            oexcel.Quit()
+        End Try
     End Sub
 End Class
 End Namespace
