@@ -19,11 +19,11 @@ Public Class FrmConfigDepositReceipt
             oCompany.RenewDepositRpt = chkDeptRpt.Checked
             oBLCompany.UpdateDepositReceipt(oCompany)
             ' The message and Close run only if the update did not throw. Any failure leaves the
-            ' form open with no message.
+            ' form open and reports the error.
             MessageBox.Show("Data has been updated successfully.", appName, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.Close()
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -33,12 +33,17 @@ Public Class FrmConfigDepositReceipt
             dtCompany.Clear()
             dtCompany = oBLCompany.SelectByID(CompID)
             ' Rows(0) needs SelectByID to return at least one row. On an empty result it throws,
-            ' and the empty Catch also skips the language and icon steps below.
+            ' the error is reported and OK is disabled; the language and icon steps still run.
             If dtCompany.Rows(0)("RenewDepositRpt") = True Then
                 chkDeptRpt.Checked = True
             Else
                 chkDeptRpt.Checked = False
             End If
+        Catch ex As Exception
+            btnOK.Enabled = False
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+        Try
             ChangeLanguage(App_Language)
             Me.Icon = New Icon(Application.StartupPath + "\" + iconPath)
         Catch ex As Exception
