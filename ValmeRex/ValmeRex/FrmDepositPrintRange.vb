@@ -41,6 +41,7 @@ Partial Public Class FrmDepositPrintRange
     Dim filename As String
     Dim objExport As New Export
     Dim dt As New DataTable
+    Private imgHover As Image
     Public Sub New()
         InitializeComponent()
         ' This must run before Load adds the data columns, so the check column stays at index 0.
@@ -246,7 +247,7 @@ Partial Public Class FrmDepositPrintRange
             My.Settings.PrintDept = dtFromDate.Value.Date & "*" & dtToDate.Value.Date
             My.Settings.Save()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub AddCheckColumn()
@@ -358,7 +359,8 @@ Partial Public Class FrmDepositPrintRange
             Me.Cursor = Cursors.Hand
             ' A missing image file is swallowed by the empty catch and leaves the background
             ' unchanged, though the hand cursor is already set.
-            bt.BackgroundImage = Image.FromFile(Application.StartupPath & "\Image\Toolbar\Bgyellow.jpg")
+            If imgHover Is Nothing Then imgHover = Image.FromFile(Application.StartupPath & "\Image\Toolbar\Bgyellow.jpg")
+            If bt.BackgroundImage IsNot imgHover Then bt.BackgroundImage = imgHover
 
         Catch ex As Exception
 
@@ -411,7 +413,7 @@ Partial Public Class FrmDepositPrintRange
                 End If
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
