@@ -120,18 +120,24 @@ Partial Public Class FrmMainForm
             ' The caption is drawn before the image file is read. If the file is missing, the
             ' caption still shows and only the toggle image is lost, because the Catch swallows
             ' the error.
-            e.Graphics.DrawString(strtext, New Font("Tahoma", 9, FontStyle.Bold), Brushes.Black, 0, 0)
+            Using captionFont As New Font("Tahoma", 9, FontStyle.Bold)
+                e.Graphics.DrawString(strtext, captionFont, Brushes.Black, 0, 0)
+            End Using
             Dim RightToggle As Image
             ' The toggle image is read from the Image folder beside the executable on every
             ' repaint.
             RightToggle = Image.FromFile(Application.StartupPath & "/Image/ToggleRight1.png")
-            Dim g As Graphics
-            g = Graphics.FromImage(RightToggle)
-            g.FillRectangle(New SolidBrush(Color.Transparent), 100, 50, 100, 100)
-            ' This point is in rotated coordinates. 390 is measured up the label from its vertical
-            ' centre, and 2 is measured across it.
-            e.Graphics.DrawImage(RightToggle, New System.Drawing.PointF(390, 2))
-            g.Dispose()
+            Using RightToggle
+                Dim g As Graphics
+                g = Graphics.FromImage(RightToggle)
+                Using fillBrush As New SolidBrush(Color.Transparent)
+                    g.FillRectangle(fillBrush, 100, 50, 100, 100)
+                End Using
+                ' This point is in rotated coordinates. 390 is measured up the label from its
+                ' vertical centre, and 2 is measured across it.
+                e.Graphics.DrawImage(RightToggle, New System.Drawing.PointF(390, 2))
+                g.Dispose()
+            End Using
         Catch ex As Exception
         End Try
     End Sub
@@ -486,16 +492,22 @@ Partial Public Class FrmMainForm
             ' starting at the label's middle.
             e.Graphics.TranslateTransform(0, CType((Me.lblsp1.Height / 2), Single))
             e.Graphics.RotateTransform(270)
-            e.Graphics.DrawString("ACTIVE BANKS", New Font("Tahoma", 9, FontStyle.Bold), Brushes.Black, 0, 0)
+            Using captionFont As New Font("Tahoma", 9, FontStyle.Bold)
+                e.Graphics.DrawString("ACTIVE BANKS", captionFont, Brushes.Black, 0, 0)
+            End Using
             Dim LeftToggle As Image
             ' The file is loaded again on each paint. A missing file drops only the image, and the
             ' caption stays.
             LeftToggle = Image.FromFile(Application.StartupPath & "/Image/ToggleLeft1.png")
-            Dim g As Graphics
-            g = Graphics.FromImage(LeftToggle)
-            g.FillRectangle(New SolidBrush(Color.Black), 100, 50, 100, 100)
-            e.Graphics.DrawImage(LeftToggle, New System.Drawing.PointF(390, 2))
-            g.Dispose()
+            Using LeftToggle
+                Dim g As Graphics
+                g = Graphics.FromImage(LeftToggle)
+                Using fillBrush As New SolidBrush(Color.Black)
+                    g.FillRectangle(fillBrush, 100, 50, 100, 100)
+                End Using
+                e.Graphics.DrawImage(LeftToggle, New System.Drawing.PointF(390, 2))
+                g.Dispose()
+            End Using
         Catch ex As Exception
         End Try
     End Sub
