@@ -1,5 +1,6 @@
 imports System.Data.SqlClient
 Imports System.Data
+Imports System.Linq
 Imports System.Management
 Imports System.EventArgs
 Imports Telerik.WinControls
@@ -60,7 +61,7 @@ Partial Public Class FrmMainForm
             advSearchScreen.Dock = System.Windows.Forms.DockStyle.Fill
             myPageAdvancedSearch.Controls.Add(advSearchScreen)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -94,7 +95,7 @@ Partial Public Class FrmMainForm
             advSearchScreen.Dock = System.Windows.Forms.DockStyle.Fill
             myPageAdvancedSearch.Controls.Add(advSearchScreen)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -125,6 +126,7 @@ Partial Public Class FrmMainForm
             frmOthersetting.Dock = DockStyle.Fill
             myPageDBBackup.Controls.Add(frmOthersetting)
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -247,8 +249,8 @@ Partial Public Class FrmMainForm
 
     Private Sub tvBankAccount_SelectedNodeChanged(ByVal sender As Object, ByVal e As Telerik.WinControls.UI.RadTreeViewEventArgs)
         Try
-            ' Both Try blocks swallow every exception. A failure at any step leaves the panels
-            ' half rebuilt and shows no message.
+            ' A failure at any step leaves the panels half rebuilt and shows the error
+            ' message.
             Try
                 ' The node Value is kept as the account ID. CInt(nodename) further down needs it
                 ' to be numeric, or the handler stops at that point.
@@ -302,12 +304,12 @@ Partial Public Class FrmMainForm
                 Dim astr As String
                 astr = e.Node.Name
                 ' bankcode is the node Name up to the first "-", so "ABC-001" gives "ABC". A Name
-                ' with no "-" makes IndexOf return -1, Substring throws, and nothing after this
-                ' point runs.
+                ' with no "-", as a country node's, opens no account: nothing after this point runs.
+                If astr.IndexOf("-") < 0 Then Exit Sub
                 bankcode = astr.Substring(0, astr.IndexOf("-"))
                 ' SplitPanel2 is emptied here, so radMainForm has to be added back in each branch
                 ' below.
-                For Each con In SplitPanel2.Controls
+                For Each con In SplitPanel2.Controls.OfType(Of Control)().ToList()
                     If con.Name <> "'pic1" Then
                         SplitPanel2.Controls.Remove(con)
                     End If
@@ -324,7 +326,7 @@ Partial Public Class FrmMainForm
 
                     ' Unlike the menu tabs, an existing Cheque Printing page is removed and
                     ' rebuilt so that it shows the newly selected account.
-                    For Each page In radMainForm.Pages
+                    For Each page In radMainForm.Pages.OfType(Of Telerik.WinControls.UI.RadPageViewPage)().ToList()
                         If page.Text = "Cheque Printing" Then
                             radMainForm.Pages.Remove(page)
                         End If
@@ -380,9 +382,10 @@ Partial Public Class FrmMainForm
                         Dim chkprintvoucher As New ChequePrinting_Voucher
                         ' Only an existing voucher page is removed here. A plain Cheque Printing
                         ' page opened for another account stays open beside it.
-                        For Each page In radMainForm.Pages
+                        For Each page In radMainForm.Pages.OfType(Of Telerik.WinControls.UI.RadPageViewPage)().ToList()
                             If page.Text = "Cheque Printing Voucher" Then
                                 radMainForm.Pages.Remove(page)
+                                page.Dispose()
                             End If
                         Next
                         SplitPanel2.Controls.Add(radMainForm)
@@ -428,6 +431,7 @@ Partial Public Class FrmMainForm
                 ' Forces a collection after the old pages, controls and tables have been dropped.
                 GC.Collect()
             Catch ex As Exception
+                MessageBox.Show(ex.Message)
             End Try
         Catch ex As Exception
         End Try
