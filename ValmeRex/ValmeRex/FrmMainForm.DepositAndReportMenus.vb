@@ -26,8 +26,8 @@ Partial Public Class FrmMainForm
     ''' keyed on its own caption.
     ''' </summary>
     Private Sub ImportPayeeToolStripMenuItem1_Click(sender As Object, e As EventArgs)
+        Dim p As New RadPageViewPage
         Try
-            Dim p As New RadPageViewPage
             Dim ImportPayee As New frmImportPayee()
             ' The duplicate check compares page Text, not Name. The caption here must match the
             ' p.Text set below exactly, or a second copy of the tab opens on every click.
@@ -61,7 +61,8 @@ Partial Public Class FrmMainForm
             ImportPayee.Dock = DockStyle.Fill
             p.Controls.Add(ImportPayee)
         Catch ex As Exception
-
+            If radMainForm.Pages.Contains(p) Then radMainForm.Pages.Remove(p)
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
