@@ -171,10 +171,10 @@ Partial Public Class FrmMainForm
                 MessageBox.Show("Payment Voucher is inactive. Please active Payment Voucher to use this feature.", appName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
             End If
-            ' Only the first row is read. A DBNull value becomes an empty string, which CBool
-            ' cannot convert. The exception is swallowed and no tab opens.
+            ' Only the first row is read. A DBNull value becomes an empty string, which is treated
+            ' the same as an inactive voucher.
             Dim valueVoucherActive As String = dtVoucher.Rows(0).Item("VoucherActive").ToString
-            If Not CBool(valueVoucherActive) Then
+            If String.IsNullOrEmpty(valueVoucherActive) OrElse Not CBool(valueVoucherActive) Then
                 MessageBox.Show("Payment Voucher is inactive. Please active Payment Voucher to use this feature.", appName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
             End If
@@ -365,7 +365,10 @@ Partial Public Class FrmMainForm
                 If page.Text = "Cheque Alignment" Then
                     radMainForm.SelectedPage = page
                     ' Leaving here skips the tooltip restore at the end, so the tooltip label
-                    ' stays hidden when the alignment tab is only reselected.
+                    ' is restored here when the alignment tab is only reselected.
+                    If Me.showTooltip Then
+                        Me.lblToolTipText.Visible = True
+                    End If
                     Exit Sub
                 End If
 
@@ -480,10 +483,9 @@ Partial Public Class FrmMainForm
         Try
             Dim tbCompany As New RadPageViewPage
 
-            ' Unlike the other handlers, this form is built only after its page has been added and
-            ' selected. If the constructor throws, an empty "Edit Company" tab remains, and later
-            ' clicks just select it.
-            Dim frmComp As frmCompany
+            ' As in the other handlers, the form is built before any page is added, so an exception
+            ' in its constructor leaves no empty "Edit Company" tab behind.
+            Dim frmComp As New frmCompany
 
             For Each page As Telerik.WinControls.UI.RadPageViewPage In radMainForm.Pages
                 If page.Text = "Edit Company" Then
@@ -503,7 +505,6 @@ Partial Public Class FrmMainForm
             tbCompany.BackgroundImage = My.Resources.qsfModuleTop2
             radMainForm.Pages.Add(tbCompany)
             radMainForm.SelectedPage = tbCompany
-            frmComp = New frmCompany
             frmComp.Dock = System.Windows.Forms.DockStyle.Fill
             tbCompany.Controls.Add(frmComp)
 
