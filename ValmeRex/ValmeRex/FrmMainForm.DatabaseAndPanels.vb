@@ -431,6 +431,7 @@ Partial Public Class FrmMainForm
 
                     If c.Name = "BICheque" Then
                         SplitPanel3.Controls.Remove(c)
+                        c.Dispose()
                     End If
                 Next
 
@@ -451,7 +452,7 @@ Partial Public Class FrmMainForm
                 'Get Bank Name value	
                 bankcode = catvalue.Substring(0, catvalue.IndexOf("-"))
 
-                For Each c As Object In SplitPanel2.Controls
+                For Each c As Object In SplitPanel2.Controls.Cast(Of Object)().ToList()
                     If c.Name <> "'pic1" Then
                         SplitPanel2.Controls.Remove(c)
                     End If
@@ -466,7 +467,7 @@ Partial Public Class FrmMainForm
                     Dim tbControl = New ChequePrinting()
                     ' Unlike Reset Database and DB Backup, an existing printing page is removed
                     ' and rebuilt, so it always shows the account that was just clicked.
-                    For Each p1 As RadPageViewPage In radMainForm.Pages
+                    For Each p1 As RadPageViewPage In radMainForm.Pages.Cast(Of RadPageViewPage)().ToList()
 
                         If p1.Text = "Cheque Printing" Then
                             radMainForm.Pages.Remove(p1)
@@ -492,7 +493,7 @@ Partial Public Class FrmMainForm
                     If dtVoucher.Rows(0).Item("VoucherActive").ToString = False Then
                         Dim tabpage1 As Telerik.WinControls.UI.RadPageViewPage = New Telerik.WinControls.UI.RadPageViewPage
                         Dim tbControl = New ChequePrinting()
-                        For Each p1 As RadPageViewPage In radMainForm.Pages
+                        For Each p1 As RadPageViewPage In radMainForm.Pages.Cast(Of RadPageViewPage)().ToList()
 
                             If p1.Text = "Cheque Printing" Then
                                 radMainForm.Pages.Remove(p1)
@@ -521,7 +522,7 @@ Partial Public Class FrmMainForm
                         ' Only pages titled "Cheque Printing Voucher" are removed here. A plain
                         ' "Cheque Printing" page from an earlier click can stay open beside the
                         ' voucher page.
-                        For Each p1 As RadPageViewPage In radMainForm.Pages
+                        For Each p1 As RadPageViewPage In radMainForm.Pages.Cast(Of RadPageViewPage)().ToList()
 
                             If p1.Text = "Cheque Printing Voucher" Then
                                 radMainForm.Pages.Remove(p1)
