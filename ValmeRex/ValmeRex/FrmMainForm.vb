@@ -281,22 +281,25 @@ Partial Public Class FrmMainForm
 
         ' A missing layout file throws FileNotFoundException out of this method.
         Dim objReader As New System.IO.StreamReader(path)
-        line = objReader.ReadLine
-        ' The first line holds five fields split by "*": three panel widths, the view-mode index
-        ' and the instruction flag, e.g. "220*640*300*1*True". Non-numeric widths or fewer than
-        ' five fields throw, and with no Try here the caller gets the exception.
-        Dim Parts() As String = Split(line, "*")
-        ' Only widths come from the file; every panel height is the form's current height.
-        SplitPanel1.SizeInfo.AbsoluteSize = New System.Drawing.Size(Parts(0).ToString, Me.Height)
-        SplitPanel2.SizeInfo.AbsoluteSize = New System.Drawing.Size(Parts(1).ToString, Me.Height)
-        SplitPanel3.SizeInfo.AbsoluteSize = New System.Drawing.Size(Parts(2).ToString, Me.Height)
-        ddlViewMode.SelectedIndex = Parts(3).ToString
-        splitpanel3width = Parts(2).ToString
-        SubMain.show_Instruction = Parts(4).ToString
-        ' show_Instruction always ends False, whatever the file holds, but part 4 must still
-        ' convert to Boolean or the line above throws.
-        SubMain.show_Instruction = False
-        objReader.Close()
+        Try
+            line = objReader.ReadLine
+            ' The first line holds five fields split by "*": three panel widths, the view-mode index
+            ' and the instruction flag, e.g. "220*640*300*1*True". Non-numeric widths or fewer than
+            ' five fields throw, and with no Catch here the caller gets the exception.
+            Dim Parts() As String = Split(line, "*")
+            ' Only widths come from the file; every panel height is the form's current height.
+            SplitPanel1.SizeInfo.AbsoluteSize = New System.Drawing.Size(Parts(0).ToString, Me.Height)
+            SplitPanel2.SizeInfo.AbsoluteSize = New System.Drawing.Size(Parts(1).ToString, Me.Height)
+            SplitPanel3.SizeInfo.AbsoluteSize = New System.Drawing.Size(Parts(2).ToString, Me.Height)
+            ddlViewMode.SelectedIndex = Parts(3).ToString
+            splitpanel3width = Parts(2).ToString
+            SubMain.show_Instruction = Parts(4).ToString
+            ' show_Instruction always ends False, whatever the file holds, but part 4 must still
+            ' convert to Boolean or the line above throws.
+            SubMain.show_Instruction = False
+        Finally
+            objReader.Close()
+        End Try
     End Sub
 
     Private Sub add_tooltip()
@@ -353,7 +356,7 @@ Partial Public Class FrmMainForm
             For Each ctr As Object In SplitPanel3.Controls
                 resources.ApplyResources(ctr, ctr.Name, culture)
             Next
-            For Each ctr As Object In SplitPanel1.Controls
+            For Each ctr As Object In SplitPanel2.Controls
                 resources.ApplyResources(ctr, ctr.Name, culture)
             Next
 
