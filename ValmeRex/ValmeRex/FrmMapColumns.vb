@@ -77,19 +77,19 @@ Public Class FrmMapColumns
             gvMapColumns.Columns.Add(dbcolumn)
 
             gvMapColumns.Rows.AddNew()
-            ' Row 0 is always the Name mapping. Its spreadsheet side is filled only by a column
-            ' spelled exactly "Name", case included.
+            ' Row 0 is always the Name mapping. Its spreadsheet side is filled by a column
+            ' named "Name" in any letter case.
             gvMapColumns.CurrentRow.Cells(1).Value = "Name"
             gvMapColumns.Columns(1).DisableHTMLRendering = False
             For i As Integer = 0 To dtDBcolumn.Rows.Count - 1
                 For j As Integer = 0 To dtExcelcolumn.Rows.Count - 1
                     If (dtDBcolumn.Rows(i)(0).ToString <> "" Or dtExcelcolumn.Rows(j)(0).ToString <> "") Then
-                        If dtExcelcolumn.Rows(j)(0).ToString = "Name" Then
+                        If dtExcelcolumn.Rows(j)(0).ToString.ToLower = "name" Then
                             gvMapColumns.Rows(0).Cells(0).Value = dtExcelcolumn.Rows(j)(0).ToString
                         End If
                         ' Other names pair when equal ignoring case. Exit For keeps one row per
                         ' database column.
-                        If (dtDBcolumn.Rows(i)(0).ToString.ToLower = dtExcelcolumn.Rows(j)(0).ToString.ToLower) And dtExcelcolumn.Rows(j)(0).ToString <> "Name" Then
+                        If (dtDBcolumn.Rows(i)(0).ToString.ToLower = dtExcelcolumn.Rows(j)(0).ToString.ToLower) And dtExcelcolumn.Rows(j)(0).ToString.ToLower <> "name" Then
 
                             gvMapColumns.Rows.AddNew()
                             gvMapColumns.CurrentRow.Cells(0).Value = dtExcelcolumn.Rows(j)(0).ToString
@@ -167,7 +167,14 @@ Public Class FrmMapColumns
             Next
 
             For i As Integer = 0 To dtColumnMapping.Rows.Count - 1
-                ' Mappings before an empty row have already been copied when this exits.
+                If dtColumnMapping.Rows(i)(0).ToString = "" Or dtColumnMapping.Rows(i)(1).ToString = "" Then
+                    MessageBox.Show("Colum mapping cannot be empty.", appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit Sub
+                End If
+            Next
+
+            For i As Integer = 0 To dtColumnMapping.Rows.Count - 1
+                ' Empty rows were already rejected above, before any copying.
                 If dtColumnMapping.Rows(i)(0).ToString = "" Or dtColumnMapping.Rows(i)(1).ToString = "" Then
                     MessageBox.Show("Colum mapping cannot be empty.", appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Exit Sub
@@ -176,18 +183,22 @@ Public Class FrmMapColumns
                     ' value and blanks Cust Name. Names equal ignoring case need no copy.
                     If dtColumnMapping.Rows(i)(0).ToString.ToLower <> dtColumnMapping.Rows(i)(1).ToString.ToLower Then
                         Try
-                            ' If the target column already exists, Add throws and the empty Catch
-                            ' skips this mapping.
-                            dtExcel.Columns.Add(dtColumnMapping.Rows(i)(1))
+                            ' If the target column already exists, it is reused and its values
+                            ' are replaced.
+                            If Not dtExcel.Columns.Contains(dtColumnMapping.Rows(i)(1).ToString) Then
+                                dtExcel.Columns.Add(dtColumnMapping.Rows(i)(1))
+                            End If
                             For j As Integer = 0 To dtExcel.Rows.Count - 1
                                 dtExcel.Rows(j)(dtColumnMapping.Rows(i)(1).ToString) = dtExcel.Rows(j)(dtColumnMapping.Rows(i)(0).ToString)
-                                Try
-                                    ' Assigning "" fails on a non-string column, hence the
-                                    ' fallback.
-                                    dtExcel.Rows(j)(dtColumnMapping.Rows(i)(0).ToString) = ""
-                                Catch ex As Exception
-                                    dtExcel.Rows(j)(dtColumnMapping.Rows(i)(0).ToString) = VariantType.Empty
-                                End Try
+                                If Not SourceStillNeeded(i) Then
+                                    Try
+                                        ' Assigning "" fails on a non-string column, hence the
+                                        ' fallback.
+                                        dtExcel.Rows(j)(dtColumnMapping.Rows(i)(0).ToString) = ""
+                                    Catch ex As Exception
+                                        dtExcel.Rows(j)(dtColumnMapping.Rows(i)(0).ToString) = DBNull.Value
+                                    End Try
+                                End If
 
                             Next
                         Catch ex As Exception
@@ -211,6 +222,16 @@ Public Class FrmMapColumns
         FlagOK = False
         Me.Close()
     End Sub
+
+    Private Function SourceStillNeeded(ByVal i As Integer) As Boolean
+        Dim src As String = dtColumnMapping.Rows(i)(0).ToString.ToLower
+        For k As Integer = 0 To dtColumnMapping.Rows.Count - 1
+            If k <> i AndAlso dtColumnMapping.Rows(k)(0).ToString.ToLower = src AndAlso (k > i OrElse dtColumnMapping.Rows(k)(1).ToString.ToLower = src) Then
+                Return True
+            End If
+        Next
+        Return False
+    End Function
 
     Private Sub StyleCell(ByVal cell As GridViewCellInfo)
         cell.Style.Font = myFont
