@@ -112,7 +112,7 @@ Public Class FrmMapDeptColumns
             ChangeLanguage(App_Language)
             Me.Icon = New Icon(Application.StartupPath & "\" & iconPath)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -179,10 +179,11 @@ Public Class FrmMapDeptColumns
                 If dtColumnMapping.Rows(i)(0).ToString <> "" Then
                     ' When the mapped header already equals the target name, the data is in place
                     ' and nothing is copied. If the sheet also has a column with the target name,
-                    ' Columns.Add throws and the outer Catch reports that the file cannot be
-                    ' imported.
+                    ' that column is reused and its values are replaced by the mapped ones.
                     If dtColumnMapping.Rows(i)(0).ToString <> dtColumnMapping.Rows(i)(1).ToString Then
-                        dttemp.Columns.Add(dtColumnMapping.Rows(i)(1).ToString)
+                        If Not dttemp.Columns.Contains(dtColumnMapping.Rows(i)(1).ToString) Then
+                            dttemp.Columns.Add(dtColumnMapping.Rows(i)(1).ToString)
+                        End If
 
                         For j = 0 To dttemp.Rows.Count - 1
                             ' Values are copied as text, so the new column holds strings whatever
