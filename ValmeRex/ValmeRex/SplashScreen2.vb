@@ -218,9 +218,14 @@ Public NotInheritable Class SplashScreen2
 
 
         Try
-            Dim g As Graphics = Me.CreateGraphics
-            Dim dpix As Integer = g.DpiX.ToString
-            Dim dpiy As Integer = g.DpiY.ToString
+            Dim dpix As Integer
+            Dim dpiy As Integer
+            OnSplashThread(Sub()
+                               Using g As Graphics = Me.CreateGraphics
+                                   dpix = g.DpiX.ToString
+                                   dpiy = g.DpiY.ToString
+                               End Using
+                           End Sub)
             If dpix > 96 Or dpiy > 96 Then
                 MessageBox.Show("Please use small font(100%) for better GUI.", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
@@ -241,7 +246,7 @@ Public NotInheritable Class SplashScreen2
                     Dim position As Integer = Company_Name.IndexOf("&")
                     Company_Name = Company_Name.Insert(position, "&")
                 End If
-                Label1.Text = Company_Name
+                OnSplashThread(Sub() Label1.Text = Company_Name)
             Catch
             End Try
             Try
@@ -262,8 +267,10 @@ Public NotInheritable Class SplashScreen2
         Catch ex As Exception
             MessageBox.Show("Connect to wrong database. Please choose correct database", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
             If MessageBox.Show("You want to re-select Database?", SubMain.appName, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-                frmConnectionString.FormName = "Login"
-                frmConnectionString.ShowDialog()
+                OnSplashThread(Sub()
+                                   frmConnectionString.FormName = "Login"
+                                   frmConnectionString.ShowDialog()
+                               End Sub)
             Else
                 ' This runs on the worker thread: the splash's own thread ends the program, as Mono's
                 ' Application.Exit on this one ends only this thread's message loop, and an End here
@@ -276,6 +283,10 @@ Public NotInheritable Class SplashScreen2
 
         End Try
 
+    End Sub
+    ' The worker hands control work to the splash's thread; called on that thread, it runs at once.
+    Private Sub OnSplashThread(ByVal action As MethodInvoker)
+        If InvokeRequired Then Invoke(action) Else action()
     End Sub
     Private Sub readFile()
         Try
