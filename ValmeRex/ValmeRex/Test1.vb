@@ -44,9 +44,9 @@ Public Class Test1
 
     Protected Overrides Sub OnPaint(ByVal pevent As System.Windows.Forms.PaintEventArgs)
         MyBase.OnPaint(pevent)
-        Dim cPen As New Pen(mLineColor, 1)
+        Using cPen As New Pen(mLineColor, 1)
         Dim cRect As New Rectangle(0, 0, 200, 18)
-        Using g As Graphics = CreateGraphics()
+        Dim g As Graphics = pevent.Graphics
 
             Using cPath As New Drawing2D.GraphicsPath(), reg As New Region()
                 cPath.AddRectangle(cRect)
@@ -59,9 +59,11 @@ Public Class Test1
                 ' border sits inside the region's edge.
                 cRect.Inflate(-1, -1)
                 cPath2.AddRectangle(cRect)
-                g.DrawPath(cPen, cPath2)
                 g.FillRectangle(mFillbrush, cRect)
-                g.DrawString(mString, New Font("Tahoma", CSng(8)), Brushes.Black, CType(cRect, RectangleF))
+                g.DrawPath(cPen, cPath2)
+                Using cFont As New Font("Tahoma", CSng(8))
+                    g.DrawString(mString, cFont, Brushes.Black, CType(cRect, RectangleF))
+                End Using
 
             End Using
         End Using
