@@ -76,6 +76,7 @@ Public Class clsAmountToWords
                 cents &= "000"
                 cents = cents.Substring(0, 3) & "." & cents.Substring(3)
                 temp = CInt(cents)
+                If temp = 1000 Then temp = 0 : dollars = IncrementDigits(dollars)
                 cents = temp.ToString()
             Else
 
@@ -83,6 +84,7 @@ Public Class clsAmountToWords
                 cents &= "00"
                 cents = cents.Substring(0, 2) & "." & cents.Substring(2)
                 temp = CInt(cents)
+                If temp = 100 Then temp = 0 : dollars = IncrementDigits(dollars)
                 cents = temp.ToString()
             End If
 
@@ -122,8 +124,21 @@ Public Class clsAmountToWords
                 End If
             End If
         Catch ex As Exception
-
+            Throw
         End Try
+    End Function
+
+    Private Function IncrementDigits(digits As String) As String
+        Dim chars() As Char = digits.ToCharArray()
+        For i As Integer = chars.Length - 1 To 0 Step -1
+            If chars(i) = "9"c Then
+                chars(i) = "0"c
+            Else
+                chars(i) = ChrW(AscW(chars(i)) + 1)
+                Return New String(chars)
+            End If
+        Next
+        Return "1" & New String(chars)
     End Function
 
     ''' <summary>
