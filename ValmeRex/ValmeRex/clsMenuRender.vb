@@ -26,6 +26,7 @@ Public Class clsMenuRender
         ' The gradient runs left to right across only the area being repainted.
         Dim bGradient As New System.Drawing.Drawing2D.LinearGradientBrush(e.AffectedBounds, clsColor.clrHorBG_GrayBlue, clsColor.clrHorBG_White, Drawing2D.LinearGradientMode.Horizontal)
         e.Graphics.FillRectangle(bGradient, e.AffectedBounds)
+        bGradient.Dispose()
     End Sub
 
     ''' <summary>
@@ -54,6 +55,7 @@ Public Class clsMenuRender
         e.Graphics.FillRectangle(bLine, rLine)
         e.Graphics.FillRectangle(bWhite, rWhite)
         e.Graphics.DrawRectangle(pnBG, rSubMenuBorder)
+        bImgMargin.Dispose() : bLine.Dispose() : bWhite.Dispose() : bSubmenuBG.Dispose() : pnBG.Dispose()
     End Sub
 
     ''' <summary>
@@ -72,6 +74,7 @@ Public Class clsMenuRender
             e.Graphics.FillRectangle(bBorder, rBG)
             e.Graphics.FillRectangle(bBG, rBG_)
             e.Graphics.DrawImage(e.Image, New Point(5, 3))
+            bBorder.Dispose() : bBG.Dispose()
 
         Else
             Dim rBG As New Rectangle(3, 1, 20, 20)
@@ -82,6 +85,7 @@ Public Class clsMenuRender
             e.Graphics.FillRectangle(bBorder, rBG)
             e.Graphics.FillRectangle(bBG, rBG_)
             e.Graphics.DrawImage(e.Image, New Point(5, 3))
+            bBorder.Dispose() : bBG.Dispose()
 
         End If
     End Sub
@@ -100,6 +104,7 @@ Public Class clsMenuRender
 
         e.Graphics.FillRectangle(bBorder, rBorder)
         e.Graphics.FillRectangle(bwhite, rBG)
+        bBorder.Dispose() : bwhite.Dispose()
     End Sub
 
     Protected Overrides Sub OnRenderArrow(ByVal e As System.Windows.Forms.ToolStripArrowRenderEventArgs)
@@ -121,6 +126,7 @@ Public Class clsMenuRender
                 Dim bGradient As New Drawing2D.LinearGradientBrush(rGradient, clsColor.clrSelectedBG_White, clsColor.clrSelectedBG_Header_Blue, Drawing2D.LinearGradientMode.Vertical)
                 Dim bBorder As New SolidBrush(clsColor.clrToolstripBtn_Border)
                 e.Graphics.FillRectangle(bGradient, rGradient)
+                bGradient.Dispose() : bBorder.Dispose()
                 ' Two rounded outlines: the coloured border sits just outside the gradient and the
                 ' white one a further pixel out.
                 clsColor.DrawRoundedRectangle(e.Graphics, rGradient.Left - 1, rGradient.Top - 1, rGradient.Width, rGradient.Height + 1, 4, clsColor.clrToolstripBtn_Border)
@@ -135,6 +141,7 @@ Public Class clsMenuRender
                 Dim bGradient As New Drawing2D.LinearGradientBrush(rGradient, clsColor.clrSelectedBG_White, clsColor.clrSelectedBG_Blue, Drawing2D.LinearGradientMode.Vertical)
                 Dim bBorder As New SolidBrush(clsColor.clrSelectedBG_Border)
                 e.Graphics.FillRectangle(bGradient, rGradient)
+                bGradient.Dispose() : bBorder.Dispose()
                 clsColor.DrawRoundedRectangle(e.Graphics, rGradient.Left - 1, rGradient.Top - 1, rGradient.Width, rGradient.Height + 1, 6, clsColor.clrSelectedBG_Border)
                 e.Item.ForeColor = Color.Black
                 
@@ -148,6 +155,7 @@ Public Class clsMenuRender
                 Dim bGradient As New Drawing2D.LinearGradientBrush(rGradient, Color.White, clsColor.clrSelectedBG_Drop_Blue, Drawing2D.LinearGradientMode.Vertical)
                 Dim bBorder As New SolidBrush(clsColor.clrSelectedBG_Drop_Border)
                 e.Graphics.FillRectangle(bGradient, rGradient)
+                bGradient.Dispose() : bBorder.Dispose()
                 clsColor.DrawRoundedRectangle(e.Graphics, rGradient.Left - 1, rGradient.Top - 1, rGradient.Width, rGradient.Height + 1, 4, clsColor.clrSelectedBG_Drop_Border)
                 clsColor.DrawRoundedRectangle(e.Graphics, rGradient.Left - 2, rGradient.Top - 2, rGradient.Width + 2, rGradient.Height + 3, 4, Color.White)
 
