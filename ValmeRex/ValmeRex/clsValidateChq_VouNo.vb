@@ -10,7 +10,7 @@ Public Class clsValidateChq_VouNo
 
     ''' <summary>
     ''' True when the cheque number is already issued for this account and cheque book; any
-    ''' exception makes it return False.
+    ''' exception makes it return True, so the number is treated as issued.
     ''' </summary>
     Public Function Check_ChqNo(ByVal cheqno As Integer, ByVal acctid As Integer, ByVal chqbookid As Integer) As Boolean
         Try
@@ -24,13 +24,13 @@ Public Class clsValidateChq_VouNo
             Next
             Return boolExists
         Catch ex As Exception
-
+            Return True
         End Try
 
     End Function
 
     ''' <summary>
-    ''' Returns False on any exception, including a company id with no row.
+    ''' Returns True on any exception, including a company id with no row.
     ''' </summary>
     Public Function Check_VouNo(ByVal vouno As Integer, ByVal compid As Integer, ByVal year As Integer) As Boolean
         Try
@@ -57,7 +57,7 @@ Public Class clsValidateChq_VouNo
             
             Return boolExists
         Catch ex As Exception
-
+            Return True
         End Try
 
     End Function
