@@ -35,7 +35,7 @@ Public Class frmACCat_Rpt
             Me.dtToDate.Value = Today.Date
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -108,6 +108,7 @@ Public Class frmACCat_Rpt
             Dim rptDataSource As New ReportDataSource()
             rptDataSource.Name = "ValmeRex"
             rptDataSource.Value = dtReport
+            rdlcViewer.LocalReport.DataSources.Clear()
             rdlcViewer.LocalReport.DataSources.Add(rptDataSource)
 
             ''___ Set Report Paratmeter
@@ -128,7 +129,7 @@ Public Class frmACCat_Rpt
 
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
     Private Sub form_close()
