@@ -26,16 +26,26 @@ Public Class frmAddCustomer
             ddlCountry.DisplayMember = "CountryName"
             ddlCountry.SelectedIndex = 0
             ddlCountry.Text = "SELECT ....."
-            btnAdd.Image = Image.FromFile(Application.StartupPath & "\Image\ToolBar\add.png")
+            ' A missing button image leaves the button without it; the rest of the load goes on.
+            Try
+                Dim oldImage As Image = btnAdd.Image
+                btnAdd.Image = Image.FromFile(Application.StartupPath & "\Image\ToolBar\add.png")
+                If oldImage IsNot Nothing Then oldImage.Dispose()
+            Catch exImage As Exception
+            End Try
 
-            ' Each call adds these handlers again, and every save calls this method, so
-            ' subscriptions grow by one per save.
+            ' Every save calls this method, so the handlers are removed before being added
+            ' again to keep one subscription each.
+            RemoveHandler btnAdd.MouseMove, AddressOf Label_Over
+            RemoveHandler btnAdd.MouseLeave, AddressOf Label_Leave
+            RemoveHandler btnClose.MouseMove, AddressOf Label_Over
+            RemoveHandler btnClose.MouseLeave, AddressOf Label_Leave
             AddHandler btnAdd.MouseMove, AddressOf Label_Over
             AddHandler btnAdd.MouseLeave, AddressOf Label_Leave
             AddHandler btnClose.MouseMove, AddressOf Label_Over
             AddHandler btnClose.MouseLeave, AddressOf Label_Leave
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -88,25 +98,25 @@ Public Class frmAddCustomer
             Return False
         ElseIf UCEmail.TextBox.Text.Length > 249 Then
             MessageBox.Show("Email is too big to save in Database.", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
-            txtAdd1.Select()
-            txtAdd1.Focus()
+            UCEmail.TextBox.Select()
+            UCEmail.TextBox.Focus()
             Return False
         ElseIf UCFax.TextBox.Text.Length > 249 Then
             MessageBox.Show("Fax is too big to save in Database.", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
-            txtAdd1.Select()
-            txtAdd1.Focus()
+            UCFax.TextBox.Select()
+            UCFax.TextBox.Focus()
             Return False
 
         ElseIf UCPhone.TextBox.Text.Length > 249 Then
             MessageBox.Show("Phone No is too big to save in Database.", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
-            txtAdd1.Select()
-            txtAdd1.Focus()
+            UCPhone.TextBox.Select()
+            UCPhone.TextBox.Focus()
             Return False
 
         ElseIf UCPostalCode.TextBox.Text.Length > 249 Then
             MessageBox.Show("Postal Code is too big to save in Database.", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
-            txtAdd1.Select()
-            txtAdd1.Focus()
+            UCPostalCode.TextBox.Select()
+            UCPostalCode.TextBox.Focus()
             Return False
 
         Else
@@ -209,7 +219,7 @@ Public Class frmAddCustomer
                 End If
                 oCust_Payee.FaxNumber = UCFax.TextBox.Text
                 oCust_Payee.Type = "Customer"
-                ' Any exception from here on is swallowed, which skips the success message and the
+                ' Any exception from here on is reported, and skips the success message and the
                 ' clearing.
                 oBL.DBInsert(oCust_Payee)
                 MessageBox.Show("Customer information has been saved successfully.", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -220,7 +230,7 @@ Public Class frmAddCustomer
 
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
