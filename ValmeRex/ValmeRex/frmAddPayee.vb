@@ -10,6 +10,7 @@ Public Class frmAddPayee
     Dim oBL As New BL.clsCustomer_Payee
     Dim dt As New DataTable
     Dim dtCountry As New DataTable
+    Dim bgHover As Image
 
     Public Sub frmPayee_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
@@ -24,13 +25,17 @@ Public Class frmAddPayee
             ddlCountry.DisplayMember = "CountryName"
             ddlCountry.SelectedIndex = 0
             ddlCountry.Text = "SELECT ....."
+            RemoveHandler btnAdd.MouseMove, AddressOf Label_Over
+            RemoveHandler btnAdd.MouseLeave, AddressOf Label_Leave
+            RemoveHandler btnClose.MouseMove, AddressOf Label_Over
+            RemoveHandler btnClose.MouseLeave, AddressOf Label_Leave
             AddHandler btnAdd.MouseMove, AddressOf Label_Over
             AddHandler btnAdd.MouseLeave, AddressOf Label_Leave
             AddHandler btnClose.MouseMove, AddressOf Label_Over
             AddHandler btnClose.MouseLeave, AddressOf Label_Leave
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -55,13 +60,13 @@ Public Class frmAddPayee
 
 
     Private Function Validate_NullValue() As Boolean
-        If txtName.Text = "" Then
+        If Trim(txtName.Text) = "" Then
             MessageBox.Show("Please enter Payee name.", appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
             txtName.Focus()
             Return False
         End If
         ' The limit is 249 characters, so 249 passes and 250 is rejected. The empty check above is
-        ' not trimmed, so a name made only of spaces passes it.
+        ' trimmed, so a name made only of spaces fails it.
         If txtName.Text.Length > 249 Then
             MessageBox.Show("Payee Name is too big to save in Database.", appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
             txtName.Select()
@@ -82,27 +87,27 @@ Public Class frmAddPayee
         End If
         If UCEmail.TextBox.Text.Length > 249 Then
             MessageBox.Show("Email is too big to save in Database.", appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
-            txtAdd1.Select()
-            txtAdd1.Focus()
+            UCEmail.TextBox.Select()
+            UCEmail.TextBox.Focus()
             Return False
         End If
         If UCFax.TextBox.Text.Length > 249 Then
             MessageBox.Show("Fax is too big to save in Database.", appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
-            txtAdd1.Select()
-            txtAdd1.Focus()
+            UCFax.TextBox.Select()
+            UCFax.TextBox.Focus()
             Return False
         End If
 
         If UCPhone.TextBox.Text.Length > 249 Then
             MessageBox.Show("Phone No is too big to save in Database.", appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
-            txtAdd1.Select()
-            txtAdd1.Focus()
+            UCPhone.TextBox.Select()
+            UCPhone.TextBox.Focus()
             Return False
         End If
         If UCPostalCode.TextBox.Text.Length > 249 Then
             MessageBox.Show("Postal Code is too big to save in Database.", appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
-            txtAdd1.Select()
-            txtAdd1.Focus()
+            UCPostalCode.TextBox.Select()
+            UCPostalCode.TextBox.Focus()
             Return False
         End If
 
@@ -139,9 +144,12 @@ Public Class frmAddPayee
             Dim c As Control = CType(sender, Control)
 
             Me.Cursor = Cursors.Hand
-            ' The image is read from disk on every mouse move, and a missing file is ignored by
-            ' the Catch.
-            c.BackgroundImage = Image.FromFile(System.Windows.Forms.Application.StartupPath + "\Image\Toolbar\Bgyellow.jpg")
+            ' The image is read from disk on the first mouse move only, and a missing file is
+            ' ignored by the Catch.
+            If bgHover Is Nothing Then
+                bgHover = Image.FromFile(System.Windows.Forms.Application.StartupPath + "\Image\Toolbar\Bgyellow.jpg")
+            End If
+            c.BackgroundImage = bgHover
         Catch ex As Exception
 
         End Try
@@ -158,7 +166,7 @@ Public Class frmAddPayee
     End Sub
 
     ''' <summary>
-    ''' Any exception from the lookup or the insert is swallowed with no message, and the form is
+    ''' Any exception from the lookup or the insert is reported in a message, and the form is
     ''' left as it was.
     ''' </summary>
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
@@ -188,9 +196,8 @@ Public Class frmAddPayee
                     Exit Sub
                 Else
 
-                    ' The name is saved as typed, untrimmed, while the duplicate lookup used the
-                    ' trimmed form.
-                    oCust_Payee.Name = txtName.Text
+                    ' The name is saved trimmed, the same form the duplicate lookup used.
+                    oCust_Payee.Name = CName
                 End If
 
                 oCust_Payee.Address1 = txtAdd1.Text
@@ -221,7 +228,7 @@ Public Class frmAddPayee
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -241,7 +248,7 @@ Public Class frmAddPayee
 
     ' Function to check the validity of an Email address
     Function EmailAddressCheck(ByVal emailAddress As String) As Boolean
-        Dim pattern As String = "^[a-zA-Z][\w\.-]*[a-zA-Z0-9]@[a-zA-Z0-9][\w\.-]*[a-zA-Z0-9]\.[a-zA-Z][a-zA-Z\.]*[a-zA-Z]$"
+        Dim pattern As String = "^[\w+\-][\w\.+\-]*@[a-zA-Z0-9][\w\.-]*[a-zA-Z0-9]\.[a-zA-Z][a-zA-Z\.]*[a-zA-Z]$"
         Dim emailAddressMatch As System.Text.RegularExpressions.Match = System.Text.RegularExpressions.Regex.Match(emailAddress, pattern)
         If emailAddressMatch.Success Then
             EmailAddressCheck = True
