@@ -8,6 +8,7 @@ Public Class frmAddUser
     Dim dtCompany As New DataTable
     Dim dtUser As New DataTable
     Dim objUser As New Modal.clsUser
+    Private bgYellow As Image
     Private Sub btnAdd_Click(sender As Object, e As EventArgs) Handles btnAdd.Click
         Try
             dtUser = oBLUser.SelectName()
@@ -51,6 +52,7 @@ Public Class frmAddUser
             End If
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     ''' <summary>
@@ -98,7 +100,12 @@ Public Class frmAddUser
         Try
             Dim lbl As Control = DirectCast(sender, Control)
             Me.Cursor = Cursors.Hand
-            lbl.BackgroundImage = Image.FromFile(Application.StartupPath & "\Image\Toolbar\Bgyellow.jpg")
+            If bgYellow Is Nothing Then
+                bgYellow = Image.FromFile(Application.StartupPath & "\Image\Toolbar\Bgyellow.jpg")
+            End If
+            If lbl.BackgroundImage IsNot bgYellow Then
+                lbl.BackgroundImage = bgYellow
+            End If
         Catch ex As Exception
         End Try
 
@@ -149,6 +156,7 @@ Public Class frmAddUser
             AddHandler btnClose.MouseMove, AddressOf Label_Over
             AddHandler btnClose.MouseLeave, AddressOf Label_Leave
         Catch ex As Exception
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     ''' <summary>
