@@ -5,11 +5,16 @@ Public Class frmAmountFormat
     Dim oCompany As New Modal.clsCompany
     Dim dtAmountFormat As New DataTable
     Dim dtCompany As New DataTable
+    Dim imgHover As Image
     Public Sub frmAmountFormat_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             btnAdd.Enabled = True
             load_data()
             Me.ChangeLanguage(App_Language)
+            RemoveHandler btnAdd.MouseMove, AddressOf Label_Over
+            RemoveHandler btnAdd.MouseLeave, AddressOf Label_Leave
+            RemoveHandler btnClose.MouseMove, AddressOf Label_Over
+            RemoveHandler btnClose.MouseLeave, AddressOf Label_Leave
             AddHandler btnAdd.MouseMove, AddressOf Label_Over
             AddHandler btnAdd.MouseLeave, AddressOf Label_Leave
             AddHandler btnClose.MouseMove, AddressOf Label_Over
@@ -73,7 +78,7 @@ Public Class frmAmountFormat
 
             Next
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     Private Sub btnSaveLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -144,7 +149,8 @@ Public Class frmAmountFormat
                 End If
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            load_data()
         End Try
     End Sub
     Private Sub Label_Over(ByVal sender As Object, ByVal e As EventArgs)
@@ -152,7 +158,8 @@ Public Class frmAmountFormat
             Dim Buttons As Control
             Buttons = CType(sender, Control)
             Me.Cursor = Cursors.Hand
-            Buttons.BackgroundImage = Image.FromFile(Application.StartupPath & "\Image\Toolbar\Bgyellow.jpg")
+            If imgHover Is Nothing Then imgHover = Image.FromFile(Application.StartupPath & "\Image\Toolbar\Bgyellow.jpg")
+            Buttons.BackgroundImage = imgHover
 
         Catch ex As Exception
 
