@@ -52,6 +52,7 @@ Public Class frmBankDetail
             tvAccounts.ExpandAll()
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -93,7 +94,7 @@ Public Class frmBankDetail
             End If
             dtAccount = oBLAccount.SelectAllbyCompID(CompID)
 
-            tvAccounts.Nodes.Clear()
+            ClearTreeNodes()
 
             Dim dr, drAcct As DataRow()
             For i As Integer = 0 To dtCountry.Rows.Count - 1
@@ -119,6 +120,7 @@ Public Class frmBankDetail
                 ' "flags" folder. The colours encode state: a grey country has no banks, and a red
                 ' bank has at least one account.
                 If dr.Length > 0 Then
+                    RadNode.Image.Dispose()
 
                     If System.IO.File.Exists(Application.StartupPath + "\Image\flags\" + dtCountry.Rows(i)(2).ToString + ".png") Then
                         RadNode.Image = FlagImage(Application.StartupPath + "\Image\flags\" + dtCountry.Rows(i)(2).ToString + ".png")
@@ -164,6 +166,7 @@ Public Class frmBankDetail
                 End If
             Next
         Catch ex As Exception
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -348,7 +351,7 @@ Public Class frmBankDetail
             If chkBankCountry.ToggleState = Enumerations.ToggleState.On Then
                 AddCountrywithBanks()
             Else
-                tvAccounts.Nodes.Clear()
+                ClearTreeNodes()
                 AddNodes()
                 tvAccounts.ExpandAll()
             End If
@@ -367,7 +370,7 @@ Public Class frmBankDetail
         dtCountry = oBLCountry.SelectAll()
         dtBank = oBLBank.SelectAll()
         dtAccount = oBLAccount.SelectAllbyCompID(CompID)
-        tvAccounts.Nodes.Clear()
+        ClearTreeNodes()
         If CompID > 1 Then
             For i = 0 To dtBank.Rows.Count - 1
                 If dtBank.Rows(i)("BankCode").ToString().Contains("(Demo)") Then
@@ -458,6 +461,7 @@ Public Class frmBankDetail
             End If
             tvAccounts.ExpandAll()
         Catch ex As Exception
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -478,6 +482,7 @@ Public Class frmBankDetail
         Try
             Dim lblSender As Control = CType(sender, Control)
             Me.Cursor = Cursors.Default
+            If lblSender.BackgroundImage IsNot Nothing Then lblSender.BackgroundImage.Dispose()
             lblSender.BackgroundImage = Nothing
             lblSender.BackColor = Color.Transparent
         Catch ex As Exception
@@ -489,6 +494,16 @@ Public Class frmBankDetail
     ''' </summary>
     Private Sub btnClose_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         frmMainForm.SplitPanel2.Controls.Remove(Me)
+    End Sub
+
+    Private Sub ClearTreeNodes()
+        For Each node As RadTreeNode In tvAccounts.Nodes
+            If node.Image IsNot Nothing Then
+                node.Image.Dispose()
+                node.Image = Nothing
+            End If
+        Next
+        tvAccounts.Nodes.Clear()
     End Sub
 
     Private Sub frmBankDetail_Enter(sender As Object, e As System.EventArgs) Handles Me.Enter
