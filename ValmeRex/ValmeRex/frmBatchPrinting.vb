@@ -56,6 +56,7 @@ Public Class frmBatchPrinting
     Dim drexport As DataRow
     Dim expfilename As String
     Dim objExport As New Export
+    Dim imgToolbarOver As System.Drawing.Image
 
     Public Sub frmBatchPrinting_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
@@ -467,9 +468,12 @@ Public Class frmBatchPrinting
             Dim LabelOver As Control
             LabelOver = CType(sender, Control)
             Me.Cursor = System.Windows.Forms.Cursors.Hand
-            ' The image is loaded from disk on every mouse move. If the file is missing, the
+            ' The image is loaded from disk once and reused. If the file is missing, the
             ' exception is swallowed and the button simply shows no highlight.
-            LabelOver.BackgroundImage = System.Drawing.Image.FromFile(System.Windows.Forms.Application.StartupPath + "\Image\Toolbar\Bgyellow.jpg")
+            If imgToolbarOver Is Nothing Then
+                imgToolbarOver = System.Drawing.Image.FromFile(System.Windows.Forms.Application.StartupPath + "\Image\Toolbar\Bgyellow.jpg")
+            End If
+            LabelOver.BackgroundImage = imgToolbarOver
         Catch ex As Exception
 
         End Try
@@ -574,19 +578,22 @@ Public Class frmBatchPrinting
     Private Sub ddlChequeBook_SelectedIndexChanged_1(ByVal sender As Object, ByVal e As Telerik.WinControls.UI.Data.PositionChangedEventArgs) Handles ddlChequeBook.SelectedIndexChanged
 
         Try
-            For Each ctllbl In FrmMainForm.SplitPanel3.Controls
+            For idx As Integer = FrmMainForm.SplitPanel3.Controls.Count - 1 To 0 Step -1
+                Dim ctllbl As Control = FrmMainForm.SplitPanel3.Controls(idx)
                 If ctllbl.Name <> "lblBI" Then
                     FrmMainForm.SplitPanel3.Controls.Remove(ctllbl)
+                    If TypeOf ctllbl Is BICheque Then ctllbl.Dispose()
                 End If
             Next
 
             Dim bic As New BICheque
             bic.get_accountinfo(Me.ddlAccount.SelectedValue, Me.ddlChequeBook.SelectedValue)
 
-            For Each ctl In FrmMainForm.SplitPanel3.Controls
-
+            For idx As Integer = FrmMainForm.SplitPanel3.Controls.Count - 1 To 0 Step -1
+                Dim ctl As Control = FrmMainForm.SplitPanel3.Controls(idx)
                 If ctl.Name = "BICheque" Then
                     FrmMainForm.SplitPanel3.Controls.Remove(ctl)
+                    ctl.Dispose()
                 End If
             Next
 
@@ -640,11 +647,10 @@ Public Class frmBatchPrinting
             Else
                 For i As Integer = 0 To gvBatchChq.Rows.Count - 1
                     ' With late-bound '=', Nothing also matches an empty string, so a cell holding
-                    ' "" counts as null here. An empty Description therefore blocks printing just
-                    ' like a missing one.
+                    ' "" counts as null here. Description is optional and is not checked.
                     If gvBatchChq.Rows(i).Cells(0).Value = Nothing Or gvBatchChq.Rows(i).Cells(1).Value = Nothing _
                         Or gvBatchChq.Rows(i).Cells(2).Value = Nothing Or gvBatchChq.Rows(i).Cells(3).Value = Nothing _
-                        Or gvBatchChq.Rows(i).Cells(4).Value = Nothing Or gvBatchChq.Rows(i).Cells(5).Value = Nothing Or gvBatchChq.Rows(i).Cells(6).Value = Nothing Then
+                        Or gvBatchChq.Rows(i).Cells(4).Value = Nothing Or gvBatchChq.Rows(i).Cells(6).Value = Nothing Then
                         isNull = True
                     End If
 
@@ -694,7 +700,7 @@ Public Class frmBatchPrinting
                     Dim objPrintOption As New BatchPrintOption
                     ' This takes the Sequence of the last row kept. If the trial limit removed
                     ' every row the table is empty, this index throws, and the outer Catch ends
-                    ' the click silently.
+                    ' the click with the error message.
                     objPrintOption.endno = dtChqPrinting.Rows(dtChqPrinting.Rows.Count - 1)("Sequence")
                     objPrintOption.ShowDialog()
 
@@ -708,9 +714,11 @@ Public Class frmBatchPrinting
                             Else
                                 If CheckChequeBook(Me.ddlChequeBook.SelectedValue) = "open" Then
                                     ' InputBox returns text that is converted to Integer here.
-                                    ' Cancelling or typing non-numeric text throws, and the outer
-                                    ' Catch stops the print without a message.
-                                    startno = InputBox("Your cheque book is opened, please enter your start cheque number.", SubMain.appName)
+                                    ' Cancelling gives "" and stops the print quietly; non-numeric
+                                    ' text throws, and the outer Catch stops the print and shows the error.
+                                    Dim strStartNo As String = InputBox("Your cheque book is opened, please enter your start cheque number.", SubMain.appName)
+                                    If strStartNo = "" Then Exit Sub
+                                    startno = strStartNo
                                 Else
                                     startno = 0
                                 End If
@@ -775,7 +783,9 @@ Public Class frmBatchPrinting
                                 Exit Sub
                             Else
                                 If CheckChequeBook(Me.ddlChequeBook.SelectedValue) = "open" Then
-                                    startno = InputBox("Your cheque book is opened, please enter your start cheque number.", SubMain.appName)
+                                    Dim strStartNo As String = InputBox("Your cheque book is opened, please enter your start cheque number.", SubMain.appName)
+                                    If strStartNo = "" Then Exit Sub
+                                    startno = strStartNo
                                 Else
                                     startno = 0
                                 End If
@@ -856,7 +866,7 @@ Public Class frmBatchPrinting
 
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -874,12 +884,12 @@ Public Class frmBatchPrinting
                 For i As Integer = 0 To gvBatchChq.Rows.Count - 1
                     dr = dtExport.NewRow()
                     For j As Integer = 0 To gvBatchChq.Columns.Count - 1
-                        ' The mapping depends on the header text reading exactly "Date", "Type" or
+                        ' The mapping depends on the header text reading exactly "Date", "Cheque Type" or
                         ' "Status". Any other header, including a translated one, copies the raw
                         ' cell value, which for combo columns is the ID.
                         If gvBatchChq.Columns(j).HeaderText = "Date" Then
                             dr(j) = Format(CDate(gvBatchChq.Rows(i).Cells(j).Value), "dd-MMM-yyyy")
-                        ElseIf gvBatchChq.Columns(j).HeaderText = "Type" Then
+                        ElseIf gvBatchChq.Columns(j).HeaderText = "Cheque Type" Then
                             Dim drType As DataRow() = dtChqType.Select("ID=" & gvBatchChq.Rows(i).Cells(j).Value & "")
                             If drType.Length > 0 Then
                                 dr(j) = drType(0)(0).ToString
@@ -921,7 +931,7 @@ Public Class frmBatchPrinting
                 MessageBox.Show("There is no data to export.", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -937,7 +947,7 @@ Public Class frmBatchPrinting
                 Exit Sub
             End If
 
-            If (gvBatchChq.CurrentRow.Cells(1).Value).ToString().Trim() = "" Then
+            If gvBatchChq.CurrentRow.Cells(1).Value Is Nothing OrElse (gvBatchChq.CurrentRow.Cells(1).Value).ToString().Trim() = "" Then
                 MessageBox.Show("Please select Payee.", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 e.Cancel = True
                 Exit Sub
@@ -985,7 +995,7 @@ Public Class frmBatchPrinting
                 If Not IsNumeric(gvBatchChq.CurrentRow.Cells(3).Value) Then
                     gvBatchChq.CurrentRow.Cells(3).Value = ""
                 Else
-                    Dim objRegex As Regex = New Regex("$[^\w\.\,!""%^&*\(\)-_+=::@']")
+                    Dim objRegex As Regex = New Regex("[^\w\.\,!""%^&*\(\)-_+=::@']")
                     Dim replacement As String = " "
                     Dim input As String = objRegex.Replace(gvBatchChq.CurrentRow.Cells(3).Value.ToString(), replacement)
                     ' An amount that still contains "$" after the replace is cleared instead of
