@@ -15,7 +15,7 @@ Partial Public Class frmChequeForm
     ''' </summary>
     Private Sub btnPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPreview.Click
         Try
-            Dim frmPreview As New frmImportCheque
+            Using frmPreview As New frmImportCheque
             frmPreview.BankCode = ddlBank.Text
             frmPreview.QuickAlign = QuickAlign
             frmPreview.Landscape = rdoLandscape.IsChecked
@@ -213,11 +213,14 @@ Partial Public Class frmChequeForm
 
             ' The icon path is relative to the startup folder. If the file cannot be loaded, the
             ' exception skips ShowDialog and no preview opens.
-            frmPreview.Icon = New Icon(Application.StartupPath & "\" & iconPath)
-            ' Modal: this click handler does not return until the preview is closed.
-            frmPreview.ShowDialog()
+            Using previewIcon As New Icon(Application.StartupPath & "\" & iconPath)
+                frmPreview.Icon = previewIcon
+                ' Modal: this click handler does not return until the preview is closed.
+                frmPreview.ShowDialog()
+            End Using
+            End Using
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
