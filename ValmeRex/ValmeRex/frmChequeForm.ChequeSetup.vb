@@ -28,6 +28,7 @@ Partial Public Class frmChequeForm
         gr.InterpolationMode = InterpolationMode.HighQualityBicubic
         Dim rect As New Rectangle(0, 0, width, height)
         gr.DrawImage(originalImage, rect)
+        gr.Dispose()
         Return newImage
     End Function
 
@@ -45,8 +46,9 @@ Partial Public Class frmChequeForm
             Dim ctrl As Control
             Dim centAllow As String = ""
             fs = New System.IO.FileStream(String.Concat(filepath, "Tpl_" & ddlBank.Text & ".xml"), IO.FileMode.Open, IO.FileAccess.Read)
-            doc.Load(fs)
-            fs.Close()     ' the template is read; a save rewrites the same file
+            Using fs
+                doc.Load(fs)
+            End Using     ' the template is read and closed; a save rewrites the same file
             ControlsList = doc.GetElementsByTagName("Control")
             CurType = doc.GetElementsByTagName("CPN")
 
@@ -299,16 +301,17 @@ Partial Public Class frmChequeForm
                             Dim sr As StreamReader
                             sr = New StreamReader(logoPath)
                             Dim eSign As String = sr.ReadToEnd()
+                            sr.Close()
                             Dim CryptoKey As String = ""
                             Dim enSign As Byte() = Convert.FromBase64String(eSign)
                             setupImage = Image.FromStream(New MemoryStream(enSign))
 
                             Dim _image As New Bitmap(setupImage)
+                            _image.Dispose()
 
                             Dim _rect As New Rectangle(0, 0, 500, 60)
                             Me.pLayout.BackgroundImage = setupImage
                             Me.pLayout.BackgroundImageLayout = ImageLayout.Stretch
-                            sr.Close()
                             ImagePath = ControlsList(counter).ChildNodes.Item(14).InnerText
                         Catch ex As Exception
                             ' Any read or decode failure leaves the panel with no background and
@@ -510,7 +513,7 @@ Partial Public Class frmChequeForm
                     pRight = pRight + 1
                     Me.lblRight.Text = "Right: " & Me.pRight
                     pLeft = pLeft - 1
-                    Me.lblLeft.Text = "Left: -" & Me.pLeft
+                    Me.lblLeft.Text = "Left: " & Me.pLeft
 
                 End If
                 If pLeft = 0 Then
