@@ -422,6 +422,7 @@ Partial Public Class frmChequeForm
                 writer.WriteEndDocument()
             End Using
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Reset Alignment", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 #End Region
