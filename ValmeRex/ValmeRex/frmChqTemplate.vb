@@ -48,7 +48,7 @@ Public Class frmChqTemplate
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -58,13 +58,14 @@ Public Class frmChqTemplate
 
     Private Sub gvChqTemplate_CellDoubleClick(ByVal sender As Object, ByVal e As Telerik.WinControls.UI.GridViewCellEventArgs) Handles gvChqTemplate.CellDoubleClick
         Try
-            Dim frm As New FrmChequeTemplate
+            Using frm As New FrmChequeTemplate
             ' Passes the row's number, name and index along with the table the list was built
             ' from.
             frm.get_TmpName(CInt(gvChqTemplate.CurrentRow.Cells(0).Value), CStr(gvChqTemplate.CurrentRow.Cells(1).Value), gvChqTemplate.CurrentRow.Index, dtBankImport)
             frm.ShowDialog()
+            End Using
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
