@@ -51,10 +51,11 @@ Public Class frmConfigDepositReceipts
             oCompany.RenewDepositRpt = chkDeptRpt.Checked
 
             oBLCompany.UpdateDepositReceipt(oCompany)
-            ' Shown only if the update did not throw; a failed save shows no message.
+            ' Shown only if the update did not throw; a failed save shows the error instead.
             MessageBox.Show("Data has been updated successfully.", appName, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 End Class
