@@ -64,8 +64,9 @@ Public Class frmConnectionString
                 MessageBox.Show("Please select database you want to connect.", appName, MessageBoxButtons.OK, MessageBoxIcon.Stop)
             Else
                 If MessageBox.Show("ValmeRex will close automatically after changing Connection. Are you sure you want to change?", appName, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-                    ' The data source is the file last picked with Browse, held in strselectfile,
-                    ' not the text box contents.
+                    ' The data source is the text box contents, whether picked with Browse or typed,
+                    ' held in strselectfile.
+                    strselectfile = txtLocation.Text
                     strNewConnection = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & strselectfile & ";Jet OLEDB:Database Password=<DB_PASSWORD>"
 
                     Dim config As Configuration = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.None)
