@@ -49,8 +49,9 @@ Public Class frmConnectionStrings
             End If
 
             If MessageBox.Show("ValmeRex will close automatically after changing Connection. Are you sure you want to change?", SubMain.appName, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-                ' The data source comes from the path picked in Browse, not from the text box
-                ' contents.
+                ' The data source comes from the text box contents, whether typed or picked in
+                ' Browse.
+                strselectfile = txtLocation.Text
                 strNewConnection = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & strselectfile & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD"
                 Dim conf As Configuration = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.None)
                 My.Settings.dbPath = strselectfile
