@@ -113,7 +113,7 @@ Public Class frmDepositDetail
             ' The layout loads after columns and the summary row exist, so saved widths and sorts
             ' apply to them. ChangeLanguage runs after it, so localized headers replace any header
             ' text from the file.
-            gvDeposit.LoadLayout(s)
+            If File.Exists(s) Then gvDeposit.LoadLayout(s)
 
             ChangeLanguage(SubMain.App_Language)
 
@@ -242,7 +242,7 @@ Public Class frmDepositDetail
             ElseIf gvDeposit.CurrentRow.Cells(3).Value = Nothing Then
                 MessageBox.Show("Field(s) can not be Null/Invalid..", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 gvDeposit.CurrentRow.Cells(3).Value = ""
-                gvDeposit.CurrentRow = Nothing
+                e.Cancel = True
             ElseIf Trim(gvDeposit.CurrentRow.Cells(3).Value.ToString).Length = 0 Then
                 MessageBox.Show("Field(s) can not be Null/Invalid..", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 gvDeposit.CurrentRow.Cells(3).Value = ""
@@ -269,7 +269,6 @@ Public Class frmDepositDetail
     Private Sub gvDeposit_UserDeletingRow(ByVal sender As Object, ByVal e As Telerik.WinControls.UI.GridViewRowCancelEventArgs) Handles gvDeposit.UserDeletingRow
         Try
             If MessageBox.Show("sure, do you want to delete?", SubMain.appName, MessageBoxButtons.YesNo) = DialogResult.Yes Then
-                gvDeposit.Rows.Remove(gvDeposit.CurrentRow)
             Else
                 e.Cancel = True
                 Exit Sub
@@ -327,11 +326,13 @@ Public Class frmDepositDetail
 #End Region
 
 #Region "Label hoverd"
+    Private hoverImage As Image
     Private Sub Label_Over(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             Dim label As Control = CType(sender, Control)
             Me.Cursor = System.Windows.Forms.Cursors.Hand
-            label.BackgroundImage = Image.FromFile(Application.StartupPath + "\Image\Toolbar\Bgyellow.jpg")
+            If hoverImage Is Nothing Then hoverImage = Image.FromFile(Application.StartupPath + "\Image\Toolbar\Bgyellow.jpg")
+            label.BackgroundImage = hoverImage
         Catch ex As Exception
 
         End Try
@@ -361,8 +362,8 @@ Public Class frmDepositDetail
     End Sub
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        Dim i, iCount, iReceiptNo As Integer
         Try
-            Dim i, iCount, iReceiptNo As Integer
             iCount = 0
             If gvDeposit.Rows.Count = 0 Then
                 MessageBox.Show("There is no data to save.", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -395,11 +396,14 @@ Public Class frmDepositDetail
 
                 MessageBox.Show(iCount & " Deposit(s) have been saved successfully.", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ' The grid is cleared only after every insert has returned. An exception part-way
-                ' through leaves all rows in the grid, including those already inserted.
+                ' through removes only the rows already inserted, leaving the rest in the grid.
                 gvDeposit.Rows.Clear()
             End If
         Catch ex As Exception
-
+            For i = 1 To iCount
+                gvDeposit.Rows.Remove(gvDeposit.Rows(0))
+            Next
+            MessageBox.Show(iCount & " Deposit(s) have been saved; the rest were not saved. " & ex.Message, SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
