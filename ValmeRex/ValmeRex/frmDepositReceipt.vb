@@ -180,13 +180,13 @@ Public Class frmDepositReceipt
 
             If check_nullvalue() Then
                 ' If no bank account or deposit type is selected, CInt throws. The outer Catch
-                ' swallows it, so nothing is saved and no message is shown.
+                ' shows the error message, and nothing is saved.
                 oDeposit.AccountID = CInt(ddlBankAccount.SelectedValue)
                 oDeposit.DepositDate = dtpReceiptDate.Value.Date
                 oDeposit.Amount = CDbl(UCAmount.TextBox.Text)
                 oDeposit.DepositTypeID = CInt(ddlDepositType.SelectedValue)
-                ' An exception while resolving the customer is caught here, and execution
-                ' continues on to the deposit insert below.
+                ' An exception while resolving the customer is caught here, the error is shown,
+                ' and the deposit is not inserted.
                 Try
                     If (rdoNew.IsChecked) = True Then
                         If txtCustomer.Text = Nothing Then
@@ -229,7 +229,8 @@ Public Class frmDepositReceipt
                     End If
 
                 Catch ex As Exception
-
+                    MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Return
                 End Try
 
                 ' The method and the cheque number are joined, e.g. "Cheque 001234". For Cash or
@@ -269,7 +270,7 @@ Public Class frmDepositReceipt
                 add_Combos()
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
