@@ -38,6 +38,8 @@ Public Class frmEditCheque
     Dim IssuedID As Integer
     Dim dtExport As New DataTable
     Dim drExport As DataRow
+    Dim blnDeleteRight As Boolean = False
+    Private bmpHover As Image = Nothing
 
     Private Sub Create_Account()
         dtTmpAccount.Columns.Clear()
@@ -146,13 +148,14 @@ Public Class frmEditCheque
             dt = oBLUserRights.SelectbyUserID(SubMain.LoginName)
             ' Rights come from the first row returned for the login name. No search has run yet at
             ' load, so the grid is empty and the check below always disables the button.
-            btnDelete.Enabled = Convert.ToBoolean(dt.Rows(0).Item("Delete_Cheque").ToString())
+            blnDeleteRight = Convert.ToBoolean(dt.Rows(0).Item("Delete_Cheque").ToString())
+            btnDelete.Enabled = blnDeleteRight
             If gvChq.Rows.Count() = 0 Then
                 btnDelete.Enabled = False
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -224,7 +227,7 @@ Public Class frmEditCheque
                 Exit Sub
             ElseIf UCToChq.TextBox.Text <> "" And UCFromChq.TextBox.Text <> "" Then
                 ' A non-numeric or out-of-range entry throws here and ends the search in the Catch
-                ' below, with no message shown.
+                ' below, which shows the error message.
                 If Convert.ToInt32(UCFromChq.TextBox.Text) > Convert.ToInt32(UCToChq.TextBox.Text) Then
                     MessageBox.Show("Invaild search format, FROM Cheque Number must be less than TO Cheque Number.", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     UCFromChq.TextBox.Focus()
@@ -279,7 +282,7 @@ Public Class frmEditCheque
                 btnDelete.Enabled = False
             Else
                 btnExport.Enabled = True
-                btnDelete.Enabled = True
+                btnDelete.Enabled = blnDeleteRight
 
             End If
 
@@ -323,7 +326,7 @@ Public Class frmEditCheque
             My.Settings.EditChq = CStr(dtpFrom.Value.Date) & "*" & CStr(dtpTo.Value.Date)
             My.Settings.Save()
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -331,6 +334,7 @@ Public Class frmEditCheque
         Dim oExcel As Microsoft.Office.Interop.Excel.Application
         Dim oBook As Microsoft.Office.Interop.Excel.Workbook
         oExcel = New Microsoft.Office.Interop.Excel.ApplicationClass
+        Try
         oBook = oExcel.Workbooks.Add
 
         Dim oSheet As Microsoft.Office.Interop.Excel.Worksheet
@@ -355,9 +359,9 @@ Public Class frmEditCheque
                 For Each col As DataColumn In .Columns()
                     i = i + 1
                     If col.ColumnName = "ChequeDate" Then
-                        ' Keeps the first 10 characters of the value's text as the date. A shorter
-                        ' string throws.
-                        Dim sheet_date As String = dr.Item(col.ColumnName).ToString.Substring(0, 10)
+                        ' Keeps only the date part of the value's text as the date. A value that
+                        ' is not a date throws.
+                        Dim sheet_date As String = CDate(dr.Item(col.ColumnName)).ToShortDateString()
                         oExcel.Cells(j + 1, i) = sheet_date
                     Else
                         oExcel.Cells(j + 1, i) = dr.Item(col.ColumnName)
@@ -375,8 +379,11 @@ Public Class frmEditCheque
         oBook.SaveAs(filename)
 
         oBook.Close()
-        ' Quit ends the Excel instance started above.
+        Finally
+        ' Quit ends the Excel instance started above, also when an error occurs.
+        oExcel.DisplayAlerts = False
         oExcel.Quit()
+        End Try
     End Sub
 
     Private Sub create_ExportTable()
@@ -393,10 +400,11 @@ Public Class frmEditCheque
 
     ''' <summary>
     ''' Returns no value. Callers read AccountID and Chq_Date after the call. The lookup uses
-    ''' dtIssuedCheque, which is loaded once at form load. When no row matches, both fields keep the
+    ''' dtIssuedCheque, which is reloaded on each call. When no row matches, both fields keep the
     ''' values from the previous call.
     ''' </summary>
     Private Function get_accountid(ByVal issuedid As Integer) As Integer
+        dtIssuedCheque = oBLIssuedCheque.SelectAll
         For i = 0 To dtIssuedCheque.Rows.Count - 1
             If dtIssuedCheque.Rows(i).Item("IssuedID") = issuedid Then
                 AccountID = dtIssuedCheque.Rows(i).Item("AccountID")
@@ -410,9 +418,12 @@ Public Class frmEditCheque
         Try
             Dim lbl As Control = DirectCast(sender, Control)
             Me.Cursor = Cursors.Hand
-            ' The image is read from disk on every mouse move. A missing file throws and leaves
+            ' The image is read from disk once and reused. A missing file throws and leaves
             ' the button unchanged.
-            lbl.BackgroundImage = Bitmap.FromFile(Application.StartupPath + "\Image\Toolbar\Bgyellow.jpg")
+            If bmpHover Is Nothing Then
+                bmpHover = Bitmap.FromFile(Application.StartupPath + "\Image\Toolbar\Bgyellow.jpg")
+            End If
+            lbl.BackgroundImage = bmpHover
 
         Catch ex As Exception
 
@@ -504,9 +515,9 @@ Public Class frmEditCheque
     Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click
         Try
             search_data()
-            ' Enables Delete whenever the search returned rows, as search_data does.
+            ' Enables Delete when the search returned rows and the user has the delete right, as search_data does.
             If gvChq.Rows.Count > 0 Then
-                btnDelete.Enabled = True
+                btnDelete.Enabled = blnDeleteRight
             End If
 
         Catch ex As Exception
@@ -601,20 +612,20 @@ Public Class frmEditCheque
 
     Private Sub gvChq_CellFormatting(ByVal sender As Object, ByVal e As CellFormattingEventArgs) Handles gvChq.CellFormatting
         Try
-            ' Runs for every formatted cell but always rewrites the amount cell of the current
+            ' Runs for every formatted cell and rewrites the amount cell of that cell's
             ' row. A non-numeric value becomes empty.
-            If gvChq.CurrentRow.Cells(6).Value IsNot Nothing Then
-                If Not IsNumeric(gvChq.CurrentRow.Cells(6).Value) Then
-                    gvChq.CurrentRow.Cells(6).Value = ""
+            If e.CellElement.RowInfo.Cells(6).Value IsNot Nothing Then
+                If Not IsNumeric(e.CellElement.RowInfo.Cells(6).Value) Then
+                    e.CellElement.RowInfo.Cells(6).Value = ""
                 Else
                     Dim rgx As New System.Text.RegularExpressions.Regex("$[^\w\.\,!""%^&*\(\)-_+=::@']")
                     Dim replacement As String = " "
-                    Dim replacedText As String = rgx.Replace(gvChq.CurrentRow.Cells(6).Value.ToString(), replacement)
+                    Dim replacedText As String = rgx.Replace(e.CellElement.RowInfo.Cells(6).Value.ToString(), replacement)
                     If replacedText.Contains("$") Then
-                        gvChq.CurrentRow.Cells(6).Value = ""
+                        e.CellElement.RowInfo.Cells(6).Value = ""
                     Else
                         ' Two decimals are kept, so 1234.5 becomes "1234.50".
-                        gvChq.CurrentRow.Cells(6).Value = (Convert.ToDecimal(replacedText).ToString("##0.00"))
+                        e.CellElement.RowInfo.Cells(6).Value = (Convert.ToDecimal(replacedText).ToString("##0.00"))
                     End If
                 End If
             End If
@@ -717,7 +728,7 @@ Public Class frmEditCheque
     Private Sub gvChq_CellDoubleClick(ByVal sender As Object, ByVal e As Telerik.WinControls.UI.GridViewCellEventArgs) Handles gvChq.CellDoubleClick
     End Sub
     Private Sub gvChq_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles gvChq.KeyDown
-        MessageBox.Show(e.KeyValue)
+        System.Diagnostics.Debug.WriteLine(e.KeyValue)
     End Sub
 
     Private Sub chk_changed(ByVal e As GridViewCellEventArgs)
