@@ -187,6 +187,8 @@ Public Class frmLastChqPrinting
 
          Me.Icon = New Icon(Application.StartupPath + "\" + iconPath)
       Catch ex As Exception
+         btnPrint.Enabled = False
+         MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
          Me.Icon = New Icon(Application.StartupPath + "\" + iconPath)
       End Try
    End Sub
@@ -409,6 +411,7 @@ Public Class frmLastChqPrinting
 
          NewStringFormat.FormatFlags = StringFormatFlags.NoWrap
          StringSize = g.MeasureString(getamount, lblAmountWord1.Font, LayoutArea, NewStringFormat, intCharactersFitted, intLinesFilled)
+         g.Dispose()
          ' avgCharWidth is the average character width. Example: words measuring 600 wide with 100
          ' characters give 6. A label 300 wide then gives lastLength (300 - 6) * 100 / 600 =
          ' 49, and 47 after the margin of 2. If no character was measured, this division throws
@@ -474,8 +477,9 @@ Public Class frmLastChqPrinting
          Dim strcontrol As String = ""
          ' The template path is Cheque\ChqTemplate\Tpl_<BankCode>.xml under the startup folder. If
          ' the file is missing, the designer layout stays.
-         Dim fs As New FileStream(filepath & "Tpl_" & BankCode.Trim & ".xml", FileMode.Open, FileAccess.Read)
-         xmldoc.Load(fs)
+         Using fs As New FileStream(filepath & "Tpl_" & BankCode.Trim & ".xml", FileMode.Open, FileAccess.Read)
+            xmldoc.Load(fs)
+         End Using
 
          ' Children of each Control element are read by position, not by name: 0 name, 1 to 4
          ' left/top/width/height, 5 font name, 6 size, 7 bold, 8 stars, 9 all caps, 10 shown, 11
@@ -677,6 +681,8 @@ Public Class frmLastChqPrinting
       BitBlt(dc2, 0, 0, pLayout.ClientRectangle.Width, pLayout.ClientRectangle.Height, dc1, 0, 0, 13369376)
       myGraphics.ReleaseHdc(dc1)
       memoryGraphics.ReleaseHdc(dc2)
+      memoryGraphics.Dispose()
+      myGraphics.Dispose()
    End Sub
 
    ''' <summary>
@@ -896,7 +902,7 @@ Public Class frmLastChqPrinting
             lblDigitalSignature.BackgroundImage = Nothing
          End If
       Catch ex As Exception
-
+         MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
       End Try
       ' The form closes after the page is drawn, even if drawing failed.
       Me.Close()
@@ -948,7 +954,7 @@ Public Class frmLastChqPrinting
             PrintDocument1.Print()
          End If
       Catch ex As Exception
-
+         MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
       End Try
    End Sub
 
