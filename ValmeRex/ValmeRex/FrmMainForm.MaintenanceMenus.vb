@@ -287,7 +287,7 @@ Partial Public Class FrmMainForm
             End If
             ' The flag is read as text and passed to CBool, which accepts "True"/"False" or
             ' numeric text such as "1". Any other text throws an InvalidCastException, which the
-            ' Catch absorbs, so no tab opens and no message appears.
+            ' Catch reports in a message, and no tab opens.
             If CBool(dtVoucher.Rows(0).Item("VoucherActive").ToString) = False Then
                 MessageBox.Show("Payment Voucher is inactive. Please active Payment Voucher to use this feature.", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
@@ -314,6 +314,7 @@ Partial Public Class FrmMainForm
             tb.Controls.Add(frmWDetail)
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
