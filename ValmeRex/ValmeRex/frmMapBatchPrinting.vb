@@ -153,6 +153,11 @@ Public Class frmMapBatchPrinting
                     ' When the chosen column already carries the target name, the data is already
                     ' in place and nothing is copied.
                     If dtColumnMapping.Rows(i).Item(0).ToString <> dtColumnMapping.Rows(i).Item(1).ToString Then
+                        ' A sheet column that already carries the target name is replaced by the
+                        ' mapped one.
+                        If dtExcelData.Columns.Contains(dtColumnMapping.Rows(i).Item(1).ToString) Then
+                            dtExcelData.Columns.Remove(dtColumnMapping.Rows(i).Item(1).ToString)
+                        End If
                         dtExcelData.Columns.Add(dtColumnMapping.Rows(i).Item(1).ToString)
                         For d As Integer = 0 To dtExcelData.Rows.Count - 1
                             ' Values are copied as text, so DBNull becomes "" and the new column
