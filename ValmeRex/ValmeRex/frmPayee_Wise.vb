@@ -31,7 +31,7 @@ Public Class frmPayee_Wise
             dtToDate.Value = Today.Date
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -89,14 +89,14 @@ Public Class frmPayee_Wise
             If ddlPayee.Text = "All" Then
                 ' Dates go in as #MM/dd/yyyy# literals whatever the interface language, e.g. 24
                 ' Nov 2011 becomes #11/24/2011#.
-                strSQL = "IssuedDate between #" & dtFromDate.Value.Date.ToString("MM/dd/yyyy") & _
-                        "# and #" & dtToDate.Value.Date.ToString("MM/dd/yyyy") & "# and CompID=" & CompID & " order by IssuedDate"
+                strSQL = "IssuedDate between #" & dtFromDate.Value.Date.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & _
+                        "# and #" & dtToDate.Value.Date.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "# and CompID=" & CompID & " order by IssuedDate"
             Else
                 ' Apostrophes are doubled so the name stays one quoted literal; O'Neil becomes
                 ' 'O''Neil'. A named payee filters on ChequeDate, while "All" filters on
                 ' IssuedDate.
-                strSQL = "Name='" & ddlPayee.Text.Replace("'", "''") & "' and ChequeDate between #" & dtFromDate.Value.Date.ToString("MM/dd/yyyy") & _
-                       "# and #" & dtToDate.Value.Date.ToString("MM/dd/yyyy") & "# and CompID=" & CompID & " order by ChequeDate"
+                strSQL = "Name='" & ddlPayee.Text.Replace("'", "''") & "' and ChequeDate between #" & dtFromDate.Value.Date.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & _
+                       "# and #" & dtToDate.Value.Date.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "# and CompID=" & CompID & " order by ChequeDate"
             End If
 
 
@@ -108,6 +108,7 @@ Public Class frmPayee_Wise
             ' This name has to match the dataset name in Report_PayeeWise.rdlc.
             rptDataSource.Name = "ValmeRex"
             rptDataSource.Value = dtReport
+            Me.rdlcViewer.LocalReport.DataSources.Clear()
             Me.rdlcViewer.LocalReport.DataSources.Add(rptDataSource)
 
             Dim R3 As New Microsoft.Reporting.WinForms.ReportParameter("Payee", ddlPayee.Text)
@@ -122,7 +123,7 @@ Public Class frmPayee_Wise
             My.Settings.Rpt_PWise = dtFromDate.Value.Date & "*" & dtToDate.Value.Date
             My.Settings.Save()
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
