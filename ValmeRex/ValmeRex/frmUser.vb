@@ -21,6 +21,7 @@ Public Class frmUser
     Dim dttemp As New DataTable
     Dim count As Integer = 0
     Dim isselect As Boolean = False
+    Dim imgOver As Image
 
     Public Sub frmUser_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
@@ -77,18 +78,25 @@ Public Class frmUser
             tvUserRight.SortOrder = SortOrder.Ascending
 
             'when cursitcon move on Command Button
+            RemoveHandler btnUpdate.MouseMove, AddressOf Label_Over
+            RemoveHandler btnUpdate.MouseLeave, AddressOf Label_Leave
             AddHandler btnUpdate.MouseMove, AddressOf Label_Over
             AddHandler btnUpdate.MouseLeave, AddressOf Label_Leave
 
+            RemoveHandler btnAddUser.MouseMove, AddressOf Label_Over
+            RemoveHandler btnAddUser.MouseLeave, AddressOf Label_Leave
             AddHandler btnAddUser.MouseMove, AddressOf Label_Over
             AddHandler btnAddUser.MouseLeave, AddressOf Label_Leave
 
+            RemoveHandler btnClose.MouseMove, AddressOf Label_Over
+            RemoveHandler btnClose.MouseLeave, AddressOf Label_Leave
             AddHandler btnClose.MouseMove, AddressOf Label_Over
             AddHandler btnClose.MouseLeave, AddressOf Label_Leave
 
             gCompany.Width = CInt(FrmMainForm.SplitPanel2.Width / 2)
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Hand)
         End Try
     End Sub
     Private Sub ChangeLanguage(ByVal lang As String)
@@ -136,7 +144,7 @@ Public Class frmUser
     Private Sub Update_UserRight()
         'Save user rights of only one user into database
         Try
-            objUser.UserName = ddlUser.Text
+            objUser.UserName = txtUserName.Text
             Dim node As RadTreeNode
             For Each node In tvUserRight.Nodes
                 Select Case node.Text
@@ -264,6 +272,7 @@ Public Class frmUser
             Next
             oBLUserRights.DBInsert(objUser)
         Catch ex As Exception
+            Throw
         End Try
     End Sub
     Private Sub GetUserRights()
@@ -291,7 +300,7 @@ Public Class frmUser
                 node.Checked = False
             Next
 
-            For Each node As RadTreeNode In tvCompany.Nodes
+            For Each node As RadTreeNode In tvUserRight.Nodes
                 node.Selected = False
                 node.Checked = False
             Next
@@ -402,7 +411,7 @@ Public Class frmUser
                 chkDigistalSignature.Checked = False
             End If
 
-            Dim rowcompany() As DataRow = dtCompany.Select("CompID=" + CStr(SubMain.CompID) + "")
+            Dim rowcompany() As DataRow = dtCompany.Select("CompID=" + CStr(row("CompID")) + "")
             For Each node As RadTreeNode In tvCompany.Nodes
                 Try
                     If node.Text = rowcompany(0)(1).ToString() Then
@@ -436,7 +445,10 @@ Public Class frmUser
         Try
             Dim l As Control = sender
             Me.Cursor = Cursors.Hand
-            l.BackgroundImage = Image.FromFile(Application.StartupPath & "\Image\Toolbar\Bgyellow.jpg")
+            If imgOver Is Nothing Then
+                imgOver = Image.FromFile(Application.StartupPath & "\Image\Toolbar\Bgyellow.jpg")
+            End If
+            l.BackgroundImage = imgOver
         Catch ex As Exception
         End Try
     End Sub
@@ -577,6 +589,7 @@ Public Class frmUser
             End If
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Hand)
         End Try
     End Sub
     Private Sub ddlUser_SelectedIndexChanged_1(sender As Object, e As Telerik.WinControls.UI.Data.PositionChangedEventArgs) Handles ddlUser.SelectedIndexChanged
