@@ -231,7 +231,7 @@ Partial Public Class ChequeForm
             End Try
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
