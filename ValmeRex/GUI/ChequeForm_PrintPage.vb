@@ -215,10 +215,10 @@ Partial Public Class ChequeForm
             ddlBank.DataSource = dtBank
             ddlBank.DisplayMember = "BankCode"
             ' Setting Text after binding shows a prompt in place of the first bank; any failure in
-            ' this method is swallowed.
+            ' this method is shown to the user.
             ddlBank.Text = " --- Select Bank --- "
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 #End Region
@@ -646,6 +646,8 @@ Partial Public Class ChequeForm
         ' is.
         ImagePath = ""
         pLayout.BackgroundImage = Nothing
+        If bgImage IsNot Nothing Then bgImage.Dispose()
+        bgImage = Nothing
     End Sub
 End Class
 End Namespace
