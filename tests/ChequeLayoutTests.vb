@@ -194,6 +194,19 @@ Public Class ChequeLayoutTests
         Assert.Equal({"37", "3"}, {line.Element("Width").Value, line.Element("Height").Value})
     End Sub
 
+    ' In the alignment dialog, date format 4 hides the two month boxes for fm; choosing another format brings them back.
+    <Fact>
+    Public Sub AlignmentDialogShowsTheMonthBoxesAgainAfterDateFormat4()
+        Choose(Aligned(), "B1")
+        Dim d As New ChequeForm
+        d.From_Cheque_Printing("B1")
+        Answering(Sub() d.Show())
+        d.rdoDateFormat4.IsChecked = True
+        d.rdoDefaultDate.IsChecked = True
+        Assert.Equal({True, True, False}, {d.lblM1.Visible, d.lblM2.Visible, d.fm.Visible})
+        d.Dispose()
+    End Sub
+
     ' The amount in words ticked starred and in capitals, saved, and opened in a new Cheque Alignment tab: its boxes and
     ' words show both, and a save without a change keeps both in the template.
     <Fact>
