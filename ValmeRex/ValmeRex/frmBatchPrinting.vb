@@ -549,10 +549,11 @@ Public Class frmBatchPrinting
                 Dim bic As New BICheque
                 bic.get_accountinfo(Me.ddlAccount.SelectedValue, Me.ddlChequeBook.SelectedValue)
 
-                For Each ctl In FrmMainForm.SplitPanel3.Controls
-
+                For idx As Integer = FrmMainForm.SplitPanel3.Controls.Count - 1 To 0 Step -1
+                    Dim ctl As Control = FrmMainForm.SplitPanel3.Controls(idx)
                     If ctl.Name = "BICheque" Then
                         FrmMainForm.SplitPanel3.Controls.Remove(ctl)
+                        ctl.Dispose()
                     End If
                 Next
 
@@ -832,9 +833,11 @@ Public Class frmBatchPrinting
                         Dim bic As New BICheque
                         bic.get_accountinfo(Me.AccountID, Me.ddlChequeBook.SelectedValue)
 
-                        For Each ctl In FrmMainForm.SplitPanel3.Controls
+                        For idx As Integer = FrmMainForm.SplitPanel3.Controls.Count - 1 To 0 Step -1
+                            Dim ctl As Control = FrmMainForm.SplitPanel3.Controls(idx)
                             If ctl.Name = "BICheque" Then
                                 FrmMainForm.SplitPanel3.Controls.Remove(ctl)
+                                ctl.Dispose()
                             End If
                         Next
 
