@@ -136,6 +136,19 @@ Public Class BatchPrintingTests
         Assert.All(bp.gvBatchChq.Rows, Sub(r) Assert.Equal("3", CStr(r.Cells(4).Value)))
     End Sub
 
+    ' The format check asks only for Date, Payee and Amount, so a sheet without Description prints.
+    <Fact>
+    Public Sub SheetWithoutDescriptionPrints()
+        Dim bp = Screen()
+        Import(bp, {"Date", "Payee", "Amount", "Note"})
+        Dim msgs = Print(bp, Sub(o)
+                                 o.rdoSequence.IsChecked = True
+                                 o.intFrom = 1 : o.intTo = 3
+                             End Sub)
+        Assert.DoesNotContain("There is NULL value(s)", msgs)
+        Assert.Equal(3, Table("select * from IssuedChq_Voucher").Rows.Count)
+    End Sub
+
     <Fact>
     Public Sub OneByOneShowsTheBatchPrintFormAndSkipAllSavesNothing()
         Dim bp = Screen()
@@ -213,6 +226,23 @@ Public Class BatchPrintingTests
                End Function)
         Assert.Equal(3, bp.gvBatchChq.Rows.Count)
         Assert.Equal({"Bob", "200", "fees"}, {CStr(bp.gvBatchChq.Rows(1).Cells(1).Value), CStr(bp.gvBatchChq.Rows(1).Cells(3).Value), CStr(bp.gvBatchChq.Rows(1).Cells(5).Value)})
+    End Sub
+
+    ' A sheet column named like a target but not chosen for it gives way to the chosen one.
+    <Fact>
+    Public Sub ChosenColumnReplacesOneNamedLikeItsTarget()
+        Dim bp = Screen()
+        Import(bp, {"Date", "Name", "Value", "Amount"},
+               Function(f)
+                   Dim map = TryCast(f, frmMapBatchPrinting)
+                   If map Is Nothing Then Return False
+                   map.gvMapColumns.Rows(1).Cells(0).Value = "VALUE"
+                   map.gvMapColumns.Rows(2).Cells(0).Value = "NAME"
+                   map.btnOK.PerformClick()
+                   Return True
+               End Function)
+        Assert.Equal(3, bp.gvBatchChq.Rows.Count)
+        Assert.Equal({"Bob", "200"}, {CStr(bp.gvBatchChq.Rows(1).Cells(1).Value), CStr(bp.gvBatchChq.Rows(1).Cells(3).Value)})
     End Sub
 
     <Fact>
