@@ -104,9 +104,11 @@ Partial Public Class ChequePrinting_Voucher
                         Try
                             If ctl.Name = "lblD1" Then
                                 date_format = xList(i).ChildNodes.Item(13).InnerText
-                                ' Only Format4 touches lblM1, lblM2, lblY1 and lblY2; the other
-                                ' formats leave them as they are. Any unknown format behaves like
-                                ' Default.
+                                ' Only Format4 hides lblM1 and lblM2; they are shown first so a
+                                ' template loaded after a Format4 one gets its month back. Any
+                                ' unknown format behaves like Default.
+                                lblM1.Visible = True
+                                lblM2.Visible = True
                                 If date_format = "Default" Then
                                     lblM3.Visible = False
                                     lblY3.Visible = False
