@@ -287,6 +287,7 @@ Partial Public Class ChequePrinting
                             Dim b() As Byte = Convert.FromBase64String(imgXmlString)
                             setupimg = Image.FromStream(New System.IO.MemoryStream(b))
                             Dim bmp As Bitmap = New Bitmap(setupimg)
+                            bmp.Dispose()
 
                             Dim rct As Rectangle = New Rectangle(0, 0, 500, 60)
                             pLayout.BackgroundImage = setupimg
