@@ -467,6 +467,7 @@ Partial Public Class ChequePrinting
     Private Sub CaptureScreen()
         Dim myGraphics As Graphics = Me.pLayout.CreateGraphics()
         Dim s As Size = Me.pLayout.Size
+        If memoryImage IsNot Nothing Then memoryImage.Dispose()
         memoryImage = New Bitmap(s.Width, s.Height, myGraphics)
         Dim memoryGraphics As Graphics = Graphics.FromImage(memoryImage)
         Dim dc1 As IntPtr = myGraphics.GetHdc()
