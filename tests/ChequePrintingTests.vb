@@ -301,6 +301,44 @@ Public Class ChequePrintingTests
         Assert.Equal(45.5, CDbl(cv.gvVoucher.Rows(0).Cells(3).Value))
     End Sub
 
+    ' Two items picked into the voucher: each line's amount is shown as a number, so the cheque saves both lines.
+    <Fact>
+    Public Sub TwoPickedVoucherItemsAreSavedWithBothLines()
+        Exec("update Voucher_Setup set VoucherActive=1")
+        Exec("insert into Voucher_Items (ItemCompID, Item, ACCat, ACCode, Amount) values (1, 'Rent', 0, 0, 800), (1, 'Phone', 0, 0, 45.5)")
+        Dim cv = VoucherScreen()
+        Run(Sub() cv.btnVItem.PerformClick(),
+            Sub(f)
+                Dim picker = CType(f, FrmVoucherItem)
+                picker.gvItem.Rows(0).Cells("colPick").Value = True
+                picker.gvItem.Rows(1).Cells("colPick").Value = True
+                picker.btnOK.PerformClick()
+            End Sub)
+        Application.DoEvents()
+        cv.rdoNew.IsChecked = True
+        cv.txtPayee.Text = "Eve Lim"
+        Assert.Contains(Run(Sub() cv.btnSave.PerformClick()), Function(m) m.Contains("saved successfully"))
+        Assert.Equal({"Rent 800", "Phone 45.5"}, Table("select Description, Amount from VoucherDetail order by DetailID").Rows.Cast(Of DataRow).Select(Function(l) l(0).ToString & " " & CDbl(l(1)).ToString).ToArray)
+    End Sub
+
+    ' A new payee typed for a voucher cheque that is refused (a line without amount) is not kept, so the corrected
+    ' cheque is saved for that payee.
+    <Fact>
+    Public Sub NewPayeeOfARefusedVoucherChequeIsSavedWithTheCorrectedOne()
+        Exec("update Voucher_Setup set VoucherActive=1")
+        Dim cv = VoucherScreen()
+        cv.rdoNew.IsChecked = True
+        cv.txtPayee.Text = "Eve Lim"
+        Dim r = cv.gvVoucher.Rows.AddNew()
+        cv.gvVoucher.CurrentRow = r
+        r.Cells(0).Value = "Paper" : r.Cells(3).Value = ""
+        Assert.Equal({"Amout cannot be empty."}, Run(Sub() cv.btnSave.PerformClick()))
+        Assert.Equal(0, Table("select * from Customer_Payee where Name='Eve Lim'").Rows.Count)
+        r.Cells(3).Value = "20"
+        Assert.Contains(Run(Sub() cv.btnSave.PerformClick()), Function(m) m.Contains("saved successfully"))
+        Assert.Equal("Eve Lim", CStr(Table("select p.Name from IssuedChq_Voucher c join Customer_Payee p on p.ID=c.PayeeID").Rows(0)(0)))
+    End Sub
+
     ' A picked voucher item counts as a typed line: its total and GST, the cheque's amount and words.
     <Fact>
     Public Sub PickedVoucherItemCountsInTheTotalTaxAmountAndWords()
