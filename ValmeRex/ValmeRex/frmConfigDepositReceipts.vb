@@ -31,14 +31,18 @@ Public Class frmConfigDepositReceipts
             dtCompany.Clear()
             dtCompany = oBLCompany.SelectByID(CompID)
 
-            ' If SelectByID returns no rows, this throws and the empty Catch swallows it, leaving
-            ' the box unchecked and the language unchanged.
+            ' If SelectByID returns no rows, this throws; the error is reported and OK is
+            ' disabled, so an unchecked box cannot overwrite the stored flag.
             If dtCompany.Rows(0)("RenewDepositRpt") = True Then
                 chkDeptRpt.Checked = True
             Else
                 chkDeptRpt.Checked = False
             End If
-
+        Catch ex As Exception
+            btnOK.Enabled = False
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+        Try
             ChangeLanguage(App_Language)
 
         Catch ex As Exception
