@@ -129,8 +129,8 @@ Partial Public Class FrmDepositPrintRange
                 strdate = My.Settings.PrintDept.ToString
                 ' PrintDept holds the from and to dates joined by "*". They are written in the
                 ' current culture's date format and read back with CDate in the same culture. A
-                ' value without "*" makes IndexOf return -1 and Substring throw, and the empty
-                ' catch then skips the rest of Load.
+                ' value without "*" makes IndexOf return -1 and Substring throw, and the catch
+                ' then reports it and skips the rest of Load.
                 fromdate = strdate.Substring(0, strdate.IndexOf("*"))
                 todate = strdate.Substring(strdate.IndexOf("*") + 1)
 
@@ -156,6 +156,7 @@ Partial Public Class FrmDepositPrintRange
             Me.dtFromDate.Value = Today.Date
             Me.dtToDate.Value = Today.Date
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -164,8 +165,8 @@ Partial Public Class FrmDepositPrintRange
         Dim ci As CultureInfo
         Dim ctrlRes As ComponentResourceManager
 
-        ' An unknown culture name throws here. When called from Load, the empty catch then skips
-        ' the icon and date setup.
+        ' An unknown culture name throws here. When called from Load, its catch then reports it
+        ' and skips the icon and date setup.
         ci = New CultureInfo(lang)
 
         ctrlRes = New ComponentResourceManager(Me.GetType)
