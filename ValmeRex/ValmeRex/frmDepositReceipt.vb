@@ -55,7 +55,7 @@ Public Class frmDepositReceipt
             AddHandler btnClose.MouseMove, AddressOf Label_Over
             AddHandler btnClose.MouseLeave, AddressOf Label_Leave
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
