@@ -175,6 +175,14 @@ Public Class ChequePrintingTests
         Assert.Equal("0", cp.UCAmount.TextBox.Text)
     End Sub
 
+    ' 12.996 prints as 13.00, so its words say thirteen dollars, not twelve and a hundred cents.
+    <Fact>
+    Public Sub AmountRoundedUpToAWholeDollarIsWordedAsThatDollar()
+        Dim cp = Screen()
+        Fill(cp, "Bob", "12.996")
+        Assert.Equal({"13.00", "Thirteen Dollar Only"}, {cp.lblAmount.Text, cp.lblAmountWord1.Text & cp.lblAmountWord2.Text})
+    End Sub
+
     <Fact>
     Public Sub EmptyPayeeIsRefused()
         Dim cp = Screen()
