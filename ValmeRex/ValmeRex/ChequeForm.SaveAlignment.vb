@@ -682,9 +682,8 @@ Partial Public Class ChequeForm
             isImageChange = False
             isSignatureChange = False
         Catch ex As Exception
-            ' The full exception text is shown to the user. The method does not rethrow, so its
-            ' caller gets no signal that the save failed.
-            MessageBox.Show(ex.ToString)
+            ' The error goes to the caller, which shows it instead of the success message.
+            Throw
         End Try
     End Sub
 
@@ -694,16 +693,15 @@ Partial Public Class ChequeForm
             Dim DDate As Date = "01/01/2011"
 
             Dim doc As XmlDataDocument = New XmlDataDocument()
-            Dim fs As System.IO.FileStream
             Dim ControlsList As XmlNodeList
             Dim CurType As XmlNodeList
             Dim counter As Integer
             Dim temp_Name As String
             Dim ctrl As Control
             Dim centAllow As String = ""
-            fs = New System.IO.FileStream(String.Concat(filepath, "Tpl_" & ddlBank.Text & ".xml"), IO.FileMode.Open, IO.FileAccess.Read)
-            doc.Load(fs)
-            fs.Close()     ' the template is read; a save rewrites the same file
+            Using fs As New System.IO.FileStream(String.Concat(filepath, "Tpl_" & ddlBank.Text & ".xml"), IO.FileMode.Open, IO.FileAccess.Read)
+                doc.Load(fs)
+            End Using     ' the template is read; a save rewrites the same file
             ControlsList = doc.GetElementsByTagName("Control")
             CurType = doc.GetElementsByTagName("CPN")
 
@@ -956,16 +954,17 @@ Partial Public Class ChequeForm
                             Dim sr As StreamReader
                             sr = New StreamReader(logoPath)
                             Dim eSign As String = sr.ReadToEnd()
+                            sr.Close()
                             Dim CryptoKey As String = ""
                             Dim enSign As Byte() = Convert.FromBase64String(eSign)
                             setupImage = Image.FromStream(New MemoryStream(enSign))
 
                             Dim _image As New Bitmap(setupImage)
+                            _image.Dispose()
 
                             Dim _rect As New Rectangle(0, 0, 500, 60)
                             Me.pLayout.BackgroundImage = setupImage
                             Me.pLayout.BackgroundImageLayout = ImageLayout.Stretch
-                            sr.Close()
                             ImagePath = ControlsList(counter).ChildNodes.Item(14).InnerText
                         Catch ex As Exception
                             ' Any read or decode failure leaves the panel with no background and
