@@ -1684,6 +1684,10 @@ Partial Public Class frmChequeForm
             fm.Visible = True
             lblY3.Visible = True
             lblY4.Visible = True
+        Else
+            lblM2.Visible = True
+            lblM1.Visible = True
+            fm.Visible = False
         End If
     End Sub
 
