@@ -1377,7 +1377,9 @@ Partial Public Class frmChequeForm
             ' pGrid's own back colour. The result lasts only until the panel next repaints, for
             ' example after being covered, resized or invalidated. Whatever its paint handling
             ' draws then replaces the white.
-            Me.pGrid.CreateGraphics.Clear(Color.White)
+            Using g As Graphics = Me.pGrid.CreateGraphics
+                g.Clear(Color.White)
+            End Using
         End If
 
     End Sub
