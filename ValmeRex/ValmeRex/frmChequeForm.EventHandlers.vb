@@ -514,23 +514,24 @@ Partial Public Class frmChequeForm
     Private Sub btnMouse_Over(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             Dim btn As Control = DirectCast(sender, Control)
+            Dim oldImage As Image = Nothing
             Me.Cursor = Cursors.Hand
             If rdoPotriat.IsChecked = True Then
                 If btn.Name = "btnNewTopLeft" Then
                     ' Paths are built from the executable's folder, so the Image/QuickAlignImage
                     ' files must be deployed beside it. A missing file throws, the empty Catch
                     ' swallows it, and the button keeps its current image.
-                    btnNewTopLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PTopLeftMO.jpg")
+                    oldImage = btnNewTopLeft.Image : btnNewTopLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PTopLeftMO.jpg")
                 ElseIf btn.Name = "btnNewTopRight" Then
-                    btnNewTopRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PTopRightMO.jpg")
+                    oldImage = btnNewTopRight.Image : btnNewTopRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PTopRightMO.jpg")
                 ElseIf btn.Name = "btnNewCenterLeft" Then
-                    btnNewCenterLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PCenterLeftMO.jpg")
+                    oldImage = btnNewCenterLeft.Image : btnNewCenterLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PCenterLeftMO.jpg")
                 ElseIf btn.Name = "btnNewCenterRight" Then
-                    btnNewCenterRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PCenterRightMO.jpg")
+                    oldImage = btnNewCenterRight.Image : btnNewCenterRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PCenterRightMO.jpg")
                 ElseIf btn.Name = "btnNewBottomLeft" Then
-                    btnNewBottomLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PBottomLeftMO.jpg")
+                    oldImage = btnNewBottomLeft.Image : btnNewBottomLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PBottomLeftMO.jpg")
                 ElseIf btn.Name = "btnNewBottomRight" Then
-                    btnNewBottomRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PBottomRightMO.jpg")
+                    oldImage = btnNewBottomRight.Image : btnNewBottomRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PBottomRightMO.jpg")
 
                 End If
             End If
@@ -538,20 +539,21 @@ Partial Public Class frmChequeForm
             ' only the cursor changes.
             If rdoLandscape.IsChecked = True Then
                 If btn.Name = "btnNewTopLeft" Then
-                    btnNewTopLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LTopLeftMO.jpg")
+                    oldImage = btnNewTopLeft.Image : btnNewTopLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LTopLeftMO.jpg")
                 ElseIf btn.Name = "btnNewTopRight" Then
-                    btnNewTopRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LTopRightMO.jpg")
+                    oldImage = btnNewTopRight.Image : btnNewTopRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LTopRightMO.jpg")
                 ElseIf btn.Name = "btnNewCenterLeft" Then
-                    btnNewCenterLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LCenterLeftMO.jpg")
+                    oldImage = btnNewCenterLeft.Image : btnNewCenterLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LCenterLeftMO.jpg")
                 ElseIf btn.Name = "btnNewCenterRight" Then
-                    btnNewCenterRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LCenterRightMO.jpg")
+                    oldImage = btnNewCenterRight.Image : btnNewCenterRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LCenterRightMO.jpg")
                 ElseIf btn.Name = "btnNewBottomLeft" Then
-                    btnNewBottomLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LBottomLeftMO.jpg")
+                    oldImage = btnNewBottomLeft.Image : btnNewBottomLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LBottomLeftMO.jpg")
                 ElseIf btn.Name = "btnNewBottomRight" Then
-                    btnNewBottomRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LBottomRightMO.jpg")
+                    oldImage = btnNewBottomRight.Image : btnNewBottomRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LBottomRightMO.jpg")
                 End If
             End If
 
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         Catch ex As Exception
 
         End Try
@@ -564,38 +566,40 @@ Partial Public Class frmChequeForm
     Private Sub btnMouse_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             Dim btn As Control = DirectCast(sender, Control)
+            Dim oldImage As Image = Nothing
             Me.Cursor = Cursors.Default
             If rdoPotriat.IsChecked = True Then
                 If btn.Name = "btnNewTopLeft" Then
-                    btnNewTopLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PTopLeft.jpg")
+                    oldImage = btnNewTopLeft.Image : btnNewTopLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PTopLeft.jpg")
                 ElseIf btn.Name = "btnNewTopRight" Then
-                    btnNewTopRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PTopRight.jpg")
+                    oldImage = btnNewTopRight.Image : btnNewTopRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PTopRight.jpg")
                 ElseIf btn.Name = "btnNewCenterLeft" Then
-                    btnNewCenterLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PCenterLeft.jpg")
+                    oldImage = btnNewCenterLeft.Image : btnNewCenterLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PCenterLeft.jpg")
                 ElseIf btn.Name = "btnNewCenterRight" Then
-                    btnNewCenterRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PCenterRight.jpg")
+                    oldImage = btnNewCenterRight.Image : btnNewCenterRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PCenterRight.jpg")
                 ElseIf btn.Name = "btnNewBottomLeft" Then
-                    btnNewBottomLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PBottomLeft.jpg")
+                    oldImage = btnNewBottomLeft.Image : btnNewBottomLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PBottomLeft.jpg")
                 ElseIf btn.Name = "btnNewBottomRight" Then
-                    btnNewBottomRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PBottomRight.jpg")
+                    oldImage = btnNewBottomRight.Image : btnNewBottomRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PBottomRight.jpg")
 
                 End If
             End If
             If rdoLandscape.IsChecked = True Then
                 If btn.Name = "btnNewTopLeft" Then
-                    btnNewTopLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LTopLeft.jpg")
+                    oldImage = btnNewTopLeft.Image : btnNewTopLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LTopLeft.jpg")
                 ElseIf btn.Name = "btnNewTopRight" Then
-                    btnNewTopRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LTopRight.jpg")
+                    oldImage = btnNewTopRight.Image : btnNewTopRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LTopRight.jpg")
                 ElseIf btn.Name = "btnNewCenterLeft" Then
-                    btnNewCenterLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LCenterLeft.jpg")
+                    oldImage = btnNewCenterLeft.Image : btnNewCenterLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LCenterLeft.jpg")
                 ElseIf btn.Name = "btnNewCenterRight" Then
-                    btnNewCenterRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LCenterRight.jpg")
+                    oldImage = btnNewCenterRight.Image : btnNewCenterRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LCenterRight.jpg")
                 ElseIf btn.Name = "btnNewBottomLeft" Then
-                    btnNewBottomLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LBottomLeft.jpg")
+                    oldImage = btnNewBottomLeft.Image : btnNewBottomLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LBottomLeft.jpg")
                 ElseIf btn.Name = "btnNewBottomRight" Then
-                    btnNewBottomRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LBottomRight.jpg")
+                    oldImage = btnNewBottomRight.Image : btnNewBottomRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LBottomRight.jpg")
                 End If
             End If
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         Catch ex As Exception
 
         End Try
