@@ -134,9 +134,11 @@ Partial Public Class ChequePrinting_Voucher
                     objBICheque.get_accountinfo(AccountID, ddlChequeBook.SelectedValue)
                     ' Any earlier "BICheque" panel is removed before the new one is added, so only
                     ' one is shown.
-                    For Each obj In FrmMainForm.SplitPanel3.Controls
+                    For idx As Integer = FrmMainForm.SplitPanel3.Controls.Count - 1 To 0 Step -1
+                        Dim obj As Control = FrmMainForm.SplitPanel3.Controls(idx)
                         If obj.Name = "BICheque" Then
                             FrmMainForm.SplitPanel3.Controls.Remove(obj)
+                            obj.Dispose()
                         End If
                     Next
                     FrmMainForm.btnStatistic.Dock = DockStyle.Top
@@ -227,9 +229,11 @@ Partial Public Class ChequePrinting_Voucher
                         Dim objBIChq As New BICheque
                         objBIChq.get_accountinfo(AccountID, ddlChequeBook.SelectedValue)
 
-                        For Each obj In FrmMainForm.SplitPanel3.Controls
+                        For idx As Integer = FrmMainForm.SplitPanel3.Controls.Count - 1 To 0 Step -1
+                            Dim obj As Control = FrmMainForm.SplitPanel3.Controls(idx)
                             If obj.Name = "BICheque" Then
                                 FrmMainForm.SplitPanel3.Controls.Remove(obj)
+                                obj.Dispose()
                             End If
                         Next
                         FrmMainForm.btnStatistic.Dock = DockStyle.Top
