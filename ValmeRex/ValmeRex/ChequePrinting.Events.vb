@@ -106,9 +106,11 @@ Partial Public Class ChequePrinting
 
                     Dim BICheque As New BICheque
                     BICheque.get_accountinfo(AccountID, ddlChequeBook.SelectedValue)
-                    For Each ctl In FrmMainForm.SplitPanel3.Controls
+                    For idx As Integer = FrmMainForm.SplitPanel3.Controls.Count - 1 To 0 Step -1
+                        Dim ctl As Control = FrmMainForm.SplitPanel3.Controls(idx)
                         If ctl.Name = "BICheque" Then
                             FrmMainForm.SplitPanel3.Controls.Remove(ctl)
+                            ctl.Dispose()
 
                         End If
                     Next
@@ -217,9 +219,11 @@ Partial Public Class ChequePrinting
 
                     Dim BICheque As New BICheque
                     BICheque.get_accountinfo(AccountID, ddlChequeBook.SelectedValue)
-                    For Each ctl In FrmMainForm.SplitPanel3.Controls
+                    For idx As Integer = FrmMainForm.SplitPanel3.Controls.Count - 1 To 0 Step -1
+                        Dim ctl As Control = FrmMainForm.SplitPanel3.Controls(idx)
                         If ctl.Name = "BICheque" Then
                             FrmMainForm.SplitPanel3.Controls.Remove(ctl)
+                            ctl.Dispose()
 
                         End If
                     Next
