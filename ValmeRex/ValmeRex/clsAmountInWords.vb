@@ -215,8 +215,9 @@ Namespace ValmeRex
                 Dim templatename As String = ""
                 ' The template path is the startup folder's Cheque\ChqTemplate\Tpl_<bank
                 ' code>.xml, with the code trimmed. A missing file throws and ends in the catch.
-                Dim tplStream As New FileStream(filepath & "Tpl_" & Trim(strBankCode) & ".xml", FileMode.Open, FileAccess.Read)
-                docparse.Load(tplStream)
+                Using tplStream As New FileStream(filepath & "Tpl_" & Trim(strBankCode) & ".xml", FileMode.Open, FileAccess.Read)
+                    docparse.Load(tplStream)
+                End Using
                 Dim FSnodelist As XmlNodeList = docparse.GetElementsByTagName("CPN")
                 ' Only the last CPN element's first child survives the loop. With no CPN element,
                 ' centtono keeps the value from an earlier call on this instance.
