@@ -15,6 +15,8 @@ Public Class FrmConfigVouReceipt
             chkVouRpt.Checked = CBool(dtCompany.Rows(0)("RenewVoucherRpt"))
             txtStartNo.Text = dtCompany.Rows(0)("StartVoucherNo").ToString
         Catch ex As Exception
+            btnOK.Enabled = False
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -32,6 +34,7 @@ Public Class FrmConfigVouReceipt
             MessageBox.Show("Data has been updated successfully.", appName, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.Close()
         Catch ex As Exception
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
