@@ -42,6 +42,7 @@ Public Class frmVoucherTax
             ' This name has to match the dataset name in Report_VoucherTax.rdlc.
             rptDataSource.Name = "ValmeRex"
             rptDataSource.Value = dtReport
+            rdlcViewer.LocalReport.DataSources.Clear()
             rdlcViewer.LocalReport.DataSources.Add(rptDataSource)
             Dim R1 As New ReportParameter("FromDate", dtFromDate.Value.Date.ToString("dd-MMM-yyyy"))
             Dim R2 As New ReportParameter("ToDate", dtToDate.Value.Date.ToString("dd-MMM-yyyy"))
