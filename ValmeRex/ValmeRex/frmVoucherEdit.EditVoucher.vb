@@ -56,9 +56,9 @@ Partial Public Class frmVoucherEdit
         End If
         If strSQL = "" Then
             If ddlPayee.Text = " ----- All Payee ----- " Then
-                strSQL = "(IssuedDate between #" + dtpFrom.Value.Date.ToString("MM/dd/yyyy") + "# and #" + dtpTo.Value.Date.ToString("MM/dd/yyyy") + "#) and CompID=" & CompID & orderby
+                strSQL = "(IssuedDate between #" + dtpFrom.Value.Date.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) + "# and #" + dtpTo.Value.Date.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) + "#) and CompID=" & CompID & orderby
             Else
-                strSQL = "(IssuedDate between #" + dtpFrom.Value.Date.ToString("MM/dd/yyyy") + "# and #" + dtpTo.Value.Date.ToString("MM/dd/yyyy") + "#) and CompID=" & CompID & " and Payee='" + ddlPayee.Text.Replace("'", "''") + "' " & orderby
+                strSQL = "(IssuedDate between #" + dtpFrom.Value.Date.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) + "# and #" + dtpTo.Value.Date.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) + "#) and CompID=" & CompID & " and Payee='" + ddlPayee.Text.Replace("'", "''") + "' " & orderby
             End If
         End If
         dtEditVoucher = oBLIssuedVoucher.SelectPaymentVoucherbyCondition(strSQL)
