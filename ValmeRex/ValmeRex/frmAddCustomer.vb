@@ -14,6 +14,7 @@ Public Class frmAddCustomer
     Dim oBL As New BL.clsCustomer_Payee
     Dim dt As New DataTable
     Dim dtCountry As New DataTable
+    Dim bgHover As Image
     Public Sub frmAddCustomer_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ChangeLanguage(SubMain.App_Language)
@@ -77,7 +78,7 @@ Public Class frmAddCustomer
     ''' 249 characters, so 250 is rejected.
     ''' </summary>
     Private Function Validate_NullValue() As Boolean
-        If txtCustName.Text = "" Then
+        If Trim(txtCustName.Text) = "" Then
             MessageBox.Show("Please enter Customer name.", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
             txtCustName.Focus()
             Return False
@@ -140,8 +141,9 @@ Public Class frmAddCustomer
         Try
             Dim lbl As Control = CType(sender, Control)
             Me.Cursor = Cursors.Hand
-            ' Runs on every MouseMove and reads the file each time; a missing file is ignored.
-            lbl.BackgroundImage = Image.FromFile(Application.StartupPath & "\Image\Toolbar\Bgyellow.jpg")
+            ' The file is read on the first MouseMove only; a missing file is ignored.
+            If bgHover Is Nothing Then bgHover = Image.FromFile(Application.StartupPath & "\Image\Toolbar\Bgyellow.jpg")
+            lbl.BackgroundImage = bgHover
         Catch ex As Exception
 
         End Try
@@ -193,7 +195,7 @@ Public Class frmAddCustomer
                     Exit Sub
                 End If
                 If UCEmail.TextBox.Text.Length > 0 Then
-                    Dim pattern As String = "^[a-zA-Z][\w\.-]*[a-zA-Z0-9]@[a-zA-Z0-9][\w\.-]*[a-zA-Z0-9]\.[a-zA-Z][a-zA-Z\.]*[a-zA-Z]$"
+                    Dim pattern As String = "^[\w+\-][\w\.+\-]*@[a-zA-Z0-9][\w\.-]*[a-zA-Z0-9]\.[a-zA-Z][a-zA-Z\.]*[a-zA-Z]$"
 
                     Dim emailMatch As Match = Regex.Match(UCEmail.TextBox.Text, pattern)
                     If Not emailMatch.Success Then
