@@ -59,7 +59,7 @@ Public Class frmAddUser
     ''' Checks run in order; only the first failure is shown, and it returns False.
     ''' </summary>
     Private Function check_null() As Boolean
-        If txtUserName.Text = "" Then
+        If Trim(txtUserName.Text) = "" Then
             MessageBox.Show("Please enter user name.", appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return False
         ElseIf txtPassword.Text = "" Then
