@@ -311,7 +311,7 @@ Public Class frmUser
         If check_nodes() = "" Then
             MessageBox.Show("Please choose company for user.", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Hand)
             Return False
-        ElseIf txtUserName.Text = "" Then
+        ElseIf Trim(txtUserName.Text) = "" Then
             MessageBox.Show("Please enter user name.", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Hand)
             Return False
         ElseIf txtPassword.Text = "" Then
