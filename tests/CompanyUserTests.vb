@@ -236,6 +236,16 @@ Public Class CompanyUserTests
     End Sub
 
     <Fact>
+    Public Sub EditUserRenamedKeepsItsRights()
+        NewUser("clerk")
+        Dim frm = EditUser("clerk")
+        frm.txtUserName.Text = "teller"
+        Assert.Equal({"Record is updated successfully in database."}, MessagesOf(Sub() frm.btnUpdate.PerformClick()))
+        Dim rights = Table("Select Add_Payee, Edit_User from User_Rights where UserName='teller'").Rows
+        Assert.Equal({True, True}, rights(0).ItemArray.Select(Function(v) CBool(v)).ToArray)
+    End Sub
+
+    <Fact>
     Public Sub EditUserWantsARightForAnActiveUser()
         NewUser("clerk")
         Dim frm = EditUser("clerk")
