@@ -2,8 +2,9 @@ Imports System.Data.OleDb
 Imports System.Windows.Forms
 ''' <summary>
 ''' Data access for amount-display formats: the AmountFormat header rows and their
-''' AmountFormatDetail part rows. The result tables are fields, so each call on the same instance
-''' adds rows to those already filled.
+''' AmountFormatDetail part rows. The result tables are fields: SelectAllFormat and
+''' SelectFormatDetail empty theirs before each fill, while SelectFormatDefault adds rows to those
+''' already filled.
 ''' </summary>
 Public Class clsAmountFormat
     Dim objConnect As New clsConnectDB
@@ -25,6 +26,7 @@ Public Class clsAmountFormat
 
             da = New OleDbDataAdapter("Select * from AmountFormat ", objConnect.conn)
 
+            dt.Clear()
             da.Fill(dt)
             objConnect.conn.Close()
             Return dt
@@ -43,6 +45,7 @@ Public Class clsAmountFormat
         Try
             da = New OleDbDataAdapter("Select * from AmountFormatDetail where FormatID=" & ID & " ", objConnect.conn)
 
+            dtSelectFormat.Clear()
             da.Fill(dtSelectFormat)
             objConnect.conn.Close()
 
