@@ -141,6 +141,17 @@ Public Class BankTests
     End Sub
 
     <Fact>
+    Public Sub RenamingABankToATakenCodeIsNotReportedAsSaved()
+        Call New BL.clsBank().DBInsert(New Modal.clsBank With {.BankCode = "OCBC(Demo)", .Description = "OCBC", .CountryCode = 702, .Active = True, .AmountFormat = 1})
+        Dim b As New FrmAddEditBank With {.Status = "Update", .CountryCode = 702}
+        b.txtBankCode.Text = "DBS(Demo)"
+        b.Show()
+        b.txtBankCode.Text = "OCBC(Demo)" : b.txtBankName.Text = "OCBC"
+        Assert.DoesNotContain("Bank information has been saved successfully.", Run(Sub() b.btnAdd.PerformClick()))
+        Assert.Equal("DBS(Demo)", Table("Select BankCode from Account where AccountID=1").Rows(0)(0))
+    End Sub
+
+    <Fact>
     Public Sub BankAddedInTheBankScreenGetsTheWizardsDefaultTemplate()
         Dim strTemplate As String = Path.Combine(Application.StartupPath, "Cheque", "ChqTemplate", "Tpl_OCBC(Demo).xml")
         Directory.CreateDirectory(Path.GetDirectoryName(strTemplate))
