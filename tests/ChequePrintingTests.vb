@@ -168,6 +168,18 @@ Public Class ChequePrintingTests
     End Sub
 
     <Fact>
+    Public Sub EditChequeKeepsDeleteOffForAUserWithoutTheRight()
+        Exec("update User_Rights set Delete_Cheque=0 where UserName='admin'")
+        Exec("insert into Customer_Payee (Name, Type, CompID) values ('Ann', 'Payee', 1)")
+        Call New BL.clsIssuedChq_Voucher().DBInsertCheque(New Modal.clsIssuedChq_Vou With {.AccountID = 1, .PayeeID = 1, .ChequeNumber = 5, .IssuedDate = Today, .ChequeDate = Today, .Amount = 10, .ChequeStatus = "SAVE", .CompID = 1, .ChequeBookID = 1})
+        Dim f As New frmEditCheque With {.Dock = DockStyle.Fill}
+        host.Controls.Add(f) : host.Show() : Application.DoEvents()
+        Assert.Empty(Run(Sub() f.btnSearch.PerformClick()))
+        Assert.Equal(1, f.gvChq.Rows.Count)
+        Assert.False(f.btnDelete.Enabled)
+    End Sub
+
+    <Fact>
     Public Sub TrialCapsTheAmountAt999()
         Dim cp = Screen()
         Dim msgs = Fill(cp, "Bob", "5000")
