@@ -77,6 +77,7 @@ Public Class FrmAddEditBank
                 Me.Close()
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     ''' <summary>
