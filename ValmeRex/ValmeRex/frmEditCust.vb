@@ -108,7 +108,7 @@ Public Class frmEditCust
             End If
         Next
         If UCEmail.TextBox.Text.Trim.Length > 0 Then
-            Dim pattern As String = "^[a-zA-Z][\w\.-]*[a-zA-Z0-9]@[a-zA-Z0-9][\w\.-]*[a-zA-Z0-9]\.[a-zA-Z][a-zA-Z\.]*[a-zA-Z]$"
+            Dim pattern As String = "^[\w+\-][\w\.+\-]*@[a-zA-Z0-9][\w\.-]*[a-zA-Z0-9]\.[a-zA-Z][a-zA-Z\.]*[a-zA-Z]$"
             If Not Regex.Match(UCEmail.TextBox.Text, pattern).Success Then
                 MessageBox.Show("Invalid eMail..", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 UCEmail.Focus()
