@@ -19,6 +19,7 @@ Public Class frmBankRecon
     Dim dtAccount As New DataTable
     Dim dttempAccount As New DataTable
     Dim dtWithdwlRecon As New DataTable
+    Private bmpHover As Image = Nothing
     Dim dtDepositRecon As New DataTable
     Dim dr As DataRow
 
@@ -229,7 +230,7 @@ Public Class frmBankRecon
         dttempAccount.Columns.Add("AccountID")
     End Sub
     ''' <summary>
-    ''' The hover image is read from disk on every mouse move. If the file is missing, the error is
+    ''' The hover image is read from disk once and reused. If the file is missing, the error is
     ''' swallowed and the button keeps its look.
     ''' </summary>
     Private Sub Label_Over(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -237,7 +238,10 @@ Public Class frmBankRecon
             Dim c As Control = CType(sender, Control)
 
             Me.Cursor = Cursors.Hand
-            c.BackgroundImage = System.Drawing.Image.FromFile(Application.StartupPath & "\Image\Toolbar\Bgyellow.jpg")
+            If bmpHover Is Nothing Then
+                bmpHover = System.Drawing.Image.FromFile(Application.StartupPath & "\Image\Toolbar\Bgyellow.jpg")
+            End If
+            c.BackgroundImage = bmpHover
 
         Catch ex As Exception
 
