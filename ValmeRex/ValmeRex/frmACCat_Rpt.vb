@@ -94,11 +94,11 @@ Public Class frmACCat_Rpt
 
                 ' The #...# date literal is read month-first, so MM/dd/yyyy has to stay fixed
                 ' whatever the UI culture is.
-                strSQL = " IssuedDate between #" & dtFromDate.Value.Date.ToString("MM/dd/yyyy") & "# and #" & dtToDate.Value.Date.ToString("MM/dd/yyyy") & "# and CompID=" & CompID & " order by IssuedDate"
+                strSQL = " IssuedDate between #" & dtFromDate.Value.Date.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "# and #" & dtToDate.Value.Date.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "# and CompID=" & CompID & " order by IssuedDate"
             Else
                 ' Doubling single quotes keeps a category name that contains an apostrophe inside
                 ' the quoted literal.
-                strSQL = " IssuedDate between #" & dtFromDate.Value.Date.ToString("MM/dd/yyyy") & "# and #" & dtToDate.Value.Date.ToString("MM/dd/yyyy") & "# and CompID=" & CompID & " and CatName='" & Replace(ddlACCat.Text, "'", "''") & "'  order by IssuedDate"
+                strSQL = " IssuedDate between #" & dtFromDate.Value.Date.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "# and #" & dtToDate.Value.Date.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "# and CompID=" & CompID & " and CatName='" & Replace(ddlACCat.Text, "'", "''") & "'  order by IssuedDate"
             End If
 
             dtReport = oBLIssuedCheque.Rpt_AccontCat(strSQL)
