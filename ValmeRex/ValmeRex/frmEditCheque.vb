@@ -266,7 +266,7 @@ Public Class frmEditCheque
                 ' Dates go into #-delimited literals in month/day/year order, independent of how
                 ' the pickers display them. The order check below runs after the clause is built
                 ' but before any query is made.
-                strSQL = strSQL & " and ChequeDate between #" & dtpFrom.Value.Date.ToString("MM/dd/yyyy") & "# and #" & dtpTo.Value.Date.ToString("MM/dd/yyyy") & "#"
+                strSQL = strSQL & " and ChequeDate between #" & dtpFrom.Value.Date.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "# and #" & dtpTo.Value.Date.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "#"
                 If dtpFrom.Value.Date > dtpTo.Value.Date Then
                     MessageBox.Show("please select FROM DATE is less than or equalto TO DATE..")
                     dtpFrom.Focus()
