@@ -16,6 +16,9 @@ Public Class DepositJobTests
 
     Public Sub New()
         CompID = 1 : appName = "ValmeRex 8.0" : App_Language = "en-US" : iconPath = "cp.ico"
+        ' The mapping dialogs load their icon from the program folder, which under the test runner is the runner's.
+        Dim icon As String = Path.Combine(Application.StartupPath, "cp.ico")
+        If Not File.Exists(icon) Then File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "cp.ico"), icon)
     End Sub
 
     ''' <summary>Runs action, closing each message box it shows (and answering Yes); returns their texts.</summary>
