@@ -329,6 +329,7 @@ Partial Public Class FrmMainForm
                     For Each page In radMainForm.Pages.OfType(Of Telerik.WinControls.UI.RadPageViewPage)().ToList()
                         If page.Text = "Cheque Printing" Then
                             radMainForm.Pages.Remove(page)
+                            page.Dispose()
                         End If
                     Next
 
@@ -354,9 +355,10 @@ Partial Public Class FrmMainForm
                         Dim myPageCK As New Telerik.WinControls.UI.RadPageViewPage
                         Dim ckprint As New ChequePrinting
 
-                        For Each page In radMainForm.Pages
+                        For Each page In radMainForm.Pages.OfType(Of Telerik.WinControls.UI.RadPageViewPage)().ToList()
                             If page.Text = "Cheque Printing" Then
                                 radMainForm.Pages.Remove(page)
+                                page.Dispose()
                             End If
                         Next
 
