@@ -289,6 +289,7 @@ Partial Public Class FrmMainForm
                 For Each con In SplitPanel3.Controls
                     If con.Name = "BICheque" Then
                         SplitPanel3.Controls.Remove(con)
+                        con.Dispose()
                     End If
                 Next
 
