@@ -471,6 +471,7 @@ Partial Public Class FrmMainForm
 
                         If p1.Text = "Cheque Printing" Then
                             radMainForm.Pages.Remove(p1)
+                            p1.Dispose()
 
                         End If
                     Next
@@ -497,6 +498,7 @@ Partial Public Class FrmMainForm
 
                             If p1.Text = "Cheque Printing" Then
                                 radMainForm.Pages.Remove(p1)
+                                p1.Dispose()
 
                             End If
                         Next
@@ -526,6 +528,7 @@ Partial Public Class FrmMainForm
 
                             If p1.Text = "Cheque Printing Voucher" Then
                                 radMainForm.Pages.Remove(p1)
+                                p1.Dispose()
 
                             End If
                         Next
