@@ -184,7 +184,7 @@ Partial Public Class FrmMainForm
             End If
             e.Node.Checked = True
             ' lblBI stays; any earlier account-info control is replaced by a new BICheque.
-            For Each ctrl As Object In SplitPanel3.Controls
+            For Each ctrl As Object In SplitPanel3.Controls.Cast(Of Object)().ToList()
                 If (ctrl.Name <> "lblBI") Then
                     SplitPanel3.Controls.Remove(ctrl)
                     ctrl.Dispose()
@@ -203,7 +203,7 @@ Partial Public Class FrmMainForm
             ' The node Name must contain "-"; the bank name is the text before the first one, e.g.
             ' "ABC-123" gives "ABC".
             bankname = accountname.Substring(0, accountname.IndexOf("-"))
-            For Each ctrl As Object In SplitPanel2.Controls
+            For Each ctrl As Object In SplitPanel2.Controls.Cast(Of Object)().ToList()
                 If (ctrl.Name <> "lblToolTipText") Then
                     SplitPanel2.Controls.Remove(ctrl)
                     ctrl.Dispose()
@@ -275,7 +275,7 @@ Partial Public Class FrmMainForm
             End If
         End If
 
-        For Each ctrl As Object In SplitPanel2.Controls
+        For Each ctrl As Object In SplitPanel2.Controls.Cast(Of Object)().ToList()
             If (ctrl.Name <> "lblToolTipText") Then
                 SplitPanel2.Controls.Remove(ctrl)
                 ctrl.Dispose()
@@ -296,7 +296,7 @@ Partial Public Class FrmMainForm
         show_splitpanel()
         ' The hint label stays in the panel; everything else is dropped before the new screen is
         ' added.
-        For Each ctrl As Object In SplitPanel2.Controls
+        For Each ctrl As Object In SplitPanel2.Controls.Cast(Of Object)().ToList()
             If (ctrl.Name <> "lblToolTipText") Then
                 SplitPanel2.Controls.Remove(ctrl)
                 ctrl.Dispose()
@@ -313,7 +313,7 @@ Partial Public Class FrmMainForm
         End If
 
         show_splitpanel()
-        For Each ctrl As Object In SplitPanel2.Controls
+        For Each ctrl As Object In SplitPanel2.Controls.Cast(Of Object)().ToList()
             If (ctrl.Name <> "lblToolTipText") Then
                 SplitPanel2.Controls.Remove(ctrl)
                 ctrl.Dispose()
@@ -329,7 +329,7 @@ Partial Public Class FrmMainForm
             Exit Sub
         End If
         show_splitpanel()
-        For Each ctrl As Object In SplitPanel2.Controls
+        For Each ctrl As Object In SplitPanel2.Controls.Cast(Of Object)().ToList()
             If (ctrl.Name <> "lblToolTipText") Then
                 SplitPanel2.Controls.Remove(ctrl)
                 ctrl.Dispose()
@@ -345,7 +345,7 @@ Partial Public Class FrmMainForm
             Exit Sub
         End If
         show_splitpanel()
-        For Each ctrl As Object In SplitPanel2.Controls
+        For Each ctrl As Object In SplitPanel2.Controls.Cast(Of Object)().ToList()
             If (ctrl.Name <> "lblToolTipText") Then
                 SplitPanel2.Controls.Remove(ctrl)
                 ctrl.Dispose()
@@ -361,7 +361,7 @@ Partial Public Class FrmMainForm
             Exit Sub
         End If
         show_splitpanel()
-        For Each ctrl As Object In SplitPanel2.Controls
+        For Each ctrl As Object In SplitPanel2.Controls.Cast(Of Object)().ToList()
             If (ctrl.Name <> "lblToolTipText") Then
                 SplitPanel2.Controls.Remove(ctrl)
                 ctrl.Dispose()
