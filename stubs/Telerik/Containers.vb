@@ -23,6 +23,9 @@ Namespace Telerik.WinControls.UI
         Public Sub Remove(page As RadPageViewPage)
             _owner.TabPages.Remove(page)
         End Sub
+        Public Function Contains(page As RadPageViewPage) As Boolean
+            Return _owner.TabPages.Contains(page)
+        End Function
         Public Function GetEnumerator() As IEnumerator(Of RadPageViewPage) Implements IEnumerable(Of RadPageViewPage).GetEnumerator
             Return _owner.TabPages.OfType(Of RadPageViewPage)().ToList().GetEnumerator()
         End Function
