@@ -206,6 +206,18 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub FrenchFromTheMainWindowsMenuTranslatesTheWorkArea()
+        SetGlobal("CompID", 1) : SetGlobal("LoginName", "admin") : SetGlobal("App_Language", "en-US")
+        Dim frm As New ValmeRex.FrmMainForm()
+        frm.language = "en-US"
+        frm.Show()
+        frm.FrenchToolStripMenuItem1.PerformClick()
+        Assert.Equal("Voir la vidéo d'impression", Ctl(Of LinkLabel)(frm, "lnklblVideo").Text)
+        frm.Dispose()
+        SetGlobal("App_Language", "en-US")
+    End Sub
+
+    <Fact>
     Public Sub ChangedConnectionOpensTheChosenFileAtTheNextStart()
         LicenceTests.StartLicenceServer()
         Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & strFile)
