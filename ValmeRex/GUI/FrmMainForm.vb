@@ -194,7 +194,7 @@ Partial Public Class FrmMainForm
                 resources.ApplyResources(ctl, ctl.Name, CurrentCulture)
 
                 ' Every top-level menu item must be a ToolStripMenuItem. Any other item type
-                ' throws here, so the rest of the menu and both split panels keep their old text.
+                ' throws here, so the rest of the menu and the split panels keep their old text.
                 ' Only one level of drop-down items is localized.
                 For Each cctl As ToolStripItem In DirectCast(ctl, ToolStripMenuItem).DropDownItems
                     resources.ApplyResources(cctl, cctl.Name, CurrentCulture)
@@ -206,6 +206,10 @@ Partial Public Class FrmMainForm
             Next
 
             For Each ctl As Object In Me.SplitPanel3.Controls
+                resources.ApplyResources(ctl, ctl.Name, CurrentCulture)
+            Next
+
+            For Each ctl As Object In Me.SplitPanel2.Controls
                 resources.ApplyResources(ctl, ctl.Name, CurrentCulture)
             Next
 
