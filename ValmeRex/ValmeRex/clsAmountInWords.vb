@@ -80,7 +80,7 @@ Namespace ValmeRex
                     ' this relies on "." being its decimal separator.
                     cents = cents.Substring(0, 2) & "." & cents.Substring(2)
                     cents = CInt(cents).ToString()
-                    If cents = "100" Then cents = "0" : dollars = IncrementDigits(dollars)
+                    If cents = "100" Then cents = "0" : dollars = clsAmountToWords.IncrementDigits(dollars)
                 End If
                 ' A zero fraction gives "", so no fraction name is attached to it.
                 str_cents = GroupToWords(CLng(cents), 0)
@@ -270,12 +270,12 @@ Namespace ValmeRex
                     ' becomes "500.0", giving 500.
                     cents = cents.Substring(0, 3) & "." & cents.Substring(3)
                     cents = CInt(cents).ToString()
-                    If cents = "1000" Then cents = "0" : dollars = IncrementDigits(dollars)
+                    If cents = "1000" Then cents = "0" : dollars = clsAmountToWords.IncrementDigits(dollars)
                 Else
                     cents = cents & "00"
                     cents = cents.Substring(0, 2) & "." & cents.Substring(2)
                     cents = CInt(cents).ToString()
-                    If cents = "100" Then cents = "0" : dollars = IncrementDigits(dollars)
+                    If cents = "100" Then cents = "0" : dollars = clsAmountToWords.IncrementDigits(dollars)
                 End If
 
                 str_cents = GroupToWords(CLng(cents), 0)
@@ -378,19 +378,6 @@ Namespace ValmeRex
 
         End Function
         '' ''end write for connedia for print cheque
-
-        Private Function IncrementDigits(digits As String) As String
-            Dim chars() As Char = digits.ToCharArray()
-            For i As Integer = chars.Length - 1 To 0 Step -1
-                If chars(i) = "9"c Then
-                    chars(i) = "0"c
-                Else
-                    chars(i) = ChrW(AscW(chars(i)) + 1)
-                    Return New String(chars)
-                End If
-            Next
-            Return "1" & New String(chars)
-        End Function
 
         'Function to group the amounts into words
         Public Function GroupToWords(ByVal num As Int32, ByVal count As Int32) As String

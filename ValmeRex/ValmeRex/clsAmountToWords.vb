@@ -128,7 +128,7 @@ Public Class clsAmountToWords
         End Try
     End Function
 
-    Private Function IncrementDigits(digits As String) As String
+    Friend Shared Function IncrementDigits(digits As String) As String
         Dim chars() As Char = digits.ToCharArray()
         For i As Integer = chars.Length - 1 To 0 Step -1
             If chars(i) = "9"c Then
