@@ -2,8 +2,9 @@ Imports System.Data.OleDb
 Imports System.Windows.Forms
 ''' <summary>
 ''' Data access for amount-display formats: the AmountFormat header rows and their
-''' AmountFormatDetail part rows. The result tables are fields, so each call on the same instance
-''' adds rows to those already filled.
+''' AmountFormatDetail part rows. The result tables are fields: SelectAllFormat and
+''' SelectFormatDetail empty theirs before each fill, while SelectFormatDefault adds rows to those
+''' already filled.
 ''' </summary>
 Public Class clsAmountFormat
     Dim objConnect As New clsConnectDB
@@ -17,7 +18,7 @@ Public Class clsAmountFormat
     Dim strSQL As String
     Dim FormatID As Integer
     ''' <summary>
-    ''' On any error the empty Catch lets the function return Nothing.
+    ''' On any error the message is shown and the function returns Nothing.
     ''' </summary>
     Public Function SelectAllFormat() As DataTable
         objConnect.conn.ConnectionString = objConnect.strConnectionString
@@ -25,11 +26,12 @@ Public Class clsAmountFormat
 
             da = New OleDbDataAdapter("Select * from AmountFormat ", objConnect.conn)
 
+            dt.Clear()
             da.Fill(dt)
             objConnect.conn.Close()
             Return dt
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Function
@@ -43,13 +45,14 @@ Public Class clsAmountFormat
         Try
             da = New OleDbDataAdapter("Select * from AmountFormatDetail where FormatID=" & ID & " ", objConnect.conn)
 
+            dtSelectFormat.Clear()
             da.Fill(dtSelectFormat)
             objConnect.conn.Close()
 
 
             Return dtSelectFormat
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Function
@@ -217,6 +220,7 @@ Public Class clsAmountFormat
             objConnect.conn.Close()
             Return True
         Catch ex As Exception
+            objConnect.conn.Close()
             Return False
         End Try
 

@@ -168,11 +168,31 @@ Public Class ChequePrintingTests
     End Sub
 
     <Fact>
+    Public Sub EditChequeKeepsDeleteOffForAUserWithoutTheRight()
+        Exec("update User_Rights set Delete_Cheque=0 where UserName='admin'")
+        Exec("insert into Customer_Payee (Name, Type, CompID) values ('Ann', 'Payee', 1)")
+        Call New BL.clsIssuedChq_Voucher().DBInsertCheque(New Modal.clsIssuedChq_Vou With {.AccountID = 1, .PayeeID = 1, .ChequeNumber = 5, .IssuedDate = Today, .ChequeDate = Today, .Amount = 10, .ChequeStatus = "SAVE", .CompID = 1, .ChequeBookID = 1})
+        Dim f As New frmEditCheque With {.Dock = DockStyle.Fill}
+        host.Controls.Add(f) : host.Show() : Application.DoEvents()
+        Assert.Empty(Run(Sub() f.btnSearch.PerformClick()))
+        Assert.Equal(1, f.gvChq.Rows.Count)
+        Assert.False(f.btnDelete.Enabled)
+    End Sub
+
+    <Fact>
     Public Sub TrialCapsTheAmountAt999()
         Dim cp = Screen()
         Dim msgs = Fill(cp, "Bob", "5000")
         Assert.Contains(msgs, Function(m) m.Contains("limited to 999"))
         Assert.Equal("0", cp.UCAmount.TextBox.Text)
+    End Sub
+
+    ' 12.996 prints as 13.00, so its words say thirteen dollars, not twelve and a hundred cents.
+    <Fact>
+    Public Sub AmountRoundedUpToAWholeDollarIsWordedAsThatDollar()
+        Dim cp = Screen()
+        Fill(cp, "Bob", "12.996")
+        Assert.Equal({"13.00", "Thirteen Dollar Only"}, {cp.lblAmount.Text, cp.lblAmountWord1.Text & cp.lblAmountWord2.Text})
     End Sub
 
     <Fact>
@@ -299,6 +319,44 @@ Public Class ChequePrintingTests
         Assert.Equal(1, cv.gvVoucher.Rows.Count)
         Assert.Equal("Phone", CStr(cv.gvVoucher.Rows(0).Cells(0).Value))
         Assert.Equal(45.5, CDbl(cv.gvVoucher.Rows(0).Cells(3).Value))
+    End Sub
+
+    ' Two items picked into the voucher: each line's amount is shown as a number, so the cheque saves both lines.
+    <Fact>
+    Public Sub TwoPickedVoucherItemsAreSavedWithBothLines()
+        Exec("update Voucher_Setup set VoucherActive=1")
+        Exec("insert into Voucher_Items (ItemCompID, Item, ACCat, ACCode, Amount) values (1, 'Rent', 0, 0, 800), (1, 'Phone', 0, 0, 45.5)")
+        Dim cv = VoucherScreen()
+        Run(Sub() cv.btnVItem.PerformClick(),
+            Sub(f)
+                Dim picker = CType(f, FrmVoucherItem)
+                picker.gvItem.Rows(0).Cells("colPick").Value = True
+                picker.gvItem.Rows(1).Cells("colPick").Value = True
+                picker.btnOK.PerformClick()
+            End Sub)
+        Application.DoEvents()
+        cv.rdoNew.IsChecked = True
+        cv.txtPayee.Text = "Eve Lim"
+        Assert.Contains(Run(Sub() cv.btnSave.PerformClick()), Function(m) m.Contains("saved successfully"))
+        Assert.Equal({"Rent 800", "Phone 45.5"}, Table("select Description, Amount from VoucherDetail order by DetailID").Rows.Cast(Of DataRow).Select(Function(l) l(0).ToString & " " & CDbl(l(1)).ToString).ToArray)
+    End Sub
+
+    ' A new payee typed for a voucher cheque that is refused (a line without amount) is not kept, so the corrected
+    ' cheque is saved for that payee.
+    <Fact>
+    Public Sub NewPayeeOfARefusedVoucherChequeIsSavedWithTheCorrectedOne()
+        Exec("update Voucher_Setup set VoucherActive=1")
+        Dim cv = VoucherScreen()
+        cv.rdoNew.IsChecked = True
+        cv.txtPayee.Text = "Eve Lim"
+        Dim r = cv.gvVoucher.Rows.AddNew()
+        cv.gvVoucher.CurrentRow = r
+        r.Cells(0).Value = "Paper" : r.Cells(3).Value = ""
+        Assert.Equal({"Amout cannot be empty."}, Run(Sub() cv.btnSave.PerformClick()))
+        Assert.Equal(0, Table("select * from Customer_Payee where Name='Eve Lim'").Rows.Count)
+        r.Cells(3).Value = "20"
+        Assert.Contains(Run(Sub() cv.btnSave.PerformClick()), Function(m) m.Contains("saved successfully"))
+        Assert.Equal("Eve Lim", CStr(Table("select p.Name from IssuedChq_Voucher c join Customer_Payee p on p.ID=c.PayeeID").Rows(0)(0)))
     End Sub
 
     ' A picked voucher item counts as a typed line: its total and GST, the cheque's amount and words.

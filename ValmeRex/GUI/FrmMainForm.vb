@@ -78,6 +78,7 @@ Partial Public Class FrmMainForm
             Me.lblActiveBanks.Text = Me.lblActiveBanks.Text & " (" & dttempAccount.Rows.Count & ")"
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -146,6 +147,7 @@ Partial Public Class FrmMainForm
             Me.SplitPanel2.SizeInfo.AbsoluteSize = New Size(800, Me.Height)
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -192,7 +194,7 @@ Partial Public Class FrmMainForm
                 resources.ApplyResources(ctl, ctl.Name, CurrentCulture)
 
                 ' Every top-level menu item must be a ToolStripMenuItem. Any other item type
-                ' throws here, so the rest of the menu and both split panels keep their old text.
+                ' throws here, so the rest of the menu and the split panels keep their old text.
                 ' Only one level of drop-down items is localized.
                 For Each cctl As ToolStripItem In DirectCast(ctl, ToolStripMenuItem).DropDownItems
                     resources.ApplyResources(cctl, cctl.Name, CurrentCulture)
@@ -204,6 +206,10 @@ Partial Public Class FrmMainForm
             Next
 
             For Each ctl As Object In Me.SplitPanel3.Controls
+                resources.ApplyResources(ctl, ctl.Name, CurrentCulture)
+            Next
+
+            For Each ctl As Object In Me.SplitPanel2.Controls
                 resources.ApplyResources(ctl, ctl.Name, CurrentCulture)
             Next
 

@@ -40,9 +40,10 @@ Partial Public Class ChequePrinting_Voucher
 
             Dim DA As New XmlDataDocument()
             Dim Cat As String = ""
-            Dim fs1 As New FileStream(filepath & "Tpl_" & BankCode & ".xml", FileMode.Open, FileAccess.Read)
+            Using fs1 As New FileStream(filepath & "Tpl_" & BankCode & ".xml", FileMode.Open, FileAccess.Read)
 
-            DA.Load(fs1)
+                DA.Load(fs1)
+            End Using
             Dim xList As XmlNodeList = DA.GetElementsByTagName("Control")
             ' Without a CPN element cpn is "0". A value of "1" makes the summary handler rebuild
             ' the words just before they are measured.
@@ -103,9 +104,11 @@ Partial Public Class ChequePrinting_Voucher
                         Try
                             If ctl.Name = "lblD1" Then
                                 date_format = xList(i).ChildNodes.Item(13).InnerText
-                                ' Only Format4 touches lblM1, lblM2, lblY1 and lblY2; the other
-                                ' formats leave them as they are. Any unknown format behaves like
-                                ' Default.
+                                ' Only Format4 hides lblM1 and lblM2; they are shown first so a
+                                ' template loaded after a Format4 one gets its month back. Any
+                                ' unknown format behaves like Default.
+                                lblM1.Visible = True
+                                lblM2.Visible = True
                                 If date_format = "Default" Then
                                     lblM3.Visible = False
                                     lblY3.Visible = False
@@ -283,17 +286,18 @@ Partial Public Class ChequePrinting_Voucher
                             Dim fullName As String = Application.StartupPath & "\Cheque\ChequeLogo\" & LogoPath
                             Dim strm As StreamReader = New StreamReader(fullName)
                             Dim eTxt As String = strm.ReadToEnd()
+                            strm.Close()
                             Dim base64String As String = ""
                             Dim bytes As Byte() = Convert.FromBase64String(eTxt)
                             setupimg = Image.FromStream(New MemoryStream(bytes))
                             Dim bmp As Bitmap
                             bmp = New Bitmap(setupimg)
+                            bmp.Dispose()
                             Dim bmp_rect As Rectangle
                             bmp_rect = New Rectangle(0, 0, 500, 60)
 
                             pLayout.BackgroundImage = setupimg
                             pLayout.BackgroundImageLayout = ImageLayout.Stretch
-                            strm.Close()
 
 
                         Catch ex As Exception
@@ -602,6 +606,7 @@ Partial Public Class ChequePrinting_Voucher
                     LayoutArea.Height = lblAmountWord1.Font.GetHeight(g)
                     NewStringFormat.FormatFlags = StringFormatFlags.NoWrap
                     StringSize = g.MeasureString(AmtinWord, lblAmountWord1.Font, LayoutArea, NewStringFormat, intCharactersFitted, intLinesFilled)
+                    g.Dispose()
 
                     ' Average pixel width of one character. LayoutArea is as wide as the whole
                     ' text, so intCharactersFitted counts all of it. An empty AmtinWord makes this

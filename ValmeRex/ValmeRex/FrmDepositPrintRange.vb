@@ -41,6 +41,7 @@ Partial Public Class FrmDepositPrintRange
     Dim filename As String
     Dim objExport As New Export
     Dim dt As New DataTable
+    Private imgHover As Image
     Public Sub New()
         InitializeComponent()
         ' This must run before Load adds the data columns, so the check column stays at index 0.
@@ -128,8 +129,8 @@ Partial Public Class FrmDepositPrintRange
                 strdate = My.Settings.PrintDept.ToString
                 ' PrintDept holds the from and to dates joined by "*". They are written in the
                 ' current culture's date format and read back with CDate in the same culture. A
-                ' value without "*" makes IndexOf return -1 and Substring throw, and the empty
-                ' catch then skips the rest of Load.
+                ' value without "*" makes IndexOf return -1 and Substring throw, and the catch
+                ' then reports it and skips the rest of Load.
                 fromdate = strdate.Substring(0, strdate.IndexOf("*"))
                 todate = strdate.Substring(strdate.IndexOf("*") + 1)
 
@@ -155,6 +156,7 @@ Partial Public Class FrmDepositPrintRange
             Me.dtFromDate.Value = Today.Date
             Me.dtToDate.Value = Today.Date
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -163,8 +165,8 @@ Partial Public Class FrmDepositPrintRange
         Dim ci As CultureInfo
         Dim ctrlRes As ComponentResourceManager
 
-        ' An unknown culture name throws here. When called from Load, the empty catch then skips
-        ' the icon and date setup.
+        ' An unknown culture name throws here. When called from Load, its catch then reports it
+        ' and skips the icon and date setup.
         ci = New CultureInfo(lang)
 
         ctrlRes = New ComponentResourceManager(Me.GetType)
@@ -246,7 +248,7 @@ Partial Public Class FrmDepositPrintRange
             My.Settings.PrintDept = dtFromDate.Value.Date & "*" & dtToDate.Value.Date
             My.Settings.Save()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub AddCheckColumn()
@@ -358,7 +360,8 @@ Partial Public Class FrmDepositPrintRange
             Me.Cursor = Cursors.Hand
             ' A missing image file is swallowed by the empty catch and leaves the background
             ' unchanged, though the hand cursor is already set.
-            bt.BackgroundImage = Image.FromFile(Application.StartupPath & "\Image\Toolbar\Bgyellow.jpg")
+            If imgHover Is Nothing Then imgHover = Image.FromFile(Application.StartupPath & "\Image\Toolbar\Bgyellow.jpg")
+            If bt.BackgroundImage IsNot imgHover Then bt.BackgroundImage = imgHover
 
         Catch ex As Exception
 
@@ -411,7 +414,7 @@ Partial Public Class FrmDepositPrintRange
                 End If
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 

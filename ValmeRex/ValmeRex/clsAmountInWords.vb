@@ -80,6 +80,7 @@ Namespace ValmeRex
                     ' this relies on "." being its decimal separator.
                     cents = cents.Substring(0, 2) & "." & cents.Substring(2)
                     cents = CInt(cents).ToString()
+                    If cents = "100" Then cents = "0" : dollars = clsAmountToWords.IncrementDigits(dollars)
                 End If
                 ' A zero fraction gives "", so no fraction name is attached to it.
                 str_cents = GroupToWords(CLng(cents), 0)
@@ -214,8 +215,9 @@ Namespace ValmeRex
                 Dim templatename As String = ""
                 ' The template path is the startup folder's Cheque\ChqTemplate\Tpl_<bank
                 ' code>.xml, with the code trimmed. A missing file throws and ends in the catch.
-                Dim tplStream As New FileStream(filepath & "Tpl_" & Trim(strBankCode) & ".xml", FileMode.Open, FileAccess.Read)
-                docparse.Load(tplStream)
+                Using tplStream As New FileStream(filepath & "Tpl_" & Trim(strBankCode) & ".xml", FileMode.Open, FileAccess.Read)
+                    docparse.Load(tplStream)
+                End Using
                 Dim FSnodelist As XmlNodeList = docparse.GetElementsByTagName("CPN")
                 ' Only the last CPN element's first child survives the loop. With no CPN element,
                 ' centtono keeps the value from an earlier call on this instance.
@@ -268,10 +270,12 @@ Namespace ValmeRex
                     ' becomes "500.0", giving 500.
                     cents = cents.Substring(0, 3) & "." & cents.Substring(3)
                     cents = CInt(cents).ToString()
+                    If cents = "1000" Then cents = "0" : dollars = clsAmountToWords.IncrementDigits(dollars)
                 Else
                     cents = cents & "00"
                     cents = cents.Substring(0, 2) & "." & cents.Substring(2)
                     cents = CInt(cents).ToString()
+                    If cents = "100" Then cents = "0" : dollars = clsAmountToWords.IncrementDigits(dollars)
                 End If
 
                 str_cents = GroupToWords(CLng(cents), 0)

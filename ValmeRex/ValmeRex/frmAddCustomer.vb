@@ -14,6 +14,7 @@ Public Class frmAddCustomer
     Dim oBL As New BL.clsCustomer_Payee
     Dim dt As New DataTable
     Dim dtCountry As New DataTable
+    Dim bgHover As Image
     Public Sub frmAddCustomer_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ChangeLanguage(SubMain.App_Language)
@@ -26,16 +27,26 @@ Public Class frmAddCustomer
             ddlCountry.DisplayMember = "CountryName"
             ddlCountry.SelectedIndex = 0
             ddlCountry.Text = "SELECT ....."
-            btnAdd.Image = Image.FromFile(Application.StartupPath & "\Image\ToolBar\add.png")
+            ' A missing button image leaves the button without it; the rest of the load goes on.
+            Try
+                Dim oldImage As Image = btnAdd.Image
+                btnAdd.Image = Image.FromFile(Application.StartupPath & "\Image\ToolBar\add.png")
+                If oldImage IsNot Nothing Then oldImage.Dispose()
+            Catch exImage As Exception
+            End Try
 
-            ' Each call adds these handlers again, and every save calls this method, so
-            ' subscriptions grow by one per save.
+            ' Every save calls this method, so the handlers are removed before being added
+            ' again to keep one subscription each.
+            RemoveHandler btnAdd.MouseMove, AddressOf Label_Over
+            RemoveHandler btnAdd.MouseLeave, AddressOf Label_Leave
+            RemoveHandler btnClose.MouseMove, AddressOf Label_Over
+            RemoveHandler btnClose.MouseLeave, AddressOf Label_Leave
             AddHandler btnAdd.MouseMove, AddressOf Label_Over
             AddHandler btnAdd.MouseLeave, AddressOf Label_Leave
             AddHandler btnClose.MouseMove, AddressOf Label_Over
             AddHandler btnClose.MouseLeave, AddressOf Label_Leave
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -67,7 +78,7 @@ Public Class frmAddCustomer
     ''' 249 characters, so 250 is rejected.
     ''' </summary>
     Private Function Validate_NullValue() As Boolean
-        If txtCustName.Text = "" Then
+        If Trim(txtCustName.Text) = "" Then
             MessageBox.Show("Please enter Customer name.", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
             txtCustName.Focus()
             Return False
@@ -88,25 +99,25 @@ Public Class frmAddCustomer
             Return False
         ElseIf UCEmail.TextBox.Text.Length > 249 Then
             MessageBox.Show("Email is too big to save in Database.", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
-            txtAdd1.Select()
-            txtAdd1.Focus()
+            UCEmail.TextBox.Select()
+            UCEmail.TextBox.Focus()
             Return False
         ElseIf UCFax.TextBox.Text.Length > 249 Then
             MessageBox.Show("Fax is too big to save in Database.", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
-            txtAdd1.Select()
-            txtAdd1.Focus()
+            UCFax.TextBox.Select()
+            UCFax.TextBox.Focus()
             Return False
 
         ElseIf UCPhone.TextBox.Text.Length > 249 Then
             MessageBox.Show("Phone No is too big to save in Database.", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
-            txtAdd1.Select()
-            txtAdd1.Focus()
+            UCPhone.TextBox.Select()
+            UCPhone.TextBox.Focus()
             Return False
 
         ElseIf UCPostalCode.TextBox.Text.Length > 249 Then
             MessageBox.Show("Postal Code is too big to save in Database.", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
-            txtAdd1.Select()
-            txtAdd1.Focus()
+            UCPostalCode.TextBox.Select()
+            UCPostalCode.TextBox.Focus()
             Return False
 
         Else
@@ -130,8 +141,9 @@ Public Class frmAddCustomer
         Try
             Dim lbl As Control = CType(sender, Control)
             Me.Cursor = Cursors.Hand
-            ' Runs on every MouseMove and reads the file each time; a missing file is ignored.
-            lbl.BackgroundImage = Image.FromFile(Application.StartupPath & "\Image\Toolbar\Bgyellow.jpg")
+            ' The file is read on the first MouseMove only; a missing file is ignored.
+            If bgHover Is Nothing Then bgHover = Image.FromFile(Application.StartupPath & "\Image\Toolbar\Bgyellow.jpg")
+            lbl.BackgroundImage = bgHover
         Catch ex As Exception
 
         End Try
@@ -183,7 +195,7 @@ Public Class frmAddCustomer
                     Exit Sub
                 End If
                 If UCEmail.TextBox.Text.Length > 0 Then
-                    Dim pattern As String = "^[a-zA-Z][\w\.-]*[a-zA-Z0-9]@[a-zA-Z0-9][\w\.-]*[a-zA-Z0-9]\.[a-zA-Z][a-zA-Z\.]*[a-zA-Z]$"
+                    Dim pattern As String = "^[\w+\-][\w\.+\-]*@[a-zA-Z0-9][\w\.-]*[a-zA-Z0-9]\.[a-zA-Z][a-zA-Z\.]*[a-zA-Z]$"
 
                     Dim emailMatch As Match = Regex.Match(UCEmail.TextBox.Text, pattern)
                     If Not emailMatch.Success Then
@@ -209,7 +221,7 @@ Public Class frmAddCustomer
                 End If
                 oCust_Payee.FaxNumber = UCFax.TextBox.Text
                 oCust_Payee.Type = "Customer"
-                ' Any exception from here on is swallowed, which skips the success message and the
+                ' Any exception from here on is reported, and skips the success message and the
                 ' clearing.
                 oBL.DBInsert(oCust_Payee)
                 MessageBox.Show("Customer information has been saved successfully.", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -220,7 +232,7 @@ Public Class frmAddCustomer
 
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 

@@ -31,14 +31,18 @@ Public Class frmConfigDepositReceipts
             dtCompany.Clear()
             dtCompany = oBLCompany.SelectByID(CompID)
 
-            ' If SelectByID returns no rows, this throws and the empty Catch swallows it, leaving
-            ' the box unchecked and the language unchanged.
+            ' If SelectByID returns no rows, this throws; the error is reported and OK is
+            ' disabled, so an unchecked box cannot overwrite the stored flag.
             If dtCompany.Rows(0)("RenewDepositRpt") = True Then
                 chkDeptRpt.Checked = True
             Else
                 chkDeptRpt.Checked = False
             End If
-
+        Catch ex As Exception
+            btnOK.Enabled = False
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+        Try
             ChangeLanguage(App_Language)
 
         Catch ex As Exception
@@ -51,10 +55,11 @@ Public Class frmConfigDepositReceipts
             oCompany.RenewDepositRpt = chkDeptRpt.Checked
 
             oBLCompany.UpdateDepositReceipt(oCompany)
-            ' Shown only if the update did not throw; a failed save shows no message.
+            ' Shown only if the update did not throw; a failed save shows the error instead.
             MessageBox.Show("Data has been updated successfully.", appName, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 End Class
