@@ -35,6 +35,16 @@ Module SubMain
     Private appPro() As Process
     Private strModName As String
     Private strProcName As String
+    Private imgToolbarHover As Image
+
+    ''' <summary>
+    ''' The toolbar buttons' hover background, read from disk on the first call and shared by every
+    ''' screen. A missing file throws, as each screen's hover handler expects.
+    ''' </summary>
+    Public Function ToolbarHoverImage() As Image
+        If imgToolbarHover Is Nothing Then imgToolbarHover = Image.FromFile(Application.StartupPath & "\Image\Toolbar\Bgyellow.jpg")
+        Return imgToolbarHover
+    End Function
 
     Public Sub Main()
         strModName = Process.GetCurrentProcess.MainModule.ModuleName

@@ -75,7 +75,6 @@ Partial Public Class ChequePrinting_Voucher
     Dim Noofdigit As Integer
     Dim dtAmountFormat As DataTable
     Dim oBLAmountFormat As BL.clsAmountFormat
-    Dim hoverImage As Image
 
     Public Sub ChequePrinting_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
@@ -226,10 +225,7 @@ Partial Public Class ChequePrinting_Voucher
             Me.Cursor = Cursors.Hand
             ' The image is loaded from disk once and reused. If the file is absent, the
             ' exception is swallowed and the button keeps its look.
-            If hoverImage Is Nothing Then
-                hoverImage = Image.FromFile(Application.StartupPath & "\Image\Toolbar\Bgyellow.jpg")
-            End If
-            lbl.BackgroundImage = hoverImage
+            lbl.BackgroundImage = SubMain.ToolbarHoverImage()
         Catch ex As Exception
 
         End Try

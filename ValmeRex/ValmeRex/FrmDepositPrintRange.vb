@@ -41,7 +41,6 @@ Partial Public Class FrmDepositPrintRange
     Dim filename As String
     Dim objExport As New Export
     Dim dt As New DataTable
-    Private imgHover As Image
     Public Sub New()
         InitializeComponent()
         ' This must run before Load adds the data columns, so the check column stays at index 0.
@@ -360,8 +359,7 @@ Partial Public Class FrmDepositPrintRange
             Me.Cursor = Cursors.Hand
             ' A missing image file is swallowed by the empty catch and leaves the background
             ' unchanged, though the hand cursor is already set.
-            If imgHover Is Nothing Then imgHover = Image.FromFile(Application.StartupPath & "\Image\Toolbar\Bgyellow.jpg")
-            If bt.BackgroundImage IsNot imgHover Then bt.BackgroundImage = imgHover
+            bt.BackgroundImage = SubMain.ToolbarHoverImage()
 
         Catch ex As Exception
 

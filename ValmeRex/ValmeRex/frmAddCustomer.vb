@@ -14,7 +14,6 @@ Public Class frmAddCustomer
     Dim oBL As New BL.clsCustomer_Payee
     Dim dt As New DataTable
     Dim dtCountry As New DataTable
-    Dim bgHover As Image
     Public Sub frmAddCustomer_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ChangeLanguage(SubMain.App_Language)
@@ -142,8 +141,7 @@ Public Class frmAddCustomer
             Dim lbl As Control = CType(sender, Control)
             Me.Cursor = Cursors.Hand
             ' The file is read on the first MouseMove only; a missing file is ignored.
-            If bgHover Is Nothing Then bgHover = Image.FromFile(Application.StartupPath & "\Image\Toolbar\Bgyellow.jpg")
-            lbl.BackgroundImage = bgHover
+            lbl.BackgroundImage = SubMain.ToolbarHoverImage()
         Catch ex As Exception
 
         End Try

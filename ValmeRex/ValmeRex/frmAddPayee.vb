@@ -10,7 +10,6 @@ Public Class frmAddPayee
     Dim oBL As New BL.clsCustomer_Payee
     Dim dt As New DataTable
     Dim dtCountry As New DataTable
-    Dim bgHover As Image
 
     Public Sub frmPayee_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
@@ -146,10 +145,7 @@ Public Class frmAddPayee
             Me.Cursor = Cursors.Hand
             ' The image is read from disk on the first mouse move only, and a missing file is
             ' ignored by the Catch.
-            If bgHover Is Nothing Then
-                bgHover = Image.FromFile(System.Windows.Forms.Application.StartupPath + "\Image\Toolbar\Bgyellow.jpg")
-            End If
-            c.BackgroundImage = bgHover
+            c.BackgroundImage = SubMain.ToolbarHoverImage()
         Catch ex As Exception
 
         End Try

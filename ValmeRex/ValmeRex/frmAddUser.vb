@@ -8,7 +8,6 @@ Public Class frmAddUser
     Dim dtCompany As New DataTable
     Dim dtUser As New DataTable
     Dim objUser As New Modal.clsUser
-    Private bgYellow As Image
     Private Sub btnAdd_Click(sender As Object, e As EventArgs) Handles btnAdd.Click
         Try
             dtUser = oBLUser.SelectName()
@@ -100,12 +99,7 @@ Public Class frmAddUser
         Try
             Dim lbl As Control = DirectCast(sender, Control)
             Me.Cursor = Cursors.Hand
-            If bgYellow Is Nothing Then
-                bgYellow = Image.FromFile(Application.StartupPath & "\Image\Toolbar\Bgyellow.jpg")
-            End If
-            If lbl.BackgroundImage IsNot bgYellow Then
-                lbl.BackgroundImage = bgYellow
-            End If
+            lbl.BackgroundImage = SubMain.ToolbarHoverImage()
         Catch ex As Exception
         End Try
 

@@ -5,7 +5,6 @@ Public Class frmAmountFormat
     Dim oCompany As New Modal.clsCompany
     Dim dtAmountFormat As New DataTable
     Dim dtCompany As New DataTable
-    Dim imgHover As Image
     Public Sub frmAmountFormat_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             btnAdd.Enabled = True
@@ -158,8 +157,7 @@ Public Class frmAmountFormat
             Dim Buttons As Control
             Buttons = CType(sender, Control)
             Me.Cursor = Cursors.Hand
-            If imgHover Is Nothing Then imgHover = Image.FromFile(Application.StartupPath & "\Image\Toolbar\Bgyellow.jpg")
-            Buttons.BackgroundImage = imgHover
+            Buttons.BackgroundImage = SubMain.ToolbarHoverImage()
 
         Catch ex As Exception
 

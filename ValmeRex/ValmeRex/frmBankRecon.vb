@@ -19,7 +19,6 @@ Public Class frmBankRecon
     Dim dtAccount As New DataTable
     Dim dttempAccount As New DataTable
     Dim dtWithdwlRecon As New DataTable
-    Private bmpHover As Image = Nothing
     Dim dtDepositRecon As New DataTable
     Dim dr As DataRow
 
@@ -238,10 +237,7 @@ Public Class frmBankRecon
             Dim c As Control = CType(sender, Control)
 
             Me.Cursor = Cursors.Hand
-            If bmpHover Is Nothing Then
-                bmpHover = System.Drawing.Image.FromFile(Application.StartupPath & "\Image\Toolbar\Bgyellow.jpg")
-            End If
-            c.BackgroundImage = bmpHover
+            c.BackgroundImage = SubMain.ToolbarHoverImage()
 
         Catch ex As Exception
 

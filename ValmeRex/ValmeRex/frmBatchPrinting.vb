@@ -56,7 +56,6 @@ Public Class frmBatchPrinting
     Dim drexport As DataRow
     Dim expfilename As String
     Dim objExport As New Export
-    Dim imgToolbarOver As System.Drawing.Image
 
     Public Sub frmBatchPrinting_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
@@ -470,10 +469,7 @@ Public Class frmBatchPrinting
             Me.Cursor = System.Windows.Forms.Cursors.Hand
             ' The image is loaded from disk once and reused. If the file is missing, the
             ' exception is swallowed and the button simply shows no highlight.
-            If imgToolbarOver Is Nothing Then
-                imgToolbarOver = System.Drawing.Image.FromFile(System.Windows.Forms.Application.StartupPath + "\Image\Toolbar\Bgyellow.jpg")
-            End If
-            LabelOver.BackgroundImage = imgToolbarOver
+            LabelOver.BackgroundImage = SubMain.ToolbarHoverImage()
         Catch ex As Exception
 
         End Try

@@ -326,13 +326,11 @@ Public Class frmDepositDetail
 #End Region
 
 #Region "Label hoverd"
-    Private hoverImage As Image
     Private Sub Label_Over(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             Dim label As Control = CType(sender, Control)
             Me.Cursor = System.Windows.Forms.Cursors.Hand
-            If hoverImage Is Nothing Then hoverImage = Image.FromFile(Application.StartupPath + "\Image\Toolbar\Bgyellow.jpg")
-            label.BackgroundImage = hoverImage
+            label.BackgroundImage = SubMain.ToolbarHoverImage()
         Catch ex As Exception
 
         End Try

@@ -39,7 +39,6 @@ Public Class frmEditCheque
     Dim dtExport As New DataTable
     Dim drExport As DataRow
     Dim blnDeleteRight As Boolean = False
-    Private bmpHover As Image = Nothing
 
     Private Sub Create_Account()
         dtTmpAccount.Columns.Clear()
@@ -420,10 +419,7 @@ Public Class frmEditCheque
             Me.Cursor = Cursors.Hand
             ' The image is read from disk once and reused. A missing file throws and leaves
             ' the button unchanged.
-            If bmpHover Is Nothing Then
-                bmpHover = Bitmap.FromFile(Application.StartupPath + "\Image\Toolbar\Bgyellow.jpg")
-            End If
-            lbl.BackgroundImage = bmpHover
+            lbl.BackgroundImage = SubMain.ToolbarHoverImage()
 
         Catch ex As Exception
 

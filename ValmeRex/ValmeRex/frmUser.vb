@@ -21,7 +21,6 @@ Public Class frmUser
     Dim dttemp As New DataTable
     Dim count As Integer = 0
     Dim isselect As Boolean = False
-    Dim imgOver As Image
 
     Public Sub frmUser_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
@@ -445,10 +444,7 @@ Public Class frmUser
         Try
             Dim l As Control = sender
             Me.Cursor = Cursors.Hand
-            If imgOver Is Nothing Then
-                imgOver = Image.FromFile(Application.StartupPath & "\Image\Toolbar\Bgyellow.jpg")
-            End If
-            l.BackgroundImage = imgOver
+            l.BackgroundImage = SubMain.ToolbarHoverImage()
         Catch ex As Exception
         End Try
     End Sub
