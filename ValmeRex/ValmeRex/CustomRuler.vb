@@ -14,12 +14,13 @@ Partial Public Class CustomRuler
         Dim g As Graphics = e.Graphics
         Dim rectHoriz As New Rectangle(20, 0, Me.Width - 22, 20)
         Dim rectVert As New Rectangle(0, 20, 20, Me.Height - 22)
+        ' One font and one vertical format serve the caption and every tick label of this paint.
+        Dim rulerFont As New Font("Tahoma", 8)
+        Dim strFormat As New StringFormat(StringFormatFlags.DirectionVertical)
 
         ' The caption sits in the 20x20 corner that neither strip covers, so the white fills below
         ' leave it visible.
-        Using captionFont As New Font("Tahoma", 8)
-            g.DrawString("In", captionFont, Brushes.Black, New Point(0, 0))
-        End Using
+        g.DrawString("In", rulerFont, Brushes.Black, New Point(0, 0))
 
         ' Each strip is filled before its ticks are drawn so the ticks land on white.
         g.FillRectangle(Brushes.White, rectHoriz)
@@ -37,9 +38,7 @@ Partial Public Class CustomRuler
             If (idx Mod 10 = 0) Then
                 Dim tickText As String = (idx / 10).ToString
                 g.DrawLine(Pens.Blue, New Point(x, 1), New Point(x, 10))
-                Using tickFont As New Font("Tahoma", 8)
-                    g.DrawString(tickText, tickFont, Brushes.Black, New Point(x, 0))
-                End Using
+                g.DrawString(tickText, rulerFont, Brushes.Black, New Point(x, 0))
             Else
                 g.DrawLine(Pens.Blue, New Point(x, 6), New Point(x, 1))
             End If
@@ -56,11 +55,9 @@ Partial Public Class CustomRuler
         While ver < Me.Height
             If (idx Mod 10 = 0) Then
                 Dim tickText As String = (idx / 10).ToString
-                Using strFormat As New StringFormat(StringFormatFlags.DirectionVertical), tickFont As New Font("Tahoma", 8)
 
-                    g.DrawLine(Pens.Blue, New Point(1, ver), New Point(10, ver))
-                    g.DrawString(tickText, tickFont, Brushes.Black, New Point(0, ver), strFormat)
-                End Using
+                g.DrawLine(Pens.Blue, New Point(1, ver), New Point(10, ver))
+                g.DrawString(tickText, rulerFont, Brushes.Black, New Point(0, ver), strFormat)
             Else
                 g.DrawLine(Pens.Blue, New Point(6, ver), New Point(1, ver))
             End If
@@ -68,6 +65,8 @@ Partial Public Class CustomRuler
             idx += 1
             ver += 10
         End While
+        rulerFont.Dispose()
+        strFormat.Dispose()
     End Sub
 
     Private Sub RulerLineControl_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs)
