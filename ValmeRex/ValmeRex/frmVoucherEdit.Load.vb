@@ -88,8 +88,8 @@ Partial Public Class frmVoucherEdit
             Setup_VoucherDetailGrid()
             ' Saved layouts are loaded only after both grid setup calls, so the stored column
             ' order and widths are applied to grids that have already been built.
-            gvVoucher.LoadLayout(sVou)
-            gvVoucherDetail.LoadLayout(sVouDetail)
+            If System.IO.File.Exists(sVou) Then gvVoucher.LoadLayout(sVou)
+            If System.IO.File.Exists(sVouDetail) Then gvVoucherDetail.LoadLayout(sVouDetail)
             Setup_SalesTax()
             ChangeLanguage(App_Language)
 
@@ -127,6 +127,7 @@ Partial Public Class frmVoucherEdit
             ' this table.
             colACCode.ValueMember = "CodeID"
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
     End Sub
