@@ -44,9 +44,9 @@ Partial Public Class frmVoucherEdit
             Exit Sub
         ElseIf Not UCToChq.TextBox.Text = "" And Not UCFromChq.TextBox.Text = "" Then
             If Not ddlPayee.Text = " ----- All Payee ----- " Then
-                strSQL = " VoucherNo between " + UCFromChq.TextBox.Text + " and " + UCToChq.TextBox.Text + " and Payee='" + ddlPayee.Text.Replace("'", "''") + "' and CompID=" & CompID & " "
+                strSQL = " ChequeNumber between " + UCFromChq.TextBox.Text + " and " + UCToChq.TextBox.Text + " and Payee='" + ddlPayee.Text.Replace("'", "''") + "' and CompID=" & CompID & " "
             Else
-                strSQL = " VoucherNo between " + UCFromChq.TextBox.Text + " and " + UCToChq.TextBox.Text + " and CompID=" & CompID & " "
+                strSQL = " ChequeNumber between " + UCFromChq.TextBox.Text + " and " + UCToChq.TextBox.Text + " and CompID=" & CompID & " "
             End If
             If Convert.ToInt32(UCFromChq.TextBox.Text) > Convert.ToInt32(UCToChq.TextBox.Text) Then
                 MessageBox.Show("Invaild search format, FROM Cheque Number must be less than TO Cheque Number.", appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -178,6 +178,7 @@ Partial Public Class frmVoucherEdit
             Me.search_data()
             Me.add_details()
         Catch ex As Exception
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     Private Sub create_VoucherDetail()
@@ -233,12 +234,15 @@ Partial Public Class frmVoucherEdit
             If e.ColumnIndex = 3 Then
                 If colTax1.IsVisible And Me.gvVoucherDetail.CurrentRow.Cells(4).Value = True Then
                     DetailTax1 = CDbl(e.Value) / 100 * dtVoucherSetup.Rows(0).Item("Rate1").ToString
+                    Me.gvVoucherDetail.CurrentRow.Cells(8).Value = DetailTax1
                 End If
                 If colTax2.IsVisible And Me.gvVoucherDetail.CurrentRow.Cells(5).Value = True Then
                     DetailTax2 = CDbl(e.Value) / 100 * dtVoucherSetup.Rows(0).Item("Rate2").ToString
+                    Me.gvVoucherDetail.CurrentRow.Cells(9).Value = DetailTax2
                 End If
                 If colTax3.IsVisible And Me.gvVoucherDetail.CurrentRow.Cells(6).Value = True Then
                     DetailTax3 = CDbl(e.Value) / 100 * dtVoucherSetup.Rows(0).Item("Rate3").ToString
+                    Me.gvVoucherDetail.CurrentRow.Cells(10).Value = DetailTax3
                 End If
                 Me.gvVoucherDetail.CurrentRow.Cells(7).Value = e.Value + DetailTax1 + DetailTax2 + DetailTax3
             End If
