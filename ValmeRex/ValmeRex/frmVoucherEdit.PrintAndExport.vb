@@ -85,7 +85,8 @@ Partial Public Class frmVoucherEdit
             ' The search runs again after printing to reload both grids.
             btnSearch_Click(sender, e)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            btnSearch_Click(sender, e)
         End Try
     End Sub
 
@@ -119,6 +120,7 @@ Partial Public Class frmVoucherEdit
             gvVoucherDetail.SaveLayout(sVouDetail)
             MessageBox.Show("Grid Layouts have been saved successfully.", appName, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -129,7 +131,7 @@ Partial Public Class frmVoucherEdit
     Private Sub gvVoucherDetail_CellFormatting(sender As Object, e As CellFormattingEventArgs) Handles gvVoucherDetail.CellFormatting
         Try
             If gvVoucherDetail.CurrentRow.Cells(3).Value IsNot Nothing Then
-                If Not IsNumeric(gvVoucher.CurrentRow.Cells(3).Value) Then
+                If Not IsNumeric(gvVoucherDetail.CurrentRow.Cells(3).Value) Then
                     gvVoucherDetail.CurrentRow.Cells(3).Value = ""
                 Else
                     Dim regex As New Text.RegularExpressions.Regex("$[^\w\.\,!""%^&*\(\)-_+=::@']")
@@ -146,7 +148,7 @@ Partial Public Class frmVoucherEdit
             End If
 
             If gvVoucherDetail.CurrentRow.Cells(7).Value IsNot Nothing Then
-                If Not IsNumeric(gvVoucher.CurrentRow.Cells(7).Value) Then
+                If Not IsNumeric(gvVoucherDetail.CurrentRow.Cells(7).Value) Then
                     gvVoucherDetail.CurrentRow.Cells(7).Value = ""
                 Else
                     Dim regex As New Text.RegularExpressions.Regex("$[^\w\.\,!""%^&*\(\)-_+=::@']")
@@ -208,7 +210,7 @@ Partial Public Class frmVoucherEdit
             ' A blank value in a column with a header is rolled back to oldV. A value equal to
             ' False, such as an unticked check box, is accepted as is.
             If gvVoucher.CurrentCell.Value = Nothing OrElse Trim(gvVoucher.CurrentCell.Value.ToString).Length = 0 Then
-                If gvVoucher.CurrentCell.Value = False Then
+                If gvVoucher.CurrentCell.Value IsNot Nothing AndAlso TypeOf gvVoucher.CurrentCell.Value IsNot String AndAlso gvVoucher.CurrentCell.Value = False Then
                 Else
                     MessageBox.Show("Check value is Null")
 
@@ -302,6 +304,7 @@ Partial Public Class frmVoucherEdit
             txtTotalAmount.Text = TotalAmount.ToString("##0.00")
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
     End Sub
