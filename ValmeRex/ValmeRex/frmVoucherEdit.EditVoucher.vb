@@ -121,6 +121,7 @@ Partial Public Class frmVoucherEdit
                 Me.btnSearch_Click(sender, e)
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 #Region "Edit Voucher"
