@@ -90,8 +90,8 @@ Public Class frmBankRecon
             If gvDeposit.Columns.Count = 0 Then gvDeposit.Columns.AddRange(coldeptDate, coldeptPayee, coldeptAmount, coldeptReconDate, coldeptStatus, coldeptID)
             ' Saved layouts are applied before header texts are set, so the language headers below
             ' override any header text stored in the files.
-            gvDeposit.LoadLayout(sDeposit)
-            gvWithdrawal.LoadLayout(sWithdwl)
+            If System.IO.File.Exists(sDeposit) Then gvDeposit.LoadLayout(sDeposit)
+            If System.IO.File.Exists(sWithdwl) Then gvWithdrawal.LoadLayout(sWithdwl)
 
             colwdlChqNo.ReadOnly = True
             colwdlVouNo.ReadOnly = True
@@ -290,6 +290,7 @@ Public Class frmBankRecon
             gvWithdrawal.SaveLayout(sWithdwl)
             MessageBox.Show("Grid Layouts have been saved successfully.", appName, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
     End Sub
