@@ -88,7 +88,7 @@ Public Class frmBatchPrinting
             Me.gvBatchChq.Columns.Add(Me.colNumber)
             ' The layout is loaded after the columns exist so it can bind to them. The widths
             ' below are set afterwards, so they override the saved layout.
-            Me.gvBatchChq.LoadLayout(s)
+            If System.IO.File.Exists(s) Then Me.gvBatchChq.LoadLayout(s)
 
             colDate.Width = 75
             colDate.AllowResize = False
@@ -254,6 +254,7 @@ Public Class frmBatchPrinting
             Me.gvBatchChq.SaveLayout(s)
             MessageBox.Show("Grid Layout has been saved successfully.", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
     End Sub
