@@ -352,6 +352,7 @@ Public Class frmDepositDetail
             gvDeposit.SaveLayout(s)
             MessageBox.Show("Grid Layout has been saved successfully.", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
     End Sub
