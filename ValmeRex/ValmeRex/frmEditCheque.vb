@@ -456,10 +456,11 @@ Public Class frmEditCheque
     Private Sub btnSaveLayout_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveLayout.Click
         Try
             ' If the GridLayout folder does not exist, SaveLayout throws and the Catch shows
-            ' nothing.
+            ' the error.
             gvChq.SaveLayout(s)
             MessageBox.Show("Grid Layout has been saved successfully.", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
     End Sub
