@@ -218,6 +218,35 @@ Public Class VoucherTests
         Assert.Equal("Cancelled", Scalar("Select Status from IssuedChq_Voucher"))
     End Sub
 
+    ' The From/To boxes ask for cheque numbers, so the range finds the voucher paid by that cheque, not voucher numbers.
+    <Fact>
+    Public Sub ManageVoucherFindsAVoucherByItsChequeNumberRange()
+        NewPayee(1, "Ann Lee", "Payee")
+        WithdrawalType("Petty Cash")
+        Withdrawal("Ann Lee", "Petty Cash", "Stamps", "20", False)
+        Withdrawal("Ann Lee", "Petty Cash", "Paper", "30", False)
+        Table("Update IssuedChq_Voucher set ChequeNumber=1005 where VoucherNo=1")
+        Dim frm = Opened(Of ValmeRex.frmVoucherEdit)(main.EditVoucherToolStripMenuItem)
+        frm.UCFromChq.TextBox.Text = "1000" : frm.UCToChq.TextBox.Text = "1010"
+        Assert.Empty(MessagesOf(Sub() frm.btnSearch.PerformClick()))
+        Assert.Equal("1 1005 1", frm.gvVoucher.Rows.Count & " " & frm.gvVoucher.Rows(0).Cells(1).Value & " " & frm.gvVoucher.Rows(0).Cells(2).Value)
+    End Sub
+
+    ' A new amount typed into a taxed line is stored with the tax of that amount.
+    <Fact>
+    Public Sub ManageVoucherStoresTheTaxOfAnEditedAmount()
+        Call New BL.clsVoucherSetup().DBUpdate(New Modal.clsVocherSetup With {.CompID = 1, .VoucherActive = True, .SaleText1 = "GST", .Rate1 = 10, .Active1 = True})
+        NewPayee(1, "Ann Lee", "Payee")
+        WithdrawalType("Petty Cash")
+        Withdrawal("Ann Lee", "Petty Cash", "Stamps", "20", True)
+        Dim frm = Opened(Of ValmeRex.frmVoucherEdit)(main.EditVoucherToolStripMenuItem)
+        frm.dtpFrom.Value = #3/1/2024# : frm.dtpTo.Value = #3/31/2024#
+        MessagesOf(Sub() frm.btnSearch.PerformClick())
+        TypeInto(frm.gvVoucherDetail, 0, 3, "30")
+        Assert.Equal({"Payment Voucher has been successfully updated."}, MessagesOf(Sub() frm.btnEditVoucher.PerformClick()))
+        Assert.Equal("30 3", Scalar("Select Amount from VoucherDetail") & " " & Scalar("Select Tax1 from VoucherDetail"))
+    End Sub
+
     <Fact>
     Public Sub ManageVoucherSaysSoWhenNothingIsFound()
         Dim frm = Opened(Of ValmeRex.frmVoucherEdit)(main.EditVoucherToolStripMenuItem)
