@@ -97,56 +97,56 @@ Partial Public Class ChequeForm
     Private Sub btnMouse_Over(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             Dim btn As Control = CType(sender, Control)
-            Dim oldImage As Image = Nothing
+            Dim oldImage As Image = CType(sender, RadButton).Image
             Me.Cursor = Cursors.Hand
             ' Buttons are matched by their Name string, spelling included ("btnBottonR"). Renaming
             ' a control in the designer stops its image swap without any error.
             If (btn.Name = "btnTopL") Then
                 ' A missing image file throws, the Catch swallows it and the old image stays.
                 ' Image.FromFile keeps the file open while the image is in use.
-                oldImage = btnTopL.Image : btnTopL.Image = Image.FromFile(Application.StartupPath + "/MouseOver/TopLeftt-B.jpg")
+                btnTopL.Image = Image.FromFile(Application.StartupPath + "/MouseOver/TopLeftt-B.jpg")
             ElseIf (btn.Name = "btnTopC") Then
-                oldImage = btnTopC.Image : btnTopC.Image = Image.FromFile(Application.StartupPath + "/MouseOver/TopCentre-B.jpg")
+                btnTopC.Image = Image.FromFile(Application.StartupPath + "/MouseOver/TopCentre-B.jpg")
             ElseIf (btn.Name = "btnTopR") Then
-                oldImage = btnTopR.Image : btnTopR.Image = Image.FromFile(Application.StartupPath + "/MouseOver/Topright-B.jpg")
+                btnTopR.Image = Image.FromFile(Application.StartupPath + "/MouseOver/Topright-B.jpg")
             ElseIf (btn.Name = "btnCenterL") Then
-                oldImage = btnCenterL.Image : btnCenterL.Image = Image.FromFile(Application.StartupPath + "/MouseOver/CenterLeft-B.jpg")
+                btnCenterL.Image = Image.FromFile(Application.StartupPath + "/MouseOver/CenterLeft-B.jpg")
             ElseIf (btn.Name = "btnCenterR") Then
-                oldImage = btnCenterR.Image : btnCenterR.Image = Image.FromFile(Application.StartupPath + "/MouseOver/CenterRight-B.jpg")
+                btnCenterR.Image = Image.FromFile(Application.StartupPath + "/MouseOver/CenterRight-B.jpg")
             ElseIf (btn.Name = "btnBottomL") Then
-                oldImage = btnBottomL.Image : btnBottomL.Image = Image.FromFile(Application.StartupPath + "/MouseOver/BottomLeft-B.jpg")
+                btnBottomL.Image = Image.FromFile(Application.StartupPath + "/MouseOver/BottomLeft-B.jpg")
             ElseIf (btn.Name = "btnBottomC") Then
-                oldImage = btnBottomC.Image : btnBottomC.Image = Image.FromFile(Application.StartupPath + "/MouseOver/BottomCentre-B.jpg")
+                btnBottomC.Image = Image.FromFile(Application.StartupPath + "/MouseOver/BottomCentre-B.jpg")
             ElseIf (btn.Name = "btnBottonR") Then
-                oldImage = btnBottonR.Image : btnBottonR.Image = Image.FromFile(Application.StartupPath + "/MouseOver/BottomRight-B.jpg")
+                btnBottonR.Image = Image.FromFile(Application.StartupPath + "/MouseOver/BottomRight-B.jpg")
             End If
-            If oldImage IsNot Nothing Then oldImage.Dispose()
+            If oldImage IsNot Nothing AndAlso oldImage IsNot CType(sender, RadButton).Image Then oldImage.Dispose()
         Catch ex As Exception
         End Try
     End Sub
     Private Sub btnMouse_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             Dim btn As Control = CType(sender, Control)
-            Dim oldImage As Image = Nothing
+            Dim oldImage As Image = CType(sender, RadButton).Image
             Me.Cursor = Cursors.Default
             If (btn.Name = "btnTopL") Then
-                oldImage = btnTopL.Image : btnTopL.Image = Image.FromFile(Application.StartupPath + "/Normal/TopLeftt-A.jpg")
+                btnTopL.Image = Image.FromFile(Application.StartupPath + "/Normal/TopLeftt-A.jpg")
             ElseIf (btn.Name = "btnTopC") Then
-                oldImage = btnTopC.Image : btnTopC.Image = Image.FromFile(Application.StartupPath + "/Normal/TopCentre-A.jpg")
+                btnTopC.Image = Image.FromFile(Application.StartupPath + "/Normal/TopCentre-A.jpg")
             ElseIf (btn.Name = "btnTopR") Then
-                oldImage = btnTopR.Image : btnTopR.Image = Image.FromFile(Application.StartupPath + "/Normal/Topright-A.jpg")
+                btnTopR.Image = Image.FromFile(Application.StartupPath + "/Normal/Topright-A.jpg")
             ElseIf (btn.Name = "btnCenterL") Then
-                oldImage = btnCenterL.Image : btnCenterL.Image = Image.FromFile(Application.StartupPath + "/Normal/CenterLeft-A.jpg")
+                btnCenterL.Image = Image.FromFile(Application.StartupPath + "/Normal/CenterLeft-A.jpg")
             ElseIf (btn.Name = "btnCenterR") Then
-                oldImage = btnCenterR.Image : btnCenterR.Image = Image.FromFile(Application.StartupPath + "/Normal/CenterRight-A.jpg")
+                btnCenterR.Image = Image.FromFile(Application.StartupPath + "/Normal/CenterRight-A.jpg")
             ElseIf (btn.Name = "btnBottomL") Then
-                oldImage = btnBottomL.Image : btnBottomL.Image = Image.FromFile(Application.StartupPath + "/Normal/BottomLeft-A.jpg")
+                btnBottomL.Image = Image.FromFile(Application.StartupPath + "/Normal/BottomLeft-A.jpg")
             ElseIf (btn.Name = "btnBottomC") Then
-                oldImage = btnBottomC.Image : btnBottomC.Image = Image.FromFile(Application.StartupPath + "/Normal/BottomCentre-A.jpg")
+                btnBottomC.Image = Image.FromFile(Application.StartupPath + "/Normal/BottomCentre-A.jpg")
             ElseIf (btn.Name = "btnBottonR") Then
-                oldImage = btnBottonR.Image : btnBottonR.Image = Image.FromFile(Application.StartupPath + "/Normal/BottomRight-A.jpg")
+                btnBottonR.Image = Image.FromFile(Application.StartupPath + "/Normal/BottomRight-A.jpg")
             End If
-            If oldImage IsNot Nothing Then oldImage.Dispose()
+            If oldImage IsNot Nothing AndAlso oldImage IsNot CType(sender, RadButton).Image Then oldImage.Dispose()
         Catch ex As Exception
         End Try
     End Sub

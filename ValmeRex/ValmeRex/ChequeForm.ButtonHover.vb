@@ -45,24 +45,24 @@ Partial Public Class ChequeForm
     Private Sub btnMouse_Over(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             Dim btn As Control = DirectCast(sender, Control)
-            Dim oldImage As Image = Nothing
+            Dim oldImage As Image = CType(sender, RadButton).Image
             Me.Cursor = Cursors.Hand
             If rdoPotriat.IsChecked = True Then
                 If btn.Name = "btnNewTopLeft" Then
                     ' Paths are built from the executable's folder, so the Image/QuickAlignImage
                     ' files must be deployed beside it. A missing file throws, the empty Catch
                     ' swallows it, and the button keeps its current image.
-                    oldImage = btnNewTopLeft.Image : btnNewTopLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PTopLeftMO.jpg")
+                    btnNewTopLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PTopLeftMO.jpg")
                 ElseIf btn.Name = "btnNewTopRight" Then
-                    oldImage = btnNewTopRight.Image : btnNewTopRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PTopRightMO.jpg")
+                    btnNewTopRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PTopRightMO.jpg")
                 ElseIf btn.Name = "btnNewCenterLeft" Then
-                    oldImage = btnNewCenterLeft.Image : btnNewCenterLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PCenterLeftMO.jpg")
+                    btnNewCenterLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PCenterLeftMO.jpg")
                 ElseIf btn.Name = "btnNewCenterRight" Then
-                    oldImage = btnNewCenterRight.Image : btnNewCenterRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PCenterRightMO.jpg")
+                    btnNewCenterRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PCenterRightMO.jpg")
                 ElseIf btn.Name = "btnNewBottomLeft" Then
-                    oldImage = btnNewBottomLeft.Image : btnNewBottomLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PBottomLeftMO.jpg")
+                    btnNewBottomLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PBottomLeftMO.jpg")
                 ElseIf btn.Name = "btnNewBottomRight" Then
-                    oldImage = btnNewBottomRight.Image : btnNewBottomRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PBottomRightMO.jpg")
+                    btnNewBottomRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PBottomRightMO.jpg")
 
                 End If
             End If
@@ -70,21 +70,21 @@ Partial Public Class ChequeForm
             ' only the cursor changes.
             If rdoLandscape.IsChecked = True Then
                 If btn.Name = "btnNewTopLeft" Then
-                    oldImage = btnNewTopLeft.Image : btnNewTopLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LTopLeftMO.jpg")
+                    btnNewTopLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LTopLeftMO.jpg")
                 ElseIf btn.Name = "btnNewTopRight" Then
-                    oldImage = btnNewTopRight.Image : btnNewTopRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LTopRightMO.jpg")
+                    btnNewTopRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LTopRightMO.jpg")
                 ElseIf btn.Name = "btnNewCenterLeft" Then
-                    oldImage = btnNewCenterLeft.Image : btnNewCenterLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LCenterLeftMO.jpg")
+                    btnNewCenterLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LCenterLeftMO.jpg")
                 ElseIf btn.Name = "btnNewCenterRight" Then
-                    oldImage = btnNewCenterRight.Image : btnNewCenterRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LCenterRightMO.jpg")
+                    btnNewCenterRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LCenterRightMO.jpg")
                 ElseIf btn.Name = "btnNewBottomLeft" Then
-                    oldImage = btnNewBottomLeft.Image : btnNewBottomLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LBottomLeftMO.jpg")
+                    btnNewBottomLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LBottomLeftMO.jpg")
                 ElseIf btn.Name = "btnNewBottomRight" Then
-                    oldImage = btnNewBottomRight.Image : btnNewBottomRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LBottomRightMO.jpg")
+                    btnNewBottomRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LBottomRightMO.jpg")
                 End If
             End If
 
-            If oldImage IsNot Nothing Then oldImage.Dispose()
+            If oldImage IsNot Nothing AndAlso oldImage IsNot CType(sender, RadButton).Image Then oldImage.Dispose()
         Catch ex As Exception
 
         End Try
@@ -97,40 +97,40 @@ Partial Public Class ChequeForm
     Private Sub btnMouse_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             Dim btn As Control = DirectCast(sender, Control)
-            Dim oldImage As Image = Nothing
+            Dim oldImage As Image = CType(sender, RadButton).Image
             Me.Cursor = Cursors.Default
             If rdoPotriat.IsChecked = True Then
                 If btn.Name = "btnNewTopLeft" Then
-                    oldImage = btnNewTopLeft.Image : btnNewTopLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PTopLeft.jpg")
+                    btnNewTopLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PTopLeft.jpg")
                 ElseIf btn.Name = "btnNewTopRight" Then
-                    oldImage = btnNewTopRight.Image : btnNewTopRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PTopRight.jpg")
+                    btnNewTopRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PTopRight.jpg")
                 ElseIf btn.Name = "btnNewCenterLeft" Then
-                    oldImage = btnNewCenterLeft.Image : btnNewCenterLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PCenterLeft.jpg")
+                    btnNewCenterLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PCenterLeft.jpg")
                 ElseIf btn.Name = "btnNewCenterRight" Then
-                    oldImage = btnNewCenterRight.Image : btnNewCenterRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PCenterRight.jpg")
+                    btnNewCenterRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PCenterRight.jpg")
                 ElseIf btn.Name = "btnNewBottomLeft" Then
-                    oldImage = btnNewBottomLeft.Image : btnNewBottomLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PBottomLeft.jpg")
+                    btnNewBottomLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PBottomLeft.jpg")
                 ElseIf btn.Name = "btnNewBottomRight" Then
-                    oldImage = btnNewBottomRight.Image : btnNewBottomRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PBottomRight.jpg")
+                    btnNewBottomRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/PBottomRight.jpg")
 
                 End If
             End If
             If rdoLandscape.IsChecked = True Then
                 If btn.Name = "btnNewTopLeft" Then
-                    oldImage = btnNewTopLeft.Image : btnNewTopLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LTopLeft.jpg")
+                    btnNewTopLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LTopLeft.jpg")
                 ElseIf btn.Name = "btnNewTopRight" Then
-                    oldImage = btnNewTopRight.Image : btnNewTopRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LTopRight.jpg")
+                    btnNewTopRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LTopRight.jpg")
                 ElseIf btn.Name = "btnNewCenterLeft" Then
-                    oldImage = btnNewCenterLeft.Image : btnNewCenterLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LCenterLeft.jpg")
+                    btnNewCenterLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LCenterLeft.jpg")
                 ElseIf btn.Name = "btnNewCenterRight" Then
-                    oldImage = btnNewCenterRight.Image : btnNewCenterRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LCenterRight.jpg")
+                    btnNewCenterRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LCenterRight.jpg")
                 ElseIf btn.Name = "btnNewBottomLeft" Then
-                    oldImage = btnNewBottomLeft.Image : btnNewBottomLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LBottomLeft.jpg")
+                    btnNewBottomLeft.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LBottomLeft.jpg")
                 ElseIf btn.Name = "btnNewBottomRight" Then
-                    oldImage = btnNewBottomRight.Image : btnNewBottomRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LBottomRight.jpg")
+                    btnNewBottomRight.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath + "/Image/QuickAlignImage/LBottomRight.jpg")
                 End If
             End If
-            If oldImage IsNot Nothing Then oldImage.Dispose()
+            If oldImage IsNot Nothing AndAlso oldImage IsNot CType(sender, RadButton).Image Then oldImage.Dispose()
         Catch ex As Exception
 
         End Try
