@@ -57,8 +57,8 @@ Public Class StartTests
                                For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                    If f.GetType().Name = "MessageBoxForm" Then
                                        texts.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
-                                       Dim yes = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = answer)
-                                       If yes IsNot Nothing Then yes.PerformClick() Else f.Close()
+                                       Dim answerButton = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = answer)
+                                       If answerButton IsNot Nothing Then answerButton.PerformClick() Else f.Close()
                                    ElseIf TypeOf f Is ValmeRex.frmConnectionString AndAlso f.Visible AndAlso Not texts.Contains(f.Name) Then
                                        texts.Add(f.Name)
                                        Dim frm = CType(f, ValmeRex.frmConnectionString)
