@@ -87,8 +87,8 @@ Namespace Microsoft.Reporting.WinForms
         ''' <summary>Renders "Image" pages as PNG, one stream per page from createStream.</summary>
         Public Sub Render(ByVal format As String, ByVal deviceInfo As String, ByVal createStream As CreateStreamCallback, <Global.System.Runtime.InteropServices.Out> ByRef warnings As Warning())
             If format <> "Image" Then Throw New NotSupportedException("Render format " & format)
-            Dim page As New PageLayout(deviceInfo)
-            Dim pages As List(Of Bitmap) = page.Draw(Title(), m_params, Fields(), Data())
+            Dim layout As New PageLayout(deviceInfo)
+            Dim pages As List(Of Bitmap) = layout.Draw(Title(), m_params, Fields(), Data())
             For i As Integer = 0 To pages.Count - 1
                 Dim s As Stream = createStream(Title() & "_" & (i + 1), "png", Nothing, "image/png", False)
                 pages(i).Save(s, Global.System.Drawing.Imaging.ImageFormat.Png)
