@@ -468,9 +468,8 @@ Namespace Telerik.WinControls.UI
             MyBase.OnClick(e)
             Dim menu As New ContextMenuStrip()
             For Each item In Items.OfType(Of RadMenuItem)()
-                Dim entry = item
-                If entry.Visibility = ElementVisibility.Visible Then
-                    menu.Items.Add(entry.Text, entry.Image, Sub() entry.PerformClick())
+                If item.Visibility = ElementVisibility.Visible Then
+                    menu.Items.Add(item.Text, item.Image, Sub() item.PerformClick())
                 End If
             Next
             menu.Show(Me, New Point(0, Height))
