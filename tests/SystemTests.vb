@@ -186,8 +186,7 @@ Public Class SystemTests
                              "Insert into IssuedChq_Voucher(AccountID, Amount, CompID) Values(" & theirs & ", 6, " & other & ")",
                              "Insert into Deposit(AccountID, Amount) Values(" & mine & ", 7)",
                              "Insert into Deposit(AccountID, Amount) Values(" & theirs & ", 8)"}
-                Dim cmd As New Mono.Data.Sqlite.SqliteCommand(q, c)
-                cmd.ExecuteNonQuery()
+                Call New Mono.Data.Sqlite.SqliteCommand(q, c).ExecuteNonQuery()
             Next
         End Using
         Dim uc As New ValmeRex.frmResetDatabase()
