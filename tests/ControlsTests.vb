@@ -25,8 +25,8 @@ Public Class ControlsTests
         Dim ctl As New ValmeRex.NumericControl()
         Dim seen As String = ""
         AddHandler ctl.KeyPress, Sub(s, e) seen &= e.KeyChar
-        TypeKeys(ctl, "7" & Chr(13))
-        Assert.Equal("7" & Chr(13), seen)
+        TypeKeys(ctl, "7" & ControlChars.Cr)
+        Assert.Equal("7" & ControlChars.Cr, seen)
     End Sub
 
     <Fact>
