@@ -245,7 +245,7 @@ Partial Public Class FrmMainForm
     Private Sub DepositWithReceiptToolStripMenuItem_Click(sender As Object, e As EventArgs)
         Try
             Dim p As New RadPageViewPage
-            Dim ImportDeposit As New frmDepositReceipt()
+            Dim DepositReceipt As New frmDepositReceipt()
             For Each it As RadPageViewPage In radMainForm.Pages
                 If (it.Text = "Deposit with Receipt") Then
                     radMainForm.SelectedPage = it
@@ -267,8 +267,8 @@ Partial Public Class FrmMainForm
             radMainForm.Pages.Add(p)
             radMainForm.SelectedPage = p
 
-            ImportDeposit.Dock = DockStyle.Fill
-            p.Controls.Add(ImportDeposit)
+            DepositReceipt.Dock = DockStyle.Fill
+            p.Controls.Add(DepositReceipt)
         Catch ex As Exception
 
         End Try
