@@ -104,7 +104,7 @@ Partial Public Class FrmMainForm
     Private Sub lblBackupDB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             Dim myPageDBBackup As New Telerik.WinControls.UI.RadPageViewPage
-            Dim frmOthersetting As New frmBackupDB
+            Dim frmBackup As New frmBackupDB
             For Each page In radMainForm.Pages
                 If page.Text = "DB Backup" Then
                     radMainForm.SelectedPage = page
@@ -123,8 +123,8 @@ Partial Public Class FrmMainForm
             radMainForm.Pages.Add(myPageDBBackup)
             radMainForm.SelectedPage = myPageDBBackup
 
-            frmOthersetting.Dock = DockStyle.Fill
-            myPageDBBackup.Controls.Add(frmOthersetting)
+            frmBackup.Dock = DockStyle.Fill
+            myPageDBBackup.Controls.Add(frmBackup)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
