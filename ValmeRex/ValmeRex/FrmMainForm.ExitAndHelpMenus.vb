@@ -438,7 +438,7 @@ Partial Public Class FrmMainForm
     Private Sub EditVoucherToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             Dim pgEditVoucher As New RadPageViewPage
-            Dim frmVS As New frmVoucherEdit
+            Dim frmVE As New frmVoucherEdit
             ' An existing Manage Voucher page is reselected instead of adding a second one.
             For Each pageRADPage As RadPageViewPage In radMainForm.Pages
                 If pageRADPage.Text = "Manage Voucher" Then
@@ -458,8 +458,8 @@ Partial Public Class FrmMainForm
             pgEditVoucher.BackgroundImage = My.Resources.qsfModuleTop2
             radMainForm.Pages.Add(pgEditVoucher)
             radMainForm.SelectedPage = pgEditVoucher
-            frmVS.Dock = DockStyle.Fill
-            pgEditVoucher.Controls.Add(frmVS)
+            frmVE.Dock = DockStyle.Fill
+            pgEditVoucher.Controls.Add(frmVE)
         Catch ex As Exception
         End Try
     End Sub
