@@ -196,7 +196,7 @@ Partial Public Class FrmMainForm
     Private Sub EditCustomerToolStripMenuItem1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             Dim tb As New Telerik.WinControls.UI.RadPageViewPage
-            Dim frmEditCust As New frmEditPayee
+            Dim frmEditCustomer As New frmEditPayee
             For Each page In radMainForm.Pages
                 If page.Text = "Edit Customer" Then
                     radMainForm.SelectedPage = page
@@ -212,8 +212,8 @@ Partial Public Class FrmMainForm
             tb.BackgroundImage = My.Resources.qsfModuleTop2
             radMainForm.Pages.Add(tb)
             radMainForm.SelectedPage = tb
-            frmEditCust.Dock = DockStyle.Fill
-            tb.Controls.Add(frmEditCust)
+            frmEditCustomer.Dock = DockStyle.Fill
+            tb.Controls.Add(frmEditCustomer)
 
         Catch ex As Exception
 
