@@ -256,7 +256,7 @@ Partial Public Class FrmMainForm
         ' A new Bitmap is 32-bit ARGB, which it needs so the reduced alpha can be kept. The result
         ' has the source's pixel size.
         Dim bmp As New Bitmap(imgPic.Width, imgPic.Height)
-        Dim graphics__1 As Graphics = Graphics.FromImage(bmp)
+        Dim g As Graphics = Graphics.FromImage(bmp)
         Dim colormatrix As ColorMatrix = New ColorMatrix()
         ' Matrix33 scales the alpha channel, and the rest of a new ColorMatrix is identity, so
         ' colours are left as they are. With imgOpac 0.5 a fully opaque pixel ends with alpha of
@@ -264,9 +264,9 @@ Partial Public Class FrmMainForm
         colormatrix.Matrix33 = imgOpac
         Dim imgAttribute As ImageAttributes = New ImageAttributes()
         imgAttribute.SetColorMatrix(colormatrix, ColorMatrixFlag.[Default], ColorAdjustType.Bitmap)
-        graphics__1.DrawImage(imgPic, New Rectangle(0, 0, bmp.Width, bmp.Height), 0, 0, imgPic.Width, imgPic.Height, _
+        g.DrawImage(imgPic, New Rectangle(0, 0, bmp.Width, bmp.Height), 0, 0, imgPic.Width, imgPic.Height, _
                               GraphicsUnit.Pixel, imgAttribute)
-        graphics__1.Dispose()
+        g.Dispose()
         imgAttribute.Dispose()
         ' The caller owns the returned bitmap and must dispose it; imgPic is left unchanged.
         Return bmp
