@@ -307,20 +307,20 @@ Partial Public Class FrmMainForm
             btnStatistic.Visible = False
             lblsp3.Visible = True
 
-            For Each controls As Object In SplitPanel3.Controls
+            For Each ctl As Object In SplitPanel3.Controls
 
-                If controls.Name = "BICheque" Then
-                    controls.Visible = False
+                If ctl.Name = "BICheque" Then
+                    ctl.Visible = False
                 End If
 
             Next
         Else
             btnStatistic.Visible = True
 
-            For Each controls As Object In SplitPanel3.Controls
+            For Each ctl As Object In SplitPanel3.Controls
 
-                If controls.Name = "BICheque" Then
-                    controls.Visible = True
+                If ctl.Name = "BICheque" Then
+                    ctl.Visible = True
                 End If
 
             Next
