@@ -448,9 +448,9 @@ Partial Public Class FrmMainForm
                 ' name with no "-" makes IndexOf return -1 and Substring throw. The Catch then
                 ' ends the handler with the statistics panel already rebuilt but no printing page
                 ' opened.
-                Dim catvalue As String = e.Node.Name
+                Dim bankAccount As String = e.Node.Name
                 'Get Bank Name value	
-                bankcode = catvalue.Substring(0, catvalue.IndexOf("-"))
+                bankcode = bankAccount.Substring(0, bankAccount.IndexOf("-"))
 
                 For Each c As Object In SplitPanel2.Controls.Cast(Of Object)().ToList()
                     If c.Name <> "'pic1" Then

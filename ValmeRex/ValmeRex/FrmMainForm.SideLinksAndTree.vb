@@ -302,12 +302,12 @@ Partial Public Class FrmMainForm
                     Exit Sub
                 End If
 
-                Dim astr As String
-                astr = e.Node.Name
+                Dim bankAccount As String
+                bankAccount = e.Node.Name
                 ' bankcode is the node Name up to the first "-", so "ABC-001" gives "ABC". A Name
                 ' with no "-", as a country node's, opens no account: nothing after this point runs.
-                If astr.IndexOf("-") < 0 Then Exit Sub
-                bankcode = astr.Substring(0, astr.IndexOf("-"))
+                If bankAccount.IndexOf("-") < 0 Then Exit Sub
+                bankcode = bankAccount.Substring(0, bankAccount.IndexOf("-"))
                 ' SplitPanel2 is emptied here, so radMainForm has to be added back in each branch
                 ' below.
                 For Each con In SplitPanel2.Controls.OfType(Of Control)().ToList()
