@@ -74,8 +74,8 @@ Partial Public Class FrmMainForm
             Dim boolAdvancedSearch As Boolean = False
             Dim boolSalesTaxReport As Boolean = False
             Dim boolChangePassword As Boolean = False
-            Dim PanelOneChk As Boolean = False
-            Dim PanelTwoChk As Boolean = False
+            Dim closeStatistic As Boolean = False
+            Dim closeActiveBank As Boolean = False
             Dim dtuserRight As New DataTable
 
             dtuserRight = oBLUserRight.SelectbyUserID(SubMain.LoginName)
@@ -251,14 +251,14 @@ Partial Public Class FrmMainForm
                     ' even 26, clears the flag, so changing the collapsed width here breaks the
                     ' saved panel state.
                     If SplitPanel3.SizeInfo.AbsoluteSize().Width = 25 Then
-                        PanelOneChk = True
+                        closeStatistic = True
                     Else
-                        PanelOneChk = False
+                        closeStatistic = False
                     End If
                     If SplitPanel1.SizeInfo.AbsoluteSize().Width = 25 Then
-                        PanelTwoChk = True
+                        closeActiveBank = True
                     Else
-                        PanelTwoChk = False
+                        closeActiveBank = False
                     End If
                     ' DBUpdateTab takes its flags by position. Each flag must sit at the parameter
                     ' it belongs to, and both calls must keep the same order.
@@ -273,7 +273,7 @@ Partial Public Class FrmMainForm
                                         boolAddUser, boolEditUser, boolBank, boolEditCompany, _
                                         boolDBBackup, boolNewCompanyWizard, boolAddWithdrawalType, boolDepositReceiptNumber, _
                                         boolAmountFormat, boolChangeDBConnection, boolItemList, boolResetDatabase, _
-                                        boolChequePriniting, boolChequePrinitingVoucher, boolBankWiseReportReconciled, boolPrintLastCheque, boolManageCheque, boolChequeTemplate, boolSetupPrinter, boolWithdrawalVoucherReport, boolAdvancedSearch, boolSalesTaxReport, boolChangePassword, PanelOneChk, PanelTwoChk, SubMain.LoginName, SubMain.CompID)
+                                        boolChequePriniting, boolChequePrinitingVoucher, boolBankWiseReportReconciled, boolPrintLastCheque, boolManageCheque, boolChequeTemplate, boolSetupPrinter, boolWithdrawalVoucherReport, boolAdvancedSearch, boolSalesTaxReport, boolChangePassword, closeStatistic, closeActiveBank, SubMain.LoginName, SubMain.CompID)
                 Else
                     oBLUser.DBUpdateTab(boolAddPayee, boolEditPayee, boolAddCustomer, boolEditCust, _
                                         boolImportPayee, boolImportCustomer, boolAddDepositType, _
@@ -286,7 +286,7 @@ Partial Public Class FrmMainForm
                                         boolAddUser, boolEditUser, boolBank, boolEditCompany, _
                                         boolDBBackup, boolNewCompanyWizard, boolAddWithdrawalType, boolDepositReceiptNumber, _
                                         boolAmountFormat, boolChangeDBConnection, boolItemList, boolResetDatabase, _
-                                        boolChequePriniting, boolChequePrinitingVoucher, boolBankWiseReportReconciled, boolPrintLastCheque, boolManageCheque, boolChequeTemplate, boolSetupPrinter, boolWithdrawalVoucherReport, boolAdvancedSearch, boolSalesTaxReport, boolChangePassword, PanelOneChk, PanelTwoChk, SubMain.LoginName, SubMain.CompID)
+                                        boolChequePriniting, boolChequePrinitingVoucher, boolBankWiseReportReconciled, boolPrintLastCheque, boolManageCheque, boolChequeTemplate, boolSetupPrinter, boolWithdrawalVoucherReport, boolAdvancedSearch, boolSalesTaxReport, boolChangePassword, closeStatistic, closeActiveBank, SubMain.LoginName, SubMain.CompID)
                 End If
             End If
 
