@@ -400,7 +400,7 @@ Partial Public Class FrmMainForm
 
     Private Sub tvBankAccount_NodeMouseClick(ByVal sender As System.Object, ByVal e As Telerik.WinControls.UI.RadTreeViewEventArgs)
         Try
-            nodename = e.Node.Value
+            acctID = e.Node.Value
             ' Every level is cleared first so that only the clicked node is left checked.
             UncheckAllNodes(tvBankAccount.Nodes)
             e.Node.Checked = True
@@ -486,7 +486,7 @@ Partial Public Class FrmMainForm
                     tabpage1.BackgroundImage = My.Resources.Resources.qsfModuleTop2
                     radMainForm.Pages.Add(tabpage1)
                     radMainForm.SelectedPage = tabpage1
-                    tbControl.GetBankAccount(bankcode, nodename)
+                    tbControl.GetBankAccount(bankcode, acctID)
                     tbControl.Dock = System.Windows.Forms.DockStyle.Fill
                     tabpage1.Controls.Add(tbControl)
 
@@ -513,7 +513,7 @@ Partial Public Class FrmMainForm
                         tabpage1.BackgroundImage = My.Resources.Resources.qsfModuleTop2
                         radMainForm.Pages.Add(tabpage1)
                         radMainForm.SelectedPage = tabpage1
-                        tbControl.GetBankAccount(bankcode, nodename)
+                        tbControl.GetBankAccount(bankcode, acctID)
                         tbControl.Dock = System.Windows.Forms.DockStyle.Fill
                         tabpage1.Controls.Add(tbControl)
                     Else
@@ -543,7 +543,7 @@ Partial Public Class FrmMainForm
                         tabpage1.BackgroundImage = My.Resources.Resources.qsfModuleTop2
                         radMainForm.Pages.Add(tabpage1)
                         radMainForm.SelectedPage = tabpage1
-                        tbControl.GetAccountInfo(bankcode, nodename)
+                        tbControl.GetAccountInfo(bankcode, acctID)
                         tbControl.Dock = System.Windows.Forms.DockStyle.Fill
                         tabpage1.Controls.Add(tbControl)
                     End If

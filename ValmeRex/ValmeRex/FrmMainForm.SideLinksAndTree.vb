@@ -18,7 +18,7 @@ Partial Public Class FrmMainForm
     Dim OBLCheque As BL.clsChequeBook
     Dim dtcheque As DataTable
 
-    Public nodename, bankcode As String
+    Public acctID, bankcode As String
 #End Region
 
 #Region "Local variables for GUI"
@@ -252,9 +252,9 @@ Partial Public Class FrmMainForm
             ' A failure at any step leaves the panels half rebuilt and shows the error
             ' message.
             Try
-                ' The node Value is kept as the account ID. CInt(nodename) further down needs it
+                ' The node Value is kept as the account ID. CInt(acctID) further down needs it
                 ' to be numeric, or the handler stops at that point.
-                nodename = e.Node.Value
+                acctID = e.Node.Value
                 ' All nodes are unchecked first so that only the selected account shows as
                 ' checked.
                 UncheckAllNodes(tvBankAccount.Nodes)
@@ -347,7 +347,7 @@ Partial Public Class FrmMainForm
 
                     ' The printing control is given the bank code and account ID before it is
                     ' docked into the page.
-                    ckprint.GetBankAccount(bankcode, CInt(nodename))
+                    ckprint.GetBankAccount(bankcode, CInt(acctID))
 
                     ckprint.Dock = DockStyle.Fill
                     myPageCK.Controls.Add(ckprint)
@@ -375,7 +375,7 @@ Partial Public Class FrmMainForm
                         radMainForm.Pages.Add(myPageCK)
                         radMainForm.SelectedPage = myPageCK
 
-                        ckprint.GetBankAccount(bankcode, CInt(nodename))
+                        ckprint.GetBankAccount(bankcode, CInt(acctID))
 
                         ckprint.Dock = DockStyle.Fill
                         myPageCK.Controls.Add(ckprint)
@@ -402,7 +402,7 @@ Partial Public Class FrmMainForm
                         radMainForm.Pages.Add(myPageCK)
                         radMainForm.SelectedPage = myPageCK
 
-                        chkprintvoucher.GetAccountInfo(bankcode, CInt(nodename))
+                        chkprintvoucher.GetAccountInfo(bankcode, CInt(acctID))
 
                         chkprintvoucher.Dock = DockStyle.Fill
                         myPageCK.Controls.Add(chkprintvoucher)
