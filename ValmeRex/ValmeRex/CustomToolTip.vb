@@ -31,7 +31,7 @@ Public Class CustomToolTip
         End Get
     End Property
 
-    Private Sub Label1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblHeader.Click
+    Private Sub lblHeader_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblHeader.Click
         Me.Close()
     End Sub
 
