@@ -6,11 +6,11 @@ Partial Public Class CustomRuler
 
     Public Sub New()
         InitializeComponent()
-        AddHandler Me.Paint, New PaintEventHandler(AddressOf RulerLineControl_Paint)
-        AddHandler Me.MouseMove, New MouseEventHandler(AddressOf RulerLineControl_MouseMove)
+        AddHandler Me.Paint, New PaintEventHandler(AddressOf CustomRuler_Paint)
+        AddHandler Me.MouseMove, New MouseEventHandler(AddressOf CustomRuler_MouseMove)
     End Sub
 
-    Private Sub RulerLineControl_Paint(ByVal sender As Object, ByVal e As PaintEventArgs)
+    Private Sub CustomRuler_Paint(ByVal sender As Object, ByVal e As PaintEventArgs)
         Dim g As Graphics = e.Graphics
         Dim rectHoriz As New Rectangle(20, 0, Me.Width - 22, 20)
         Dim rectVert As New Rectangle(0, 20, 20, Me.Height - 22)
@@ -69,7 +69,7 @@ Partial Public Class CustomRuler
         strFormat.Dispose()
     End Sub
 
-    Private Sub RulerLineControl_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub CustomRuler_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs)
         mouseCurrentPoisiton = e.Location
     End Sub
 End Class
