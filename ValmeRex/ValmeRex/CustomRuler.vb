@@ -2,7 +2,7 @@ Imports System.Runtime.InteropServices
 Imports System.Drawing.Drawing2D
 Namespace ValmeRex
 Partial Public Class CustomRuler
-    Private mouseCurrentPoisiton As Point
+    Private mouseCurrentPosition As Point
 
     Public Sub New()
         InitializeComponent()
@@ -70,7 +70,7 @@ Partial Public Class CustomRuler
     End Sub
 
     Private Sub CustomRuler_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs)
-        mouseCurrentPoisiton = e.Location
+        mouseCurrentPosition = e.Location
     End Sub
 End Class
 End Namespace
