@@ -105,9 +105,9 @@ Public Class FrmMapDeptColumns
             Next
 
             ' Marks the three required targets bold and red and stops them from being edited.
-            StyleCellDate(gvMapColumns.Rows(0).Cells(1))
-            StyleCellDate(gvMapColumns.Rows(1).Cells(1))
-            StyleCellDate(gvMapColumns.Rows(2).Cells(1))
+            StyleRequiredCell(gvMapColumns.Rows(0).Cells(1))
+            StyleRequiredCell(gvMapColumns.Rows(1).Cells(1))
+            StyleRequiredCell(gvMapColumns.Rows(2).Cells(1))
 
             ChangeLanguage(App_Language)
             Me.Icon = New Icon(Application.StartupPath & "\" & iconPath)
@@ -236,7 +236,7 @@ Public Class FrmMapDeptColumns
         Close()
     End Sub
 
-    Private Sub StyleCellDate(ByVal cell As GridViewCellInfo)
+    Private Sub StyleRequiredCell(ByVal cell As GridViewCellInfo)
 
         cell.Style.Font = myFont
         cell.Style.CustomizeFill = True

@@ -52,9 +52,9 @@ Public Class frmMapBatchPrinting
             gvMapColumns.CurrentRow.Cells(1).ReadOnly = True
             ' Red styling marks the three required fields and locks their target names.
             ' DESCRIPTION was locked separately above.
-            StyleCellDate(gvMapColumns.Rows(0).Cells(1))
-            StyleCellDate(gvMapColumns.Rows(1).Cells(1))
-            StyleCellDate(gvMapColumns.Rows(2).Cells(1))
+            StyleRequiredCell(gvMapColumns.Rows(0).Cells(1))
+            StyleRequiredCell(gvMapColumns.Rows(1).Cells(1))
+            StyleRequiredCell(gvMapColumns.Rows(2).Cells(1))
 
 
             For i As Integer = 0 To dtExcelcolumn.Rows.Count - 1
@@ -106,7 +106,7 @@ Public Class frmMapBatchPrinting
         End Try
     End Sub
 
-    Private Sub StyleCellDate(ByVal cell As GridViewCellInfo)
+    Private Sub StyleRequiredCell(ByVal cell As GridViewCellInfo)
         cell.Style.Font = myFont
         cell.Style.CustomizeFill = True
         cell.Style.GradientStyle = GradientStyles.Solid
