@@ -49,7 +49,7 @@ Public Class FrmMapDeptColumns
         End Try
     End Sub
 
-    Private Sub FrmMapColumns_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmMapDeptColumns_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
 
             Dim strName As String = ""
