@@ -37,7 +37,7 @@ Partial Public Class FrmMainForm
             Dim boolManageACCodes As Boolean = False
             Dim boolAddDepositDetails As Boolean = False
             Dim boolImportDeposit As Boolean = False
-            Dim boolImportDeposit1 As Boolean = False
+            Dim boolDepositwithReceipt As Boolean = False
             Dim boolDepositReport As Boolean = False
             Dim boolPostDatedChequeReport As Boolean = False
             Dim boolPayeeWiseReport As Boolean = False
@@ -125,7 +125,7 @@ Partial Public Class FrmMainForm
                                 boolImportDeposit = True
                                 Exit Select
                             Case "tbImportDepositDetails"
-                                boolImportDeposit1 = True
+                                boolDepositwithReceipt = True
                                 Exit Select
                             Case "tbDepositReport"
                                 boolDepositReport = True
@@ -265,7 +265,7 @@ Partial Public Class FrmMainForm
                     oBLUser.DBUpdateTab(boolAddPayee, boolEditPayee, boolAddCustomer, boolEditCust, _
                                         boolImportPayee, boolImportCustomer, boolAddDepositType, _
                                         boolManageACCategories, boolManageACCodes, boolAddDepositDetails, _
-                                        boolImportDeposit, boolImportDeposit1, boolDepositReport, _
+                                        boolImportDeposit, boolDepositwithReceipt, boolDepositReport, _
                                         boolPostDatedChequeReport, boolPayeeWiseReport, boolBankWiseReport, _
                                         boolAccountReport, boolChequeBookReport, boolVoucherSetup, _
                                         boolBankReconciliation, boolAddWithdrawalDetails, boolBatchPrinting, _
@@ -278,7 +278,7 @@ Partial Public Class FrmMainForm
                     oBLUser.DBUpdateTab(boolAddPayee, boolEditPayee, boolAddCustomer, boolEditCust, _
                                         boolImportPayee, boolImportCustomer, boolAddDepositType, _
                                         boolManageACCategories, boolManageACCodes, boolAddDepositDetails, _
-                                        boolImportDeposit, boolImportDeposit1, boolDepositReport, _
+                                        boolImportDeposit, boolDepositwithReceipt, boolDepositReport, _
                                         boolPostDatedChequeReport, boolPayeeWiseReport, boolBankWiseReport, _
                                         boolAccountReport, boolChequeBookReport, boolVoucherSetup, _
                                         boolBankReconciliation, boolAddWithdrawalDetails, boolBatchPrinting, _
