@@ -499,7 +499,7 @@ Partial Public Class FrmMainForm
 
     Private Sub NewCompanyWizardToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
-            Dim pgCompanyList As New RadPageViewPage
+            Dim pgNewCompanyWizard As New RadPageViewPage
             ' Only one wizard page may be open; an existing one is reselected and the
             ' company-count check below is skipped.
             For Each pageRADPage As RadPageViewPage In radMainForm.Pages
@@ -512,16 +512,16 @@ Partial Public Class FrmMainForm
             radMainForm.Dock = DockStyle.Fill
             showPanel1 = True
             pageIndex = pageIndex + 1
-            pgCompanyList.Name = "tbNewCompanyWizard"
-            pgCompanyList.Text = "New Company Wizard"
-            pgCompanyList.BackgroundImage = My.Resources.qsfModuleTop2
-            radMainForm.Pages.Add(pgCompanyList)
-            radMainForm.SelectedPage = pgCompanyList
+            pgNewCompanyWizard.Name = "tbNewCompanyWizard"
+            pgNewCompanyWizard.Text = "New Company Wizard"
+            pgNewCompanyWizard.BackgroundImage = My.Resources.qsfModuleTop2
+            radMainForm.Pages.Add(pgNewCompanyWizard)
+            radMainForm.SelectedPage = pgNewCompanyWizard
             ' The wizard control is created only after the page has been added and selected, and
             ' it fills the page.
             Dim CMP As New frmWizardFormUC
             CMP.Dock = DockStyle.Fill
-            pgCompanyList.Controls.Add(CMP)
+            pgNewCompanyWizard.Controls.Add(CMP)
             ' Only for Pro, Lite or Trial. Once more than one company row exists (two or more),
             ' the wizard menu item is disabled; with zero or one row it stays enabled. The check
             ' runs only when a new wizard page is opened, not when an open one is reselected.
