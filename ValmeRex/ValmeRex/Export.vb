@@ -16,12 +16,11 @@ Public Class Export
         obook = oexcel.Workbooks.Add
         osheet = obook.ActiveSheet
 
-        Dim dt As DataTable = dtTemp
 
 
         Dim k As Integer = 0
         Dim c As Integer = 0
-        For Each col As DataColumn In dt.Columns
+        For Each col As DataColumn In dtTemp.Columns
             c = c + 1
 
             'c is to increment the column number 
@@ -31,12 +30,12 @@ Public Class Export
         Next
 
 
-        For Each row As DataRow In dt.Rows    'this one is to loop through all datarows of dt
+        For Each row As DataRow In dtTemp.Rows    'this one is to loop through all datarows of dtTemp
             k = k + 1
             c = 0
-            For Each col As DataColumn In dt.Columns    ' to loop through datacolumns of dt
+            For Each col As DataColumn In dtTemp.Columns    ' to loop through datacolumns of dtTemp
                 c = c + 1
-                ' Data starts at row 2, under the headers, so the third row of dt lands on sheet
+                ' Data starts at row 2, under the headers, so the third row of dtTemp lands on sheet
                 ' row 4.
                 oexcel.Cells(k + 1, c) = row(col.ColumnName)
                 'this will give rows to excel file
