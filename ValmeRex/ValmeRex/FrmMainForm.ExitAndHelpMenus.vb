@@ -88,8 +88,7 @@ Partial Public Class FrmMainForm
                     ' not listed below is not recorded, so a new tab only comes back if its Name
                     ' is added here and to the DBUpdateTab call.
                     For Each pageRADPage As RadPageViewPage In Me.radMainForm.Pages
-                        Dim pagename As String = pageRADPage.Name
-                        Select Case pagename
+                        Select Case pageRADPage.Name
                             Case "tbAddPayee"
                                 boolAddPayee = True
                                 Exit Select
