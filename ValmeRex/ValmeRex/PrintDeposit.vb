@@ -213,7 +213,6 @@ Public Class PrintDeposit
         Try
             Dim PrintDoc As New Printing.PrintDocument()
 
-            Dim printer_name As String = PrinterName
             ' Make sure something was created.
             If m_streams Is Nothing Or m_streams.Count = 0 Then
                 Exit Sub
@@ -222,12 +221,12 @@ Public Class PrintDeposit
             End If
 
             ' Print to the chosen printer.
-            PrintDoc.PrinterSettings.PrinterName = printer_name
+            PrintDoc.PrinterSettings.PrinterName = PrinterName
 
             ' See if the printer is legal.
             If Not PrintDoc.PrinterSettings.IsValid Then
                 Dim msg As String = String.Format(
-                    "Can't find printer ""{0}"".", printer_name)
+                    "Can't find printer ""{0}"".", PrinterName)
                 MessageBox.Show(msg, appName,
                     MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
