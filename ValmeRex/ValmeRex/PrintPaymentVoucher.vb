@@ -177,14 +177,13 @@ Public Class PrintPaymentVoucher
     Private Sub PrintDirect()
         Try
             Dim printDoc As New Printing.PrintDocument
-            Dim printerName As String = Me.PrinterName
             If m_streams Is Nothing Or m_streams.Count = 0 Then Return
             Me.PrintDialog1.PrinterSettings.DefaultPageSettings.Landscape = False
 
-            printDoc.PrinterSettings.PrinterName = printerName
+            printDoc.PrinterSettings.PrinterName = PrinterName
             printDoc.PrinterSettings.DefaultPageSettings.Landscape = False
             If (Not printDoc.PrinterSettings.IsValid) Then
-                Dim msg As String = String.Format("Can't find printer ""{0}"".", printerName)
+                Dim msg As String = String.Format("Can't find printer ""{0}"".", PrinterName)
                 MessageBox.Show(msg, appName, MessageBoxButtons.OK, MessageBoxIcon.Stop)
                 Return
             End If
