@@ -12,7 +12,7 @@ Public Class DrawingHelper
     ''' 100, 40) with radius 5 gives a top edge from x 5 to 95.
     ''' </summary>
     Shared Function RoundedRect(ByVal rect As RectangleF, _
-        Optional ByVal cornerradius As Integer = 5, _
+        Optional ByVal radius As Integer = 5, _
         Optional ByVal roundedcorners As Corner = Corner.All) As GraphicsPath
 
         ' The graphics path object
@@ -23,7 +23,6 @@ Public Class DrawingHelper
         Dim y As Single = rect.Y
         Dim width As Single = rect.Width
         Dim height As Single = rect.Height
-        Dim radius As Integer = cornerradius
 
         ' Start with the top line
         path.StartFigure()
