@@ -288,12 +288,12 @@ Partial Public Class FrmMainForm
             ' five fields throw, and with no Catch here the caller gets the exception.
             Dim Parts() As String = Split(line, "*")
             ' Only widths come from the file; every panel height is the form's current height.
-            SplitPanel1.SizeInfo.AbsoluteSize = New System.Drawing.Size(Parts(0).ToString, Me.Height)
-            SplitPanel2.SizeInfo.AbsoluteSize = New System.Drawing.Size(Parts(1).ToString, Me.Height)
-            SplitPanel3.SizeInfo.AbsoluteSize = New System.Drawing.Size(Parts(2).ToString, Me.Height)
-            ddlViewMode.SelectedIndex = Parts(3).ToString
-            splitpanel3width = Parts(2).ToString
-            SubMain.show_Instruction = Parts(4).ToString
+            SplitPanel1.SizeInfo.AbsoluteSize = New System.Drawing.Size(Parts(0), Me.Height)
+            SplitPanel2.SizeInfo.AbsoluteSize = New System.Drawing.Size(Parts(1), Me.Height)
+            SplitPanel3.SizeInfo.AbsoluteSize = New System.Drawing.Size(Parts(2), Me.Height)
+            ddlViewMode.SelectedIndex = Parts(3)
+            splitpanel3width = Parts(2)
+            SubMain.show_Instruction = Parts(4)
             ' show_Instruction always ends False, whatever the file holds, but part 4 must still
             ' convert to Boolean or the line above throws.
             SubMain.show_Instruction = False
