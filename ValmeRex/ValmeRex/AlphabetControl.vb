@@ -10,7 +10,7 @@ Public Class AlphabetControl
             End If
         End If
         ' Backspace falls in the blocked range, so it is allowed again after that check.
-        If Asc(e.KeyChar) = 8 Then
+        If e.KeyChar = ControlChars.Back Then
             e.Handled = False
         End If
     End Sub

@@ -9,7 +9,7 @@ Public Class NumericControl
     Private Sub TextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox.KeyPress
         Me.OnKeyPress(e)
         ' Blocks every key except 0-9, "." and backspace.
-        If Not (Char.IsDigit(e.KeyChar) Or e.KeyChar = "." Or Asc(e.KeyChar) = 8) Then
+        If Not (Char.IsDigit(e.KeyChar) Or e.KeyChar = "." Or e.KeyChar = ControlChars.Back) Then
             e.Handled = True
         End If
     End Sub

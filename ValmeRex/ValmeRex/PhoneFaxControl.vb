@@ -5,7 +5,7 @@ Namespace ValmeRex
 Public Class PhoneFaxControl
 
     Private Sub TextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox.KeyPress
-        If Not (Char.IsDigit(e.KeyChar) Or " +-()".Contains(e.KeyChar) Or Asc(e.KeyChar) = 8) Then
+        If Not (Char.IsDigit(e.KeyChar) Or " +-()".Contains(e.KeyChar) Or e.KeyChar = ControlChars.Back) Then
             e.Handled = True
         End If
     End Sub

@@ -1132,9 +1132,9 @@ Public Class frmWizardFormUC
         If Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57 Then
             e.Handled = True 'IF Not 0 to 9 in the text box then 'Ignore it
         End If
-        ' This runs after the digit test so it can undo the rejection for backspace (code 8), '.'
+        ' This runs after the digit test so it can undo the rejection for backspace, '.'
         ' and '-'. Every other non-digit key stays blocked.
-        If (Asc(e.KeyChar) = 8) Or (e.KeyChar.ToString = ".") Or (e.KeyChar.ToString = "-") Then
+        If (e.KeyChar = ControlChars.Back) Or (e.KeyChar.ToString = ".") Or (e.KeyChar.ToString = "-") Then
             e.Handled = False 'But you allow backspaces, decimal point
         End If
     End Sub
@@ -1151,9 +1151,9 @@ Public Class frmWizardFormUC
         If Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57 Then
             e.Handled = True 'IF Not 0 to 9 in the text box then 'Ignore it
         End If
-        ' This must follow the digit test to re-admit backspace (code 8), '.' and '-'. All other
+        ' This must follow the digit test to re-admit backspace, '.' and '-'. All other
         ' non-digit keys stay blocked.
-        If (Asc(e.KeyChar) = 8) Or (e.KeyChar.ToString = ".") Or (e.KeyChar.ToString = "-") Then
+        If (e.KeyChar = ControlChars.Back) Or (e.KeyChar.ToString = ".") Or (e.KeyChar.ToString = "-") Then
             e.Handled = False 'But you allow backspaces, decimal point
         End If
 
