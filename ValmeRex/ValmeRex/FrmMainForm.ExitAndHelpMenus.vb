@@ -63,8 +63,8 @@ Partial Public Class FrmMainForm
             Dim boolChangeDBConnection As Boolean = False
             Dim boolItemList As Boolean = False
             Dim boolResetDatabase As Boolean = False
-            Dim boolChequePriniting As Boolean = False
-            Dim boolChequePrinitingVoucher As Boolean = False
+            Dim boolChequePrinting As Boolean = False
+            Dim boolChequePrintingVoucher As Boolean = False
             Dim boolBankWiseReportReconciled As Boolean = False
             Dim boolPrintLastCheque As Boolean = False
             Dim boolManageCheque As Boolean = False
@@ -204,10 +204,10 @@ Partial Public Class FrmMainForm
                                 boolResetDatabase = True
                                 Exit Select
                             Case "tbChequePrinting"
-                                boolChequePriniting = True
+                                boolChequePrinting = True
                                 Exit Select
                             Case "tbChequePrintingVoucher"
-                                boolChequePrinitingVoucher = True
+                                boolChequePrintingVoucher = True
                                 Exit Select
                             Case "tbBankWiseReportReconciled"
                                 boolBankWiseReportReconciled = True
@@ -272,7 +272,7 @@ Partial Public Class FrmMainForm
                                         boolAddUser, boolEditUser, boolBank, boolEditCompany, _
                                         boolDBBackup, boolNewCompanyWizard, boolAddWithdrawalType, boolDepositReceiptNumber, _
                                         boolAmountFormat, boolChangeDBConnection, boolItemList, boolResetDatabase, _
-                                        boolChequePriniting, boolChequePrinitingVoucher, boolBankWiseReportReconciled, boolPrintLastCheque, boolManageCheque, boolChequeTemplate, boolSetupPrinter, boolWithdrawalVoucherReport, boolAdvancedSearch, boolSalesTaxReport, boolChangePassword, closeStatistic, closeActiveBank, SubMain.LoginName, SubMain.CompID)
+                                        boolChequePrinting, boolChequePrintingVoucher, boolBankWiseReportReconciled, boolPrintLastCheque, boolManageCheque, boolChequeTemplate, boolSetupPrinter, boolWithdrawalVoucherReport, boolAdvancedSearch, boolSalesTaxReport, boolChangePassword, closeStatistic, closeActiveBank, SubMain.LoginName, SubMain.CompID)
                 Else
                     oBLUser.DBUpdateTab(boolAddPayee, boolEditPayee, boolAddCustomer, boolEditCust, _
                                         boolImportPayee, boolImportCustomer, boolAddDepositType, _
@@ -285,7 +285,7 @@ Partial Public Class FrmMainForm
                                         boolAddUser, boolEditUser, boolBank, boolEditCompany, _
                                         boolDBBackup, boolNewCompanyWizard, boolAddWithdrawalType, boolDepositReceiptNumber, _
                                         boolAmountFormat, boolChangeDBConnection, boolItemList, boolResetDatabase, _
-                                        boolChequePriniting, boolChequePrinitingVoucher, boolBankWiseReportReconciled, boolPrintLastCheque, boolManageCheque, boolChequeTemplate, boolSetupPrinter, boolWithdrawalVoucherReport, boolAdvancedSearch, boolSalesTaxReport, boolChangePassword, closeStatistic, closeActiveBank, SubMain.LoginName, SubMain.CompID)
+                                        boolChequePrinting, boolChequePrintingVoucher, boolBankWiseReportReconciled, boolPrintLastCheque, boolManageCheque, boolChequeTemplate, boolSetupPrinter, boolWithdrawalVoucherReport, boolAdvancedSearch, boolSalesTaxReport, boolChangePassword, closeStatistic, closeActiveBank, SubMain.LoginName, SubMain.CompID)
                 End If
             End If
 
