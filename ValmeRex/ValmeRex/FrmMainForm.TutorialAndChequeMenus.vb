@@ -427,7 +427,7 @@ Partial Public Class FrmMainForm
         Try
             Dim TabPageObj1 As New Telerik.WinControls.UI.RadPageViewPage
 
-            Dim Report1 As New frmVoucherTax
+            Dim frmVoucherReport As New frmVoucherTax
 
             For Each a As RadPageViewPage In radMainForm.Pages
                 If a.Text = "Withdrawal (Voucher) Report" Then
@@ -446,7 +446,7 @@ Partial Public Class FrmMainForm
             TabPageObj1.BackgroundImage = My.Resources.qsfModuleTop2
 
             radMainForm.Pages.Add(TabPageObj1) : radMainForm.SelectedPage = TabPageObj1
-            Report1.Dock = DockStyle.Fill : TabPageObj1.Controls.Add(Report1)
+            frmVoucherReport.Dock = DockStyle.Fill : TabPageObj1.Controls.Add(frmVoucherReport)
         Catch ex As Exception
 
         End Try
