@@ -156,7 +156,7 @@ Public Class frmImportCheque
         Dim dc2 As IntPtr = memoryGraphics.GetHdc()
         ' Call the BitBlt GDI function to copy the bitmap from our form into 
         ' the memory bitmap.
-        BitBlt(dc2, 0, 0, pLayout.ClientRectangle.Width, pLayout.ClientRectangle.Height, dc1, 0, 0, 13369376)
+        BitBlt(dc2, 0, 0, pLayout.ClientRectangle.Width, pLayout.ClientRectangle.Height, dc1, 0, 0, CopyPixelOperation.SourceCopy)
         ' Release the GDI device context 
         myGraphics.ReleaseHdc(dc1)
         memoryGraphics.ReleaseHdc(dc2)

@@ -474,7 +474,7 @@ Partial Public Class ChequePrinting
         Dim dc2 As IntPtr = memoryGraphics.GetHdc()
         ' Copies the pixels currently on screen over the panel, so anything covering it is
         ' captured too.
-        BitBlt(dc2, 0, 0, Me.pLayout.ClientRectangle.Width, Me.pLayout.ClientRectangle.Height, dc1, 0, 0, 13369376)
+        BitBlt(dc2, 0, 0, Me.pLayout.ClientRectangle.Width, Me.pLayout.ClientRectangle.Height, dc1, 0, 0, CopyPixelOperation.SourceCopy)
         ' The device contexts are released before both Graphics objects are disposed.
         myGraphics.ReleaseHdc(dc1)
         memoryGraphics.ReleaseHdc(dc2)

@@ -493,7 +493,7 @@ Partial Public Class ChequePrinting_Voucher
         Dim dc2 As IntPtr = memoryGraphics.GetHdc
         ' This copies screen pixels, so pLayout must be visible and uncovered when it runs. The
         ' bitmap takes the panel Size, but only the client area is copied.
-        BitBlt(dc2, 0, 0, Me.pLayout.ClientRectangle.Width, Me.pLayout.ClientRectangle.Height, dc1, 0, 0, 13369376)
+        BitBlt(dc2, 0, 0, Me.pLayout.ClientRectangle.Width, Me.pLayout.ClientRectangle.Height, dc1, 0, 0, CopyPixelOperation.SourceCopy)
         ' Both device contexts are released before either Graphics object is used again.
         myGraphics.ReleaseHdc(dc1)
         memoryGraphics.ReleaseHdc(dc2)

@@ -91,7 +91,7 @@ Public Class frmImportCheque
         Dim dc2 As IntPtr = memoryGraphics.GetHdc
         ' Copies the panel's on-screen pixels into memoryImage. Any part of the panel that is
         ' covered or off screen is copied as it currently appears.
-        BitBlt(dc2, 0, 0, Me.pLayout.ClientRectangle.Width, Me.pLayout.ClientRectangle.Height, dc1, 0, 0, 13369376)
+        BitBlt(dc2, 0, 0, Me.pLayout.ClientRectangle.Width, Me.pLayout.ClientRectangle.Height, dc1, 0, 0, CopyPixelOperation.SourceCopy)
         myGraphics.ReleaseHdc(dc1)
         memoryGraphics.ReleaseHdc(dc2)
     End Sub
