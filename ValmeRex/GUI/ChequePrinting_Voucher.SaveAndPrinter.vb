@@ -125,7 +125,7 @@ Partial Public Class ChequePrinting_Voucher
 
                     ' Group separators with two decimals, e.g. 1234567.5 shows "1,234,567.50" and
                     ' 0.5 shows "0.50".
-                    lblAmount.Text = CDbl(Amount).ToString("###,###,###,###,###,###,##0.00")
+                    lblAmount.Text = Amount.ToString("###,###,###,###,###,###,##0.00")
                     If StarAmountWord = True Then
                         ' Stars and capitals are applied before measuring, so they count toward
                         ' the line split.
