@@ -429,7 +429,7 @@ Partial Public Class FrmMainForm
     ''' <summary>
     ''' Exits the whole application, closing every open form, not only this one.
     ''' </summary>
-    Private Sub RadLabel7_Click(ByVal sender As Object, ByVal e As EventArgs) Handles lblExit.Click
+    Private Sub lblExit_Click(ByVal sender As Object, ByVal e As EventArgs) Handles lblExit.Click
         Application.Exit()
     End Sub
 
