@@ -109,7 +109,7 @@ Partial Public Class FrmMainForm
         Application.Exit()
     End Sub
 
-    Private Sub RadTreeView1_NodeFormatting_1(sender As System.Object, e As Telerik.WinControls.UI.TreeNodeFormattingEventArgs) Handles tvBankAccount.NodeFormatting
+    Private Sub tvBankAccount_NodeFormatting(sender As System.Object, e As Telerik.WinControls.UI.TreeNodeFormattingEventArgs) Handles tvBankAccount.NodeFormatting
 
         ' This runs for each node as it is formatted. ItemHeight applies to the whole tree, so
         ' every row is 30 pixels high.
@@ -117,7 +117,7 @@ Partial Public Class FrmMainForm
         e.TreeElement.ItemHeight = 30
     End Sub
 
-    Private Sub RadTreeView1_NodeMouseLeave(sender As System.Object, e As Telerik.WinControls.UI.RadTreeViewEventArgs) Handles tvBankAccount.NodeMouseLeave
+    Private Sub tvBankAccount_NodeMouseLeave(sender As System.Object, e As Telerik.WinControls.UI.RadTreeViewEventArgs) Handles tvBankAccount.NodeMouseLeave
         ' The add-bank node keeps its own colours; only account nodes lose the gold hover
         ' highlight here.
         If e.Node.Text <> "Add Bank Account" Then
@@ -132,7 +132,7 @@ Partial Public Class FrmMainForm
         Me.Cursor = System.Windows.Forms.Cursors.Default
     End Sub
 
-    Private Sub RadTreeView1_NodeMouseMove(sender As System.Object, e As Telerik.WinControls.UI.RadTreeViewMouseEventArgs) Handles tvBankAccount.NodeMouseMove
+    Private Sub tvBankAccount_NodeMouseMove(sender As System.Object, e As Telerik.WinControls.UI.RadTreeViewMouseEventArgs) Handles tvBankAccount.NodeMouseMove
         ' The add-bank node shows a hand cursor and a hint instead of the highlight.
         If e.Node.Text = "Add Bank Account" Then
             Me.Cursor = System.Windows.Forms.Cursors.Hand
