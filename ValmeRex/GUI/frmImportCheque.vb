@@ -32,7 +32,7 @@ Public Class frmImportCheque
     ''' the designer currently holds. Any exception is swallowed, leaving the remaining fields at
     ''' their resource defaults.
     ''' </summary>
-    Private Sub FrmChequePreview_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmImportCheque_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ChangeLanguage(SubMain.App_Language)
 

@@ -50,7 +50,7 @@ Public Class frmImportCheque
         ByVal wParam As IntPtr, ByVal lParam As Integer) As Integer
     End Function
 
-    Private Sub FrmChequePreview_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub frmImportCheque_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
             ' If the culture name is invalid, the form keeps its designer language.
             ChangeLanguage(App_Language)
