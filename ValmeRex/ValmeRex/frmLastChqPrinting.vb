@@ -111,7 +111,7 @@ Public Class frmLastChqPrinting
    Dim row As DataRow()
    Dim rowID As DataRow()
 
-   Private Sub FrmChequePreview_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+   Private Sub frmLastChqPrinting_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
       Try
          Call ChangeLanguage(App_Language)
          ' Outside Ultimate every user is a Checker. In Ultimate an empty original type also
