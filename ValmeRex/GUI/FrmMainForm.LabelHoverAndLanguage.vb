@@ -152,26 +152,26 @@ Partial Public Class FrmMainForm
         Application.Exit()
     End Sub
     Private Function checkPanelControls() As Boolean
-        Dim b As Boolean = True
+        Dim controlStatus As Boolean = True
         ' The result comes from the last control other than lblToolTipText, since every pass
-        ' overwrites b. With only the hint label present, the result is True and no prompt
+        ' overwrites controlStatus. With only the hint label present, the result is True and no prompt
         ' appears.
         For Each ctrl As Object In SplitPanel2.Controls
             If (ctrl.Name <> "lblToolTipText") Then
                 ' These report screens hold nothing to save, so they pass without asking.
                 If (ctrl.Name = "frmACCat_Rpt" Or ctrl.Name = "frmBankRecon_Rpt" Or ctrl.Name = "frmBankWise" Or ctrl.Name = "frmDepositReport" Or ctrl.Name = "frmPayee-Wise" Or ctrl.Name = "frmPostDateChq" Or ctrl.Name = "frmChequeBook_Rpt") Then
-                    b = True
+                    controlStatus = True
                 Else
                     ' Each other screen asks once; No keeps it open by returning False.
                     If (MessageBox.Show("You want to exit form without saving?", "ValmeRex", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No) Then
-                        b = False
+                        controlStatus = False
                     Else
-                        b = True
+                        controlStatus = True
                     End If
                 End If
             End If
         Next
-        Return b
+        Return controlStatus
     End Function
 
     Private Sub tvBankAccount_NodeMouseClick(sender As System.Object, e As Telerik.WinControls.UI.RadTreeViewEventArgs) Handles tvBankAccount.NodeMouseClick
