@@ -81,17 +81,17 @@ Partial Public Class frmBankDetail
         Dim res As New System.ComponentModel.ComponentResourceManager(Me.[GetType]())
         ' An unknown culture name throws here, after SubMain.Language has already been set and
         ' before any caption changes.
-        Dim culture__1 As New CultureInfo(lang)
-        res.ApplyResources(Me, "$this", culture__1)
+        Dim info As New CultureInfo(lang)
+        res.ApplyResources(Me, "$this", info)
         ' Resources are keyed by control name and reach top-level controls plus one level inside
         ' panels; controls nested deeper keep their captions.
         For Each cont As Control In Me.Controls
             If TypeOf cont Is Panel Or TypeOf cont Is Telerik.WinControls.UI.RadPanel Then
                 For Each cont1 As Control In cont.Controls
-                    res.ApplyResources(cont1, cont1.Name, culture__1)
+                    res.ApplyResources(cont1, cont1.Name, info)
                 Next
             End If
-            res.ApplyResources(cont, cont.Name, culture__1)
+            res.ApplyResources(cont, cont.Name, info)
         Next
     End Sub
 
