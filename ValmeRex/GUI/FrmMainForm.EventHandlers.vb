@@ -41,9 +41,9 @@ Partial Public Class FrmMainForm
 
             ' The withdrawal panel is created only after the voucher gate passes, so a failed
             ' check leaves the panel area empty.
-            Dim frmChequeDetails As New frmWithdrawalDetail
-            frmChequeDetails.Dock = DockStyle.Fill
-            SplitPanel2.Controls.Add(frmChequeDetails)
+            Dim frmWithdrawal As New frmWithdrawalDetail
+            frmWithdrawal.Dock = DockStyle.Fill
+            SplitPanel2.Controls.Add(frmWithdrawal)
         Catch ex As Exception
             ' Any failure, including the voucher lookup, is shown as a message rather than closing
             ' the main form.
@@ -207,9 +207,9 @@ Partial Public Class FrmMainForm
             End If
 
 
-            Dim frmChequeDetails As New frmWithdrawalDetail
-            frmChequeDetails.Dock = DockStyle.Fill
-            SplitPanel2.Controls.Add(frmChequeDetails)
+            Dim frmWithdrawal As New frmWithdrawalDetail
+            frmWithdrawal.Dock = DockStyle.Fill
+            SplitPanel2.Controls.Add(frmWithdrawal)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
