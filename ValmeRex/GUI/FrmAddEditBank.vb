@@ -96,7 +96,7 @@ Public Class FrmAddEditBank
     ''' account; any other value lists only that company's accounts.
     ''' </summary>
     Public Sub add_nodes()
-        Dim parent As Telerik.WinControls.UI.RadTreeNode
+        Dim node As Telerik.WinControls.UI.RadTreeNode
 
         addcolumn_dttempAccount()
         dttempAccount.Rows.Clear()
@@ -127,12 +127,12 @@ Public Class FrmAddEditBank
 
         ' "Add Bank Account" is always the last node and has no Value, which sets it apart from
         ' the account nodes.
-        parent = New Telerik.WinControls.UI.RadTreeNode("Add Bank Account")
-        parent.BackColor = Color.Gray
-        parent.BackColor2 = Color.Gray
-        parent.BorderColor = Color.Gray
-        parent.ForeColor = Color.White
-        FrmMainForm.tvBankAccount.Nodes.Add(parent)
+        node = New Telerik.WinControls.UI.RadTreeNode("Add Bank Account")
+        node.BackColor = Color.Gray
+        node.BackColor2 = Color.Gray
+        node.BorderColor = Color.Gray
+        node.ForeColor = Color.White
+        FrmMainForm.tvBankAccount.Nodes.Add(node)
 
     End Sub
 
