@@ -11,7 +11,7 @@ Public Class frmACCategory
     Dim dt As New DataTable
     Dim oldValue As String
     Dim isNewRecord As Boolean = False
-    Dim s As String = Application.StartupPath + "\GridLayout\ACCategory.xml"
+    Dim layoutFile As String = Application.StartupPath + "\GridLayout\ACCategory.xml"
     Dim tmp As String
     Dim dtExport As New DataTable
     Dim dr As DataRow
@@ -184,7 +184,7 @@ Public Class frmACCategory
 
     Private Sub btnSaveLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
-            gvACCategory.SaveLayout(s)
+            gvACCategory.SaveLayout(layoutFile)
             MessageBox.Show("Grid Layout has been saved successfully.", "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
             MessageBox.Show(ex.Message)

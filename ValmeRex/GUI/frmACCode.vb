@@ -17,7 +17,7 @@ Public Class frmACCode
     Dim colDescription As New GridViewTextBoxColumn("Description")
     Dim oldAcctCode As String
     Dim oldDescription As String
-    Dim s As String = Application.StartupPath + "\GridLayout\ACCode.xml"
+    Dim layoutFile As String = Application.StartupPath + "\GridLayout\ACCode.xml"
     Dim tmp As String
     Dim dtExport As New DataTable
     Dim dr As DataRow
@@ -53,7 +53,7 @@ Public Class frmACCode
             gvACCodes.AllowEditRow = False
             ' The layout is loaded after the columns exist so the saved layout can map onto them.
             ' It runs last, so a failure here leaves the earlier setup in place.
-            gvACCodes.LoadLayout(s)
+            gvACCodes.LoadLayout(layoutFile)
         Catch ex As Exception
             MessageBox.Show(ex.Message, "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -240,7 +240,7 @@ Public Class frmACCode
     Private Sub btnSaveLayout_Click(sender As System.Object, e As System.EventArgs)
         Try
             ' The layout is saved to the same path that Load reads.
-            gvACCodes.SaveLayout(s)
+            gvACCodes.SaveLayout(layoutFile)
             MessageBox.Show("Grid Layout has been saved successfully.", "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
         End Try

@@ -6,7 +6,7 @@ Public Class frmDepositType
     Dim objDeposit As New Modal.clsDepositType
     Dim dt As New DataTable
     Dim oldValue As String = Nothing
-    Dim s As String = Application.StartupPath & "\GridLayout\" & "DepositType.xml"
+    Dim layoutFile As String = Application.StartupPath & "\GridLayout\" & "DepositType.xml"
     Dim dtExport As New DataTable
     Dim dr As DataRow
     Dim filename As String

@@ -39,7 +39,7 @@ Public Class frmDepositDetail
     ''' LoadLayout and SaveLayout share this file under the application folder, so a saved layout
     ''' applies to every later load of this screen.
     ''' </summary>
-    Private s As String = Application.StartupPath + "\GridLayout\DepositDetail.xml"
+    Private layoutFile As String = Application.StartupPath + "\GridLayout\DepositDetail.xml"
 #End Region
 
     Public Sub frmDepositDetail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -113,7 +113,7 @@ Public Class frmDepositDetail
             ' The layout loads after columns and the summary row exist, so saved widths and sorts
             ' apply to them. ChangeLanguage runs after it, so localized headers replace any header
             ' text from the file.
-            If File.Exists(s) Then gvDeposit.LoadLayout(s)
+            If File.Exists(layoutFile) Then gvDeposit.LoadLayout(layoutFile)
 
             ChangeLanguage(SubMain.App_Language)
 
@@ -349,7 +349,7 @@ Public Class frmDepositDetail
 
     Private Sub btnSaveLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveLayout.Click
         Try
-            gvDeposit.SaveLayout(s)
+            gvDeposit.SaveLayout(layoutFile)
             MessageBox.Show("Grid Layout has been saved successfully.", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
             MessageBox.Show(ex.Message, SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
