@@ -250,13 +250,13 @@ Partial Public Class ChequeForm
     ''' </summary>
     Private Sub btnImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImport.Click
         Try
-            Dim chqexist As Boolean = False
-            Dim chkTemp As New System.IO.DirectoryInfo(filepath)
-            Dim chkTempf As IO.FileInfo
-            For Each chkTempf In chkTemp.GetFiles("Chq_*.xml")
-                chqexist = True
+            Dim fileexists As Boolean = False
+            Dim dirinfo As New System.IO.DirectoryInfo(filepath)
+            Dim fileItem As IO.FileInfo
+            For Each fileItem In dirinfo.GetFiles("Chq_*.xml")
+                fileexists = True
             Next
-            If chqexist = True Then
+            If fileexists = True Then
                 Try
                     ' The panel's image is released and setupImage disposed before the import
                     ' dialog runs. The catch absorbs the case where setupImage is Nothing.
