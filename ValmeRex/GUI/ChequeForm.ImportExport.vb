@@ -386,8 +386,8 @@ Partial Public Class ChequeForm
                                 Try
                                     Dim strs As [String] = sr.ReadToEnd()
 
-                                    Dim bitmap As Byte() = Convert.FromBase64String(strs)
-                                    chqImage = Image.FromStream(New MemoryStream(bitmap))
+                                    Dim bytes As Byte() = Convert.FromBase64String(strs)
+                                    chqImage = Image.FromStream(New MemoryStream(bytes))
                                     chqImage.Save(ms, ImageFormat.Jpeg)
                                     Dim imageBase64 = Convert.ToBase64String(ms.ToArray())
                                     writer.WriteElementString("BgImage", imageBase64)
