@@ -398,20 +398,20 @@ Partial Public Class ChequePrinting_Voucher
                             Dim impath As String = dtAlignmentDetail.Rows(i).Item("BgImage").ToString()
                             ' The background file is Base64 text, not raw image bytes, read from
                             ' the Cheque\ChequeLogo folder under the start-up directory.
-                            Dim retrstr As String = Application.StartupPath() + "\Cheque\ChequeLogo\" + impath
-                            Dim sr As New System.IO.StreamReader(retrstr)
+                            Dim fullName As String = Application.StartupPath() + "\Cheque\ChequeLogo\" + impath
+                            Dim sr As New System.IO.StreamReader(fullName)
 
                             Dim rstr As String = sr.ReadToEnd()
                             sr.Close()
                             Dim rdata As String = ""
 
-                            Dim image1 As Byte() = Convert.FromBase64String(rstr)
-                            setupimg = Image.FromStream(New System.IO.MemoryStream(image1))
+                            Dim bytes As Byte() = Convert.FromBase64String(rstr)
+                            setupimg = Image.FromStream(New System.IO.MemoryStream(bytes))
 
 
                             Dim bp As New Bitmap(setupimg)
-                            Dim nectanglef As New Rectangle(0, 0, Math.Min(500, bp.Width), Math.Min(60, bp.Height))
-                            Dim area As Bitmap = bp.Clone(nectanglef, bp.PixelFormat)
+                            Dim crop As New Rectangle(0, 0, Math.Min(500, bp.Width), Math.Min(60, bp.Height))
+                            Dim area As Bitmap = bp.Clone(crop, bp.PixelFormat)
                             area.Dispose()
                             bp.Dispose()
                             pLayout.BackgroundImage = setupimg
