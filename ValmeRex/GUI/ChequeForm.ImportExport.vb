@@ -222,8 +222,7 @@ Partial Public Class ChequeForm
                         ' the same shape.
                         If item("ControlName").ToString = "pLayout" AndAlso pLayout.BackgroundImage IsNot Nothing Then
                             Dim ms As MemoryStream = New MemoryStream()
-                            Dim chqImage As Image = pLayout.BackgroundImage
-                            chqImage.Save(ms, ImageFormat.Jpeg)
+                            pLayout.BackgroundImage.Save(ms, ImageFormat.Jpeg)
                             Dim imageBase64 = Convert.ToBase64String(ms.ToArray())
                             writer.WriteElementString("BgImage", imageBase64)
                         Else
