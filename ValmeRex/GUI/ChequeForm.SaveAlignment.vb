@@ -469,10 +469,8 @@ Partial Public Class ChequeForm
                         ' strimg names the new file before it is written; a failed write below
                         ' ends the save before this name reaches the database.
                         strimg = "Cheque_" & ddlBank.Text & ".txt"
-                        Dim bmpimgt As Image
                         Dim filestreamt As IO.FileStream
                         Dim streamwritert As IO.StreamWriter
-                        bmpimgt = pLayout.BackgroundImage
 
                         ' The old file is deleted first so OpenOrCreate does not leave bytes from
                         ' a longer previous file after the new text.
@@ -486,7 +484,7 @@ Partial Public Class ChequeForm
 
                         ' The image is re-encoded as JPEG on every change, which is lossy, then
                         ' stored as Base64 text to match how setup_Cheque reads it.
-                        bmpimgt.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
+                        pLayout.BackgroundImage.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
                         Dim strmimgt As String = Convert.ToBase64String(ms.ToArray())
                         streamwritert.Write(strmimgt)
 
