@@ -485,8 +485,7 @@ Partial Public Class ChequeForm
                         ' The image is re-encoded as JPEG on every change, which is lossy, then
                         ' stored as Base64 text to match how setup_Cheque reads it.
                         pLayout.BackgroundImage.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
-                        Dim strmimgt As String = Convert.ToBase64String(ms.ToArray())
-                        streamwritert.Write(strmimgt)
+                        streamwritert.Write(Convert.ToBase64String(ms.ToArray()))
 
                         streamwritert.Close()
                         filestreamt.Close()
