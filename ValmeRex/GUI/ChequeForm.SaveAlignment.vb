@@ -76,14 +76,13 @@ Partial Public Class ChequeForm
                         Try
 
 
-                            Dim strimg As String = dtAlignmentDetail.Rows(i)("BgImage").ToString()
                             ' Me.strimg is set before the file is read, so it keeps the name even
                             ' if loading fails below, and a later save writes that name back.
                             Me.strimg = dtAlignmentDetail.Rows(i)("BgImage").ToString()
 
                             ' Background images are kept as Base64 text files under the startup
                             ' folder, not as image files.
-                            Dim filename As String = System.Windows.Forms.Application.StartupPath & "\Cheque\ChequeLogo\" & strimg
+                            Dim filename As String = System.Windows.Forms.Application.StartupPath & "\Cheque\ChequeLogo\" & Me.strimg
                             Dim fs As System.IO.StreamReader
                             Dim img2 As System.Drawing.Bitmap
 
