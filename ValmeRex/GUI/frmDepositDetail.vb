@@ -207,7 +207,6 @@ Public Class frmDepositDetail
     Private Sub btnSave_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Dim count As Integer = 0
         Try
-            Dim receiptnumber As Integer
             ' With no rows, nothing is saved.
             If gvDeposit.Rows.Count = 0 Then
                 MessageBox.Show("There is no data to save.", "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -227,8 +226,7 @@ Public Class frmDepositDetail
                     ' The receipt number is looked up again for each row, after the previous row's
                     ' insert, using that row's own deposit year and CompID. For example, if the
                     ' lookup returns 41, the row is saved as receipt 42.
-                    receiptnumber = (oBLDepositDetail.GetReceiptNoByCompYear(objDeposit.DepositDate.Year, CompID)) + 1
-                    objDeposit.ReceiptNo = receiptnumber
+                    objDeposit.ReceiptNo = oBLDepositDetail.GetReceiptNoByCompYear(objDeposit.DepositDate.Year, CompID) + 1
                     objDeposit.ReceiptYear = objDeposit.DepositDate.Year
 
                     ' If any row throws, the catch ends the loop and shows the error. Rows before it
