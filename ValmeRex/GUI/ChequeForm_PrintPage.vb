@@ -207,12 +207,9 @@ Partial Public Class ChequeForm
         Try
             dtAccount.Clear()
             dtAccount = oBLAccount.SelectByCompID(CompID)
-            Dim dtBank As New DataTable
             ' ToTable with distinct set to True keeps one row per bank code: three accounts held
             ' at two banks give two rows.
-            dtBank = dtAccount.DefaultView.ToTable(True, "BankCode")
-
-            ddlBank.DataSource = dtBank
+            ddlBank.DataSource = dtAccount.DefaultView.ToTable(True, "BankCode")
             ddlBank.DisplayMember = "BankCode"
             ' Setting Text after binding shows a prompt in place of the first bank; any failure in
             ' this method is shown to the user.
