@@ -24,12 +24,12 @@ Partial Public Class FrmMainForm
                     Me.SplitPanel2.Controls.Remove(c)
                 End If
             Next
-            Dim vcType As New frmVoucherSetup()
-            vcType.Dock = DockStyle.Fill
+            Dim frmVoucher As New frmVoucherSetup()
+            frmVoucher.Dock = DockStyle.Fill
 
             ' Dock is set before Add, so the setup view fills the panel from the moment it
             ' appears.
-            Me.SplitPanel2.Controls.Add(vcType)
+            Me.SplitPanel2.Controls.Add(frmVoucher)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
@@ -152,9 +152,9 @@ Partial Public Class FrmMainForm
                     Me.SplitPanel2.Controls.Remove(c)
                 End If
             Next
-            Dim pd As New frmCompany()
-            Me.SplitPanel2.Controls.Add(pd)
-            pd.Dock = DockStyle.Fill
+            Dim frmComp As New frmCompany()
+            Me.SplitPanel2.Controls.Add(frmComp)
+            frmComp.Dock = DockStyle.Fill
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
