@@ -98,7 +98,7 @@ Public Class frmAmountFormat
 
     Private Sub gvAmountFormat_CellEndEdit(ByVal sender As Object, ByVal e As Telerik.WinControls.UI.GridViewCellEventArgs) Handles gvAmountFormat.CellEndEdit
         Try
-            Dim n As Boolean = False
+            Dim formatChosen As Boolean = False
             If e.ColumnIndex = 1 Then
                 ' Every row is unchecked and then the current one rechecked, so at most one format
                 ' stays marked, and the choice is saved for CompID at once.
@@ -120,11 +120,11 @@ Public Class frmAmountFormat
                 ' An uncheck saves nothing, so this only warns when no row is left marked.
                 For i = 0 To gvAmountFormat.Rows.Count - 1
                     If gvAmountFormat.Rows(i).Cells(1).Value = True Then
-                        n = True
+                        formatChosen = True
                         Exit For
                     End If
                 Next
-                If n = False Then
+                If formatChosen = False Then
                     MessageBox.Show("You must choose Amount Words Format.", "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
             End If

@@ -116,7 +116,7 @@ Public Class frmAmountFormat
 
     Private Sub gvAmountFormat_CellEndEdit(ByVal sender As Object, ByVal e As Telerik.WinControls.UI.GridViewCellEventArgs) Handles gvAmountFormat.CellEndEdit
         Try
-            Dim b As Boolean = False
+            Dim formatChosen As Boolean = False
             ' Only the tick column (index 1) is acted on here.
             If e.ColumnIndex = 1 Then
                 If e.Value = True Then
@@ -139,11 +139,11 @@ Public Class frmAmountFormat
 
                 For i = 0 To Me.gvAmountFormat.Rows.Count - 1
                     If Me.gvAmountFormat.Rows(i).Cells(1).Value = True Then
-                        b = True
+                        formatChosen = True
                         Exit For
                     End If
                 Next
-                If b = False Then
+                If formatChosen = False Then
                     MessageBox.Show("You must choose Amount Words Format.", appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
             End If
