@@ -233,14 +233,14 @@ Partial Public Class ChequeForm
     End Sub
     Private Sub UCX_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UCX.Leave
         Try
-            Dim dblbordx As Double
+            Dim maxX As Double
             ' Largest allowed X is grid width minus block width. With 600 and 200, an X of 400 is
             ' accepted and 400.5 is rejected.
-            dblbordx = pGrid.Width - pLayout.Width
+            maxX = pGrid.Width - pLayout.Width
             ' An empty box leaves the block where it is. Non-numeric text makes CDbl throw, and
             ' the Catch leaves the block unmoved.
             If UCX.TextBox.Text <> "" Then
-                If (CDbl(UCX.TextBox.Text) > dblbordx) Or (CDbl(UCX.TextBox.Text) < 0) Then
+                If (CDbl(UCX.TextBox.Text) > maxX) Or (CDbl(UCX.TextBox.Text) < 0) Then
                     MessageBox.Show("Your X location is out of border, please reduce.", "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     ' The block is not moved. The box is cleared and refocused so that a new value
                     ' has to be typed.
@@ -257,11 +257,11 @@ Partial Public Class ChequeForm
     End Sub
     Private Sub UCY_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UCY.Leave
         Try
-            Dim DblbordY As Double
+            Dim maxY As Double
             ' Largest allowed Y is grid height minus block height. The same rules apply as for X.
-            DblbordY = pGrid.Height - pLayout.Height
+            maxY = pGrid.Height - pLayout.Height
             If UCY.TextBox.Text <> "" Then
-                If (CDbl(UCY.TextBox.Text) > DblbordY) Or (CDbl(UCY.TextBox.Text) < 0) Then
+                If (CDbl(UCY.TextBox.Text) > maxY) Or (CDbl(UCY.TextBox.Text) < 0) Then
                     MessageBox.Show("Your Y location is out of border, please reduce.", "ValmeRex", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     UCY.TextBox.Text = ""
                     UCY.TextBox.Focus()
