@@ -43,7 +43,7 @@ Public Class frmLastChqPrinting
 
    Private starPayee As Boolean
    Private starAmount As Boolean
-   Private starAmtWorkd As Boolean
+   Private starAmtWord As Boolean
    Private AllCap As Boolean
    Private FractionUnit As String
    Private MainUnit As String
@@ -395,7 +395,7 @@ Public Class frmLastChqPrinting
 
          ' Stars and capitals are added before measuring, so they count toward the width of line
          ' one.
-         If starAmtWorkd = True Then getamount = "***" & getamount & "***"
+         If starAmtWord = True Then getamount = "***" & getamount & "***"
          If AllCap = True Then getamount = getamount.ToUpper
 
          If starAmount = True Then
@@ -588,7 +588,7 @@ Public Class frmLastChqPrinting
                      ElseIf ctl.Name = "lblAmount" Then
                         starAmount = True
                      ElseIf ctl.Name = "lblAmountWord1" Then
-                        starAmtWorkd = True
+                        starAmtWord = True
                      End If
                   End If
                   If ctl.Name = "lblAmountWord1" Then

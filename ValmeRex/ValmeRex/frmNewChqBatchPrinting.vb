@@ -54,7 +54,7 @@ Public Class frmNewChqBatchPrinting
     Private AccountID As Integer
     Private starPayee As Boolean
     Private starAmount As Boolean
-    Private starAmtWorkd As Boolean
+    Private starAmtWord As Boolean
     Private AllCap As Boolean
     Private FractionUnit As String
     Private MainUnit As String
@@ -270,7 +270,7 @@ Public Class frmNewChqBatchPrinting
             ChangeLanguage(App_Language)
 
             starAmount = False
-            starAmtWorkd = False
+            starAmtWord = False
             starPayee = False
             AllCap = False
             Chq_Left = 0
@@ -637,7 +637,7 @@ Public Class frmNewChqBatchPrinting
             End If
 
 
-            If starAmtWorkd = True Then
+            If starAmtWord = True Then
                 tempamt = "***" + tempamt + "***"
             End If
 
@@ -938,7 +938,7 @@ Public Class frmNewChqBatchPrinting
                             ElseIf ctrl.Name = "lblAmount" Then
                                 starAmount = True
                             ElseIf ctrl.Name = "lblAmountWord1" Then
-                                starAmtWorkd = True
+                                starAmtWord = True
                             End If
 
                         End If
