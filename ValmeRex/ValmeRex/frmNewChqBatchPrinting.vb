@@ -793,23 +793,19 @@ Public Class frmNewChqBatchPrinting
             Dim xmlDoc As New XmlDataDocument
             Dim ctrlNodes As XmlNodeList
             Dim i As Integer
-            Dim sServerName As String = ""
-            Dim m_path As String
+            Dim strControl As String = ""
 
             ' The template is chosen by bank code: Cheque\ChqTemplate\Tpl_<BankCode>.xml under the
             ' startup folder.
-            m_path = filepath & "Tpl_" & BankCode.Trim & ".xml"
-            Dim tplStream As New FileStream(m_path, FileMode.Open, FileAccess.Read)
+            Dim tplStream As New FileStream(filepath & "Tpl_" & BankCode.Trim & ".xml", FileMode.Open, FileAccess.Read)
             xmlDoc.Load(tplStream)
 
             ctrlNodes = xmlDoc.GetElementsByTagName("Control")
 
 
             If xmlDoc.GetElementsByTagName("CPN").Count > 0 Then
-                Dim cpnnote As XmlNodeList
-                cpnnote = xmlDoc.GetElementsByTagName("CPN")
 
-                cpn = cpnnote(0).ChildNodes.Item(0).InnerText
+                cpn = xmlDoc.GetElementsByTagName("CPN")(0).ChildNodes.Item(0).InnerText
             Else
                 cpn = "0"
             End If
@@ -824,8 +820,8 @@ Public Class frmNewChqBatchPrinting
                     ' left/top/width/height, 5 font, 6 size, 7 bold, 8 stars, 9 all caps, 10
                     ' shown, 11 orientation, 13 align or date format, 14 extra text, 15-16 page
                     ' offsets, 17 signature image. Reordering them in the XML breaks every lookup.
-                    sServerName = ctrlNodes(i).ChildNodes.Item(0).InnerText.Trim
-                    If ctrl.Name = sServerName Then
+                    strControl = ctrlNodes(i).ChildNodes.Item(0).InnerText.Trim
+                    If ctrl.Name = strControl Then
                         ctrl.Left = ctrlNodes(i).ChildNodes.Item(1).InnerText
                         ctrl.Top = ctrlNodes(i).ChildNodes.Item(2).InnerText
                         ctrl.Width = ctrlNodes(i).ChildNodes.Item(3).InnerText
@@ -977,10 +973,10 @@ Public Class frmNewChqBatchPrinting
                     End If
                 Next
 
-                ' No child of pLayout is named pLayout, so after the inner loop sServerName is
+                ' No child of pLayout is named pLayout, so after the inner loop strControl is
                 ' this node's name. The pLayout node sets the panel size, logo, print offsets and
                 ' orientation.
-                If sServerName = "pLayout" Then
+                If strControl = "pLayout" Then
 
                     pLayout.Left = ctrlNodes(i).ChildNodes.Item(1).InnerText
                     pLayout.Top = ctrlNodes(i).ChildNodes.Item(2).InnerText
