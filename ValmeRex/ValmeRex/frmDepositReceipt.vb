@@ -204,8 +204,8 @@ Public Class frmDepositReceipt
                         edt = oBLCustomer.Cust_SelectAll
                         ' The duplicate-name check runs against every customer returned by
                         ' Cust_SelectAll and needs an exact name match.
-                        Dim drcompany() As DataRow = edt.Select("Name='" & payeename & "'")
-                        If drcompany.Length = 0 Then
+                        Dim drSameName() As DataRow = edt.Select("Name='" & payeename & "'")
+                        If drSameName.Length = 0 Then
                             ' The unescaped text is stored, while the escaped copy is used only
                             ' for filtering.
                             oCustomer.Name = txtCustomer.Text
