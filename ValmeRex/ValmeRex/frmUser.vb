@@ -331,13 +331,13 @@ Public Class frmUser
     End Function
     Private Function check_nodes() As String
         Try
-            Dim count As String = ""
+            Dim checkedCompany As String = ""
             For Each node As RadTreeNode In tvCompany.Nodes
                 If node.Checked = True Then
-                    count = node.Text
+                    checkedCompany = node.Text
                 End If
             Next
-            Return count
+            Return checkedCompany
 
         Catch ex As Exception
         End Try
