@@ -44,7 +44,7 @@ Public Class frmDepositDetail
 
     Public Sub frmDepositDetail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim sorting As String
-        Dim oldOrder, newOrder As String
+        Dim sortColumn, sortDirection As String
         Dim i As Integer
         Try
             gvDeposit.Rows.Clear()
@@ -136,27 +136,27 @@ Public Class frmDepositDetail
             ' grid name is mapped to the field name the query expects.
             For i = 0 To gvDeposit.ColumnCount - 1
                 If gvDeposit.Columns(i).SortOrder <> Telerik.WinControls.UI.RadSortOrder.None Then
-                    oldOrder = gvDeposit.Columns(i).Name.ToString
-                    If oldOrder = "Bank Account" Then
-                        oldOrder = "AccountID"
-                    ElseIf oldOrder = "Deposit Type" Then
-                        oldOrder = "DepositTypeID"
-                    ElseIf oldOrder = "Received From" Then
-                        oldOrder = "PayeeID"
-                    ElseIf oldOrder = "Description" Then
-                        oldOrder = "Description"
-                    ElseIf oldOrder = "Amount" Then
-                        oldOrder = "Amount"
-                    ElseIf oldOrder = "Deposit Date" Then
-                        oldOrder = "DepositDate"
+                    sortColumn = gvDeposit.Columns(i).Name.ToString
+                    If sortColumn = "Bank Account" Then
+                        sortColumn = "AccountID"
+                    ElseIf sortColumn = "Deposit Type" Then
+                        sortColumn = "DepositTypeID"
+                    ElseIf sortColumn = "Received From" Then
+                        sortColumn = "PayeeID"
+                    ElseIf sortColumn = "Description" Then
+                        sortColumn = "Description"
+                    ElseIf sortColumn = "Amount" Then
+                        sortColumn = "Amount"
+                    ElseIf sortColumn = "Deposit Date" Then
+                        sortColumn = "DepositDate"
                     End If
 
                     If gvDeposit.Columns(i).SortOrder = Telerik.WinControls.UI.RadSortOrder.Ascending Then
-                        newOrder = " ASC"
+                        sortDirection = " ASC"
                     Else
-                        newOrder = " DESC"
+                        sortDirection = " DESC"
                     End If
-                    sorting = " 1=0 and " & " ORDER BY " + oldOrder + " " + newOrder
+                    sorting = " 1=0 and " & " ORDER BY " + sortColumn + " " + sortDirection
                     Exit For
                 End If
             Next
