@@ -252,36 +252,36 @@ Partial Public Class frmVoucherEdit
     End Sub
     Private Sub gvVoucherDetail_CellValueChanged(ByVal sender As Object, ByVal e As Telerik.WinControls.UI.GridViewCellEventArgs) Handles gvVoucherDetail.CellValueChanged
         Try
-            Dim dblTax1 As Double = 0
+            Dim dblTax As Double = 0
             If e.ColumnIndex = 4 Then
-                dblTax1 = CDbl(Me.gvVoucherDetail.CurrentRow.Cells(3).Value) / 100 * dtVoucherSetup.Rows(0).Item("Rate1").ToString
+                dblTax = CDbl(Me.gvVoucherDetail.CurrentRow.Cells(3).Value) / 100 * dtVoucherSetup.Rows(0).Item("Rate1").ToString
                 If e.Value = True Then
-                    Me.gvVoucherDetail.CurrentRow.Cells(7).Value = CDbl(Me.gvVoucherDetail.CurrentRow.Cells(7).Value) + dblTax1
-                    Me.gvVoucherDetail.CurrentRow.Cells(8).Value = dblTax1
+                    Me.gvVoucherDetail.CurrentRow.Cells(7).Value = CDbl(Me.gvVoucherDetail.CurrentRow.Cells(7).Value) + dblTax
+                    Me.gvVoucherDetail.CurrentRow.Cells(8).Value = dblTax
                 Else
-                    Me.gvVoucherDetail.CurrentRow.Cells(7).Value = CDbl(Me.gvVoucherDetail.CurrentRow.Cells(7).Value) - dblTax1
+                    Me.gvVoucherDetail.CurrentRow.Cells(7).Value = CDbl(Me.gvVoucherDetail.CurrentRow.Cells(7).Value) - dblTax
                     Me.gvVoucherDetail.CurrentRow.Cells(8).Value = 0
                 End If
             End If
             If e.ColumnIndex = 5 Then
-                dblTax1 = 0
-                dblTax1 = CDbl(Me.gvVoucherDetail.CurrentRow.Cells(3).Value) / 100 * dtVoucherSetup.Rows(0).Item("Rate2").ToString
+                dblTax = 0
+                dblTax = CDbl(Me.gvVoucherDetail.CurrentRow.Cells(3).Value) / 100 * dtVoucherSetup.Rows(0).Item("Rate2").ToString
                 If e.Value = True Then
-                    Me.gvVoucherDetail.CurrentRow.Cells(7).Value = CDbl(Me.gvVoucherDetail.CurrentRow.Cells(7).Value) + dblTax1
-                    Me.gvVoucherDetail.CurrentRow.Cells(9).Value = dblTax1
+                    Me.gvVoucherDetail.CurrentRow.Cells(7).Value = CDbl(Me.gvVoucherDetail.CurrentRow.Cells(7).Value) + dblTax
+                    Me.gvVoucherDetail.CurrentRow.Cells(9).Value = dblTax
                 Else
-                    Me.gvVoucherDetail.CurrentRow.Cells(7).Value = CDbl(Me.gvVoucherDetail.CurrentRow.Cells(7).Value) - dblTax1
+                    Me.gvVoucherDetail.CurrentRow.Cells(7).Value = CDbl(Me.gvVoucherDetail.CurrentRow.Cells(7).Value) - dblTax
                     Me.gvVoucherDetail.CurrentRow.Cells(9).Value = 0
                 End If
             End If
             If e.ColumnIndex = 6 Then
-                dblTax1 = 0
-                dblTax1 = CDbl(Me.gvVoucherDetail.CurrentRow.Cells(3).Value) / 100 * dtVoucherSetup.Rows(0).Item("Rate3").ToString
+                dblTax = 0
+                dblTax = CDbl(Me.gvVoucherDetail.CurrentRow.Cells(3).Value) / 100 * dtVoucherSetup.Rows(0).Item("Rate3").ToString
                 If e.Value = True Then
-                    Me.gvVoucherDetail.CurrentRow.Cells(7).Value = CDbl(Me.gvVoucherDetail.CurrentRow.Cells(7).Value) + dblTax1
-                    Me.gvVoucherDetail.CurrentRow.Cells(10).Value = dblTax1
+                    Me.gvVoucherDetail.CurrentRow.Cells(7).Value = CDbl(Me.gvVoucherDetail.CurrentRow.Cells(7).Value) + dblTax
+                    Me.gvVoucherDetail.CurrentRow.Cells(10).Value = dblTax
                 Else
-                    Me.gvVoucherDetail.CurrentRow.Cells(7).Value = CDbl(Me.gvVoucherDetail.CurrentRow.Cells(7).Value) - dblTax1
+                    Me.gvVoucherDetail.CurrentRow.Cells(7).Value = CDbl(Me.gvVoucherDetail.CurrentRow.Cells(7).Value) - dblTax
                     Me.gvVoucherDetail.CurrentRow.Cells(10).Value = 0
                 End If
             End If
