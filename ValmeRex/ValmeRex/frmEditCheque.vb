@@ -531,13 +531,13 @@ Public Class frmEditCheque
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
         Try
-            Dim b As Boolean = False
+            Dim anySelected As Boolean = False
             For i = 0 To gvChq.Rows.Count - 1
                 If gvChq.Rows(i).Cells(0).Value = True Then
-                    b = True
+                    anySelected = True
                 End If
             Next
-            If b = True Then
+            If anySelected = True Then
                 For i = 0 To gvChq.Rows.Count - 1
                     If gvChq.Rows(i).Cells(0).Value = True Then
                         ' Cancelled or returned cheques are never reprinted. Printed cheques need
