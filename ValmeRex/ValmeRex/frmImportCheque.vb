@@ -204,14 +204,14 @@ Public Class frmImportCheque
             If Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.ScaleTransform(0.72F, 0.72F)
             Dim x As Integer
             Dim y As Integer
-            Dim b As XmlDataDocument = New XmlDataDocument
+            Dim xmlDoc As XmlDataDocument = New XmlDataDocument
             ' The template is chosen by the bank name shown in the dropdown, as "Tpl_" plus that
             ' text plus ".xml" under filepath. If the file is missing, the exception goes to the
             ' catch below and nothing is drawn on the page.
             Dim fs As FileStream = New FileStream(filepath & "Tpl_" & BankCode & ".xml", FileMode.Open, FileAccess.Read)
-            b.Load(fs)
+            xmlDoc.Load(fs)
 
-            Dim elem As XmlNodeList = b.GetElementsByTagName("Control")
+            Dim elem As XmlNodeList = xmlDoc.GetElementsByTagName("Control")
 
             Dim strControl As String
             For counter As Integer = 0 To elem.Count - 1
