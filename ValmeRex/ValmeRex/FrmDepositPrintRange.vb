@@ -35,7 +35,7 @@ Partial Public Class FrmDepositPrintRange
     Dim colTaxRef2 As New Telerik.WinControls.UI.GridViewTextBoxColumn("TaxRef2")
     Dim colTaxRef3 As New Telerik.WinControls.UI.GridViewTextBoxColumn("TaxRef3")
 
-    Dim s As String = Application.StartupPath + "\GridLayout\DepositPrintRange.xml"
+    Dim layoutFile As String = Application.StartupPath + "\GridLayout\DepositPrintRange.xml"
     Dim strdate, fromdate, todate As String
     Dim dr As DataRow
     Dim filename As String

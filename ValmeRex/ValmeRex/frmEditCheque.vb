@@ -28,7 +28,7 @@ Public Class frmEditCheque
     Private colChqType As GridViewTextBoxColumn = New GridViewTextBoxColumn("Type")
     Private colStatus As GridViewTextBoxColumn = New GridViewTextBoxColumn("Status")
     Private colIssuedID As GridViewTextBoxColumn = New GridViewTextBoxColumn("IssuedID")
-    Private s As String = Application.StartupPath + "\GridLayout\EditCheque.xml"
+    Private layoutFile As String = Application.StartupPath + "\GridLayout\EditCheque.xml"
 
     Dim strSQL, filename As String
     Dim ChequeNumber, AccountID As Integer
@@ -457,7 +457,7 @@ Public Class frmEditCheque
         Try
             ' If the GridLayout folder does not exist, SaveLayout throws and the Catch shows
             ' the error.
-            gvChq.SaveLayout(s)
+            gvChq.SaveLayout(layoutFile)
             MessageBox.Show("Grid Layout has been saved successfully.", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
             MessageBox.Show(ex.Message, SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
