@@ -1058,7 +1058,7 @@ Public Class frmNewChqBatchPrinting
     End Sub
 
     Public Sub PrintClick()
-        Dim index1 As Integer
+        Dim rowIndex As Integer
         ' Each pass saves and prints what the labels show, then loads row i for the next pass and
         ' marks row i - 1 as printed (status 3). The status column is not consulted when loading.
         For i As Integer = 1 To dtCheque.Rows.Count
@@ -1074,7 +1074,7 @@ Public Class frmNewChqBatchPrinting
                     Exit Sub
                 End If
 
-                save_cheque(index1)
+                save_cheque(rowIndex)
 
                 If isVoucherPrint = True Then
                     Dim maxid As Integer = oBLIssuedCheque.SelectMaxIssuedID(AccountID)
@@ -1138,10 +1138,10 @@ Public Class frmNewChqBatchPrinting
                 Exit Sub
             End If
 
-            index1 = i
+            rowIndex = i
             Try
-                setup_Cheque(dtCheque.Rows(index1)(0), dtCheque.Rows(index1)(1), dtCheque.Rows(index1)(2), dtCheque.Rows(index1)(3), _
-                             dtCheque.Rows(index1)(4), dtCheque.Rows(index1)(6).ToString)
+                setup_Cheque(dtCheque.Rows(rowIndex)(0), dtCheque.Rows(rowIndex)(1), dtCheque.Rows(rowIndex)(2), dtCheque.Rows(rowIndex)(3), _
+                             dtCheque.Rows(rowIndex)(4), dtCheque.Rows(rowIndex)(6).ToString)
 
             Catch ex As Exception
 
@@ -1388,7 +1388,7 @@ Public Class frmNewChqBatchPrinting
 
     End Sub
 
-    Private Sub save_cheque(ByVal id As Integer)
+    Private Sub save_cheque(ByVal rowIndex As Integer)
 
         Try
             Dim i As Integer
@@ -1517,8 +1517,8 @@ Public Class frmNewChqBatchPrinting
             get_accountinfo()
 
             If openbook = True Then
-                ' Takes the next row's preset number. Example: startno 1001 and id 0 give 1002.
-                UCChequeNo.TextBox.Text = dtCheque.Rows(id + 1)("ChequeNumber")
+                ' Takes the next row's preset number. Example: startno 1001 and rowIndex 0 give 1002.
+                UCChequeNo.TextBox.Text = dtCheque.Rows(rowIndex + 1)("ChequeNumber")
             Else
                 get_ChequeNo()
             End If
