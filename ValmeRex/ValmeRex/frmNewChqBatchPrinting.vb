@@ -985,9 +985,9 @@ Public Class frmNewChqBatchPrinting
 
                     If ctrlNodes(i).ChildNodes.Item(14).InnerText <> "" Then
                         Try
-                            Dim tempAfter As String = ctrlNodes(i).ChildNodes.Item(14).InnerText
+                            Dim logoName As String = ctrlNodes(i).ChildNodes.Item(14).InnerText
                             ' The logo file holds Base64 text, not raw image bytes.
-                            Dim filepath1 As String = Application.StartupPath & "\Cheque\ChequeLogo\" & tempAfter
+                            Dim filepath1 As String = Application.StartupPath & "\Cheque\ChequeLogo\" & logoName
                             Dim _strm As IO.StreamReader = New IO.StreamReader(filepath1)
                             Dim sMessage As String = _strm.ReadToEnd
 
