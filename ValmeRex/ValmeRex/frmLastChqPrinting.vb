@@ -821,7 +821,6 @@ Public Class frmLastChqPrinting
          End If
 
          Dim rect As New Rectangle(pLineLoc, lblLine.Size())
-         Dim _text As String = myString
          Dim _brush As New SolidBrush(Color.Black)
          Dim _x As Single = CType(lblRecipient.Location.X, Single)
          Dim _y As Single = CType(lblRecipient.Location.Y, Single)
@@ -833,7 +832,7 @@ Public Class frmLastChqPrinting
          Dim pen As New Pen(Color.Transparent)
          e.Graphics.DrawRectangle(pen, StrLeft + lblRecipient.Left, StrTop + lblRecipient.Top, _width, _height)
          ' NoClip: Mono's printer graphics draw nothing of a string clipped to its rectangle.
-         e.Graphics.DrawString(_text, lblRecipient.Font, _brush, rectF1, New StringFormat(StringFormatFlags.NoClip))
+         e.Graphics.DrawString(myString, lblRecipient.Font, _brush, rectF1, New StringFormat(StringFormatFlags.NoClip))
 
          e.Graphics.DrawString(lblAmount.Text, lblAmount.Font, Brushes.Black, New Point(StrLeft + lblAmount.Left, StrTop + lblAmount.Top))
          e.Graphics.DrawString(lblAmountWord1.Text, lblAmountWord1.Font, Brushes.Black, New Point(StrLeft + lblAmountWord1.Left, StrTop + lblAmountWord1.Top))

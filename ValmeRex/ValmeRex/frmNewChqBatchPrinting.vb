@@ -1274,27 +1274,26 @@ Public Class frmNewChqBatchPrinting
             End If
 
             Dim lineRect As Rectangle = New Rectangle(lineLoc, lblLine.Size)
-            Dim ss As String = compString
             fontBrush = New SolidBrush(Drawing.Color.Black)
 
-            Dim S1X, S1Y, S1width, S1length As Single
+            Dim S1X, S1Y, S1width, S1height As Single
             S1X = lblRecipient.Location.X
             S1Y = lblRecipient.Location.Y
             S1width = lblRecipient.Width
             ' The recipient is drawn in a box as wide as its label and 100 high, so a long name
             ' wraps inside the label's width.
-            S1length = 100
+            S1height = 100
 
 
-            Dim S1dec1 As RectangleF
+            Dim recipientRect As RectangleF
 
 
-            S1dec1 = New RectangleF(leftPosition + lblRecipient.Left, topPosition + lblRecipient.Top, S1width, S1length)
+            recipientRect = New RectangleF(leftPosition + lblRecipient.Left, topPosition + lblRecipient.Top, S1width, S1height)
 
             borderPen = New Pen(Color.Transparent)
-            e.Graphics.DrawRectangle(borderPen, CSng(leftPosition + lblRecipient.Left), CSng(topPosition + lblRecipient.Top), S1width, S1length)
+            e.Graphics.DrawRectangle(borderPen, CSng(leftPosition + lblRecipient.Left), CSng(topPosition + lblRecipient.Top), S1width, S1height)
             ' NoClip: Mono's printer graphics draw nothing of a string clipped to its rectangle.
-            e.Graphics.DrawString(ss, lblRecipient.Font, fontBrush, S1dec1, New StringFormat(StringFormatFlags.NoClip))
+            e.Graphics.DrawString(compString, lblRecipient.Font, fontBrush, recipientRect, New StringFormat(StringFormatFlags.NoClip))
 
             e.Graphics.DrawString(lblAmount.Text, lblAmount.Font, Brushes.Black, New Point(leftPosition + lblAmount.Left, topPosition + lblAmount.Top))
             e.Graphics.DrawString(lblAmountWord1.Text, lblAmountWord1.Font, Brushes.Black, New Point(leftPosition + lblAmountWord1.Left, topPosition + lblAmountWord1.Top))
