@@ -101,34 +101,34 @@ Public Class frmUser
     Private Sub ChangeLanguage(ByVal lang As String)
         SubMain.Language = lang
         Dim CurrentCulture As New System.Globalization.CultureInfo(lang)
-        Dim r As New System.ComponentModel.ComponentResourceManager(Me.GetType)
+        Dim resources As New System.ComponentModel.ComponentResourceManager(Me.GetType)
 
         'Set Controls Languages
-        r.ApplyResources(Me, "$this", CurrentCulture)
+        resources.ApplyResources(Me, "$this", CurrentCulture)
 
         For Each ctrl As Control In Me.Controls
             If TypeOf ctrl Is Panel Or TypeOf ctrl Is RadPanel Or TypeOf ctrl Is PictureBox Then
                 For Each c As Control In ctrl.Controls
-                    r.ApplyResources(c, c.Name, CurrentCulture)
+                    resources.ApplyResources(c, c.Name, CurrentCulture)
                 Next
             End If
-            r.ApplyResources(ctrl, ctrl.Name, CurrentCulture)
+            resources.ApplyResources(ctrl, ctrl.Name, CurrentCulture)
         Next
 
         For Each ctrl As Control In gUserInfo.Controls
-            r.ApplyResources(ctrl, ctrl.Name, CurrentCulture)
+            resources.ApplyResources(ctrl, ctrl.Name, CurrentCulture)
         Next
 
         For Each ctrl As Control In gUserRight.Controls
-            r.ApplyResources(ctrl, ctrl.Name, CurrentCulture)
+            resources.ApplyResources(ctrl, ctrl.Name, CurrentCulture)
         Next
 
         For Each ctrl As Control In gUserRight.Controls
-            r.ApplyResources(ctrl, ctrl.Name, CurrentCulture)
+            resources.ApplyResources(ctrl, ctrl.Name, CurrentCulture)
         Next
 
         For Each cntrl As Control In gCompany.Controls
-            r.ApplyResources(cntrl, cntrl.Name, CurrentCulture)
+            resources.ApplyResources(cntrl, cntrl.Name, CurrentCulture)
         Next
 
     End Sub
