@@ -293,7 +293,7 @@ Public Class frmUser
     End Sub
     Private Sub clear_data()
         Try
-            txtUserName.Text = "" : txtConfirmPwd.Text = "" : txtPassword.Text = "" : rdoInactive.ToggleState = 0 : rdoActive.ToggleState = 0
+            txtUserName.Text = "" : txtConfirmPwd.Text = "" : txtPassword.Text = "" : rdoInactive.ToggleState = Telerik.WinControls.Enumerations.ToggleState.Off : rdoActive.ToggleState = Telerik.WinControls.Enumerations.ToggleState.Off
             For Each node As RadTreeNode In tvCompany.Nodes
                 node.Selected = False
                 node.Checked = False
@@ -319,7 +319,7 @@ Public Class frmUser
         ElseIf txtConfirmPwd.Text = "" Then
             MessageBox.Show("Please enter confirm password.", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Hand)
             Return False
-        ElseIf rdoActive.ToggleState = 0 And rdoInactive.ToggleState = 0 Then
+        ElseIf rdoActive.ToggleState = Telerik.WinControls.Enumerations.ToggleState.Off And rdoInactive.ToggleState = Telerik.WinControls.Enumerations.ToggleState.Off Then
             MessageBox.Show("Please choose active or inactive for user.", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Hand)
             Return False
         ElseIf Not txtPassword.Text.Equals(txtConfirmPwd.Text) Then
@@ -393,9 +393,9 @@ Public Class frmUser
             txtConfirmPwd.Text = row(2).ToString()
 
             If CBool(row(4).ToString()) Then
-                rdoActive.ToggleState = 1
+                rdoActive.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On
             Else
-                rdoInactive.ToggleState = 1
+                rdoInactive.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On
             End If
 
             If row("UserType").ToString() = "Maker" Then
@@ -460,7 +460,7 @@ Public Class frmUser
     End Sub
     Private Sub chkUserRights_ToggleStateChanged(sender As Object, args As StateChangedEventArgs) Handles chkUserRights.ToggleStateChanged
         Try
-            If chkUserRights.ToggleState = 1 Then
+            If chkUserRights.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On Then
                 For Each node As RadTreeNode In tvUserRight.Nodes
                     node.Checked = True
                 Next
@@ -476,7 +476,7 @@ Public Class frmUser
 
     Private Sub chkSelectAll_ToggleStateChanged(sender As Object, args As StateChangedEventArgs) Handles chkSelectAll.ToggleStateChanged
         Try
-            If chkSelectAll.ToggleState = 1 Then
+            If chkSelectAll.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On Then
                 For Each node As RadTreeNode In tvCompany.Nodes
                     node.Checked = True
                 Next
@@ -532,7 +532,7 @@ Public Class frmUser
                 If check_null() Then
                     isselect = False
                     For Each node As RadTreeNode In tvUserRight.Nodes
-                        If (node.CheckState = 1) Then
+                        If (node.CheckState = Telerik.WinControls.Enumerations.ToggleState.On) Then
                             isselect = True
                         End If
                     Next
@@ -552,7 +552,7 @@ Public Class frmUser
                             objUser.Password = txtConfirmPwd.Text
                             objUser.CompID = CInt(node.Value)
                             Dim status As Boolean
-                            If rdoActive.ToggleState = 1 Then
+                            If rdoActive.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On Then
                                 status = True
                             Else
                                 status = False
