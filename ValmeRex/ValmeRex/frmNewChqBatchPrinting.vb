@@ -213,11 +213,11 @@ Public Class frmNewChqBatchPrinting
             ' Offers a payment voucher for each non-zero issued ID recorded during the batch.
             If isVoucherPrint = True Then
                 If arrIssuedNo.Length > 0 Then
-                    If CInt(arrIssuedNo(0).ToString) <> 0 Then
+                    If arrIssuedNo(0) <> 0 Then
                         If MessageBox.Show("You want to print voucher for issued cheques?", appName, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                             Dim i As Integer
                             For i = 0 To arrIssuedNo.Length
-                                If CInt(arrIssuedNo(i).ToString) <> 0 Then
+                                If arrIssuedNo(i) <> 0 Then
                                     PrintPaymentVoucher.RptIssuedID = arrIssuedNo(i).ToString
                                     PrintPaymentVoucher.Show()
                                 End If
