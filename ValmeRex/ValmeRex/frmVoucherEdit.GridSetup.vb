@@ -276,7 +276,7 @@ Partial Public Class frmVoucherEdit
             ' The right alignment goes by column Name, so it applies only if the amount column is
             ' named "Amount".
             If e.CellElement.ColumnInfo.Name = "Amount" Then
-                CType(e.CellElement, LightVisualElement).TextAlignment = ContentAlignment.MiddleRight
+                e.CellElement.TextAlignment = ContentAlignment.MiddleRight
             End If
         Catch ex As Exception
 
