@@ -206,7 +206,7 @@ Partial Public Class frmVoucherEdit
     End Sub
 
     Private Sub gvVoucher_CellEndEdit(sender As System.Object, e As GridViewCellEventArgs) Handles gvVoucher.CellEndEdit
-        If Trim(CType(gvVoucher.CurrentCell, GridCellElement).ColumnInfo.HeaderText).Length > 0 Then
+        If Trim(gvVoucher.CurrentCell.ColumnInfo.HeaderText).Length > 0 Then
             ' A blank value in a column with a header is rolled back to oldV. A value equal to
             ' False, such as an unticked check box, is accepted as is.
             If gvVoucher.CurrentCell.Value = Nothing OrElse Trim(gvVoucher.CurrentCell.Value.ToString).Length = 0 Then
