@@ -320,13 +320,12 @@ Public Class frmLastChqPrinting
 
          ' The amount becomes text under the current culture before conversion to words.
          Dim getamount As String = wamount
-         Dim ori As Double = wamount
 
          ' AmountFormatID 1 uses the word converter and standard grouping. Other IDs look up
          ' NumberFormat from the format table.
          If CInt(dtCompany.Rows(0).Item("AmountFormatID").ToString) = 1 Then
             getamount = objAmtWords.DollarsToString(getamount, MainUnit, FractionUnit, True, showBefore)
-            Me.lblAmount.Text = ori.ToString("###,###,###,###,###,###,##0.00")
+            Me.lblAmount.Text = wamount.ToString("###,###,###,###,###,###,##0.00")
          Else
             Try
                dtAmountFormat.Clear()

@@ -545,7 +545,6 @@ Public Class frmNewChqBatchPrinting
         Try
             Dim tempamt As String = ""
 
-            Dim CorrectUnitAmount As Double = wamount
             Dim row() As DataRow
 
             ' Format 1 uses the standard three-digit grouping. Any other format takes its words
@@ -553,7 +552,7 @@ Public Class frmNewChqBatchPrinting
             ' in the format table.
             If CInt(dtCompany.Rows(0)("AmountFormatID").ToString) = 1 Then
                 tempamt = objAmtWords.DollarsToString(wamount, MainUnit, FractionUnit, True, showBefore)
-                lblAmount.Text = CorrectUnitAmount.ToString("###,###,###,###,###,###,##0.00")
+                lblAmount.Text = wamount.ToString("###,###,###,###,###,###,##0.00")
             Else
 
                 Try
