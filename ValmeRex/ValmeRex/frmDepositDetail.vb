@@ -419,8 +419,7 @@ Public Class frmDepositDetail
                     gvDeposit.CurrentRow.Cells(4).Value = ""
                 Else
                     Dim rgx As New System.Text.RegularExpressions.Regex("$[^\w\.\,!""%^&*\(\)-_+=::@']")
-                    Dim replacementString As String = " "
-                    Dim sAmount As String = rgx.Replace(gvDeposit.CurrentRow.Cells(4).Value.ToString, replacementString)
+                    Dim sAmount As String = rgx.Replace(gvDeposit.CurrentRow.Cells(4).Value.ToString, " ")
                     ' A value that still contains "$" after the replacement is blanked instead of
                     ' converted.
                     If sAmount.Contains("$") Then

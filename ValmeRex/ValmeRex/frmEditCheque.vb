@@ -616,8 +616,7 @@ Public Class frmEditCheque
                     e.CellElement.RowInfo.Cells(6).Value = ""
                 Else
                     Dim rgx As New System.Text.RegularExpressions.Regex("$[^\w\.\,!""%^&*\(\)-_+=::@']")
-                    Dim replacement As String = " "
-                    Dim replacedText As String = rgx.Replace(e.CellElement.RowInfo.Cells(6).Value.ToString(), replacement)
+                    Dim replacedText As String = rgx.Replace(e.CellElement.RowInfo.Cells(6).Value.ToString(), " ")
                     If replacedText.Contains("$") Then
                         e.CellElement.RowInfo.Cells(6).Value = ""
                     Else

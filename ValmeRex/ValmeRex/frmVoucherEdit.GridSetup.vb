@@ -262,8 +262,7 @@ Partial Public Class frmVoucherEdit
                     gvVoucher.CurrentRow.Cells(7).Value = ""
                 Else
                     Dim reg As Regex = New Regex("$[^\w\.\,!""%^&*\(\)-_+=::@']")
-                    Dim replacewith As String = " "
-                    Dim newString As String = reg.Replace(gvVoucher.CurrentRow.Cells(7).Value.ToString(), replacewith)
+                    Dim newString As String = reg.Replace(gvVoucher.CurrentRow.Cells(7).Value.ToString(), " ")
                     If newString.Contains("$") Then
                         gvVoucher.CurrentRow.Cells(7).Value = ""
                     Else

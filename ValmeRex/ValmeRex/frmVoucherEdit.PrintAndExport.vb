@@ -135,8 +135,7 @@ Partial Public Class frmVoucherEdit
                     gvVoucherDetail.CurrentRow.Cells(3).Value = ""
                 Else
                     Dim regex As New Text.RegularExpressions.Regex("$[^\w\.\,!""%^&*\(\)-_+=::@']")
-                    Dim replacement As String = " "
-                    Dim result As String = regex.Replace(gvVoucherDetail.CurrentRow.Cells(3).Value.ToString, replacement)
+                    Dim result As String = regex.Replace(gvVoucherDetail.CurrentRow.Cells(3).Value.ToString, " ")
                     If result.Contains("$") Then
                         gvVoucherDetail.CurrentRow.Cells(3).Value = ""
                     Else
@@ -152,8 +151,7 @@ Partial Public Class frmVoucherEdit
                     gvVoucherDetail.CurrentRow.Cells(7).Value = ""
                 Else
                     Dim regex As New Text.RegularExpressions.Regex("$[^\w\.\,!""%^&*\(\)-_+=::@']")
-                    Dim replacement As String = " "
-                    Dim result As String = regex.Replace(gvVoucherDetail.CurrentRow.Cells(7).Value.ToString, replacement)
+                    Dim result As String = regex.Replace(gvVoucherDetail.CurrentRow.Cells(7).Value.ToString, " ")
                     If result.Contains("$") Then
                         gvVoucherDetail.CurrentRow.Cells(7).Value = ""
                     Else
