@@ -361,7 +361,7 @@ Public Class frmDepositDetail
     End Sub
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
-        Dim i, iCount, iReceiptNo As Integer
+        Dim i, iCount As Integer
         Try
             iCount = 0
             If gvDeposit.Rows.Count = 0 Then
@@ -385,8 +385,7 @@ Public Class frmDepositDetail
                     ' The receipt number is looked up per row, after the previous row's DBInsert,
                     ' for the deposit's own year and company. Moving the lookup out of the loop
                     ' would give every row in the same year the same number.
-                    iReceiptNo = oBLDepositDetail.GetReceiptNoByCompYear(objDeposit.DepositDate.Year, SubMain.CompID) + 1
-                    objDeposit.ReceiptNo = iReceiptNo
+                    objDeposit.ReceiptNo = oBLDepositDetail.GetReceiptNoByCompYear(objDeposit.DepositDate.Year, SubMain.CompID) + 1
                     objDeposit.ReceiptYear = objDeposit.DepositDate.Year
 
                     oBLDepositDetail.DBInsert(objDeposit)

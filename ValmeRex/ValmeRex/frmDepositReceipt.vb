@@ -238,12 +238,10 @@ Public Class frmDepositReceipt
                 oDeposit.Description = type & " " & txtBank_ChqNo.Text
                 oDeposit.ReconDate = dtpReceiptDate.Value.Date
                 oDeposit.ReconStatus = "NOT CLEAR"
-                Dim i As Integer
                 ' The receipt number is the highest one already issued for this company in the
                 ' deposit date's year plus one, so numbering restarts each year. For example, if
                 ' the last 2024 receipt for the company is 41, this deposit gets 42.
-                i = (oBLDeposit.GetReceiptNoByCompYear(oDeposit.DepositDate.Year, SubMain.CompID)) + 1
-                oDeposit.ReceiptNo = i
+                oDeposit.ReceiptNo = oBLDeposit.GetReceiptNoByCompYear(oDeposit.DepositDate.Year, SubMain.CompID) + 1
                 oDeposit.ReceiptYear = oDeposit.DepositDate.Year
                 oBLDeposit.DBInsert(oDeposit)
 
