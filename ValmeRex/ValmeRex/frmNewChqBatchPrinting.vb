@@ -1367,8 +1367,7 @@ Public Class frmNewChqBatchPrinting
             'Draw Digital Signature control image
             Try
                 If (lblDigitalSignature.Visible = True) Then
-                    Dim db As Image = lblDigitalSignature.BackgroundImage
-                    Using Bitmap As New Bitmap(db, lblDigitalSignature.Width, lblDigitalSignature.Height)
+                    Using Bitmap As New Bitmap(lblDigitalSignature.BackgroundImage, lblDigitalSignature.Width, lblDigitalSignature.Height)
                         e.Graphics.DrawImage(Bitmap, New Point(leftPosition + lblDigitalSignature.Left, topPosition + lblDigitalSignature.Top))
                     End Using
 
