@@ -143,11 +143,9 @@ Public Class frmEditCheque
             AddHandler btnSearch.MouseLeave, AddressOf Label_Leave
             AddHandler btnPrint.MouseMove, AddressOf Label_Over
             AddHandler btnPrint.MouseLeave, AddressOf Label_Leave
-            Dim dt As DataTable = Nothing
-            dt = oBLUserRights.SelectbyUserID(SubMain.LoginName)
             ' Rights come from the first row returned for the login name. No search has run yet at
             ' load, so the grid is empty and the check below always disables the button.
-            blnDeleteRight = Convert.ToBoolean(dt.Rows(0).Item("Delete_Cheque").ToString())
+            blnDeleteRight = Convert.ToBoolean(oBLUserRights.SelectbyUserID(SubMain.LoginName).Rows(0).Item("Delete_Cheque").ToString())
             btnDelete.Enabled = blnDeleteRight
             If gvChq.Rows.Count() = 0 Then
                 btnDelete.Enabled = False

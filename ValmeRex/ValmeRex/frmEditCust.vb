@@ -25,8 +25,7 @@ Public Class frmEditCust
             ddlCountry.DataSource = oBLCountry.SelectAll
             ddlCountry.DisplayMember = "CountryName"
             Fill_List()
-            Dim dt As DataTable = oBLUserRights.SelectbyUserID(SubMain.LoginName)
-            btnDelete.Enabled = CBool(dt.Rows(0).Item(strDeleteRight))
+            btnDelete.Enabled = CBool(oBLUserRights.SelectbyUserID(SubMain.LoginName).Rows(0).Item(strDeleteRight))
         Catch ex As Exception
             btnDelete.Enabled = False
         End Try
