@@ -20,7 +20,7 @@ Public Class frmMapBatchPrinting
     Dim invalidAmount As Boolean
     Dim myFont As Font = New Font(New FontFamily("Tahoma"), 9, FontStyle.Bold)
 
-    Private Sub frmMapWithdwlColumns_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMapBatchPrinting_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             dtExcelcolumn.Clear()
             gvMapColumns.Columns.Add(excelcolumn)
