@@ -208,7 +208,7 @@ Public Class frmNewChqBatchPrinting
 
 #Region "Forms Svent"
 
-    Private Sub frmChequeBatchPrinting_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmNewChqBatchPrinting_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Try
             ' Offers a payment voucher for each non-zero issued ID recorded during the batch.
             If isVoucherPrint = True Then
