@@ -56,7 +56,7 @@ Partial Public Class ChequePrinting
                 End If
 
                 dtBank.Clear()
-                dtBank = obLbANK.SelectAll()
+                dtBank = oBLBank.SelectAll()
                 Dim bnk As DataRow() = dtBank.Select("BankCode = '" + BankCode + "'")
 
                 dtCompany.Clear()

@@ -116,7 +116,7 @@ Partial Public Class ChequePrinting
     Private oBLACCode As New BL.clsACCode
     Private oBLPrinter As New BL.clsDefaultPrinter
     Private oBLChqBook As New BL.clsChequeBook
-    Private obLbANK As New BL.clsBank
+    Private oBLBank As New BL.clsBank
     Private objwith As New BL.clsWithdrawalType
     Dim oBLAmountFormat As New BL.clsAmountFormat
 

@@ -75,7 +75,7 @@ Partial Class ChequePrinting_Voucher
     Private dttempCode As New DataTable
     Private dtBank As New DataTable
     Private dtChqAdjust As New DataTable
-    Private obLbANK As New BL.clsBank
+    Private oBLBank As New BL.clsBank
     Private oBLChq_LRTB As New BL.clsChq_LRTB
 
     <System.Diagnostics.DebuggerStepThrough()> _

@@ -426,7 +426,7 @@ Partial Public Class ChequePrinting_Voucher
         '''Footer
         Try
             dtBank.Clear()
-            dtBank = obLbANK.SelectAll
+            dtBank = oBLBank.SelectAll
 
             ' A BankCode with no row makes foundbankRecord(0) throw, and the Catch skips the whole
             ' summary update. A null AmountFormat leaves DecimalPlaceFormat at 1.
