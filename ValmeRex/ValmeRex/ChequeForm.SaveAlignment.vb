@@ -748,7 +748,7 @@ Partial Public Class ChequeForm
 
                                 ' If node 14 is missing, the error is swallowed and the label and
                                 ' checkbox stay as they were.
-                                If ControlsList(counter).ChildNodes.Item(14).InnerText.ToString() = "NotShow" Then
+                                If ControlsList(counter).ChildNodes.Item(14).InnerText = "NotShow" Then
                                     lblACPay.Visible = False
                                     chkShowACPayeeOnly.Checked = False
                                 Else
@@ -823,16 +823,16 @@ Partial Public Class ChequeForm
                             ' Only ".", "-" and "/" show the two separator labels. Anything else
                             ' selects None and hides them. Both labels still get the raw node
                             ' text.
-                            If ControlsList(counter).ChildNodes.Item(14).InnerText.ToString() = "." Then
+                            If ControlsList(counter).ChildNodes.Item(14).InnerText = "." Then
                                 rdoDot.IsChecked = True
                                 Me.lblSeparator1.Visible = True
                                 Me.lblSeparator2.Visible = True
 
-                            ElseIf ControlsList(counter).ChildNodes.Item(14).InnerText.ToString() = "-" Then
+                            ElseIf ControlsList(counter).ChildNodes.Item(14).InnerText = "-" Then
                                 rdoDash.IsChecked = True
                                 Me.lblSeparator1.Visible = True
                                 Me.lblSeparator2.Visible = True
-                            ElseIf ControlsList(counter).ChildNodes.Item(14).InnerText.ToString() = "/" Then
+                            ElseIf ControlsList(counter).ChildNodes.Item(14).InnerText = "/" Then
                                 rdoSlash.IsChecked = True
                                 Me.lblSeparator1.Visible = True
                                 Me.lblSeparator2.Visible = True

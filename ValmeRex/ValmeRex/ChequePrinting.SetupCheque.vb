@@ -84,7 +84,7 @@ Partial Public Class ChequePrinting
                             End If
                         Else
                             Try
-                                If nodes(i).ChildNodes.Item(14).InnerText.ToString() = "NotShow" Then ' Show Payee Label
+                                If nodes(i).ChildNodes.Item(14).InnerText = "NotShow" Then ' Show Payee Label
                                     showACPayee = False
                                     lblACPay.Visible = False
                                 Else
@@ -158,7 +158,7 @@ Partial Public Class ChequePrinting
 
                             ' The separator character is taken from lblSeparator1's node and
                             ' copied to both separators. Empty text hides both.
-                            If nodes(i).ChildNodes.Item(14).InnerText.ToString() <> "" Then
+                            If nodes(i).ChildNodes.Item(14).InnerText <> "" Then
 
                                 lblSeparator1.Text = nodes(i).ChildNodes.Item(14).InnerText
                                 lblSeparator2.Text = nodes(i).ChildNodes.Item(14).InnerText

@@ -88,7 +88,7 @@ Partial Public Class ChequePrinting_Voucher
                             Try
                                 ' An entry with fewer children gives Nothing here, and the Catch
                                 ' leaves lblACPay as it was.
-                                If xList(i).ChildNodes.Item(14).InnerText.ToString = "NotShow" Then
+                                If xList(i).ChildNodes.Item(14).InnerText = "NotShow" Then
                                     lblACPay.Visible = False
                                     showACPayee = False
                                 Else
@@ -178,7 +178,7 @@ Partial Public Class ChequePrinting_Voucher
                         End If
                         If ctl.Name = "lblSeparator1" Then
                             ' Both separators share one text, and an empty slot hides both.
-                            If Not (xList(i).ChildNodes.Item(14).InnerText.ToString = "") Then
+                            If Not (xList(i).ChildNodes.Item(14).InnerText = "") Then
                                 lblSeparator1.Text = xList(i).ChildNodes.Item(14).InnerText
                                 lblSeparator2.Text = xList(i).ChildNodes.Item(14).InnerText
                                 lblSeparator1.Visible = True
