@@ -509,7 +509,7 @@ Public Class frmLastChqPrinting
                      End If
                   Else
                      Try
-                        If xmlnode(i).ChildNodes.Item(14).InnerText.ToString = "NotShow" Then
+                        If xmlnode(i).ChildNodes.Item(14).InnerText = "NotShow" Then
                            showACPayee = False
                         Else
                            showACPayee = True
@@ -568,7 +568,7 @@ Public Class frmLastChqPrinting
                      End If
                   End If
                   If ctl.Name = "lblSeparator1" Then
-                     If Not xmlnode(i).ChildNodes.Item(14).InnerText.ToString = "" Then
+                     If Not xmlnode(i).ChildNodes.Item(14).InnerText = "" Then
                         lblSeparator1.Text = xmlnode(i).ChildNodes.Item(14).InnerText
                         lblSeparator2.Text = xmlnode(i).ChildNodes.Item(14).InnerText
                         lblSeparator1.Visible = True

@@ -835,7 +835,7 @@ Public Class frmNewChqBatchPrinting
                             End If
                         Else
                             Try
-                                If ctrlNodes(i).ChildNodes.Item(14).InnerText.ToString = "NotShow" Then
+                                If ctrlNodes(i).ChildNodes.Item(14).InnerText = "NotShow" Then
                                     showACPayee = False
                                 Else
                                     showACPayee = True
@@ -909,7 +909,7 @@ Public Class frmNewChqBatchPrinting
 
                         'ADD SEPARATOR
                         If ctrl.Name = "lblSeparator1" Then
-                            If ctrlNodes(i).ChildNodes.Item(14).InnerText.ToString <> "" Then
+                            If ctrlNodes(i).ChildNodes.Item(14).InnerText <> "" Then
                                 lblSeparator1.Text = ctrlNodes(i).ChildNodes.Item(14).InnerText
                                 lblSeparator2.Text = ctrlNodes(i).ChildNodes.Item(14).InnerText
                                 lblSeparator1.Visible = True
