@@ -281,10 +281,10 @@ Partial Public Class ChequePrinting
                             Dim path As String = Application.StartupPath & "\Cheque\ChequeLogo\" & imgname & ""
 
                             Dim s = New StreamReader(path)
-                            Dim imgXmlString As String = s.ReadToEnd()
+                            Dim logoBase64 As String = s.ReadToEnd()
                             s.Close()
                             Dim imgXmlString1 As String = ""
-                            Dim b() As Byte = Convert.FromBase64String(imgXmlString)
+                            Dim b() As Byte = Convert.FromBase64String(logoBase64)
                             setupimg = Image.FromStream(New System.IO.MemoryStream(b))
                             Dim bmp As Bitmap = New Bitmap(setupimg)
                             bmp.Dispose()
