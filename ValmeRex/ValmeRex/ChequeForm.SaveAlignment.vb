@@ -694,7 +694,7 @@ Partial Public Class ChequeForm
 
             Dim doc As XmlDataDocument = New XmlDataDocument()
             Dim ControlsList As XmlNodeList
-            Dim CurType As XmlNodeList
+            Dim cpnNodes As XmlNodeList
             Dim counter As Integer
             Dim temp_Name As String
             Dim ctrl As Control
@@ -703,11 +703,11 @@ Partial Public Class ChequeForm
                 doc.Load(fs)
             End Using     ' the template is read; a save rewrites the same file
             ControlsList = doc.GetElementsByTagName("Control")
-            CurType = doc.GetElementsByTagName("CPN")
+            cpnNodes = doc.GetElementsByTagName("CPN")
 
             ' If there are several CPN elements, the last one wins.
-            For counter = 0 To CurType.Count - 1
-                centAllow = CurType(counter).ChildNodes.Item(0).InnerText
+            For counter = 0 To cpnNodes.Count - 1
+                centAllow = cpnNodes(counter).ChildNodes.Item(0).InnerText
             Next
 
             ' Only "1" checks the box. Any other value leaves the box as it was, so this never
