@@ -38,17 +38,17 @@ Partial Public Class ChequePrinting_Voucher
             lblSeparator2.Visible = False
             isFound = False
 
-            Dim DA As New XmlDataDocument()
-            Dim Cat As String = ""
+            Dim templateDoc As New XmlDataDocument()
+            Dim ctlName As String = ""
             Using fs1 As New FileStream(filepath & "Tpl_" & BankCode & ".xml", FileMode.Open, FileAccess.Read)
 
-                DA.Load(fs1)
+                templateDoc.Load(fs1)
             End Using
-            Dim xList As XmlNodeList = DA.GetElementsByTagName("Control")
+            Dim xList As XmlNodeList = templateDoc.GetElementsByTagName("Control")
             ' Without a CPN element cpn is "0". A value of "1" makes the summary handler rebuild
             ' the words just before they are measured.
-            If DA.GetElementsByTagName("CPN").Count > 0 Then
-                Dim xListCPN As XmlNodeList = DA.GetElementsByTagName("CPN")
+            If templateDoc.GetElementsByTagName("CPN").Count > 0 Then
+                Dim xListCPN As XmlNodeList = templateDoc.GetElementsByTagName("CPN")
                 cpn = xListCPN(0).ChildNodes.Item(0).InnerText
             Else
                 cpn = "0"
@@ -65,11 +65,11 @@ Partial Public Class ChequePrinting_Voucher
 
                 isFound = False
                 For Each ctl As Control In pLayout.Controls
-                    ' Cat is assigned only inside this loop, so the pLayout check below relies on
+                    ' ctlName is assigned only inside this loop, so the pLayout check below relies on
                     ' the panel having at least one child control.
-                    Cat = xList(i).ChildNodes.Item(0).InnerText.Trim
+                    ctlName = xList(i).ChildNodes.Item(0).InnerText.Trim
 
-                    If ctl.Name = Cat Then
+                    If ctl.Name = ctlName Then
                         ctl.Left = CInt(xList(i).ChildNodes.Item(1).InnerText)
                         ctl.Top = CInt(xList(i).ChildNodes.Item(2).InnerText)
                         ctl.Width = CInt(xList(i).ChildNodes.Item(3).InnerText)
@@ -274,16 +274,16 @@ Partial Public Class ChequePrinting_Voucher
                 ' The pLayout entry is not one of its own child controls, so it is handled here.
                 ' Panel size comes from slots 3-4, the logo file name from 14, the offsets from
                 ' 15-16 and the orientation from 11.
-                If Cat = "pLayout" Then
+                If ctlName = "pLayout" Then
                     pLayout.Width = CInt(xList(i).ChildNodes.Item(3).InnerText)
                     pLayout.Height = CInt(xList(i).ChildNodes.Item(4).InnerText)
 
                     If Not (xList(i).ChildNodes.Item(14).InnerText = "") Then
                         Try
-                            Dim LogoPath As String = xList(i).ChildNodes.Item(14).InnerText
+                            Dim logoFileName As String = xList(i).ChildNodes.Item(14).InnerText
                             ' The logo file holds base64 text rather than raw image bytes. Any
                             ' read or decode failure clears the background.
-                            Dim fullName As String = Application.StartupPath & "\Cheque\ChequeLogo\" & LogoPath
+                            Dim fullName As String = Application.StartupPath & "\Cheque\ChequeLogo\" & logoFileName
                             Dim strm As StreamReader = New StreamReader(fullName)
                             Dim eTxt As String = strm.ReadToEnd()
                             strm.Close()
