@@ -429,11 +429,11 @@ Partial Public Class ChequePrinting_Voucher
             dtBank = oBLBank.SelectAll
 
             ' A BankCode with no row makes foundbankRecord(0) throw, and the Catch skips the whole
-            ' summary update. A null AmountFormat leaves DecimalPlaceFormat at 1.
+            ' summary update. A null AmountFormat leaves bankAmountFormatID at 1.
             Dim foundbankRecord As DataRow() = dtBank.Select("BankCode = '" & BankCode & "'")
-            Dim DecimalPlaceFormat As Integer = 1
+            Dim bankAmountFormatID As Integer = 1
             If Not IsDBNull(foundbankRecord(0)("AmountFormat")) Then
-                DecimalPlaceFormat = CInt(foundbankRecord(0)("AmountFormat"))
+                bankAmountFormatID = CInt(foundbankRecord(0)("AmountFormat"))
             End If
             If e.SummaryItem.Name = "Amount" Then
 
@@ -489,7 +489,7 @@ Partial Public Class ChequePrinting_Voucher
 
                             dtAmountFormat.Clear()
                             'amount in word
-                            AmtinWord = objnewAmount.Get_AmountForconnedian(CStr(Amount), MainUnit, FractionUnit, showBefore, BankCode, DecimalPlaceFormat)
+                            AmtinWord = objnewAmount.Get_AmountForconnedian(CStr(Amount), MainUnit, FractionUnit, showBefore, BankCode, bankAmountFormatID)
                             ''''''''Get NumberFormat record from Table
                             dtAmountFormat = oBLAmountFormat.SelectAllFormat()
                             ' A missing FormatID row throws here, and the Catch leaves lblAmount
@@ -593,7 +593,7 @@ Partial Public Class ChequePrinting_Voucher
 
                         ' This replaces AmtinWord after the star and capital steps, so with cpn
                         ' "1" those settings do not reach the words.
-                        AmtinWord = objnewAmount.Get_AmountForconnedian(CStr(Amount), MainUnit, FractionUnit, showBefore, BankCode, DecimalPlaceFormat)
+                        AmtinWord = objnewAmount.Get_AmountForconnedian(CStr(Amount), MainUnit, FractionUnit, showBefore, BankCode, bankAmountFormatID)
 
                     End If
 
