@@ -530,8 +530,7 @@ Partial Public Class ChequePrinting_Voucher
     ''' or when any step throws.
     ''' </summary>
     Private Function Check_VoucherNo(ByVal compid As Integer) As Integer
-        Dim Max_acctID As Integer
-        Dim temp As Integer
+        Dim nextVoucherNo As Integer
         Dim row() As DataRow
 
         Try
@@ -547,18 +546,18 @@ Partial Public Class ChequePrinting_Voucher
                     row = dtIssuedCheque.Select("CompID=" & compid & "")
 
                     If row.Length > 0 Then
-                        Max_acctID = oBLIssuedCheque.SelectMaxVoucherByComp(compid)
+                        nextVoucherNo = oBLIssuedCheque.SelectMaxVoucherByComp(compid)
                         ' A maximum of 0 is treated as no vouchers issued yet, so numbering starts
                         ' at StartVoucherNo.
-                        If Max_acctID = 0 Then
-                            Max_acctID = dtCompany.Rows(0)("StartVoucherNo")
+                        If nextVoucherNo = 0 Then
+                            nextVoucherNo = dtCompany.Rows(0)("StartVoucherNo")
                         Else
                             ' If StartVoucherNo is raised above the existing numbers, the sequence
                             ' jumps to the new start instead of continuing from the old maximum.
-                            If Max_acctID < CInt(dtCompany.Rows(0)("StartVoucherNo")) Then
-                                Max_acctID = dtCompany.Rows(0)("StartVoucherNo")
+                            If nextVoucherNo < CInt(dtCompany.Rows(0)("StartVoucherNo")) Then
+                                nextVoucherNo = dtCompany.Rows(0)("StartVoucherNo")
                             Else
-                                Max_acctID = Max_acctID + 1
+                                nextVoucherNo = nextVoucherNo + 1
                             End If
                         End If
                         ' Whenever a number is proposed, the field is locked so the user cannot
@@ -566,20 +565,19 @@ Partial Public Class ChequePrinting_Voucher
                         UCVoucherNo.TextBox.Enabled = False
 
                     Else
-                        Max_acctID = dtCompany.Rows(0)("StartVoucherNo")
+                        nextVoucherNo = dtCompany.Rows(0)("StartVoucherNo")
                         UCVoucherNo.TextBox.Enabled = False
 
                     End If
                     If CInt(dtCompany.Rows(0)("StartVoucherNo")) = 0 Then
                         ReceiptNumber = oBLIssuedCheque.GetReceiptNoByCompYear(Now.Year, compid)
                     Else
-                        ReceiptNumber = Max_acctID
+                        ReceiptNumber = nextVoucherNo
                     End If
                 End If
 
             End If
-            temp = Max_acctID
-            Return temp
+            Return nextVoucherNo
         Catch ex As Exception
         End Try
     End Function
