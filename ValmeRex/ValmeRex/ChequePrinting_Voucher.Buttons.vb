@@ -202,7 +202,7 @@ Partial Public Class ChequePrinting_Voucher
 
                     'Cheque Preview Form
 
-                    PrintPaymentVoucher.RptIssuedID = _issuewid
+                    PrintPaymentVoucher.RptIssuedID = _issuedID
                     PrintPaymentVoucher.Show()
                     If MessageBox.Show(strMsg, appName, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
                         clear_data()

@@ -12,7 +12,7 @@ Partial Public Class ChequePrinting_Voucher
     Public Shared Function BitBlt(ByVal hdcDest As IntPtr, ByVal nXDest As Integer, ByVal nYDest As Integer, ByVal nWidth As Integer, ByVal nHeight As Integer, ByVal hdcSrc As IntPtr, ByVal nXSrc As Integer, ByVal nYSrc As Integer, ByVal dwRop As Integer) As Long
     End Function
 
-    Private _issuewid As Integer
+    Private _issuedID As Integer
     Dim oBLPrinter As BL.clsDefaultPrinter
 
 
@@ -327,7 +327,7 @@ Partial Public Class ChequePrinting_Voucher
 
                 oVouDetail.VoucherDetail = dt
 
-                _issuewid = oBLIssuedCheque.DBInsert_Voucher(oIssuedCheque, oVouDetail)
+                _issuedID = oBLIssuedCheque.DBInsert_Voucher(oIssuedCheque, oVouDetail)
                 ' Refreshes the voucher history panel so it shows the new record.
                 FrmMainForm.change_SplitPanel3()  ' Call Function to refresh history_Voucher 
 
