@@ -440,19 +440,19 @@ Partial Public Class ChequePrinting
                 ' The first SelectedIndexChanged is skipped because count is set to 1 only after
                 ' it. Later selections update the label.
                 If count = 1 Then
-                    Dim Namettype As String = ddlPayee.SelectedItem.Text
+                    Dim PayeeName As String = ddlPayee.SelectedItem.Text
                     payeeIndex = ddlPayee.SelectedItem.Text
-                    If Namettype.Contains("&") Then
-                        Dim strIndex As Integer = Namettype.IndexOf("&")
+                    If PayeeName.Contains("&") Then
+                        Dim strIndex As Integer = PayeeName.IndexOf("&")
                         ' Labels read & as a mnemonic marker, so it is doubled to show literally.
                         ' Only the first & is doubled.
-                        Namettype = Namettype.Insert(strIndex, "&")
+                        PayeeName = PayeeName.Insert(strIndex, "&")
                     End If
 
                     If StarPayee Then
-                        lblRecipient.Text = "***" & Namettype & "***"
+                        lblRecipient.Text = "***" & PayeeName & "***"
                     Else
-                        lblRecipient.Text = Namettype
+                        lblRecipient.Text = PayeeName
                     End If
 
                 End If
