@@ -242,16 +242,16 @@ Partial Public Class ChequePrinting
     ''' </summary>
     Private Sub txtPayee_Leave(sender As Object, e As EventArgs) Handles txtPayee.Leave
         Try
-            Dim chkAddco As String = txtPayee.Text
-            Dim breakC As Integer
-            If chkAddco.Contains("&") Then
-                breakC = chkAddco.IndexOf("&")
-                chkAddco = chkAddco.Insert(breakC, "&")
+            Dim payeeText As String = txtPayee.Text
+            Dim ampIndex As Integer
+            If payeeText.Contains("&") Then
+                ampIndex = payeeText.IndexOf("&")
+                payeeText = payeeText.Insert(ampIndex, "&")
             End If
             If StarPayee = True Then
-                lblRecipient.Text = "***" & chkAddco & "***"
+                lblRecipient.Text = "***" & payeeText & "***"
             Else
-                lblRecipient.Text = chkAddco
+                lblRecipient.Text = payeeText
             End If
             btn_Enable()
         Catch ex As Exception
