@@ -265,26 +265,26 @@ Partial Public Class ChequePrinting_Voucher
 
     Private Sub txtPayee_Leave(sender As Object, e As EventArgs) Handles txtPayee.Leave
         Dim index As Integer
-        Dim Temp As String
+        Dim payeeText As String
         Try
-            Temp = txtPayee.Text
-            If Temp.Contains("&") Then
-                index = Temp.IndexOf("&")
+            payeeText = txtPayee.Text
+            If payeeText.Contains("&") Then
+                index = payeeText.IndexOf("&")
                 ' A second "&" goes in only before the first ampersand, so the label shows it
                 ' instead of treating it as a mnemonic prefix. The print routine removes exactly
                 ' this one again.
-                Temp = Temp.Insert(index, "&")
+                payeeText = payeeText.Insert(index, "&")
             End If
             If StarPayee = True Then
                 ' Stars are added only when the label already carries them, so star mode survives
                 ' editing the payee.
                 If lblRecipient.Text.Contains("*") Then
-                    lblRecipient.Text = "***" + Temp + "***"
+                    lblRecipient.Text = "***" + payeeText + "***"
                 Else
-                    lblRecipient.Text = Temp
+                    lblRecipient.Text = payeeText
                 End If
             Else
-                lblRecipient.Text = Temp
+                lblRecipient.Text = payeeText
             End If
             If check_forbutton() = True Then
                 btn_Enable()
