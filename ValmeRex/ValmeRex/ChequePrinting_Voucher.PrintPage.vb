@@ -28,13 +28,12 @@ Partial Public Class ChequePrinting_Voucher
         Dim YLay As Integer = pLayoutTop
         Dim ColorBrush As SolidBrush            '1
         Dim RectToPrint As RectangleF           '2
-        Dim varTemp As String                   '3
         Dim s As Single                         '6
         Dim anyImage As Bitmap                  '7
         Dim LeftMargin As Integer               '8 left Print Layout ka position.
         Dim TopMargin As Integer                '9 Top Print Layout ka position.
         Dim pPoint As Point                     '10
-        Dim ReceiptTemp As String               '12
+        Dim RecipientText As String               '12
 
         Dim printingArea As RectangleF = GetBestPrintableArea(e)
         pwidth = printingArea.Width
@@ -86,14 +85,13 @@ Partial Public Class ChequePrinting_Voucher
         ' is handled.
         If lblRecipient.Text.Contains("&") Then
             index = lblRecipient.Text.IndexOf("&")
-            ReceiptTemp = lblRecipient.Text.Substring(0, lblRecipient.Text.IndexOf("&"))
-            ReceiptTemp += lblRecipient.Text.Substring(index + 1)
+            RecipientText = lblRecipient.Text.Substring(0, lblRecipient.Text.IndexOf("&"))
+            RecipientText += lblRecipient.Text.Substring(index + 1)
         Else
-            ReceiptTemp = lblRecipient.Text
+            RecipientText = lblRecipient.Text
         End If
 
         Dim rectangle1 As New Rectangle(pPoint, lblLine.Size)
-        varTemp = ReceiptTemp
         ColorBrush = New SolidBrush(Color.Black)
 
         s = lblRecipient.Location.X
@@ -107,7 +105,7 @@ Partial Public Class ChequePrinting_Voucher
         penTXT = New Drawing.Pen(Drawing.Color.Transparent)
         e.Graphics.DrawRectangle(penTXT, LeftMargin + lblRecipient.Left, TopMargin + lblRecipient.Top, strwidth, strHeight)
         ' NoClip: Mono's printer graphics draw nothing of a string clipped to its rectangle.
-        e.Graphics.DrawString(varTemp, lblRecipient.Font, ColorBrush, RectToPrint, New StringFormat(StringFormatFlags.NoClip))
+        e.Graphics.DrawString(RecipientText, lblRecipient.Font, ColorBrush, RectToPrint, New StringFormat(StringFormatFlags.NoClip))
 
         e.Graphics.DrawString(lblAmount.Text, lblAmount.Font, Brushes.Black, New Point(LeftMargin + lblAmount.Left, TopMargin + lblAmount.Top))
 
