@@ -24,8 +24,6 @@ Partial Public Class ChequePrinting_Voucher
         dtChqAdjust = oBLChq_LRTB.SelectByBankCode(BankCode)
 
         Dim penTXT As System.Drawing.Pen        '0 Black
-        Dim XLay As Integer = pLayoutLeft
-        Dim YLay As Integer = pLayoutTop
         Dim ColorBrush As SolidBrush            '1
         Dim RectToPrint As RectangleF           '2
         Dim s As Single                         '6
@@ -73,8 +71,8 @@ Partial Public Class ChequePrinting_Voucher
         End If
         ' The user's fine offset (pLayoutLeft/pLayoutTop) is added after alignment, so it applies
         ' to every mode.
-        LeftMargin = LeftMargin + XLay
-        TopMargin = TopMargin + YLay
+        LeftMargin = LeftMargin + pLayoutLeft
+        TopMargin = TopMargin + pLayoutTop
 
         pPoint = New Point
         pPoint.X = LeftMargin + lblLine.Left
