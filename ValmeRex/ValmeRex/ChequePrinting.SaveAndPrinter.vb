@@ -238,8 +238,8 @@ Partial Public Class ChequePrinting
                 StringSize = g.MeasureString(amountwords, lblAmountWord1.Font, LayoutArea, NewStringFormat,
                                              intCharactersFitted, intLinesFilled)
                 ' Two units of slack, so text that only just fits is moved to the second line.
-                Dim a As Double = StringSize.Width + 2F
-                If a > lblAmountWord1.Width Then
+                Dim wordsWidth As Double = StringSize.Width + 2F
+                If wordsWidth > lblAmountWord1.Width Then
                     ' lastLength is the length of the words the last time they fitted on one line,
                     ' so it is the split point. If it falls inside a word the split moves back to
                     ' the last space before it, and the second line then starts with that space.
