@@ -256,7 +256,7 @@ Partial Public Class ChequePrinting_Voucher
 
     Private Sub Add_ChqBook()
         Try
-            Dim strAdd As Integer
+            Dim MaxChqBookID As Integer
             Dim strStart As Integer
             Dim strEnd As Integer
 
@@ -277,9 +277,9 @@ Partial Public Class ChequePrinting_Voucher
                     If frmNewChqBook.FlagOK = True Then
                         ' The newest book is taken to be the one with the highest ID for the
                         ' account, and the cheque number starts at its StartNo.
-                        strAdd = oBLChqBook.SelectMaxChqBookNumber(AccountID)
+                        MaxChqBookID = oBLChqBook.SelectMaxChqBookNumber(AccountID)
                         dtSelectByBookID.Clear()
-                        dtSelectByBookID = oBLChqBook.SelectByChqBookID(strAdd)
+                        dtSelectByBookID = oBLChqBook.SelectByChqBookID(MaxChqBookID)
                         strStart = dtSelectByBookID.Rows(0)("StartNo").ToString()
                         strEnd = dtSelectByBookID.Rows(0)("EndNo").ToString()
                         UCChequeNo.TextBox.Text = strStart
