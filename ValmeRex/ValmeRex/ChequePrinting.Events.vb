@@ -334,8 +334,8 @@ Partial Public Class ChequePrinting
 
     Private Sub UCAmount_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles UCAmount.KeyPress
         Try
-            ' Chr(13) is the Enter key. Only Enter re-checks the fields and advances the tutorial.
-            If e.KeyChar = Chr(13) Then
+            ' ControlChars.Cr is the Enter key. Only Enter re-checks the fields and advances the tutorial.
+            If e.KeyChar = ControlChars.Cr Then
                 btn_Enable()
                 If (CompID = 1 And show_Instruction = True) Then
 

@@ -406,7 +406,7 @@ Partial Public Class ChequePrinting
     End Function
     Private Sub ddlPayee_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ddlPayee.KeyPress
         Try
-            If e.KeyChar = Chr(13) Then
+            If e.KeyChar = ControlChars.Cr Then
                 btn_Enable()
                 ' The tutorial steps run only for company 1 with the demo bank and instructions
                 ' turned on.
