@@ -23,14 +23,10 @@ Partial Public Class ChequePrinting
             Dim top As Integer
             Dim width As Single
             Dim height As Single
-            Dim x As Integer
-            Dim y As Integer
 
             dtChqAdjust.Clear()
             dtChqAdjust = oBLChq_LRTB.SelectByBankCode(BankCode)
             '-----------------------------------------------
-            x = pLayoutLeft
-            y = pLayoutTop
 
             Dim rectangle As New RectangleF
             rectangle = Me.GetBestPrintableArea(e)
@@ -75,8 +71,8 @@ Partial Public Class ChequePrinting
             ' alike. Example: with "TC", a printable width of 800 and a layout 600 wide, left is
             ' 100; with pLayoutLeft 15, printing starts at 115. An unmatched QuickAlign value
             ' leaves left and top at 0, the same as "TL".
-            left += x
-            top += y
+            left += pLayoutLeft
+            top += pLayoutTop
             '----------------------------------
 
             Dim line_location As New Point()
@@ -99,11 +95,9 @@ Partial Public Class ChequePrinting
             Dim line_rectangle = New Rectangle(line_location, lblLine.Size)
 
             Dim Brush_Red = New SolidBrush(Color.Red)
-            Dim Line1Text As String
             Dim brush1 As SolidBrush
             Dim drawRect As RectangleF
 
-            Line1Text = RecipientText
             brush1 = New SolidBrush(Color.Black)
             Dim x_position As Single = lblRecipient.Location.X
             Dim y_position As Single = lblRecipient.Location.Y
@@ -120,7 +114,7 @@ Partial Public Class ChequePrinting
             e.Graphics.DrawRectangle(myPen, left + lblRecipient.Left, top + lblRecipient.Top, width, height)
 
             ' NoClip: Mono's printer graphics draw nothing of a string clipped to its rectangle.
-            e.Graphics.DrawString(Line1Text, lblRecipient.Font, brush1, drawRect, New StringFormat(StringFormatFlags.NoClip))
+            e.Graphics.DrawString(RecipientText, lblRecipient.Font, brush1, drawRect, New StringFormat(StringFormatFlags.NoClip))
 
             ' Every field is placed at its label's offset inside the layout plus the aligned left
             ' and top, so moving a label on screen moves it on paper.
