@@ -214,8 +214,7 @@ Partial Public Class ChequePrinting_Voucher
     End Function
 
     Private Sub chkCompany_ToggleStateChanged(sender As Object, args As StateChangedEventArgs) Handles chkCompany.ToggleStateChanged
-        Dim state = chkCompany.ToggleState
-        If state = Telerik.WinControls.Enumerations.ToggleState.On Then
+        If chkCompany.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On Then
             lblCompany.Visible = True
         Else
             lblCompany.Visible = False
@@ -224,8 +223,7 @@ Partial Public Class ChequePrinting_Voucher
 
     Private Sub chkAuthPerson_ToggleStateChanged(sender As Object, args As StateChangedEventArgs) Handles chkAuthPerson.ToggleStateChanged
 
-        Dim state = chkAuthPerson.ToggleState
-        If state = Telerik.WinControls.Enumerations.ToggleState.On Then
+        If chkAuthPerson.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On Then
             lblAuthorizedPerson.Visible = True
         Else
             lblAuthorizedPerson.Visible = False
@@ -518,8 +516,7 @@ Partial Public Class ChequePrinting_Voucher
     ''' </summary>
     Private Sub btnSaveNew_Click_1(sender As Object, e As EventArgs)
         Try
-            Dim val As Boolean = save_cheque("SAVE")
-            If val = True Then
+            If save_cheque("SAVE") = True Then
                 clear_data()
                 get_accountinfo()
                 get_ChqNumber()

@@ -353,8 +353,7 @@ Partial Public Class ChequePrinting_Voucher
             ' Try keeps one missing resource from stopping the rest of a container.
             For Each ctl As Control In Me.Controls
                 If TypeOf ctl Is Panel Or TypeOf ctl Is RadPanel Or TypeOf ctl Is RadGroupBox Then
-                    Dim ctl1 As Control = ctl
-                    For Each ctl2 As Control In ctl1.Controls
+                    For Each ctl2 As Control In ctl.Controls
                         Try
                             resources.ApplyResources(ctl2, ctl2.Name, cul)
                         Catch ex As Exception
