@@ -248,8 +248,7 @@ Partial Public Class ChequePrinting
 
                                 If picbase64 <> String.Empty Then
                                     Dim b() As Byte = Convert.FromBase64String(picbase64)
-                                    Dim img As Image = Image.FromStream(New System.IO.MemoryStream(b))
-                                    lblDigitalSignature.Image = img
+                                    lblDigitalSignature.Image = Image.FromStream(New System.IO.MemoryStream(b))
                                     lblDigitalSignature.SizeMode = PictureBoxSizeMode.StretchImage
                                     lblDigitalSignature.Visible = True
                                 Else

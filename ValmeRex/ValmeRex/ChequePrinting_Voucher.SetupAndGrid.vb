@@ -253,10 +253,8 @@ Partial Public Class ChequePrinting_Voucher
                                 Dim Imagebase64String As String = xList(i).ChildNodes.Item(17).InnerText
                                 If Imagebase64String <> String.Empty Then
                                     Dim byteBuffer() As Byte
-                                    Dim retValue As Image
                                     byteBuffer = Convert.FromBase64String(Imagebase64String)
-                                    retValue = Image.FromStream(New MemoryStream(byteBuffer))
-                                    lblDigitalSignature.BackgroundImage = retValue
+                                    lblDigitalSignature.BackgroundImage = Image.FromStream(New MemoryStream(byteBuffer))
                                     lblDigitalSignature.BackgroundImageLayout = ImageLayout.Stretch
                                     lblDigitalSignature.Text = ""
                                     lblDigitalSignature.Visible = True
