@@ -457,8 +457,7 @@ Partial Public Class ChequeForm
                                     Using objReader As New System.IO.StreamReader(logoPath)
                                         Base64String = objReader.ReadToEnd()
                                     End Using
-                                    Dim temp As Byte() = Convert.FromBase64String(Base64String)
-                                    Using memStream As MemoryStream = New MemoryStream(temp)
+                                    Using memStream As MemoryStream = New MemoryStream(Convert.FromBase64String(Base64String))
                                         Using logoImage As Image = Image.FromStream(memStream)
                                             logoImage.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
                                         End Using

@@ -1046,8 +1046,7 @@ Partial Public Class frmChequeForm
                                     Dim logoPath As String = Application.StartupPath & "\Cheque\ChequeLogo\" & strimage
                                     Dim objReader As New System.IO.StreamReader(logoPath)
                                     Dim Base64String As String = objReader.ReadToEnd()
-                                    Dim temp As Byte() = Convert.FromBase64String(Base64String)
-                                    Dim memStream As MemoryStream = New MemoryStream(temp)
+                                    Dim memStream As MemoryStream = New MemoryStream(Convert.FromBase64String(Base64String))
                                     Dim logoImage As Image = Image.FromStream(memStream)
                                     logoImage.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
                                     Dim ImageinString As String = Convert.ToBase64String(ms.ToArray())
