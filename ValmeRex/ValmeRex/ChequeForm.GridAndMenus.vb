@@ -334,12 +334,11 @@ Partial Public Class ChequeForm
         ' The corners can come in any order; taking the min and the absolute difference keeps
         ' width and height non-negative. Corners (50,40) and (20,10) give X 20, Y 10, width 30,
         ' height 30.
-        Dim result As New Rectangle( _
+        Return New Rectangle( _
             Math.Min(pt1.X, pt3.X), _
             Math.Min(pt1.Y, pt3.Y), _
             Math.Abs(pt3.X - pt1.X), _
             Math.Abs(pt3.Y - pt1.Y))
-        Return result
     End Function
     Private Sub SnapToGrid(ByRef X As Integer, ByRef Y As Integer)
         ' CInt rounds half to even, so with a divisor of 10, X = 25 gives 2 * GRID_SPACING and X =
