@@ -478,12 +478,11 @@ Partial Public Class ChequeForm
         As Rectangle
         ' Works whichever way the mouse was dragged: corners (50, 40) and (20, 10) give X 20, Y
         ' 10, width 30, height 30.
-        Dim rc As New Rectangle( _
+        Return New Rectangle( _
             Math.Min(pt1.X, pt3.X), _
             Math.Min(pt1.Y, pt3.Y), _
             Math.Abs(pt3.X - pt1.X), _
             Math.Abs(pt3.Y - pt1.Y))
-        Return rc
     End Function
     Private Sub SnapToGrid(ByRef X As Integer, _
     ByRef Y As Integer)
