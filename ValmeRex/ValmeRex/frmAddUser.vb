@@ -160,18 +160,18 @@ Public Class frmAddUser
     Private Sub ChangeLanguage(ByVal lang As String)
         Language = lang
 
-        Dim resources As New System.Globalization.CultureInfo(lang)
+        Dim culture As New System.Globalization.CultureInfo(lang)
         Dim res As New System.ComponentModel.ComponentResourceManager(Me.GetType())
 
-        res.ApplyResources(Me, "$this", resources)
+        res.ApplyResources(Me, "$this", culture)
         For Each ctl As Control In Me.Controls
-            res.ApplyResources(ctl, ctl.Name, resources)
+            res.ApplyResources(ctl, ctl.Name, culture)
         Next ctl
         For Each ctl As Control In pButton.Controls
-            res.ApplyResources(ctl, ctl.Name, resources)
+            res.ApplyResources(ctl, ctl.Name, culture)
         Next ctl
         For Each ctl As Control In lblHeader.Controls
-            res.ApplyResources(ctl, ctl.Name, resources)
+            res.ApplyResources(ctl, ctl.Name, culture)
         Next ctl
 
     End Sub
