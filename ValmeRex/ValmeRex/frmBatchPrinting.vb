@@ -281,7 +281,7 @@ Public Class frmBatchPrinting
 
     Private Sub ImportFile()
         Try
-            Dim IsValidFormat As Boolean = False
+            Dim hasInvalidRow As Boolean = False
             gvBatchChq.Rows.Clear()
             Me.colImportPayee.Width = 150
             ' The Jet 4.0 provider with Excel 8.0 reads only .xls workbooks and is available only
@@ -317,10 +317,10 @@ Public Class frmBatchPrinting
                         'check contain non-date
                         If Not IsDate(frmMapBatchPrinting.dtExcelData.Rows(i)("Date").ToString) Or frmMapBatchPrinting.dtExcelData.Rows(i)("Payee").ToString = "" _
                             Or Not IsNumeric(frmMapBatchPrinting.dtExcelData.Rows(i)("Amount").ToString) Then
-                            ' Despite its name, this flag becomes True when any row has a bad
+                            ' This flag becomes True when any row has a bad
                             ' date, an empty payee or a non-numeric amount. In that case the error
                             ' is shown and Print is not enabled here.
-                            IsValidFormat = True
+                            hasInvalidRow = True
                         End If
 
                         gvBatchChq.Rows.AddNew()
@@ -371,7 +371,7 @@ Public Class frmBatchPrinting
                     'check contain non-date
                     If Not IsDate(dtImport.Rows(i)("Date").ToString) Or dtImport.Rows(i)("Payee").ToString = "" _
                         Or Not IsNumeric(dtImport.Rows(i)("Amount").ToString) Then
-                        IsValidFormat = True
+                        hasInvalidRow = True
                     End If
 
                     gvBatchChq.Rows.AddNew()
@@ -408,7 +408,7 @@ Public Class frmBatchPrinting
                 Next
             End If
 
-            If IsValidFormat Then
+            If hasInvalidRow Then
                 MessageBox.Show("Invalid Format! Please check your Excel File.", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Else
                 Me.btnPrint.Enabled = True
