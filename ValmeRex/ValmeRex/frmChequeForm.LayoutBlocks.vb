@@ -216,13 +216,13 @@ Partial Public Class frmChequeForm
     ''' been moved or resized. Nothing is drawn unless the field is in Selectedlist.
     ''' </summary>
     Public Sub Label_MouseUp(sender As Object, e As MouseEventArgs)
-        Dim cntrlName As Control = DirectCast(sender, Control)
-        create_lblblocks(cntrlName)
+        Dim ctrl As Control = DirectCast(sender, Control)
+        create_lblblocks(ctrl)
     End Sub
 
     Private Sub Label_Click(sender As Object, e As EventArgs)
-        Dim cntrlName As Control = DirectCast(sender, Control)
-        cntrlName.Focus()
+        Dim ctrl As Control = DirectCast(sender, Control)
+        ctrl.Focus()
         ' A field click deselects the template, so the template and fields are never selected
         ' together.
         remove_pGrid_blocks()
@@ -230,17 +230,17 @@ Partial Public Class frmChequeForm
         ' In multi-select mode, earlier fields keep their handles and stay selected. Clicking a
         ' field twice adds it again to both Selectedlist and cr.
         If isMultipleSelect = True Then
-            Selectedlist.Add(cntrlName)
-            cr.addItem(cntrlName)
-            create_lblblocks(cntrlName)
+            Selectedlist.Add(ctrl)
+            cr.addItem(ctrl)
+            create_lblblocks(ctrl)
         Else
             ' Handles must be cleared before the list is reset, because a field's handles are only
             ' found through its fixed fields, not through the list.
             Remove_PLayout_Blocks() 'remove block of playout
             Selectedlist.Clear()
-            Selectedlist.Add(cntrlName)
-            cr.addItem(cntrlName)
-            create_lblblocks(cntrlName)
+            Selectedlist.Add(ctrl)
+            cr.addItem(ctrl)
+            create_lblblocks(ctrl)
         End If
     End Sub
 
