@@ -963,8 +963,8 @@ Partial Public Class frmChequeForm
     Private Sub btnExportAll_Click_1(sender As System.Object, e As System.EventArgs) Handles btnExportAll.Click
         Try
             Dim dirinfo As New IO.DirectoryInfo(filepath)
-            Dim bankcode As String
-            Dim oneimage As String
+            Dim templateFile As String
+            Dim templatePath As String
             dtExport.Columns.Clear()
             dtExport.Clear()
             dtExport.Columns.Add("BankCode")
@@ -973,15 +973,15 @@ Partial Public Class frmChequeForm
                 ' The pattern is an exact file name, so it matches zero or one file, and accounts
                 ' without a saved template are skipped.
                 For Each fileItem As System.IO.FileInfo In dirinfo.GetFiles("Tpl_" & dvAccount.Rows.Item(i)(0).ToString & ".xml")
-                    bankcode = fileItem.Name
-                    oneimage = fileItem.FullName
+                    templateFile = fileItem.Name
+                    templatePath = fileItem.FullName
 
                     drbankcode = dtExport.NewRow
                     ' This strips the "Tpl_" prefix and the extension. For "Tpl_ABC.xml",
                     ' IndexOf(".") is 7, giving Substring(4, 3) = "ABC". A bank code containing a
                     ' dot is cut at its first dot.
-                    drbankcode(0) = bankcode.Substring(4, bankcode.IndexOf(".") - 4)
-                    drbankcode(1) = oneimage
+                    drbankcode(0) = templateFile.Substring(4, templateFile.IndexOf(".") - 4)
+                    drbankcode(1) = templatePath
                     dtExport.Rows.Add(drbankcode)
                 Next
             Next
