@@ -300,11 +300,11 @@ Partial Public Class frmChequeForm
                             Dim logoPath As String = System.Windows.Forms.Application.StartupPath() & "\Cheque\ChequeLogo\" & substr
                             Dim sr As StreamReader
                             sr = New StreamReader(logoPath)
-                            Dim eSign As String = sr.ReadToEnd()
+                            Dim logoBase64 As String = sr.ReadToEnd()
                             sr.Close()
                             Dim CryptoKey As String = ""
-                            Dim enSign As Byte() = Convert.FromBase64String(eSign)
-                            setupImage = Image.FromStream(New MemoryStream(enSign))
+                            Dim logoBytes As Byte() = Convert.FromBase64String(logoBase64)
+                            setupImage = Image.FromStream(New MemoryStream(logoBytes))
 
                             Dim _image As New Bitmap(setupImage)
                             _image.Dispose()
