@@ -22,11 +22,11 @@ Partial Public Class frmChequeForm
             Dim Targetpath As String
             ' XmlWriter.Create does not create missing folders, so the Cheque\ChqTemplate folder
             ' under the start-up path must already exist.
-            Dim ChqImagePath As String = Application.StartupPath & "\Cheque\ChqTemplate\"
+            Dim templateFolder As String = Application.StartupPath & "\Cheque\ChqTemplate\"
             ' The file name is built from ddlBank.Text exactly as displayed; for example, "ABC"
             ' gives "Tpl_ABC.xml". Code that loads a template must build the same name for the
             ' reset to take effect.
-            Targetpath = ChqImagePath & "Tpl_" & ddlBank.Text & ".xml"
+            Targetpath = templateFolder & "Tpl_" & ddlBank.Text & ".xml"
 
             Dim settings As XmlWriterSettings = New XmlWriterSettings()
             ' Indent only adds whitespace between elements; it does not change the values a parser
