@@ -532,8 +532,6 @@ Partial Public Class frmChequeForm
                                 ' on.
                                 Dim filename As String = Application.StartupPath & "\Cheque\ChequeLogo\Cheque_" & ddlBank.Text & ".txt"
                                 strimg = "Cheque_" & ddlBank.Text & ".txt"
-                                Dim bmpResized As Image
-                                bmpResized = pLayout.BackgroundImage
                                 ' FileMode.OpenOrCreate below does not truncate an existing file,
                                 ' so the old file is deleted first. Without the delete, a shorter
                                 ' new image would leave the tail of the old Base64 text behind,
@@ -547,7 +545,7 @@ Partial Public Class frmChequeForm
                                 Dim msBg As New System.IO.MemoryStream()
                                 ' JPEG is lossy, so each save after a change stores a recompressed
                                 ' copy of the image the panel holds.
-                                bmpResized.Save(msBg, System.Drawing.Imaging.ImageFormat.Jpeg)
+                                pLayout.BackgroundImage.Save(msBg, System.Drawing.Imaging.ImageFormat.Jpeg)
                                 ' Base64 turns every 3 bytes into 4 characters, so a 30,000-byte
                                 ' JPEG becomes a 40,000-character text file.
                                 Dim imgSign As String = Convert.ToBase64String(msBg.ToArray())
