@@ -548,8 +548,7 @@ Partial Public Class frmChequeForm
                                 pLayout.BackgroundImage.Save(msBg, System.Drawing.Imaging.ImageFormat.Jpeg)
                                 ' Base64 turns every 3 bytes into 4 characters, so a 30,000-byte
                                 ' JPEG becomes a 40,000-character text file.
-                                Dim imgSign As String = Convert.ToBase64String(msBg.ToArray())
-                                writerrr.Write(imgSign)
+                                writerrr.Write(Convert.ToBase64String(msBg.ToArray()))
                                 ' Closing the StreamWriter flushes its buffer. Without it, the
                                 ' text file could be left empty or cut short.
                                 writerrr.Close()
