@@ -540,18 +540,18 @@ Partial Public Class frmChequeForm
                                     System.IO.File.Delete(filename)
                                 End If
                                 Dim fs As New FileStream(filename, FileMode.OpenOrCreate, FileAccess.Write)
-                                Dim writerrr As StreamWriter
-                                writerrr = New StreamWriter(fs)
+                                Dim logoWriter As StreamWriter
+                                logoWriter = New StreamWriter(fs)
                                 Dim msBg As New System.IO.MemoryStream()
                                 ' JPEG is lossy, so each save after a change stores a recompressed
                                 ' copy of the image the panel holds.
                                 pLayout.BackgroundImage.Save(msBg, System.Drawing.Imaging.ImageFormat.Jpeg)
                                 ' Base64 turns every 3 bytes into 4 characters, so a 30,000-byte
                                 ' JPEG becomes a 40,000-character text file.
-                                writerrr.Write(Convert.ToBase64String(msBg.ToArray()))
+                                logoWriter.Write(Convert.ToBase64String(msBg.ToArray()))
                                 ' Closing the StreamWriter flushes its buffer. Without it, the
                                 ' text file could be left empty or cut short.
-                                writerrr.Close()
+                                logoWriter.Close()
                                 fs.Close()
                             End If
                         Catch ex As Exception
