@@ -610,11 +610,10 @@ Partial Public Class frmChequeForm
                 Dim ms As New System.IO.MemoryStream()
                 Dim itemImage As String
                 If Not lblDigitalSignature.BackgroundImage Is Nothing Then
-                    Dim image As Image = lblDigitalSignature.BackgroundImage
                     ' The signature is saved as GIF, while the cheque background uses JPEG. Both
                     ' end up as Base64 text, which is a third larger than the bytes; for example,
                     ' a 3,000-byte GIF becomes 4,000 characters.
-                    image.Save(ms, System.Drawing.Imaging.ImageFormat.Gif)
+                    lblDigitalSignature.BackgroundImage.Save(ms, System.Drawing.Imaging.ImageFormat.Gif)
                     itemImage = Convert.ToBase64String(ms.ToArray())
                 Else
                     itemImage = ""
