@@ -913,12 +913,11 @@ Partial Public Class frmChequeForm
                             Dim ms As New IO.MemoryStream
                             If Not pLayout.BackgroundImage Is Nothing Then
 
-                                Dim bm As Image = pLayout.BackgroundImage
 
 
                                 ' The background is re-encoded as JPEG whatever its source format,
                                 ' so any transparency is lost in the exported file.
-                                bm.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
+                                pLayout.BackgroundImage.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
                                 Dim ImageinString As String = Convert.ToBase64String(ms.ToArray())
                                 writer.WriteElementString("BgImage", ImageinString)
                             Else
