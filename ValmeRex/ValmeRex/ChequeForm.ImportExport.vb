@@ -316,8 +316,7 @@ Partial Public Class ChequeForm
                                 ' The background is re-encoded as JPEG whatever its source format,
                                 ' so any transparency is lost in the exported file.
                                 pLayout.BackgroundImage.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
-                                Dim ImageinString As String = Convert.ToBase64String(ms.ToArray())
-                                writer.WriteElementString("BgImage", ImageinString)
+                                writer.WriteElementString("BgImage", Convert.ToBase64String(ms.ToArray()))
                             Else
                                 writer.WriteElementString("BgImage", "")
                             End If
@@ -461,8 +460,7 @@ Partial Public Class ChequeForm
                                             logoImage.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
                                         End Using
                                     End Using
-                                    Dim ImageinString As String = Convert.ToBase64String(ms.ToArray())
-                                    writer.WriteElementString("BgImage", ImageinString)
+                                    writer.WriteElementString("BgImage", Convert.ToBase64String(ms.ToArray()))
                                 Else
                                     writer.WriteElementString("BgImage", "")
                                 End If

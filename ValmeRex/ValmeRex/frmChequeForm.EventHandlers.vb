@@ -918,8 +918,7 @@ Partial Public Class frmChequeForm
                                 ' The background is re-encoded as JPEG whatever its source format,
                                 ' so any transparency is lost in the exported file.
                                 pLayout.BackgroundImage.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
-                                Dim ImageinString As String = Convert.ToBase64String(ms.ToArray())
-                                writer.WriteElementString("BgImage", ImageinString)
+                                writer.WriteElementString("BgImage", Convert.ToBase64String(ms.ToArray()))
                             Else
                                 writer.WriteElementString("BgImage", "")
                             End If
@@ -1048,8 +1047,7 @@ Partial Public Class frmChequeForm
                                     Dim memStream As MemoryStream = New MemoryStream(Convert.FromBase64String(Base64String))
                                     Dim logoImage As Image = Image.FromStream(memStream)
                                     logoImage.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
-                                    Dim ImageinString As String = Convert.ToBase64String(ms.ToArray())
-                                    writer.WriteElementString("BgImage", ImageinString)
+                                    writer.WriteElementString("BgImage", Convert.ToBase64String(ms.ToArray()))
                                 Else
                                     writer.WriteElementString("BgImage", "")
                                 End If
