@@ -254,13 +254,12 @@ Partial Public Class ChequeForm
             .Title = "Import Digital Signature"
         End With
         If objopendialog.ShowDialog = System.Windows.Forms.DialogResult.OK Then
-            Dim path As String = objopendialog.FileName
             ds_filepath = objopendialog.FileName
             Try
                 ' Image.FromFile keeps the file open for as long as the image exists, so the
                 ' chosen file stays locked while digitalsignature holds it.
                 Dim oldsignature As Image = digitalsignature
-                digitalsignature = Image.FromFile(path)
+                digitalsignature = Image.FromFile(ds_filepath)
                 lblDigitalSignature.BackgroundImage = digitalsignature
                 If oldsignature IsNot Nothing Then oldsignature.Dispose()
                 lblDigitalSignature.BackgroundImageLayout = ImageLayout.Stretch

@@ -1638,12 +1638,11 @@ Partial Public Class frmChequeForm
             .Title = "Import Digital Signature"
         End With
         If objopendialog.ShowDialog = System.Windows.Forms.DialogResult.OK Then
-            Dim path As String = objopendialog.FileName
             ds_filepath = objopendialog.FileName
             Try
                 ' Image.FromFile keeps the file open for as long as the image exists, so the
                 ' chosen file stays locked while digitalsignature holds it.
-                digitalsignature = Image.FromFile(path)
+                digitalsignature = Image.FromFile(ds_filepath)
                 lblDigitalSignature.BackgroundImage = digitalsignature
                 lblDigitalSignature.BackgroundImageLayout = ImageLayout.Stretch
                 lblDigitalSignature.Text = ""
