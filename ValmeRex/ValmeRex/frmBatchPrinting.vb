@@ -304,8 +304,7 @@ Public Class frmBatchPrinting
                 frmMapBatchPrinting.GetData(dtImport)
                 frmMapBatchPrinting.ShowDialog()
 
-                Dim flagOK As Boolean = frmMapBatchPrinting.FlagOK
-                If flagOK Then
+                If frmMapBatchPrinting.FlagOK Then
                     gvBatchChq.Rows.Clear()
                     ' Index 1 must hold a Payee column, because the Cells(1) reads in printing,
                     ' validation and export depend on it. After the first import the combo column
