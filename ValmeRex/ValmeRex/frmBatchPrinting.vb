@@ -21,7 +21,7 @@ Public Class frmBatchPrinting
     ''' <summary>
     ''' The grid layout is loaded from and saved to this file under the application folder.
     ''' </summary>
-    Dim s As String = Application.StartupPath & "\GridLayout\BatchPrinting.xml"
+    Dim layoutFile As String = Application.StartupPath & "\GridLayout\BatchPrinting.xml"
 
     Dim oBLAccount As New clsAccount
     Dim oBLPayee As New clsCustomer_Payee
@@ -88,7 +88,7 @@ Public Class frmBatchPrinting
             Me.gvBatchChq.Columns.Add(Me.colNumber)
             ' The layout is loaded after the columns exist so it can bind to them. The widths
             ' below are set afterwards, so they override the saved layout.
-            If System.IO.File.Exists(s) Then Me.gvBatchChq.LoadLayout(s)
+            If System.IO.File.Exists(layoutFile) Then Me.gvBatchChq.LoadLayout(layoutFile)
 
             colDate.Width = 75
             colDate.AllowResize = False
@@ -251,7 +251,7 @@ Public Class frmBatchPrinting
 
     Private Sub btnSaveLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveLayout.Click
         Try
-            Me.gvBatchChq.SaveLayout(s)
+            Me.gvBatchChq.SaveLayout(layoutFile)
             MessageBox.Show("Grid Layout has been saved successfully.", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
