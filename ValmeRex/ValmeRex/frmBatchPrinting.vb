@@ -614,8 +614,8 @@ Public Class frmBatchPrinting
         Dim dtTemp As New DataTable
         Try
             dtTemp = oBLChqBook.SelectByChqBookID(bookid)
-            Dim i As Integer = dtTemp.Rows(0)("StartNo").ToString
-            If i = 0 Then
+            Dim bookStartNo As Integer = dtTemp.Rows(0)("StartNo").ToString
+            If bookStartNo = 0 Then
                 Return "open"
             Else
                 Return "fix"
