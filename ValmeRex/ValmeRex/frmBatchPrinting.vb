@@ -35,7 +35,7 @@ Public Class frmBatchPrinting
     Dim dtChqBook As New DataTable
     Dim dtChqPrinting As New DataTable
     Dim dr As DataRow
-    Dim str As String
+    Dim accountText As String
     Dim strBank As String
     Dim AccountID As Integer
     Dim isImported As Boolean = False
@@ -632,11 +632,11 @@ Public Class frmBatchPrinting
             Me.isNull = False
             Me.dtChqPrinting.Clear()
 
-            Me.str = ddlAccount.Text
+            Me.accountText = ddlAccount.Text
             ' This is the text before the first "-" of the "BankCode - AccountNumber" label,
             ' trailing space included. For example, "XYZ - 123" gives "XYZ ". Text with no "-"
             ' throws here and nothing prints.
-            Me.strBank = str.Substring(0, str.IndexOf("-"))
+            Me.strBank = accountText.Substring(0, accountText.IndexOf("-"))
             Me.AccountID = ddlAccount.SelectedValue
 
             If Me.gvBatchChq.Rows.Count = 0 Then
