@@ -24,12 +24,12 @@ Public Class frmChqTemplate
 
             Dim GetDir As New DirectoryInfo(filepath)
             For Each fl As FileInfo In GetDir.GetFiles("Chq_*.xml")
-                Dim b As String = fl.Name
+                Dim fileName As String = fl.Name
 
                 dr = dtBankImport.NewRow
                 ' Drops the "Chq_" prefix and everything from the first dot, so "Chq_Bank1.xml" is
                 ' listed as "Bank1".
-                dr(0) = b.Substring(4, b.IndexOf(".") - 4)
+                dr(0) = fileName.Substring(4, fileName.IndexOf(".") - 4)
                 dtBankImport.Rows.Add(dr)
             Next
             ' Item 0 holds the template name and Item 1 its 1-based position in GetFiles order;
