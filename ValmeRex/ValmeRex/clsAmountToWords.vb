@@ -36,10 +36,10 @@ Public Class clsAmountToWords
         ' caller. Only the first row of each is used.
         Dim RowAmountDetail As DataRow() = dtAmountFormat.Select("FormatID=" & CInt(dtCompany.Rows(0).Item("AmountFormatID").ToString()) & "")
         Noofdigit = CInt(RowAmountDetail(0).Item("NoOfDigit").ToString())
-        Dim Iscent As Boolean = False
+        Dim isThreeDigitCents As Boolean = False
         ' A NoOfDigit of 3 gives a three-digit fraction; any other value gives two.
         If Noofdigit = 3 Then
-            Iscent = True
+            isThreeDigitCents = True
         End If
         Try
             ' Remove $ and ,.
@@ -70,7 +70,7 @@ Public Class clsAmountToWords
             End If
 
             ' See if we need to round.
-            If Iscent Then
+            If isThreeDigitCents Then
                 ' Padding then inserting a point makes CInt round at the third digit. ".1256"
                 ' becomes "125.6000" and then 126. CInt rounds exact halves to even.
                 cents &= "000"
