@@ -230,9 +230,9 @@ Namespace ValmeRex
                 If centtono = "1" Then
                     isuse2d3d = True
                 End If
-                Dim isconedianfor3d As Boolean = False
+                Dim isuse3d As Boolean = False
                 If Noofdigit = 3 Then
-                    isconedianfor3d = True
+                    isuse3d = True
                 End If
                 If connediancheque = 1 Then
                     isuse2d3d = True
@@ -264,7 +264,7 @@ Namespace ValmeRex
                     dollars = amount.Substring(0, position)
                     cents = amount.Substring(position + 1)
                 End If
-                If isconedianfor3d Then
+                If isuse3d Then
                     cents = cents & "000"
                     ' With three-digit grouping the fraction is scaled to thousandths: ".5"
                     ' becomes "500.0", giving 500.
