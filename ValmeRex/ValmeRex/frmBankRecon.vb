@@ -460,7 +460,6 @@ Public Class frmBankRecon
     ''' cleared afterwards, so Generate must be run again to see the result.
     ''' </summary>
     Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
-        Dim ReconDate As String
         Try
 
             For i As Integer = 0 To gvWithdrawal.Rows.Count - 1
@@ -470,8 +469,7 @@ Public Class frmBankRecon
                 If gvWithdrawal.Rows(i).Cells(5).Value = Nothing Then
                     oWithdrawal.ReconDate = Now.Date
                 Else
-                    ReconDate = Format((gvWithdrawal.Rows(i).Cells(5).Value), date_info.ShortDatePattern)
-                    oWithdrawal.ReconDate = ReconDate
+                    oWithdrawal.ReconDate = Format((gvWithdrawal.Rows(i).Cells(5).Value), date_info.ShortDatePattern)
                 End If
 
                 ' A checked Status cell is saved as "CLEAR" and an unchecked one as "NOT CLEAR",
