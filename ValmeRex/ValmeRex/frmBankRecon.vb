@@ -582,8 +582,7 @@ Public Class frmBankRecon
         If gvDeposit.CurrentRow.Cells("Recon Date").Value = Nothing Then
             gvDeposit.CurrentRow.Cells("Recon Date").Value = Format((dtpReconDate.Value), "dd-MMM-yyyy")
         Else
-            Dim recondate = Format(CType(gvDeposit.CurrentRow.Cells("Recon Date").Value, Date), "dd-MMM-yyyy")
-            gvDeposit.CurrentRow.Cells("Recon Date").Value = recondate
+            gvDeposit.CurrentRow.Cells("Recon Date").Value = Format(CType(gvDeposit.CurrentRow.Cells("Recon Date").Value, Date), "dd-MMM-yyyy")
 
         End If
 
@@ -601,8 +600,7 @@ Public Class frmBankRecon
             gvWithdrawal.CurrentRow.Cells("Recon Date").Value = Format((dtpReconDate.Value), "dd-MMM-yyyy")
         Else
             Dim dd As Date = Format(CType(gvWithdrawal.CurrentRow.Cells("Recon Date").Value, Date), "dd-MMM-yyyy")
-            Dim recondate As String = dd.ToString("dd-MMM-yyyy")
-            gvWithdrawal.CurrentRow.Cells("Recon Date").Value = recondate
+            gvWithdrawal.CurrentRow.Cells("Recon Date").Value = dd.ToString("dd-MMM-yyyy")
         End If
     End Sub
 
