@@ -36,7 +36,7 @@ Public Class frmBankRecon
     Dim colwdlID As GridViewTextBoxColumn = New GridViewTextBoxColumn("ID")
 
     Dim coldeptDate As GridViewTextBoxColumn = New GridViewTextBoxColumn("Date")
-    Dim coldeptPayee As GridViewTextBoxColumn = New GridViewTextBoxColumn("Customer Name")
+    Dim coldeptCustomer As GridViewTextBoxColumn = New GridViewTextBoxColumn("Customer Name")
     Dim coldeptAmount As GridViewTextBoxColumn = New GridViewTextBoxColumn("Amount")
     Dim coldeptReconDate As GridViewDateTimeColumn = New GridViewDateTimeColumn("Recon Date")
     Dim coldeptStatus As GridViewCheckBoxColumn = New GridViewCheckBoxColumn("Status")
@@ -87,7 +87,7 @@ Public Class frmBankRecon
             ' The grids hold this screen's own columns (the fill loops index them); a saved layout
             ' then sets their headers, widths and order.
             If gvWithdrawal.Columns.Count = 0 Then gvWithdrawal.Columns.AddRange(colwdlChqNo, colwdlVouNo, colwdlDate, colwdlPayee, colwdlAmount, colwdlReconDate, colwdlStatus, colwdlID)
-            If gvDeposit.Columns.Count = 0 Then gvDeposit.Columns.AddRange(coldeptDate, coldeptPayee, coldeptAmount, coldeptReconDate, coldeptStatus, coldeptID)
+            If gvDeposit.Columns.Count = 0 Then gvDeposit.Columns.AddRange(coldeptDate, coldeptCustomer, coldeptAmount, coldeptReconDate, coldeptStatus, coldeptID)
             ' Saved layouts are applied before header texts are set, so the language headers below
             ' override any header text stored in the files.
             If System.IO.File.Exists(sDeposit) Then gvDeposit.LoadLayout(sDeposit)
@@ -101,7 +101,7 @@ Public Class frmBankRecon
             colwdlID.IsVisible = False
 
             coldeptDate.ReadOnly = True
-            coldeptPayee.ReadOnly = True
+            coldeptCustomer.ReadOnly = True
             coldeptAmount.ReadOnly = True
             coldeptID.IsVisible = False
 
