@@ -167,9 +167,9 @@ Partial Public Class frmChequeForm
             frmPreview.lblLine.Width = lblLine.Width
             frmPreview.lblLine.Height = lblLine.Height
 
-            ' This fixed two-line text replaces whatever text was copied from lblACPay. CR LF
-            ' (Chr(13) + Chr(10)) puts it on two lines.
-            frmPreview.lblACPay.Text = "NOT NEGOTIABLE" + Chr(13) + Chr(10) + "A/C PAYEE ONLY"
+            ' This fixed two-line text replaces whatever text was copied from lblACPay.
+            ' vbCrLf puts it on two lines.
+            frmPreview.lblACPay.Text = "NOT NEGOTIABLE" & vbCrLf & "A/C PAYEE ONLY"
             ' Runs after the branch above, so the preview's crossing always ends with the same
             ' visibility as this control's.
             frmPreview.lblACPay.Visible = lblACPay.Visible
