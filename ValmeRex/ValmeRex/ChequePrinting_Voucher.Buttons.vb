@@ -336,8 +336,7 @@ Partial Public Class ChequePrinting_Voucher
                     row.Cells(3).Value = ""
                 Else
                     Dim reg As New Regex("$[^\w\.\,!""%^&*\(\)-_+=::@']")
-                    Dim replacement As String = " "
-                    Dim newstr As String = reg.Replace(row.Cells(3).Value.ToString(), replacement)
+                    Dim newstr As String = reg.Replace(row.Cells(3).Value.ToString(), " ")
                     ' Any value that still contains "$" after the replace is blanked rather than
                     ' converted.
                     If newstr.Contains("$") Then

@@ -521,8 +521,7 @@ Public Class frmBankRecon
                 Else
 
                     Dim _regex As Regex = New Regex("$[^\w\.\,!""%^&*\(\)-_+=::@']")
-                    Dim replacement As String = " "
-                    Dim resultString As String = _regex.Replace(gvWithdrawal.CurrentRow.Cells(4).Value.ToString, replacement)
+                    Dim resultString As String = _regex.Replace(gvWithdrawal.CurrentRow.Cells(4).Value.ToString, " ")
                     If resultString.Contains("$") Then
                         gvWithdrawal.CurrentRow.Cells(4).Value = ""
                     Else
@@ -552,8 +551,7 @@ Public Class frmBankRecon
                 Else
 
                     Dim _regex As Regex = New Regex("$[^\w\.\,!""%^&*\(\)-_+=::@']")
-                    Dim replacement As String = " "
-                    Dim resultString As String = _regex.Replace(gvDeposit.CurrentRow.Cells(2).Value.ToString, replacement)
+                    Dim resultString As String = _regex.Replace(gvDeposit.CurrentRow.Cells(2).Value.ToString, " ")
                     If resultString.Contains("$") Then
                         gvDeposit.CurrentRow.Cells(2).Value = ""
                     Else

@@ -995,8 +995,7 @@ Public Class frmBatchPrinting
                     gvBatchChq.CurrentRow.Cells(3).Value = ""
                 Else
                     Dim objRegex As Regex = New Regex("[^\w\.\,!""%^&*\(\)-_+=::@']")
-                    Dim replacement As String = " "
-                    Dim input As String = objRegex.Replace(gvBatchChq.CurrentRow.Cells(3).Value.ToString(), replacement)
+                    Dim input As String = objRegex.Replace(gvBatchChq.CurrentRow.Cells(3).Value.ToString(), " ")
                     ' An amount that still contains "$" after the replace is cleared instead of
                     ' converted.
                     If input.Contains("$") Then
