@@ -16,8 +16,6 @@ Public Class Export
         obook = oexcel.Workbooks.Add
         osheet = obook.ActiveSheet
 
-
-
         Dim k As Integer = 0
         Dim c As Integer = 0
         For Each col As DataColumn In dtTemp.Columns

@@ -294,7 +294,6 @@ Partial Public Class frmChequeForm
                         Try
                             ' Here node 14 is a file name under Cheque\ChequeLogo in the startup
                             ' folder. The file holds the logo as Base64 text.
-
                             strimg = ControlsList(counter).ChildNodes.Item(14).InnerText
                             Dim logoPath As String = System.Windows.Forms.Application.StartupPath() & "\Cheque\ChequeLogo\" & strimg
                             Dim sr As StreamReader

@@ -912,9 +912,6 @@ Partial Public Class frmChequeForm
                         If Node.Item(i).ChildNodes.Item(0).InnerText = "pLayout" Then
                             Dim ms As New IO.MemoryStream
                             If Not pLayout.BackgroundImage Is Nothing Then
-
-
-
                                 ' The background is re-encoded as JPEG whatever its source format,
                                 ' so any transparency is lost in the exported file.
                                 pLayout.BackgroundImage.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)

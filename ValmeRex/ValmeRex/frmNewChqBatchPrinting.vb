@@ -803,7 +803,6 @@ Public Class frmNewChqBatchPrinting
 
 
             If xmlDoc.GetElementsByTagName("CPN").Count > 0 Then
-
                 cpn = xmlDoc.GetElementsByTagName("CPN")(0).ChildNodes.Item(0).InnerText
             Else
                 cpn = "0"
