@@ -31,7 +31,7 @@ Partial Public Class ChequePrinting_Voucher
         Dim LeftMargin As Integer               '8 left Print Layout ka position.
         Dim TopMargin As Integer                '9 Top Print Layout ka position.
         Dim pPoint As Point                     '10
-        Dim RecipientText As String               '12
+        Dim RecipientText As String            '12
 
         Dim printingArea As RectangleF = GetBestPrintableArea(e)
         pwidth = printingArea.Width
