@@ -40,7 +40,7 @@ Namespace ValmeRex
                 DRAF = dtAmountFormat.Select("FormatID=" & CInt(dtCompany.Rows(0).Item("AmountFormatID").ToString) & "")
                 Noofdigit = CInt(DRAF(0).Item("NoOfDigit").ToString)
                 Dim isuse3d As Boolean = False
-                Dim connedian As Boolean = True
+                Dim connedian As Boolean = False
                 If Noofdigit = 3 Then
                     isuse3d = True
                 End If
