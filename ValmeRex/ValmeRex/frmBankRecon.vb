@@ -367,8 +367,8 @@ Public Class frmBankRecon
                 dtWithdwlRecon = oBLWithdrawal.SelectForReconBySQL(dtpFrom.Value, dtpTo.Value, ddlAccount.SelectedValue, strSQL & strOrder)
             End If
 
-            ' If no deposit column is sorted, strOrder keeps whatever the withdrawal loop set, and
-            ' that clause is passed to the deposit query.
+            ' If no deposit column is sorted, the deposit query gets no ORDER BY.
+            strOrder = ""
             For i As Integer = 0 To gvDeposit.ColumnCount - 1
                 If gvDeposit.Columns(i).SortOrder <> Telerik.WinControls.UI.RadSortOrder.None Then
                     columnName = gvDeposit.Columns(i).Name.ToString()
