@@ -135,6 +135,34 @@ Public Class ReportJobTests
         Assert.Equal({"rent"}, Column(f.rdlcViewer, "Description"))
     End Sub
 
+    ' The receipt and the voucher print from the data the screens hand them, not from the empty
+    ' data source the designer registers under the same name; a format other than the first words
+    ' the receipt's amount with its fraction and "Only".
+    <Fact>
+    Public Sub PrintedReceiptAndVoucherCarryTheirRecords()
+        Dim detail As New Modal.AmountFormatDetail
+        detail.FormatDetail()
+        For Each part In {({"Hundred", "3", "3"}), ({"Thousand", "3", "2"}), ({"Million", "3", "1"})}
+            detail.AmountDetail.Rows.Add(Nothing, part(0), part(1), part(2))
+        Next
+        Call New BL.clsAmountFormat().DBInsert(New Modal.clsAmountFormat With {.FormatName = "Words", .NumberFormat = 0, .NoofDigit = 2}, detail)
+        Call New BL.clsCompany().UpdateAmountFormat(New Modal.clsCompany With {.CompID = comp, .AmountFormatID = 2})
+        Dim oBL As New BL.clsDepositDetail
+        oBL.DBInsert(New Modal.clsDepositDetail With {.AccountID = acct, .DepositTypeID = 1, .PayeeID = payee, .DepositDate = day, .Amount = 125.5, .Description = "rent"})
+        Dim receipt As New PrintDeposit With {.DepositID = CInt(oBL.SelectAll.Rows(0)("DepositID"))}
+        Dim words As List(Of String) = Nothing
+        AddHandler receipt.FormClosed, Sub() words = Column(receipt.rdlcViewer, "AmountInWords")
+        MessagesOf(Sub() receipt.Show())
+        Assert.Equal({"One Hundred Twenty Five Dollar and Fifty Cent Only"}, words)
+
+        Cheque(61, day, day, 40, voucher:=1)
+        Dim voucher As New PrintPaymentVoucher With {.RptIssuedID = CInt(New BL.clsIssuedChq_Voucher().SelectMaxIssuedID(acct))}
+        Dim numbers As List(Of String) = Nothing
+        AddHandler voucher.FormClosed, Sub() numbers = Column(voucher.rdlcViewer, "ChequeNumber")
+        MessagesOf(Sub() voucher.Show())
+        Assert.Equal({"61"}, numbers)
+    End Sub
+
     <Fact>
     Public Sub SalesTaxReportKeepsTaxedVouchersAndVoucherReportKeepsVouchers()
         Cheque(41, day, day, 100, voucher:=1, tax:=13) : Cheque(42, day, day, 100, voucher:=2) : Cheque(43, day, day, 100)
@@ -213,6 +241,18 @@ Public Class ReportJobTests
         Assert.Equal(True, f.gvWithdrawal.Rows(0).Cells(6).Value)
         Assert.Equal({"Reconciliation Update successfully."}, MessagesOf(Sub() f.btnUpdate.PerformClick()))
         Assert.Equal("CLEAR", CStr(New BL.clsIssuedChq_Voucher().SelectForRecon(day, day, acct).Rows(0)("ReconStatus")))
+    End Sub
+
+    <Fact>
+    Public Sub ReconciliationListsTheDepositsWhileAWithdrawalColumnIsSorted()
+        Cheque(73, day, day, 10, "NOT CLEAR")
+        Call New BL.clsDepositDetail().DBInsert(New Modal.clsDepositDetail With {.AccountID = acct, .DepositTypeID = 1, .PayeeID = payee, .DepositDate = day, .Amount = 125, .Description = "rent", .ReconStatus = "NOT CLEAR"})
+        Dim f = Shown(Of frmBankRecon)()
+        f.dtpFrom.Value = day : f.dtpTo.Value = day
+        f.btnGenerate.PerformClick()
+        f.gvWithdrawal.Sort(f.gvWithdrawal.Columns(1), System.ComponentModel.ListSortDirection.Ascending)
+        f.btnGenerate.PerformClick()
+        Assert.Equal(1, f.gvDeposit.Rows.Count)
     End Sub
 
     <Fact>

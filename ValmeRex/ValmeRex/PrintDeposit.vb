@@ -88,6 +88,7 @@ Public Class PrintDeposit
         Dim reportDataSource As New ReportDataSource()
         reportDataSource.Name = "ValmeRex"
         reportDataSource.Value = dt
+        rdlcViewer.LocalReport.DataSources.Clear()
         rdlcViewer.LocalReport.DataSources.Add(reportDataSource)
         rdlcViewer.RefreshReport()
 

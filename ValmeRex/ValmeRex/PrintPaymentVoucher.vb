@@ -59,6 +59,7 @@ Public Class PrintPaymentVoucher
             Dim rd As New ReportDataSource
             rd.Name = "ValmeRex"
             rd.Value = dt
+            Me.rdlcViewer.LocalReport.DataSources.Clear()
             Me.rdlcViewer.LocalReport.DataSources.Add(rd)
 
             Dim rpt1 As New ReportParameter("paramCompName", dt.Rows(0)(2).ToString)

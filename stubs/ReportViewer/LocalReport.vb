@@ -113,12 +113,13 @@ Namespace Microsoft.Reporting.WinForms
             Return Definition().Fields
         End Function
 
-        ''' <summary>The table of the last data source added under the data set's name.</summary>
+        ''' <summary>The table of the first data source added under the data set's name, as the report looks it up by name.</summary>
         Friend Function Data() As DataTable
             Dim def As ReportDefinition = Definition()
-            For i As Integer = m_dataSources.Count - 1 To 0 Step -1
-                If m_dataSources(i).Name = def.DataSetName AndAlso m_dataSources(i).Value IsNot Nothing Then
-                    Return CType(m_dataSources(i).Value, DataTable)
+            For i As Integer = 0 To m_dataSources.Count - 1
+                If m_dataSources(i).Name = def.DataSetName Then
+                    If m_dataSources(i).Value IsNot Nothing Then Return CType(m_dataSources(i).Value, DataTable)
+                    Exit For
                 End If
             Next
             Throw New InvalidOperationException("A data source instance has not been supplied for the data set '" & def.DataSetName & "'.")
