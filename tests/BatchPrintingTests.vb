@@ -210,6 +210,21 @@ Public Class BatchPrintingTests
         Assert.Equal(0, Table("select * from IssuedChq_Voucher").Rows.Count)
     End Sub
 
+    ' A payee with & after its third character and a lakh-grouped amount format: the figure is
+    ' grouped as the format says, with no comma at the payee's & position.
+    <Fact>
+    Public Sub LakhFormatGroupsTheAmountOfAPayeeWithAnAmpersand()
+        Exec("insert into AmountFormat(FormatName, NumberFormat, NoOfDigit) values('Indian', 1, 2)")
+        Exec("update Company set AmountFormatID=(select max(FormatID) from AmountFormat) where CompID=1")
+        Dim dt As New DataTable
+        For Each c In {"ID", "Date", "Payee", "ChequeType", "Amount", "Status", "Description", "Sequence"} : dt.Columns.Add(c) : Next
+        dt.Rows.Add("0", FormatDateTime(#1/15/2025#, DateFormat.ShortDate), "Ann & Lee", "2", "1234567", "1", "rent", "1")
+        Dim frm As New frmNewChqBatchPrinting
+        frm.get_chqinfo(1, 1, "DBS(Demo)", dt, 0)
+        frm.formload()
+        Assert.Equal("12,34,567.00", frm.lblAmount.Text)
+    End Sub
+
     <Fact>
     Public Sub OtherHeadingsAreMappedToTheColumns()
         Dim bp = Screen()

@@ -569,6 +569,8 @@ Public Class frmNewChqBatchPrinting
                     ElseIf NumberFormat = 1 Then
                         tempString = wamount.ToString("##0.00")
                         index1 = tempString.IndexOf(".")
+                        ' The payee's & doubling also sets tempindex, so it starts clean here.
+                        tempindex = 0
                         If index1 > 3 Then
                             ' Lakh-style grouping: one comma three places before the point, then
                             ' one every two places. Example: 1234567.89 becomes "1234,567.89",
@@ -581,8 +583,7 @@ Public Class frmNewChqBatchPrinting
                                 End If
 
                                 ' Each tempindex field adds a comma only when above 2. They are
-                                ' left at 2 or less, or reset to 0, so a later call starts clean
-                                ' only if nothing else leaves a larger value in them.
+                                ' left at 2 or less, or reset to 0, so a later call starts clean.
                                 If tempindex > 2 Then
                                     tempString = tempString.Insert((tempindex - 2), ",")
 
