@@ -86,6 +86,10 @@ Public Class CompanyUserTests
         Directory.CreateDirectory(Path.GetDirectoryName(strTemplate))
         Try
             Dim frm = Wizard("Maple Ltd", "boss")
+            ' A fixed book: the start typed first, then the number of cheques.
+            frm.rdoFixed.IsChecked = True
+            frm.UCsChqNo.Text = "1001"
+            frm.UCNofChq.Text = "50"
             MainForm.NewCompanyWizardToolStripMenuItem.Enabled = True
             Dim texts = MessagesOf(Sub() frm.btnCreate.PerformClick())
 
@@ -101,7 +105,7 @@ Public Class CompanyUserTests
             Dim acc = Table("Select AccountID, CompID, CurrencyCode from Account where AccountNumber='555-1'").Rows(0)
             Assert.Equal(NewID, CInt(acc(1)))
             Assert.Equal("CAD", acc(2))
-            Assert.Equal("Default Book", Table("Select BookName from ChequeBook where AccountID=" & acc(0).ToString).Rows(0)(0))
+            Assert.Equal({"Default Book", "1050"}, Table("Select BookName, EndNo from ChequeBook where AccountID=" & acc(0).ToString).Rows(0).ItemArray.Select(Function(v) v.ToString).ToArray)
             Assert.True(File.Exists(strTemplate))
             ' Trial: a second company turns the wizard off.
             Assert.False(MainForm.NewCompanyWizardToolStripMenuItem.Enabled)

@@ -1140,10 +1140,10 @@ Public Class frmWizardFormUC
     End Sub
 
     Private Sub UCsChqNo_TextChanging(ByVal sender As Object, ByVal e As Telerik.WinControls.TextChangingEventArgs) Handles UCsChqNo.TextChanging
-        If UCNofChq.TextLength > 0 And UCsChqNo.TextLength > 0 Then
+        If UCNofChq.TextLength > 0 And e.NewValue <> "" Then
             ' This uses the same inclusive rule as the Leave handler, so count 50 and start 1001
-            ' give end 1050. It only runs when both boxes hold text.
-            UCEndChq.TextBox.Text = CInt(UCNofChq.Text) + CInt(UCsChqNo.Text) - 1
+            ' give end 1050. It only runs when both boxes hold text, the start as it is being typed.
+            UCEndChq.TextBox.Text = CInt(UCNofChq.Text) + CInt(e.NewValue) - 1
         End If
     End Sub
 
@@ -1160,9 +1160,10 @@ Public Class frmWizardFormUC
     End Sub
 
     Private Sub UCNofChq_TextChanging(ByVal sender As Object, ByVal e As Telerik.WinControls.TextChangingEventArgs) Handles UCNofChq.TextChanging
-        If UCsChqNo.TextLength > 0 And UCNofChq.TextLength > 0 Then
-            ' The end number is count + start - 1, recomputed only while both boxes hold text.
-            UCEndChq.TextBox.Text = CInt(UCNofChq.Text) + CInt(UCsChqNo.Text) - 1
+        If UCsChqNo.TextLength > 0 And e.NewValue <> "" Then
+            ' The end number is count + start - 1, recomputed only while both boxes hold text,
+            ' the count as it is being typed.
+            UCEndChq.TextBox.Text = CInt(e.NewValue) + CInt(UCsChqNo.Text) - 1
         End If
     End Sub
 

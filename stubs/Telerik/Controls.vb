@@ -108,7 +108,7 @@ Namespace Telerik.WinControls.UI
         End Function
         Public Property Focusable As Boolean = True
 
-        ''' <summary>Raised before the text changes (typing or code), with the old text still in place.</summary>
+        ''' <summary>Raised before the text changes (typing or code), with the old text still in place and the new one in NewValue.</summary>
         Public Event TextChanging(sender As Object, e As TextChangingEventArgs)
 
         Public Overrides Property Text As String
@@ -117,7 +117,7 @@ Namespace Telerik.WinControls.UI
             End Get
             Set(value As String)
                 If value <> MyBase.Text Then
-                    Dim e As New TextChangingEventArgs()
+                    Dim e As New TextChangingEventArgs(value)
                     RaiseEvent TextChanging(Me, e)
                     If e.Cancel Then Return
                 End If
@@ -128,7 +128,16 @@ Namespace Telerik.WinControls.UI
         Protected Overrides Sub OnKeyPress(e As KeyPressEventArgs)
             MyBase.OnKeyPress(e)
             If e.Handled OrElse [ReadOnly] Then Return
-            Dim args As New TextChangingEventArgs()
+            ' The text as the key leaves it: the selection replaced by the character, or Backspace's deletion.
+            Dim newText As String = MyBase.Text.Remove(SelectionStart, SelectionLength)
+            If e.KeyChar = ControlChars.Back Then
+                If SelectionLength = 0 AndAlso SelectionStart > 0 Then newText = newText.Remove(SelectionStart - 1, 1)
+            ElseIf Not Char.IsControl(e.KeyChar) Then
+                newText = newText.Insert(SelectionStart, e.KeyChar)
+            Else
+                newText = MyBase.Text
+            End If
+            Dim args As New TextChangingEventArgs(newText)
             RaiseEvent TextChanging(Me, args)
             If args.Cancel Then e.Handled = True
         End Sub

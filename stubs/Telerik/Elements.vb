@@ -137,6 +137,10 @@ Namespace Telerik.WinControls
     ''' <summary>Arguments of RadTextBox.TextChanging, raised before the text changes.</summary>
     Public Class TextChangingEventArgs
         Inherits CancelEventArgs
+        Public ReadOnly Property NewValue As String
+        Public Sub New(newValue As String)
+            Me.NewValue = newValue
+        End Sub
     End Class
 
 End Namespace
