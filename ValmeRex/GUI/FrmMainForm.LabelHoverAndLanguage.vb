@@ -153,9 +153,8 @@ Partial Public Class FrmMainForm
     End Sub
     Private Function checkPanelControls() As Boolean
         Dim controlStatus As Boolean = True
-        ' The result comes from the last control other than lblToolTipText, since every pass
-        ' overwrites controlStatus. With only the hint label present, the result is True and no prompt
-        ' appears.
+        ' The first No ends the check with False. With only the hint label present, the result is
+        ' True and no prompt appears.
         For Each ctrl As Object In SplitPanel2.Controls
             If (ctrl.Name <> "lblToolTipText") Then
                 ' These report screens hold nothing to save, so they pass without asking.
@@ -164,7 +163,7 @@ Partial Public Class FrmMainForm
                 Else
                     ' Each other screen asks once; No keeps it open by returning False.
                     If (MessageBox.Show("You want to exit form without saving?", "ValmeRex", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No) Then
-                        controlStatus = False
+                        Return False
                     Else
                         controlStatus = True
                     End If

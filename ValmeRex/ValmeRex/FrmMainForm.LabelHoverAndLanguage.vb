@@ -256,15 +256,14 @@ Partial Public Class FrmMainForm
     ''' </summary>
     Private Function checkPanelControls() As Boolean
         Dim controlStatus As Boolean = True
-        ' Every non-report control prompts on its own, and each answer overwrites the previous
-        ' one, so the last prompted control decides the result.
+        ' Every non-report control prompts on its own, and the first No ends the check with False.
         For Each ctrl In SplitPanel2.Controls
             If ctrl.Name <> "'pic1" Then
                 If ctrl.Name = "frmACCat_Rpt" Or ctrl.Name = "frmBankRecon_Rpt" Or ctrl.Name = "frmBankWise" Or ctrl.Name = "frmDepositReport" Or ctrl.Name = "frmPayee-Wise" Or ctrl.Name = "frmPostDateChq" Or ctrl.Name = "frmChequeBook_Rpt" Then
                     controlStatus = True
                 Else
                     If (MessageBox.Show("You want to exit form without saving?", SubMain.appName, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No) Then
-                        controlStatus = False
+                        Return False
                     Else
                         controlStatus = True
                     End If
