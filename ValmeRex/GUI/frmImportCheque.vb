@@ -30,11 +30,14 @@ Public Class frmImportCheque
     ''' <summary>
     ''' Every field is copied from the ChequeForm default instance, so the preview shows whatever
     ''' the designer currently holds. Any exception is swallowed, leaving the remaining fields at
-    ''' their resource defaults.
+    ''' their resource defaults; a language that fails to apply leaves the designer's.
     ''' </summary>
     Private Sub frmImportCheque_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
-            ChangeLanguage(SubMain.App_Language)
+            Try
+                ChangeLanguage(SubMain.App_Language)
+            Catch ex As Exception
+            End Try
 
             ' The panel's own Left and Top are also the print offset when the alignment is Manual.
             pLayout.Left = ChequeForm.pLayout.Left
