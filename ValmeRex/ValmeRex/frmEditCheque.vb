@@ -397,11 +397,10 @@ Public Class frmEditCheque
 
     ''' <summary>
     ''' Returns no value. Callers read AccountID and Chq_Date after the call. The lookup uses
-    ''' dtIssuedCheque, which is reloaded on each call. When no row matches, both fields keep the
-    ''' values from the previous call.
+    ''' dtIssuedCheque, which Print reloads once per click. When no row matches, both fields keep
+    ''' the values from the previous call.
     ''' </summary>
     Private Function get_accountid(ByVal issuedid As Integer) As Integer
-        dtIssuedCheque = oBLIssuedCheque.SelectAll
         For i = 0 To dtIssuedCheque.Rows.Count - 1
             If dtIssuedCheque.Rows(i).Item("IssuedID") = issuedid Then
                 AccountID = dtIssuedCheque.Rows(i).Item("AccountID")
@@ -536,6 +535,7 @@ Public Class frmEditCheque
                 End If
             Next
             If anySelected = True Then
+                dtIssuedCheque = oBLIssuedCheque.SelectAll
                 For i = 0 To gvChq.Rows.Count - 1
                     If gvChq.Rows(i).Cells(0).Value = True Then
                         ' Cancelled or returned cheques are never reprinted. Printed cheques need
