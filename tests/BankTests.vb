@@ -40,6 +40,7 @@ Public Class BankTests
     Private Shared Function Run(action As Action, Optional answer As Action(Of Form) = Nothing) As List(Of String)
         Dim texts As New List(Of String)
         Dim answered As New HashSet(Of Form)
+        Dim answering As Form = Nothing
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
@@ -47,8 +48,17 @@ Public Class BankTests
                                        texts.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
                                        f.Close()
                                    ElseIf TypeOf f Is Telerik.WinControls.UI.RadForm AndAlso f.Modal AndAlso f.Visible Then
-                                       ' A dialog is answered once, after this tick (its own message boxes need the timer); one still open later is closed.
-                                       If answer IsNot Nothing AndAlso answered.Add(f) Then f.BeginInvoke(New Action(Sub() answer(f))) Else f.Close()
+                                       ' A dialog is answered once, after this tick (its own message boxes need the timer); one still open
+                                       ' after its answer is closed, but not while the answer, pumping events as it types, is still running.
+                                       If answer IsNot Nothing AndAlso answered.Add(f) Then
+                                           f.BeginInvoke(New Action(Sub()
+                                                                        answering = f
+                                                                        answer(f)
+                                                                        answering = Nothing
+                                                                    End Sub))
+                                       ElseIf f IsNot answering Then
+                                           f.Close()
+                                       End If
                                    End If
                                Next
                            End Sub
