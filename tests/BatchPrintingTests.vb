@@ -210,6 +210,23 @@ Public Class BatchPrintingTests
         Assert.Equal(0, Table("select * from IssuedChq_Voucher").Rows.Count)
     End Sub
 
+    ' A cheque number typed with a doubled point stops Print with the error: nothing is saved, and
+    ' the cheque is neither printed nor marked printed.
+    <Fact>
+    Public Sub MistypedChequeNumberStopsThePrintWithTheError()
+        Dim dt As New DataTable
+        For Each c In {"ID", "Date", "Payee", "ChequeType", "Amount", "Status", "Description", "Sequence"} : dt.Columns.Add(c) : Next
+        dt.Rows.Add("0", FormatDateTime(#1/15/2025#, DateFormat.ShortDate), "Ann", "2", "100", "1", "rent", "1")
+        Dim frm As New frmNewChqBatchPrinting
+        frm.get_chqinfo(1, 1, "DBS(Demo)", dt, 0)
+        frm.formload()
+        frm.UCChequeNo.TextBox.Text = "12..5"
+        Dim msgs = Run(Sub() frm.PrintClick())
+        Assert.Contains("12..5", Assert.Single(msgs))
+        Assert.Equal("1", CStr(dt.Rows(0)("Status")))
+        Assert.Equal(0, Table("select * from IssuedChq_Voucher").Rows.Count)
+    End Sub
+
     ' A payee with & after its third character and a lakh-grouped amount format: the figure is
     ' grouped as the format says, with no comma at the payee's & position.
     <Fact>

@@ -1062,8 +1062,8 @@ Public Class frmNewChqBatchPrinting
         ' marks row i - 1 as printed (status 3). The status column is not consulted when loading.
         For i As Integer = 1 To dtCheque.Rows.Count
             Try
-                ' An empty or duplicate number ends the batch here. Cheques already printed in
-                ' earlier passes stay saved.
+                ' An empty, non-numeric or duplicate number, or a cheque that fails to save, ends
+                ' the batch here. Cheques already printed in earlier passes stay saved.
                 If UCChequeNo.TextBox.Text = Nothing Then
                     MessageBox.Show("Please enter Cheque Number.", appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     UCChequeNo.TextBox.Focus()
@@ -1073,7 +1073,7 @@ Public Class frmNewChqBatchPrinting
                     Exit Sub
                 End If
 
-                save_cheque(rowIndex)
+                If Not save_cheque(rowIndex) Then Exit Sub
 
                 If isVoucherPrint = True Then
                     Dim maxid As Integer = oBLIssuedCheque.SelectMaxIssuedID(AccountID)
@@ -1090,7 +1090,8 @@ Public Class frmNewChqBatchPrinting
                 End If
 
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
             End Try
 
             set_Printer()
@@ -1385,7 +1386,7 @@ Public Class frmNewChqBatchPrinting
 
     End Sub
 
-    Private Sub save_cheque(ByVal rowIndex As Integer)
+    Private Function save_cheque(ByVal rowIndex As Integer) As Boolean
 
         Try
             Dim i As Integer
@@ -1507,8 +1508,10 @@ Public Class frmNewChqBatchPrinting
                     End If
                 End If
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Return False
             End Try
+            save_cheque = True
 
             UCChequeNo.TextBox.Text = ""
             get_accountinfo()
@@ -1523,7 +1526,7 @@ Public Class frmNewChqBatchPrinting
         Catch ex As Exception
 
         End Try
-    End Sub
+    End Function
 
     Private Sub create_Temp()
         dt.Columns.Clear()
