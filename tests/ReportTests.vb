@@ -163,6 +163,28 @@ Public Class ReportJobTests
         Assert.Equal({"61"}, numbers)
     End Sub
 
+    ' A format of three fraction digits words half a unit as 500 thousandths, and a cheque template
+    ' of the "nn/100" form writes it over 1000.
+    <Fact>
+    Public Sub ThreeDigitFractionIsCountedInThousandths()
+        Dim detail As New Modal.AmountFormatDetail
+        detail.FormatDetail()
+        For Each part In {({"Hundred", "3", "3"}), ({"Thousand", "3", "2"}), ({"Million", "3", "1"})}
+            detail.AmountDetail.Rows.Add(Nothing, part(0), part(1), part(2))
+        Next
+        Call New BL.clsAmountFormat().DBInsert(New Modal.clsAmountFormat With {.FormatName = "Fils", .NumberFormat = 0, .NoofDigit = 3}, detail)
+        Call New BL.clsCompany().UpdateAmountFormat(New Modal.clsCompany With {.CompID = comp, .AmountFormatID = 2})
+        Assert.Equal("Twelve Dinar and Five Hundred Fils Only", New clsAmountInWords().Get_Amount("12.5", "Dinar", "Fils", False))
+        Dim tpl = Path.Combine(Application.StartupPath, "Cheque", "ChqTemplate", "Tpl_KWB.xml")
+        Directory.CreateDirectory(Path.GetDirectoryName(tpl))
+        File.WriteAllText(tpl, "<Cheque><CPN>1</CPN></Cheque>")
+        Try
+            Assert.Equal("Twelve and 500/1000 Dinar Only", New clsAmountInWords().Get_AmountForconnedian("12.5", "Dinar", "Fils", False, "KWB", 2))
+        Finally
+            File.Delete(tpl)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub SalesTaxReportKeepsTaxedVouchersAndVoucherReportKeepsVouchers()
         Cheque(41, day, day, 100, voucher:=1, tax:=13) : Cheque(42, day, day, 100, voucher:=2) : Cheque(43, day, day, 100)

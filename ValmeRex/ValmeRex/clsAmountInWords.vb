@@ -81,6 +81,14 @@ Namespace ValmeRex
                     cents = cents.Substring(0, 2) & "." & cents.Substring(2)
                     cents = CInt(cents).ToString()
                     If cents = "100" Then cents = "0" : dollars = clsAmountToWords.IncrementDigits(dollars)
+                Else
+                    ' Three-digit fractions are scaled to thousandths: ".5" becomes "500.0",
+                    ' giving 500, worded with the format's hundreds name.
+                    hundred = CStr(dtFormatDetail.Select("", "Sequence DESC")(0)("AmountName"))
+                    cents = cents & "000"
+                    cents = cents.Substring(0, 3) & "." & cents.Substring(3)
+                    cents = CInt(cents).ToString()
+                    If cents = "1000" Then cents = "0" : dollars = clsAmountToWords.IncrementDigits(dollars)
                 End If
                 ' A zero fraction gives "", so no fraction name is attached to it.
                 str_cents = GroupToWords(CLng(cents), 0)
@@ -98,7 +106,7 @@ Namespace ValmeRex
                     End If
                 End If
                 If connedian = True Then
-                    str_cents = cents & "/100"
+                    str_cents = cents & If(isuse3d, "/1000", "/100")
                 End If
                 ' Sequence DESC puts the rightmost digit group first. For "1234567" with three
                 ' 3-digit rows, the passes take "567", then "234", and then throw on a negative
@@ -267,7 +275,8 @@ Namespace ValmeRex
                 If isuse3d Then
                     cents = cents & "000"
                     ' With three-digit grouping the fraction is scaled to thousandths: ".5"
-                    ' becomes "500.0", giving 500.
+                    ' becomes "500.0", giving 500, worded with the format's hundreds name.
+                    hundred = CStr(dtFormatDetail.Select("", "Sequence DESC")(0)("AmountName"))
                     cents = cents.Substring(0, 3) & "." & cents.Substring(3)
                     cents = CInt(cents).ToString()
                     If cents = "1000" Then cents = "0" : dollars = clsAmountToWords.IncrementDigits(dollars)
@@ -293,10 +302,10 @@ Namespace ValmeRex
                     End If
                 End If
 
-                ' The "nn/100" form replaces the fraction words completely, so the fraction name
-                ' and showBefore have no effect here.
+                ' The "nn/100" form ("nnn/1000" for three-digit fractions) replaces the fraction
+                ' words completely, so the fraction name and showBefore have no effect here.
                 If isuse2d3d = True Then
-                    str_cents = cents & "/100"
+                    str_cents = cents & If(isuse3d, "/1000", "/100")
                 End If
 
                 dv.Sort = "Sequence DESC "
@@ -403,7 +412,8 @@ Namespace ValmeRex
             If num > 99 Then
                 s = num \ 100
                 num = num Mod 100
-                ' hundred holds the first format row's name from the last amount conversion.
+                ' hundred holds the first format row's name, set before a three-digit fraction
+                ' and before the amount's groups are worded.
                 tmp = Nums1(s) & " " & hundred
             End If
 
