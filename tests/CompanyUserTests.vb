@@ -66,8 +66,8 @@ Public Class CompanyUserTests
         MyBase.Dispose()
     End Sub
 
-    Private Function Wizard(company As String, user As String) As ValmeRex.frmWizardFormUC
-        Dim frm = Shown(Of ValmeRex.frmWizardFormUC)()
+    Private Function Wizard(company As String, user As String, Optional frm As ValmeRex.frmWizardFormUC = Nothing) As ValmeRex.frmWizardFormUC
+        If frm Is Nothing Then frm = Shown(Of ValmeRex.frmWizardFormUC)()
         frm.txtCompanyName.Text = company
         frm.txtUserName.Text = user
         frm.txtpassword.Text = "pw1"
@@ -123,6 +123,14 @@ Public Class CompanyUserTests
         MessagesOf(Sub() frm.btnCreate.PerformClick())
         Assert.Equal(2, Table("Select * from Company").Rows.Count)
         Assert.True(MainForm.NewCompanyWizardToolStripMenuItem.Enabled)
+        ' The same names again in the open wizard (the bank now picked from its list) are refused as taken.
+        Wizard("Maple Ltd", "boss", frm)
+        frm.ddlBank.SelectedIndex = frm.ddlBank.FindStringExact("RBC")
+        Assert.Equal({"Company Name already created. Please type another name."}, MessagesOf(Sub() frm.btnCreate.PerformClick()))
+        Wizard("Birch Ltd", "boss", frm)
+        frm.ddlBank.SelectedIndex = frm.ddlBank.FindStringExact("RBC")
+        Assert.Equal({"User Name already used. Please type another User Name"}, MessagesOf(Sub() frm.btnCreate.PerformClick()))
+        Assert.Equal(2, Table("Select * from Company").Rows.Count)
     End Sub
 
     <Theory>

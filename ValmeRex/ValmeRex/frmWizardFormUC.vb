@@ -300,8 +300,8 @@ Public Class frmWizardFormUC
                 If tempStr.Contains(txtCompanyName.Text) Then
                     tempStr = Replace(tempStr, "'", "''")
                 End If
-                ' The name is checked against tmpCompany as loaded in Load, not against the
-                ' database at this moment.
+                ' The name is checked against tmpCompany as loaded in Load and after each company
+                ' this wizard creates, not against the database at this moment.
                 foundRows = tmpCompany.Select("CompanyName='" + tempStr + "'")
 
                 If foundRows.Length > 0 Then
@@ -454,6 +454,8 @@ Public Class frmWizardFormUC
 
                 oChqBook.Complete = False
                 oBLChqBook.DBInsert(oChqBook)
+                tmpCompany = oBLCompany.SelectAll
+                tmpUser = oBLUser.SelectAll
 
                 MessageBox.Show("Wizard completed successfully.", SubMain.appName, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
