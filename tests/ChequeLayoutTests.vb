@@ -24,12 +24,14 @@ Public Class ChequeLayoutTests
     End Sub
 
     ''' <summary>Runs action, answering Yes to each message box it shows, and its file dialog (Mono's)
-    ''' with file where one is given.</summary>
-    Private Shared Sub Answering(action As Action, Optional file As String = Nothing)
+    ''' with file where one is given; returns the boxes' texts.</summary>
+    Private Shared Function Answering(action As Action, Optional file As String = Nothing) As List(Of String)
+        Dim texts As New List(Of String)
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                    If f.GetType().Name = "MessageBoxForm" Then
+                                       texts.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
                                        ' Mono's box answers with the button pressed: click Yes, else close it
                                        Dim yes = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")
                                        If yes IsNot Nothing Then yes.PerformClick() Else f.Close()
@@ -45,7 +47,8 @@ Public Class ChequeLayoutTests
         Finally
             t.Dispose()
         End Try
-    End Sub
+        Return texts
+    End Function
 
     Private Shared host As Form
 
@@ -118,6 +121,17 @@ Public Class ChequeLayoutTests
         p.get_chqinfo(1, "B1", New Date(2026, 12, 15), "Kim Traders", "CROSS", 321.09, 1, 1)
         p.formLoad()
         Assert.Equal({"***321.09***", "Three Hundred Twenty One Dollar and Nine Cent Only"}, {p.pLayout.Controls("lblAmount").Text, p.pLayout.Controls("lblAmountWord1").Text})
+    End Sub
+
+    ' The preview's Print for a bank whose template file is missing shows why, and sends no blank page.
+    <Fact>
+    Public Sub PreviewPrintOfABankWithoutItsTemplateShowsTheError()
+        Dim p As New frmImportCheque With {.BankCode = "B9"}
+        Dim texts = Answering(Sub()
+                                  p.Show()
+                                  p.btnPrint.PerformClick()
+                              End Sub)
+        Assert.Contains(texts, Function(text) text.Contains("Tpl_B9.xml"))
     End Sub
 
     <Fact>

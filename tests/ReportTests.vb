@@ -161,6 +161,10 @@ Public Class ReportJobTests
         AddHandler voucher.FormClosed, Sub() numbers = Column(voucher.rdlcViewer, "ChequeNumber")
         MessagesOf(Sub() voucher.Show())
         Assert.Equal({"61"}, numbers)
+        ' A voucher with no record says so and closes.
+        Dim missing As New PrintPaymentVoucher With {.RptIssuedID = 999}
+        Assert.Single(MessagesOf(Sub() missing.Show()))
+        Assert.True(missing.IsDisposed)
     End Sub
 
     ' A format of three fraction digits words half a unit as 500 thousandths, and a cheque template

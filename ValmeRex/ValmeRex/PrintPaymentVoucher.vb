@@ -84,6 +84,8 @@ Public Class PrintPaymentVoucher
             Me.Close()
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.Close()
         End Try
     End Sub
 

@@ -197,8 +197,7 @@ Public Class frmImportCheque
     End Sub
 
     Private Sub PrintDocument1_PrintPage(sender As Object, e As PrintPageEventArgs) Handles PrintDocument1.PrintPage
-        ' Any failure in here is swallowed, so a page may come out blank or with only the fields
-        ' drawn before the error.
+        ' Any failure in here cancels the page and shows the error.
         Try
             ' Mono's printer graphics count in points (1/72 in), not in the 1/100 in of the page settings.
             If Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.ScaleTransform(0.72F, 0.72F)
@@ -207,7 +206,7 @@ Public Class frmImportCheque
             Dim xmlDoc As XmlDataDocument = New XmlDataDocument
             ' The template is chosen by the bank name shown in the dropdown, as "Tpl_" plus that
             ' text plus ".xml" under filepath. If the file is missing, the exception goes to the
-            ' catch below and nothing is drawn on the page.
+            ' catch below and the page is cancelled.
             Dim fs As FileStream = New FileStream(filepath & "Tpl_" & BankCode & ".xml", FileMode.Open, FileAccess.Read)
             xmlDoc.Load(fs)
 
@@ -365,7 +364,8 @@ Public Class frmImportCheque
             End If
 
         Catch ex As Exception
-
+            e.Cancel = True
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 

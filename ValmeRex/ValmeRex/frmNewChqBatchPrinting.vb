@@ -1381,7 +1381,8 @@ Public Class frmNewChqBatchPrinting
             End Try
 
         Catch ex As Exception
-
+            e.Cancel = True
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
