@@ -74,7 +74,7 @@ Public Class ReportJobTests
     Private Sub Cheque(number As Integer, issued As Date, dated As Date, amount As Double, Optional recon As String = "", Optional voucher As Integer = 0, Optional tax As Double = 0, Optional book As Integer = 0)
         Dim oBL As New BL.clsIssuedChq_Voucher
         oBL.DBInsertCheque(New Modal.clsIssuedChq_Vou With {.AccountID = acct, .PayeeID = payee, .ChequeNumber = number, .IssuedDate = issued, .ChequeDate = dated, .Amount = amount,
-                           .ReconStatus = recon, .VoucherNo = voucher, .TotalTax = tax, .Status = "Printed", .CompID = comp, .ChequeBookID = book})
+                           .ReconStatus = recon, .ReconDate = If(recon = "CLEAR", dated, Date.MinValue), .VoucherNo = voucher, .TotalTax = tax, .Status = "Printed", .CompID = comp, .ChequeBookID = book})
     End Sub
 
     ''' <summary>The report column's texts as the viewer stand-in shows them.</summary>
@@ -279,6 +279,9 @@ Public Class ReportJobTests
         f.gvWithdrawal.Sort(f.gvWithdrawal.Columns(1), System.ComponentModel.ListSortDirection.Ascending)
         f.btnGenerate.PerformClick()
         Assert.Equal(1, f.gvDeposit.Rows.Count)
+        ' A deposit stored without a status (as one saved outside these screens) stops the listing with the error.
+        Call New BL.clsDepositDetail().DBInsert(New Modal.clsDepositDetail With {.AccountID = acct, .DepositTypeID = 1, .PayeeID = payee, .DepositDate = day, .Amount = 5, .Description = "fee"})
+        Assert.Single(MessagesOf(Sub() f.btnGenerate.PerformClick()))
     End Sub
 
     <Fact>

@@ -450,7 +450,7 @@ Public Class frmBankRecon
             gvWithdrawal.Refresh()
             gvDeposit.Refresh()
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, appName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
