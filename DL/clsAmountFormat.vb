@@ -2,9 +2,8 @@ Imports System.Data.OleDb
 Imports System.Windows.Forms
 ''' <summary>
 ''' Data access for amount-display formats: the AmountFormat header rows and their
-''' AmountFormatDetail part rows. The result tables are fields: SelectAllFormat and
-''' SelectFormatDetail empty theirs before each fill, while SelectFormatDefault adds rows to those
-''' already filled.
+''' AmountFormatDetail part rows. The result tables are fields, each emptied before it is
+''' filled.
 ''' </summary>
 Public Class clsAmountFormat
     Dim objConnect As New clsConnectDB
@@ -62,6 +61,7 @@ Public Class clsAmountFormat
         Try
             da = New OleDbDataAdapter("Select * from AmountFormatDetail where FormatID=" & ID & " ", objConnect.conn)
 
+            dtDefault.Clear()
             da.Fill(dtDefault)
             objConnect.conn.Close()
 

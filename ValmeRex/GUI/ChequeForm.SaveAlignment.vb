@@ -6,7 +6,8 @@ Partial Public Class ChequeForm
     Inherits Telerik.WinControls.UI.RadForm
 
     Private Sub setup_Cheque()
-        ' Any exception ends setup silently, leaving the remaining rows and QuickAlign unapplied.
+        ' Any exception ends setup with the error shown, leaving the remaining rows and QuickAlign
+        ' unapplied.
         Try
 
             Dim StaticDate As Date = "01/01/2011"
@@ -134,7 +135,7 @@ Partial Public Class ChequeForm
             Next
 
             ' QuickAlign is read from the first row only. With an empty table Rows(0) throws, the
-            ' outer Catch swallows it, and pLayout is not made visible. A code outside the listed
+            ' outer Catch shows it, and pLayout is not made visible. A code outside the listed
             ' ones leaves the radio buttons untouched.
             If dtAlignmentDetail.Rows(0)("QuickAlign").ToString = "Manual" Then
                 rdoManual.IsChecked = True
@@ -160,6 +161,7 @@ Partial Public Class ChequeForm
 
 
         Catch ex As Exception
+            MessageBox.Show(ex.ToString)
         End Try
     End Sub
 

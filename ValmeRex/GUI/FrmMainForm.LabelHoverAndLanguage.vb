@@ -318,7 +318,7 @@ Partial Public Class FrmMainForm
                 ctrl.Dispose()
             End If
         Next
-        Dim p As New GUI.frmEditPayee
+        Dim p As New GUI.frmEditCust
         p.Dock = DockStyle.Fill
         SplitPanel2.Controls.Add(p)
     End Sub
@@ -366,7 +366,7 @@ Partial Public Class FrmMainForm
                 ctrl.Dispose()
             End If
         Next
-        Dim ec As New GUI.frmEditCust
+        Dim ec As New GUI.frmEditPayee
         ec.Dock = DockStyle.Fill
         SplitPanel2.Controls.Add(ec)
     End Sub
