@@ -206,8 +206,13 @@ Partial Public Class frmVoucherEdit
                         dtACCodeTmp.Clear()
                         dtACCodeTmp = oBLACCode.SelectbyACCatID(gvVoucherDetail.CurrentRow.Cells(1).Value)
                         editorElement.DataSource = dtACCodeTmp
-                        editorElement.Items.Add("Select..")
-                        editorElement.SelectedText = "Select.."
+                        ' A bound list takes no added item, so the editor still selects the cell's
+                        ' code below when this fails.
+                        Try
+                            editorElement.Items.Add("Select..")
+                            editorElement.SelectedText = "Select.."
+                        Catch ex As Exception
+                        End Try
                     End If
                     editorElement.SelectedValue = Nothing
                     editorElement.SelectedValue = gvVoucherDetail.CurrentCell.Value
