@@ -194,15 +194,27 @@ Public Class BatchPrintingTests
         Assert.Equal({"3", "3", "2"}, bp.gvBatchChq.Rows.Select(Function(r) CStr(r.Cells(4).Value)).ToArray())
     End Sub
 
-    <Fact>
-    Public Sub SkipLeavesTheChequeUnsavedAndShowsTheNext()
+    ' The columns of the cheques Print hands to the cheque form.
+    Private Shared Function Pending() As DataTable
         Dim dt As New DataTable
         For Each c In {"ID", "Date", "Payee", "ChequeType", "Amount", "Status", "Description", "Sequence"} : dt.Columns.Add(c) : Next
-        dt.Rows.Add("0", FormatDateTime(#1/15/2025#, DateFormat.ShortDate), "Ann", "2", "100", "1", "rent", "1")
-        dt.Rows.Add("1", FormatDateTime(#1/16/2025#, DateFormat.ShortDate), "Bob", "2", "200", "1", "fees", "2")
+        Return dt
+    End Function
+
+    ' The cheque form over those cheques, for the demo account's first book, loaded.
+    Private Shared Function ChequeForm(dt As DataTable) As frmNewChqBatchPrinting
         Dim frm As New frmNewChqBatchPrinting
         frm.get_chqinfo(1, 1, "DBS(Demo)", dt, 0)
         frm.formload()
+        Return frm
+    End Function
+
+    <Fact>
+    Public Sub SkipLeavesTheChequeUnsavedAndShowsTheNext()
+        Dim dt = Pending()
+        dt.Rows.Add("0", FormatDateTime(#1/15/2025#, DateFormat.ShortDate), "Ann", "2", "100", "1", "rent", "1")
+        dt.Rows.Add("1", FormatDateTime(#1/16/2025#, DateFormat.ShortDate), "Bob", "2", "200", "1", "fees", "2")
+        Dim frm = ChequeForm(dt)
         Assert.Contains("Ann", frm.lblRecipient.Text)
         Handler(frm, "btnSkip_Click", frm.btnSkip, EventArgs.Empty)
         Assert.Equal("2", CStr(dt.Rows(0)("Status")))
@@ -214,12 +226,9 @@ Public Class BatchPrintingTests
     ' the cheque is neither printed nor marked printed.
     <Fact>
     Public Sub MistypedChequeNumberStopsThePrintWithTheError()
-        Dim dt As New DataTable
-        For Each c In {"ID", "Date", "Payee", "ChequeType", "Amount", "Status", "Description", "Sequence"} : dt.Columns.Add(c) : Next
+        Dim dt = Pending()
         dt.Rows.Add("0", FormatDateTime(#1/15/2025#, DateFormat.ShortDate), "Ann", "2", "100", "1", "rent", "1")
-        Dim frm As New frmNewChqBatchPrinting
-        frm.get_chqinfo(1, 1, "DBS(Demo)", dt, 0)
-        frm.formload()
+        Dim frm = ChequeForm(dt)
         frm.UCChequeNo.TextBox.Text = "12..5"
         Dim msgs = Run(Sub() frm.PrintClick())
         Assert.Contains("12..5", Assert.Single(msgs))
@@ -233,12 +242,9 @@ Public Class BatchPrintingTests
     Public Sub LakhFormatGroupsTheAmountOfAPayeeWithAnAmpersand()
         Exec("insert into AmountFormat(FormatName, NumberFormat, NoOfDigit) values('Indian', 1, 2)")
         Exec("update Company set AmountFormatID=(select max(FormatID) from AmountFormat) where CompID=1")
-        Dim dt As New DataTable
-        For Each c In {"ID", "Date", "Payee", "ChequeType", "Amount", "Status", "Description", "Sequence"} : dt.Columns.Add(c) : Next
+        Dim dt = Pending()
         dt.Rows.Add("0", FormatDateTime(#1/15/2025#, DateFormat.ShortDate), "Ann & Lee", "2", "1234567", "1", "rent", "1")
-        Dim frm As New frmNewChqBatchPrinting
-        frm.get_chqinfo(1, 1, "DBS(Demo)", dt, 0)
-        frm.formload()
+        Dim frm = ChequeForm(dt)
         Assert.Equal("12,34,567.00", frm.lblAmount.Text)
     End Sub
 

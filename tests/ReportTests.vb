@@ -83,6 +83,17 @@ Public Class ReportJobTests
         Return grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(name).Value)).ToList()
     End Function
 
+    ''' <summary>A second amount format (hundreds, thousands, millions) of the given fraction digits, chosen for the company.</summary>
+    Private Sub UseAmountFormat(name As String, digits As Integer)
+        Dim detail As New Modal.AmountFormatDetail
+        detail.FormatDetail()
+        For Each part In {({"Hundred", "3", "3"}), ({"Thousand", "3", "2"}), ({"Million", "3", "1"})}
+            detail.AmountDetail.Rows.Add(Nothing, part(0), part(1), part(2))
+        Next
+        Call New BL.clsAmountFormat().DBInsert(New Modal.clsAmountFormat With {.FormatName = name, .NumberFormat = 0, .NoofDigit = digits}, detail)
+        Call New BL.clsCompany().UpdateAmountFormat(New Modal.clsCompany With {.CompID = comp, .AmountFormatID = 2})
+    End Sub
+
     Private Sub Range(from As DateTimePicker, [to] As DateTimePicker, a As Date, b As Date)
         from.Value = a : [to].Value = b
     End Sub
@@ -140,13 +151,7 @@ Public Class ReportJobTests
     ' the receipt's amount with its fraction and "Only".
     <Fact>
     Public Sub PrintedReceiptAndVoucherCarryTheirRecords()
-        Dim detail As New Modal.AmountFormatDetail
-        detail.FormatDetail()
-        For Each part In {({"Hundred", "3", "3"}), ({"Thousand", "3", "2"}), ({"Million", "3", "1"})}
-            detail.AmountDetail.Rows.Add(Nothing, part(0), part(1), part(2))
-        Next
-        Call New BL.clsAmountFormat().DBInsert(New Modal.clsAmountFormat With {.FormatName = "Words", .NumberFormat = 0, .NoofDigit = 2}, detail)
-        Call New BL.clsCompany().UpdateAmountFormat(New Modal.clsCompany With {.CompID = comp, .AmountFormatID = 2})
+        UseAmountFormat("Words", 2)
         Dim oBL As New BL.clsDepositDetail
         oBL.DBInsert(New Modal.clsDepositDetail With {.AccountID = acct, .DepositTypeID = 1, .PayeeID = payee, .DepositDate = day, .Amount = 125.5, .Description = "rent"})
         Dim receipt As New PrintDeposit With {.DepositID = CInt(oBL.SelectAll.Rows(0)("DepositID"))}
@@ -171,13 +176,7 @@ Public Class ReportJobTests
     ' of the "nn/100" form writes it over 1000.
     <Fact>
     Public Sub ThreeDigitFractionIsCountedInThousandths()
-        Dim detail As New Modal.AmountFormatDetail
-        detail.FormatDetail()
-        For Each part In {({"Hundred", "3", "3"}), ({"Thousand", "3", "2"}), ({"Million", "3", "1"})}
-            detail.AmountDetail.Rows.Add(Nothing, part(0), part(1), part(2))
-        Next
-        Call New BL.clsAmountFormat().DBInsert(New Modal.clsAmountFormat With {.FormatName = "Fils", .NumberFormat = 0, .NoofDigit = 3}, detail)
-        Call New BL.clsCompany().UpdateAmountFormat(New Modal.clsCompany With {.CompID = comp, .AmountFormatID = 2})
+        UseAmountFormat("Fils", 3)
         Assert.Equal("Twelve Dinar and Five Hundred Fils Only", New clsAmountInWords().Get_Amount("12.5", "Dinar", "Fils", False))
         Dim tpl = Path.Combine(Application.StartupPath, "Cheque", "ChqTemplate", "Tpl_KWB.xml")
         Directory.CreateDirectory(Path.GetDirectoryName(tpl))
